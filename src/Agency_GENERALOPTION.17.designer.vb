@@ -1,0 +1,65 @@
+Partial Class Agency_GENERALOPTION
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents Panel120 As System.Windows.Forms.Panel
+    Friend WithEvents BTN_SALES_BATCH_IN_BILL_SEARCH_DIALOG As System.Windows.Forms.Button
+    Friend WithEvents CHK_SALES_BATCH_IN_BILL_SEARCH_DIALOG As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents CMB_USERTYPE As System.Windows.Forms.ComboBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Panel124 As System.Windows.Forms.Panel
+    Friend WithEvents BTN_START_MENU_OPTION_ADMIN_ONLY As System.Windows.Forms.Button
+    Friend WithEvents CHK_START_MENU_OPTION_ADMIN_ONLY As System.Windows.Forms.CheckBox
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Panel128 As System.Windows.Forms.Panel
+    Friend WithEvents BTN_GST_E_INVOICE_SHOW_ALL_COMPANY As System.Windows.Forms.Button
+    Friend WithEvents CMB_GST_E_INVOICE_SHOW_ALL_COMPANY As System.Windows.Forms.CheckBox
+    Friend WithEvents TXT_MBMax As System.Windows.Forms.TextBox
+    Friend WithEvents TXT_MBMin As System.Windows.Forms.TextBox
+    Friend WithEvents Panel129 As System.Windows.Forms.Panel
+    Friend WithEvents CMB_PURCHASE_OTHERCOST As System.Windows.Forms.ComboBox
+    Friend WithEvents LA2 As System.Windows.Forms.Label
+    Friend WithEvents BTN_PURCHASE_OTHERCOST As System.Windows.Forms.Button
+    Friend WithEvents Panel164 As System.Windows.Forms.Panel
+    Friend WithEvents Panel165 As System.Windows.Forms.Panel
+    Friend WithEvents TXT_FORM_MULTIPLEPAGES As System.Windows.Forms.ComboBox
+    Friend WithEvents LS As System.Windows.Forms.Label
+    Friend WithEvents BTN_FORM_MULTIPLEPAGES As System.Windows.Forms.Button
+    Friend WithEvents Panel166 As System.Windows.Forms.Panel
+    Friend WithEvents Panel167 As System.Windows.Forms.Panel
+    Friend WithEvents TXT_ACCOUNTSENTRY_VOUCHER As System.Windows.Forms.ComboBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents BTN_ACCOUNTSENTRY_VOUCHER As System.Windows.Forms.Button
+    Friend WithEvents Panel170 As System.Windows.Forms.Panel
+    Friend WithEvents CMB_Purchase_Account_Search As System.Windows.Forms.ComboBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents BTN_Purchase_Account_Search As System.Windows.Forms.Button
+    Friend WithEvents Panel174 As System.Windows.Forms.Panel
+    Friend WithEvents BTN_COMBINED_STOCK_ALL_LOCATION_WISE_IN_SALES_SEARCH As System.Windows.Forms.Button
+    Friend WithEvents CHK_COMBINED_STOCK_ALL_LOCATION_WISE_IN_SALES_SEARCH As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel175 As System.Windows.Forms.Panel
+    Friend WithEvents Panel176 As System.Windows.Forms.Panel
+    Friend WithEvents CMB_COMPANY_WISE_ACCOUNT_TYPE As System.Windows.Forms.ComboBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents BTN_COMPANY_WISE_ACCOUNT_TYPE As System.Windows.Forms.Button
+    Friend WithEvents CHK_COMBINED_STOCK_ALL_LOCATION_WISE_IN_SALES_SEARCH2 As System.Windows.Forms.ComboBox
+    Friend WithEvents TXT_Purchase_Net_Charges_Include_GST As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel177 As System.Windows.Forms.Panel
+    Friend WithEvents Panel178 As System.Windows.Forms.Panel
+    Friend WithEvents CMB_PRODUCT_RATE_CALCULATION As System.Windows.Forms.ComboBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents BTN_PRODUCT_RATE_CALCULATION As System.Windows.Forms.Button
+    Friend WithEvents Panel179 As System.Windows.Forms.Panel
+    Friend WithEvents Panel180 As System.Windows.Forms.Panel
+    Friend WithEvents TXT_PRODUCT_RATE_VALIDATION As System.Windows.Forms.ComboBox
+    Friend WithEvents BTN_PRODUCT_RATE_VALIDATION As System.Windows.Forms.Button
+    Friend WithEvents CHK_PRODUCT_RATE_VALIDATION As System.Windows.Forms.CheckBox
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class MAINFORM
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents SI_CREDIT_SALES As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem16 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SI_SALES_ANALISIS As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PI_PURCHASE_BILL_SUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PI_PURCHASE_BILL_DETAILED As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PI_PRODUCT_PURCHASE As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PR_STOCK_LEDGER As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PR_STOCK_SUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_DAYBOOK_SUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_CASH_BOOK As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_BANK_BOOK As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_ACCOUNTLEDGER As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_GROUP_LEDGER As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_ENTRY_SUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_ENTRY_DETAILED As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PR_OPENING_STOCK_VALUE As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PR_OPENING_STOCK_SUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem31 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_CREDITSUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_Closingbalance As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_EXPENSESUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_DEBITSUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PR_OPENING_STOCK_DETAILED As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Menu_Usersettings As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Menu_Settings As DevExpress.XtraBars.BarSubItem
+    Private WithEvents ribbonImageCollectionLarge As DevExpress.Utils.ImageCollection
+    Friend WithEvents RBN_PRODUCT As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RPG_PRODUCT As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RPG_STOCKINFO As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RPG_STOCK_MOVEMENT As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RBN_ACCOUNT As DevExpress.XtraSpreadsheet.UI.FileRibbonPage
+    Friend WithEvents RPG_ACCOUNT As DevExpress.XtraSpreadsheet.UI.CommonRibbonPageGroup
+    Friend WithEvents RPG_ACCOUNTS_ENTRY As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RPG_ACCOUNT_ENTRY_INFO As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RBN_PURCHASE As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RPG_PURCHASEINVOICE As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RPG_PURCHASE_INFO As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RBN_SALES As DevExpress.XtraSpreadsheet.UI.HomeRibbonPage
+    Friend WithEvents RPG_SALES_INVOICE As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RBN_BACKUP As DevExpress.XtraSpreadsheet.UI.PageLayoutRibbonPage
+    Friend WithEvents RPG_BACKUP As DevExpress.XtraSpreadsheet.UI.ArrangeRibbonPageGroup
+    Private WithEvents RBN_SKIN As DevExpress.XtraBars.Ribbon.RibbonPage
+    Private WithEvents RPG_SKIINS As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Private WithEvents RBN_HELP As DevExpress.XtraBars.Ribbon.RibbonPage
+    Private WithEvents RPG_HELP As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents Username As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents CompanyName As DevExpress.XtraBars.BarStaticItem
+End Class

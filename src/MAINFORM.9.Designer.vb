@@ -1,0 +1,49 @@
+Partial Class MAINFORM
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents SI_SALES_POINTS_SUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SI_POINTSINCENTIVES As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Tempsales As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_PURCHASERETURN_PERFORMA As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SI_SALESRETURN_PERFORMA_SUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem14 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PI_PURCHASEPERFORMA_BILL_SUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PI_PURCHASEPERFORMA_BILL_DETAILED As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PI_PURCHASERETURNPERFORMA_BILL_SUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PI_PURCHASERETURNPERFORMA_BILL_DETAILED As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RBN_FINALACCOUNT As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PR_PRODUCT_CATEGORYINFO As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PR_PRODUCT_GROUPINFO As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem15 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem17 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents appProductinfo As DevExpress.XtraBars.Ribbon.ApplicationMenu
+    Friend WithEvents PR_PRODUCTINFO As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PR_PRODUCT_CATEGORY_INFO As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PR_PRODUCT_GROUP_INFO As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SI_TAX_MANUAL_EINVOICE_JSON As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents appSalessummary As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents SI_SALES_SHORTS_SUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents appSalesprofit As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents SI_SALES_SUMMARY_PROFITS As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents appTaxManualJson As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents SI_TAX_MANUAL_EWAY_JSON As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_DAYBAYBOOK_ENTRY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_DAYBOOK_REPORT As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents appDaybook As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents BarSubItem2 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents RPG_SELF_ACCOUNT_BOOK As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents AC_DAYBOOKLEDGER As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_DAYBOOK_DAYBOOK As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AC_DAYBOOK_ENTRY_SUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PR_INDENT_ENTRY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents FO_FRONTOFFICE As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents FO_ROOMSMASTER As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RBN_FRONTOFFICE As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RPG_FRONTOFFICE As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RPG_FOREPORTS As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents FO_CHECKOUTSUMMARY As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem18 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents FO_ROOMSUMMARY As DevExpress.XtraBars.BarButtonItem
+End Class

@@ -1,0 +1,56 @@
+Partial Class MASTER_BATCH
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents PrintDocument1 As Printing.PrintDocument
+    Friend WithEvents cms As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Btn_updatetemplate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PANEL_FOODER As System.Windows.Forms.Panel
+    Friend WithEvents BTN_Select As System.Windows.Forms.Button
+    Friend WithEvents BTN_New As System.Windows.Forms.Button
+    Friend WithEvents LTop As System.Windows.Forms.Label
+    Friend WithEvents BTNPREVIOUS As System.Windows.Forms.Button
+    Friend WithEvents BTNNEXT As System.Windows.Forms.Button
+    Friend WithEvents BTN_CHANGE As System.Windows.Forms.Button
+    Friend WithEvents BTN_INFO As System.Windows.Forms.Label
+    Friend WithEvents PANEL_TITLE As System.Windows.Forms.Panel
+    Friend WithEvents PANEL_SEARCH As System.Windows.Forms.Panel
+    Friend WithEvents PANEL_GRID As System.Windows.Forms.Panel
+    Friend WithEvents BTNCancel As System.Windows.Forms.Button
+    Public WithEvents DGV As LanvaTec.MyDataGridView
+    Friend WithEvents BATCHTXT As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BTNDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BTN_Changeproduct As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BTNStopsales As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BTNStartSales As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BILLLBL As System.Windows.Forms.Label
+    Friend WithEvents RemoveAllFreeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BTN_ChangeBarcode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BTNChangeAlternate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BTN_ChangeAlternateBarcode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents additional_Barcode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ChangeInclRateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LPRODUCT As System.Windows.Forms.Label
+    Friend WithEvents LID As System.Windows.Forms.Label
+    Friend WithEvents GToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReplicateBatchSpaceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddBatchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,54 @@
+Partial Class MASTER_REPORT2
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents Ttextname6 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Ltextname6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Ptextname5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents BTN_textname5 As System.Windows.Forms.Button
+    Friend WithEvents Ttextname5 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Ltextname5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Ptextname4 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents BTN_textname4 As System.Windows.Forms.Button
+    Friend WithEvents Ttextname4 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Ltextname4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Ptextname3 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents BTN_textname3 As System.Windows.Forms.Button
+    Friend WithEvents Ttextname3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Ltextname3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Ptextname2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents BTN_textname2 As System.Windows.Forms.Button
+    Friend WithEvents Ttextname2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Ltextname2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Ptextname1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents BTN_textname1 As System.Windows.Forms.Button
+    Friend WithEvents Ttextname1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Ltextname1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Ptodate As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Ttodate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Ltodate As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Pfromdate As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Tfromdate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Lfromdate As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents OK_BUTTON As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SetSubGroupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SALESBILL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BTNBack As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents UpdateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeCategoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Salesprint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BTNChangeGroup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BTNChangeBrand As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents APIConfigure As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AccountEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BTN_SendAPI As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BTNSupplier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PURCHASEBILL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SALESORDERBILL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Progresscontrolbar1 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemProgressBar1 As DevExpress.XtraEditors.Repository.RepositoryItemProgressBar
+    Friend WithEvents Progressbar1 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemProgressBar2 As DevExpress.XtraEditors.Repository.RepositoryItemProgressBar
+    Friend WithEvents ProgressBarControl1 As DevExpress.XtraEditors.ProgressBarControl
+    Friend WithEvents EditBatchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,56 @@
+Partial Class MASTER_SALES_SUPERMART_NEW
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Private WithEvents TDate As System.Windows.Forms.Label
+    Private WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents PL3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Public WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Panel16 As System.Windows.Forms.Panel
+    Private WithEvents LFreeQty As System.Windows.Forms.Label
+    Private WithEvents Label19 As System.Windows.Forms.Label
+    Private WithEvents LDiscount As System.Windows.Forms.Label
+    Private WithEvents Label22 As System.Windows.Forms.Label
+    Public WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Private WithEvents LUnitQty As System.Windows.Forms.Label
+    Private WithEvents Label16 As System.Windows.Forms.Label
+    Private WithEvents LQty As System.Windows.Forms.Label
+    Private WithEvents Label28 As System.Windows.Forms.Label
+    Public WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents P2 As System.Windows.Forms.Panel
+    Friend WithEvents TP1 As System.Windows.Forms.Panel
+    Friend WithEvents TBatchNo As System.Windows.Forms.TextBox
+    Private WithEvents TLQty As System.Windows.Forms.Label
+    Friend WithEvents TQuantity As System.Windows.Forms.TextBox
+    Private WithEvents TLRate As System.Windows.Forms.Label
+    Friend WithEvents TRate As System.Windows.Forms.TextBox
+    Private WithEvents TLDisc As System.Windows.Forms.Label
+    Friend WithEvents TDiscount As System.Windows.Forms.TextBox
+    Private WithEvents TLMRP As System.Windows.Forms.Label
+    Friend WithEvents TMrp As System.Windows.Forms.TextBox
+    Private WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Panel18 As System.Windows.Forms.Panel
+    Friend WithEvents BTN_WeightSticker As System.Windows.Forms.Label
+    Friend WithEvents BTN_Refresh As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BTNCancel As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BTNReprint As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BTNPrint As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BTNDELETE As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BTNSave As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BTNNew As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Panel28 As System.Windows.Forms.Panel
+    Public WithEvents Label8 As System.Windows.Forms.Label
+    Private WithEvents Label30 As System.Windows.Forms.Label
+    Public WithEvents TInvoice As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn50 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn51 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn52 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PL4 As System.Windows.Forms.Panel
+    Friend WithEvents P3 As System.Windows.Forms.Panel
+    Private WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel20 As System.Windows.Forms.Panel
+    Private WithEvents LBalance As System.Windows.Forms.Label
+    Private WithEvents Label41 As System.Windows.Forms.Label
+End Class

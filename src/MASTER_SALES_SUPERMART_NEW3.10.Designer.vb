@@ -1,0 +1,49 @@
+Partial Class MASTER_SALES_SUPERMART_NEW3
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Public WithEvents Label20 As System.Windows.Forms.Label
+    Private WithEvents LFreeQty As System.Windows.Forms.Label
+    Private WithEvents Label19 As System.Windows.Forms.Label
+    Private WithEvents LDiscount As System.Windows.Forms.Label
+    Private WithEvents Label22 As System.Windows.Forms.Label
+    Public WithEvents Label29 As System.Windows.Forms.Label
+    Private WithEvents LUnitQty As System.Windows.Forms.Label
+    Private WithEvents Label16 As System.Windows.Forms.Label
+    Private WithEvents LQty As System.Windows.Forms.Label
+    Private WithEvents Label28 As System.Windows.Forms.Label
+    Public WithEvents Label17 As System.Windows.Forms.Label
+    Private WithEvents TLQty As System.Windows.Forms.Label
+    Private WithEvents TLRate As System.Windows.Forms.Label
+    Private WithEvents TLDisc As System.Windows.Forms.Label
+    Private WithEvents TLMRP As System.Windows.Forms.Label
+    Private WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents Label8 As System.Windows.Forms.Label
+    Private WithEvents Label30 As System.Windows.Forms.Label
+    Public WithEvents TInvoice As System.Windows.Forms.Label
+    Private WithEvents Label53 As System.Windows.Forms.Label
+    Private WithEvents LBalance As System.Windows.Forms.Label
+    Private WithEvents Label41 As System.Windows.Forms.Label
+    Private WithEvents LRefund As System.Windows.Forms.Label
+    Private WithEvents Label36 As System.Windows.Forms.Label
+    Public WithEvents Label39 As System.Windows.Forms.Label
+    Private WithEvents Label37 As System.Windows.Forms.Label
+    Public WithEvents Label38 As System.Windows.Forms.Label
+    Private WithEvents LCInvoicevalue As System.Windows.Forms.Label
+    Public WithEvents Label62 As System.Windows.Forms.Label
+    Private WithEvents LPointsDiscount As System.Windows.Forms.Label
+    Private WithEvents LPdisc As System.Windows.Forms.Label
+    Public WithEvents Label47 As System.Windows.Forms.Label
+    Private WithEvents LVoucher As System.Windows.Forms.Label
+    Private WithEvents Label11 As System.Windows.Forms.Label
+    Public WithEvents Label73 As System.Windows.Forms.Label
+    Private WithEvents LCard As System.Windows.Forms.Label
+    Private WithEvents Label48 As System.Windows.Forms.Label
+    Public WithEvents Label61 As System.Windows.Forms.Label
+    Private WithEvents Label25 As System.Windows.Forms.Label
+    Private WithEvents Label76 As System.Windows.Forms.Label
+    Private WithEvents Label70 As System.Windows.Forms.Label
+    Public WithEvents PGrid As System.Windows.Forms.DataGridView
+    Private WithEvents Label33 As System.Windows.Forms.Label
+    Private WithEvents Label42 As System.Windows.Forms.Label
+    Public WithEvents Label45 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,4 @@
+Partial Class Master_Physicalstock2
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,17 @@
+Public Class frmExpenses
+    Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
+        ' Val reads only a leading number, so a blank or non-numeric amount becomes 0 and passes.
+        If LRoomNo.Text = "" Or ParticularTxt.Text = "" Or Val(AmountTXT.Text) < 0 Then
+            MsgBox("Invalid Input")
+        Else
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub Cancel_Button_Click(sender As Object, e As EventArgs) Handles Cancel_Button.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class frm_Product_info
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents IDTxt As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BTNDELETE As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BTNEDIT As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BTNSave As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BTNNEW As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BTNCANCEL As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ChangeUnitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TemplateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BatchChk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents AutoBatchCHK As System.Windows.Forms.CheckBox
+    Friend WithEvents ExpiryDateCHK As System.Windows.Forms.CheckBox
+    Friend WithEvents inclratechk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents weightscalechk As System.Windows.Forms.CheckBox
+    Friend WithEvents TImage As System.Windows.Forms.PictureBox
+    Friend WithEvents Stopsales As System.Windows.Forms.CheckBox
+    Friend WithEvents Pointschk As System.Windows.Forms.CheckBox
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents NameTxt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BarcodeTxt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ShortNameTxt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents DescriptionTxt As Tamiltxt
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents DefaultqtyTxt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents MaxQtytxt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PackageTxt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents SupplierTxt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents MarginTxt As System.Windows.Forms.Label
+    Friend WithEvents MinQtytxt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents BatchPrefixTxt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents PanelControl4 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents DGV As LanvaTec.MyDataGridView
+    Friend WithEvents Defaultunittxt As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LocationTxt As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents TaxTxt As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents BenefitNametxt As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GridAdjustToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Manufacturertxt As DevExpress.XtraEditors.ComboBoxEdit
+End Class

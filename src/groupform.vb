@@ -1,0 +1,32 @@
+Public Class GROUPFORM
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    Private Sub Passwordform_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    ''' <summary>
+    ''' Set here, not in Load, because focus cannot move to a control before the form is visible.
+    ''' </summary>
+    Private Sub PASSWORDFORM_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        GroupName.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Enter in the name box confirms like OK; no other box handles Enter.
+    ''' </summary>
+    Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GroupName.KeyDown
+        If e.KeyCode = Keys.Return Then
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
+            Me.Close()
+        End If
+    End Sub
+End Class

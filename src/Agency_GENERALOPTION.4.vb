@@ -29,7 +29,7 @@ Partial Public Class Agency_GENERALOPTION
             Case "TXT_DEFAULT_UNIT"
                 Select Case e.KeyCode
                     Case Keys.F5
-                        Dim search As New SEARCHDIALOGs()
+                        Dim search As New SEARCHDIALOG()
                         search.Tag = "UNIT"
                         If search.ShowDialog = Windows.Forms.DialogResult.OK Then
                             ' Tag keeps the key of the picked unit while Text shows what the
@@ -123,7 +123,7 @@ Partial Public Class Agency_GENERALOPTION
 
         End Try
     End Sub
-    Private Sub UserButton_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub UserButton_Click(sender As System.Object, e As System.EventArgs) Handles BTN_Accounts_Entry_Options.Click, BTN_SALES_DISABLE_OPTIONS.Click, BTN_DASHBOARD_HIDE.Click, BTN_PRODUCT_OPTION.Click
         ' Button names map to option names, e.g. "BTN_PRODUCT_OPTION" becomes "PRODUCT_OPTION".
         ' Any other name still saves, with empty values.
         Dim NAM As String = sender.Name.ToString.Replace("BTN_", "")

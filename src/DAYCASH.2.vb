@@ -147,12 +147,11 @@ Partial Public Class DAYCASH
     End Sub
 
 
-    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+        loadinfo()
     End Sub
 
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         If Save() Then
             MsgBox("Stored successfully")
         Else
@@ -161,7 +160,7 @@ Partial Public Class DAYCASH
 
     End Sub
 
-    Private Sub ddate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ddate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ddate.ValueChanged
         If datechange Then Exit Sub
         LoadData()
     End Sub
@@ -316,11 +315,11 @@ Partial Public Class DAYCASH
         tdgv.Rows(i).Cells(1).Value = rec - payment
     End Sub
 
-    Private Sub txtuser_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtuser_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtuser.SelectedIndexChanged
         LoadData()
     End Sub
 
-    Private Sub btn_print_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn_print_Click(sender As System.Object, e As System.EventArgs) Handles btn_print.Click
         ' Saves first, so the printed voucher matches what is on screen. "All" prints by the bare
         ' date number that Voucher assigns for "All".
         Save()
@@ -333,7 +332,7 @@ Partial Public Class DAYCASH
     End Sub
 
 
-    Private Sub btnadvance_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnadvance_Click(sender As System.Object, e As System.EventArgs) Handles btnadvance.Click
         Dim MR As New frmDaybook_Advance
         MR.UserID = General_Class.SingleInteger("select id from master_user where name='" & txtuser.Text.Replace("'", "''") & "'", False)
         MR.Datevalue = dateinfo

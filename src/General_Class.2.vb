@@ -133,7 +133,7 @@ Partial Module General_Class
             'Converting json string to bytes
             Dim data As Byte() = Encoding.UTF8.GetBytes(TokenJSON)
             'Creating URI object and passing web path.
-            Dim url As New Uri("http://203.0.113.10:5050/api/v1/auth/login")
+            Dim url As New Uri(My.Settings.EInvoiceApiBase & "/api/v1/auth/login")
             Dim Response As String = SendRequest(url, data, "application/json", "POST")
 
 
@@ -145,7 +145,7 @@ Partial Module General_Class
             'Converting json string to bytes
             data = Encoding.UTF8.GetBytes(Temp_JSON)
             'Creating URI object and passing web path.
-            url = New Uri("http://203.0.113.10:5050/api/v1/einvoice/irn")
+            url = New Uri(My.Settings.EInvoiceApiBase & "/api/v1/einvoice/irn")
             Response = SendRequest(url, data, "application/json", "POST", TokenID)
 
 

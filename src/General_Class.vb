@@ -143,7 +143,7 @@ Partial Module General_Class
             regGST = SingleString("Select Register from Master_Company Where ID=(Select max(Company)  from GSTR1B where vno='" & Replace(V_No, "'", "''") & "')")
             TokenJSON = TokenJSON.Replace("SellerGST", regGST)
             SendData = Encoding.UTF8.GetBytes(TokenJSON)
-            Dim uri As Uri = New Uri("http://203.0.113.10:5050/api/v1/auth/login")
+            Dim uri As Uri = New Uri(My.Settings.EInvoiceApiBase & "/api/v1/auth/login")
             result = SendRequest(uri, SendData, "application/json", "POST", "")
             ''Tokens Code 
             Dim str As String = """"
@@ -151,7 +151,7 @@ Partial Module General_Class
 
             ''Insert Code
             SendData = Encoding.UTF8.GetBytes(jsonSring)
-            uri = New Uri("http://203.0.113.10:5050/api/v1/einvoice/irn/cancel")
+            uri = New Uri(My.Settings.EInvoiceApiBase & "/api/v1/einvoice/irn/cancel")
             result = SendRequest(uri, SendData, "application/json", "POST", TokenID)
             result = result
             Return result
@@ -186,7 +186,7 @@ Partial Module General_Class
             regGST = SingleString("Select Register from Master_Company Where ID=(Select Max(Company)  from GSTR1B where vno='" & Replace(V_No, "'", "''") & "')")
             TokenJSON = TokenJSON.Replace("SellerGST", regGST)
             SendData = Encoding.UTF8.GetBytes(TokenJSON)
-            Dim uri As Uri = New Uri("http://203.0.113.10:5050/api/v1/auth/login")
+            Dim uri As Uri = New Uri(My.Settings.EInvoiceApiBase & "/api/v1/auth/login")
             result = SendRequest(uri, SendData, "application/json", "POST", "")
             ''Tokens Code 
             Dim str As String = """"
@@ -194,7 +194,7 @@ Partial Module General_Class
 
             ''Insert Code
             SendData = Encoding.UTF8.GetBytes(jsonSring)
-            uri = New Uri("http://203.0.113.10:5050/api/v1/einvoice/eway")
+            uri = New Uri(My.Settings.EInvoiceApiBase & "/api/v1/einvoice/eway")
             result = SendRequest(uri, SendData, "application/json", "POST", TokenID)
             result = result
             Return result
@@ -219,7 +219,7 @@ Partial Module General_Class
             regGST = SingleString("Select Register from Master_Company Where ID=(Select Max(Company)  from GSTR1B where vno='" & Replace(V_No, "'", "''") & "')")
             TokenJSON = TokenJSON.Replace("SellerGST", regGST)
             SendData = Encoding.UTF8.GetBytes(TokenJSON)
-            Dim uri As Uri = New Uri("http://203.0.113.10:5050/api/v1/auth/login")
+            Dim uri As Uri = New Uri(My.Settings.EInvoiceApiBase & "/api/v1/auth/login")
             result = SendRequest(uri, SendData, "application/json", "POST", "")
             ''Tokens Code 
             Dim str As String = """"
@@ -227,7 +227,7 @@ Partial Module General_Class
 
             ''Insert Code
             SendData = Encoding.UTF8.GetBytes(jsonSring)
-            uri = New Uri("http://203.0.113.10:5050/api/v1/einvoice/get-irn/doc")
+            uri = New Uri(My.Settings.EInvoiceApiBase & "/api/v1/einvoice/get-irn/doc")
             result = SendRequest(uri, SendData, "application/json", "POST", TokenID)
             result = result
             Return result

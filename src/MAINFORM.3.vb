@@ -16,7 +16,6 @@ Imports DevExpress.XtraBars.Ribbon
 Imports DevExpress.XtraPivotGrid
 
 
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class MAINFORM
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 

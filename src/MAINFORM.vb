@@ -23,12 +23,6 @@ Partial Public Class MAINFORM
   ''' </summary>
   Private PATH As String
   Private MENU_HLIST As Hashtable
-  ''' <summary>
-  ''' A VB property with no access modifier is Public. Because this one is auto-implemented, it gets
-  ''' a hidden backing field named _CollapseMinimizedRibbon, so no other member of MAINFORM can use
-  ''' that name. Its value starts as False.
-  ''' </summary>
-  Property CollapseMinimizedRibbon As Boolean
   Public Can_Vas_Date As String
   Public Can_Vas_AmC_Period As Integer
   ''' <summary>

@@ -13,7 +13,6 @@ Imports DevExpress.XtraEditors.Controls
 Imports System.Data.SqlClient
 Imports DevExpress.XtraEditors
 
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Public Class MAINFORM2
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
@@ -75,8 +74,6 @@ Partial Public Class MAINFORM2
         InitializeComponent()
         InitSkinGallery()
     End Sub
-
-    Private Property CollapseMinimizedRibbon As Boolean
 
     ''The skin defines the user interface appearance. Call the method to initialize skin support.
     Public Sub InitSkins()

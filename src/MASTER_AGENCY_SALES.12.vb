@@ -27,7 +27,7 @@ Partial Public Class MASTER_AGENCY_SALES
     ''' in that cell. CGrid is hidden first and only the Allocation and Quantity branches show it
     ''' again.
     ''' </summary>
-    Private Sub PGrid_CellENTER(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub PGrid_CellENTER(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PGrid.CellEnter
         CGrid.Visible = False
         PGrid.CurrentCell.Style.SelectionBackColor = Color.Goldenrod
         ' Resets the highlight on the previously entered cell. The row count check covers a row

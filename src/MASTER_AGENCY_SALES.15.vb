@@ -11,7 +11,7 @@ Partial Public Class MASTER_AGENCY_SALES
     Private WithEvents LSalesrep As System.Windows.Forms.Label
 
 
-    Private Sub Pointscustomer_Click(sender As Object, e As EventArgs)
+    Private Sub Pointscustomer_Click(sender As Object, e As EventArgs) Handles Pointscustomer.Click
         If Pointscustomer.Visible = True Then
             Using SELECT_ACCOUNT As New frmSearchdialog
                 SELECT_ACCOUNT.Tag = "ACCOUNT"
@@ -117,7 +117,7 @@ NOCLIENT:
         End If
         Return ""
     End Function
-    Private Sub ChangeunitToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ChangeunitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChangeunitToolStripMenuItem.Click
         Try
             Using SEARCH As New frmSEARCH
                 SEARCH.Query = "Select ID,Name from Master_Unit Where Name Like '#values#%'"
@@ -131,7 +131,7 @@ NOCLIENT:
         End Try
     End Sub
 
-    Private Sub Salesman_Click(sender As Object, e As EventArgs)
+    Private Sub Salesman_Click(sender As Object, e As EventArgs) Handles LSalesman.Click
 
         Using SELECT_ACCOUNT As New frmSearchdialog
             SELECT_ACCOUNT.Tag = "ACCOUNT"
@@ -151,7 +151,7 @@ NOCLIENT:
             End If
         End Using
     End Sub
-    Private Sub SalesmanREP_Click(sender As Object, e As EventArgs)
+    Private Sub SalesmanREP_Click(sender As Object, e As EventArgs) Handles LSalesrep.Click
 
         Using SELECT_ACCOUNT As New frmSearchdialog
             SELECT_ACCOUNT.Tag = "ACCOUNT"
@@ -172,7 +172,7 @@ NOCLIENT:
         End Using
     End Sub
 
-    Private Sub BTNChangeuser_Click(sender As Object, e As EventArgs)
+    Private Sub BTNChangeuser_Click(sender As Object, e As EventArgs) Handles BTNChangeuser.Click
         Try
             Dim SEARCH As New frmSEARCH
             SEARCH.Query = "Select Id,Name from Master_User Where Name Like '#values#%'"
@@ -186,7 +186,7 @@ NOCLIENT:
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub InsertManualBillToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub InsertManualBillToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InsertManualBillToolStripMenuItem.Click
         If Mode = "NEW" Then
             If MsgBox("Insert VNo?,Press Yes...", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 If TABLE = "SALES" And TInvoice.Text.Contains("-") = True Then
@@ -227,7 +227,7 @@ NOCLIENT:
             MsgBox("ONLY FOR NEW BILL")
         End If
     End Sub
-    Private Sub ChangeBillPrefixToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ChangeBillPrefixToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChangeBillPrefixToolStripMenuItem.Click
         If MsgBox("Insert VNo?,Press Yes  And Change Prefix? Press No..", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             ' The prefix can only change while the current number is not yet saved in the header
             ' table.
@@ -247,11 +247,11 @@ NOCLIENT:
             End If
         End If
     End Sub
-    Private Sub Label30_Click(sender As Object, e As EventArgs)
+    Private Sub Label30_Click(sender As Object, e As EventArgs) Handles Label30.Click
         TaxType()
     End Sub
 
-    Private Sub LOrderTaken_Click(sender As Object, e As EventArgs)
+    Private Sub LOrderTaken_Click(sender As Object, e As EventArgs) Handles LOrderTaken.Click
         Try
             Dim Datas As String = InputBox("Enter Order No", "Data", LOrderTaken.Text)
             ' A duplicate order number is allowed once the user confirms. A cancelled box stores
@@ -264,7 +264,7 @@ NOCLIENT:
         End Try
     End Sub
 
-    Private Sub EwayBilltxt_Click(sender As Object, e As EventArgs)
+    Private Sub EwayBilltxt_Click(sender As Object, e As EventArgs) Handles EWayBilltxt.Click
         Try
             Dim Datas As String = InputBox("Enter EWay Bill", "Data", EWayBilltxt.Text)
             ' The e-way bill number is kept in Remarks3. Duplicates are allowed after
@@ -292,7 +292,7 @@ NOCLIENT:
         Summations("")
     End Sub
 
-    Private Sub TotalDiscount_Click(sender As Object, e As EventArgs)
+    Private Sub TotalDiscount_Click(sender As Object, e As EventArgs) Handles LDiscount.Click
         Try
             GrosslessDiscountPercent()
         Catch ex As Exception
@@ -300,7 +300,7 @@ NOCLIENT:
         End Try
     End Sub
 
-    Private Sub BTN_ChangeVNo_Click(sender As Object, e As EventArgs)
+    Private Sub BTN_ChangeVNo_Click(sender As Object, e As EventArgs) Handles BTN_ChangeVNo.Click
         Try
             Dim CVN As String = My.Settings.ChangeVNo
             Dim COMPANY_SEARCH As New frmSearchdialog
@@ -392,7 +392,7 @@ NOCLIENT:
         Next
         Summations("")
     End Sub
-    Private Sub BTN_Purchaseorder_Click(sender As Object, e As EventArgs)
+    Private Sub BTN_Purchaseorder_Click(sender As Object, e As EventArgs) Handles BTN_Salesorder.Click
         ' A grid holding a single row is treated as empty. Any more rows must be saved or
         ' cancelled first.
         If PGrid.RowCount <> 1 Then

@@ -14,7 +14,7 @@ Partial Public Class MASTER_AGENCY_SALES
     Private WithEvents LTowards_VNo As System.Windows.Forms.Label
     Private WithEvents TPrinter As System.Windows.Forms.Label
 
-    Private Sub Lship_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Lship_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lship.Click
         Dim SHIPFORM As New frmShipping
         Dim dt As New DataTable
         dt = Get_Datatable("Select FullName,Address1,Address2,City,isnull(Pin,'') as PIN,ISNULL(Phone1,'') AS Phone1,Registerno,State from Master_Account Where ID='" & Replace(CStr(TAccount.Tag), "'", "''") & "'")
@@ -108,7 +108,7 @@ Partial Public Class MASTER_AGENCY_SALES
 
     End Sub
 
-    Private Sub LTCS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LTCS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LTCS.Click
         Dim DISCOUNT As New frmdiscount
         DISCOUNT.TDiscountReason.Text = "Enter TCS Charges(%)"
         DISCOUNT.TopMost = True
@@ -120,13 +120,13 @@ Partial Public Class MASTER_AGENCY_SALES
             Summations("")
         End If
     End Sub
-    Private Sub TMessage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TMessage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TMessage.Click
 
         TMessage.Text = Cus_Msg_Box("Message", "Enter Message", True, TMessage.Text, "OK")
 
     End Sub
 
-    Private Sub BTN_Sales_Search_for_Credit_Note_Click(sender As Object, e As EventArgs)
+    Private Sub BTN_Sales_Search_for_Credit_Note_Click(sender As Object, e As EventArgs) Handles BTN_Sales_Search_for_Credit_Note.Click
         ' Loading an earlier bill fills the grid, so it runs only while the grid holds a single
         ' row.
         If PGrid.RowCount <> 1 Then
@@ -196,7 +196,7 @@ Partial Public Class MASTER_AGENCY_SALES
 
     End Sub
 
-    Private Sub LLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LLocation.Click
         Try
             If PGrid.RowCount <> 1 Then Exit Sub
             Dim Models As Integer = SingleInteger("Select Location from Master_User Where Id='" & Val(MAINFORM.Username.Tag) & "'", False)
@@ -229,7 +229,7 @@ Partial Public Class MASTER_AGENCY_SALES
     End Sub
 
 
-    Private Sub BTN_TempSalesreport_Click(sender As Object, e As EventArgs)
+    Private Sub BTN_TempSalesreport_Click(sender As Object, e As EventArgs) Handles BTN_TempSalesreport.Click
         Dim Data As String
         Dim FileName As String = Application.StartupPath & "\TEMPSALES.TXT"
         Data = ""
@@ -265,11 +265,11 @@ Partial Public Class MASTER_AGENCY_SALES
         End If
     End Sub
 
-    Private Sub BTNEstimatedSales_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BTNEstimatedSales_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNEstimatedSales.Click
         MAINFORM.SalesGroup("SALES", 101, "ESTIMATED", "", "Sales Invoice")
     End Sub
 
-    Private Sub BTNBulkInvoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BTNBulkInvoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNBulkInvoice.Click
         Dim j As Integer
         j = 0
         Dim Caption As String = "Bulk Invoice"
@@ -364,7 +364,7 @@ Partial Public Class MASTER_AGENCY_SALES
     End Sub
 
 
-    Private Sub LPrinter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LPrinter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LPrinter.Click
         Try
             Dim SEARCH As New frmSearchdialog
             ' The printer list is chosen for the current sales type.
@@ -377,7 +377,7 @@ Partial Public Class MASTER_AGENCY_SALES
         End Try
     End Sub
 
-    Private Sub BTN_Purchase_Click(sender As Object, e As EventArgs)
+    Private Sub BTN_Purchase_Click(sender As Object, e As EventArgs) Handles BTN_Purchase.Click
 
         ' Purchase lines are imported only into an empty grid.
         If PGrid.Rows.Count > 1 Then

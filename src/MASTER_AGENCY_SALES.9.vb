@@ -80,7 +80,7 @@ Partial Public Class MASTER_AGENCY_SALES
         NetchargeLBL.AccessibleDescription = ""
     End Sub
 
-    Private Sub SaveTemplate_Click(sender As Object, e As EventArgs)
+    Private Sub SaveTemplate_Click(sender As Object, e As EventArgs) Handles BTNSaveTemplate.Click
         Dim Save As Boolean = 0
         ' All saved rows for this grid name are removed before the columns are written back.
         Cmd_Execute("Delete From GridAdjustment Where GridName='" & SqlQuote(Salestype.Text) & "'")

@@ -45,7 +45,7 @@ Partial Public Class MASTER_AGENCY_SALES
 
     End Sub
 
-    Private Sub btnincentives_Click(sender As Object, e As EventArgs)
+    Private Sub btnincentives_Click(sender As Object, e As EventArgs) Handles btnincentives.Click
         Try
             Dim COMMISSION As New Commissionform
             COMMISSION.vno = TInvoice.Text
@@ -62,7 +62,7 @@ Partial Public Class MASTER_AGENCY_SALES
     End Sub
 
 
-    Private Sub PGrid_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub PGrid_KeyDown(sender As Object, e As KeyEventArgs) Handles PGrid.KeyDown
         HeaderIn = 0
 
 
@@ -141,7 +141,7 @@ Partial Public Class MASTER_AGENCY_SALES
             End Try
         End If
     End Sub
-    Private Sub PGrid_RowsRemoved(sender As Object, e As DataGridViewRowsRemovedEventArgs)
+    Private Sub PGrid_RowsRemoved(sender As Object, e As DataGridViewRowsRemovedEventArgs) Handles PGrid.RowsRemoved
 
         HeaderIn = 0
         Grid_Search_By = "Body"
@@ -153,7 +153,7 @@ Partial Public Class MASTER_AGENCY_SALES
             Me.PGrid.Rows(I).HeaderCell.Value = (I + 1).ToString()
         Next
     End Sub
-    Private Sub PGrid_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs)
+    Private Sub PGrid_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles PGrid.RowsAdded
         HeaderIn = 0
         Try
             ' With the Sales_Net_Charges_Include_GST option set to 1 and a nonzero net charge,
@@ -181,7 +181,7 @@ Partial Public Class MASTER_AGENCY_SALES
         End If
 
     End Sub
-    Private Sub CGrid_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs)
+    Private Sub CGrid_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles CGrid.RowsAdded
         Try
             If Val(MAINFORM.GENERAL_OPTIONS_1.Item("Sales_Net_Charges_Include_GST")) = 1 Then
                 If Val(NetchargeLBL.Text) <> 0 Then

@@ -140,25 +140,25 @@ Partial Public Class MASTER_BATCH1
 
 
     Public Sub GET_MASTER(ByVal I As Integer, ByVal J As Integer, ByVal TableName As String)
-        SEARCHDIALOGs.Tag = TableName
+        SEARCHDIALOG.Tag = TableName
         ' Product searches are limited to items whose Parent is freeproduct.
-        If TableName = "Product" Then SEARCHDIALOGs.AccessibleName = " And LOWER(Parent)='freeproduct'"
+        If TableName = "Product" Then SEARCHDIALOG.AccessibleName = " And LOWER(Parent)='freeproduct'"
 
         ' The cell is cleared first, so cancelling the search leaves it empty.
         DGV.Rows(I).Cells(J).Value = ""
-        Dim RES As Integer = SEARCHDIALOGs.ShowDialog()
+        Dim RES As Integer = SEARCHDIALOG.ShowDialog()
 
         If RES = DialogResult.OK Then
             ' A zero Tag means the typed text matched no entry. It is added to MASTER_manufacturer
             ' whatever TableName is, with TableName as Root and Parent.
-            If Val(SEARCHDIALOGs.SEARCHTXT.Tag) = 0 Then
+            If Val(SEARCHDIALOG.SEARCHTXT.Tag) = 0 Then
                 ' Single quotes are doubled so names such as O'Neil fit in the string literal.
-                Dim SafeName As String = SEARCHDIALOGs.SEARCHTXT.Text.Replace("'", "''")
+                Dim SafeName As String = SEARCHDIALOG.SEARCHTXT.Text.Replace("'", "''")
                 Cmd_Execute("INSERT INTO MASTER_manufacturer(Name,Root,Parent,Child,IsGroup,Shortname,Description1,Description2,Description3,Description4,Description5,Description6,Description7,Description8,Description9,Description10) VALUES(N'" & SafeName & "',N'" & TableName & "',N'" & TableName & "',N'" & SafeName & "',N'0',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'')")
-                SEARCHDIALOGs.SEARCHTXT.Tag = SingleInteger("Select ID From MASTER_manufacturer Where Name='" & SafeName & "'", False)
+                SEARCHDIALOG.SEARCHTXT.Tag = SingleInteger("Select ID From MASTER_manufacturer Where Name='" & SafeName & "'", False)
             End If
-            DGV.Rows(I).Cells(J).Tag = SEARCHDIALOGs.SEARCHTXT.Tag
-            DGV.Rows(I).Cells(J).Value = SEARCHDIALOGs.SEARCHTXT.Text
+            DGV.Rows(I).Cells(J).Tag = SEARCHDIALOG.SEARCHTXT.Tag
+            DGV.Rows(I).Cells(J).Value = SEARCHDIALOG.SEARCHTXT.Text
 
             Try
                 If TableName = "TAX" And DGV.Columns(J).Name = BPTax.Name Then

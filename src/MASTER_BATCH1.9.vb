@@ -22,7 +22,7 @@ Partial Public Class MASTER_BATCH1
                 Dim Productid As Integer = Val(LID.Text)
                 Dim NewProduct As String = ""
                 Dim R
-                Using Dlg As New SEARCHDIALOGs
+                Using Dlg As New SEARCHDIALOG
                     With Dlg
                         .Tag = "PRODUCT"
                         R = .ShowDialog

@@ -11,10 +11,10 @@ Public Class MASTER_BULK_PRODUCT
     'Product Search
     Private Sub BTN_SEARCH_Click(sender As System.Object, e As System.EventArgs) Handles BTN_SEARCH.Click
 
-        SEARCHDIALOGs.Tag = "BULKPRODUCT"
+        SEARCHDIALOG.Tag = "BULKPRODUCT"
         ' Only an OK result replaces the group name and reloads the grid.
-        If SEARCHDIALOGs.ShowDialog = Windows.Forms.DialogResult.OK Then
-            LPRODUCTNAME.Text = SEARCHDIALOGs.SEARCHTXT.Text
+        If SEARCHDIALOG.ShowDialog = Windows.Forms.DialogResult.OK Then
+            LPRODUCTNAME.Text = SEARCHDIALOG.SEARCHTXT.Text
             Productinfo()
         End If
     End Sub
@@ -360,7 +360,7 @@ Public Class MASTER_BULK_PRODUCT
         PGrid.Focus()
     End Sub
     Private Sub BTN_Change_Click(sender As System.Object, e As System.EventArgs) Handles BTN_Change.Click
-        Using CHWH As New SEARCHDIALOGs
+        Using CHWH As New SEARCHDIALOG
             CHWH.Tag = "PRODUCTGROUP"
             CHWH.DGV.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
             If CHWH.ShowDialog = Windows.Forms.DialogResult.OK Then

@@ -7,7 +7,7 @@ Public Class MASTER_BULK_UNIT_RATE
         Dim SEARCH As New SEARCHDIALOG
         SEARCH.Tag = "BULKPRODUCT"
         If SEARCH.ShowDialog = Windows.Forms.DialogResult.OK Then
-            LPRODUCTNAME.Text = SEARCHDIALOGs.SEARCHTXT.Text
+            LPRODUCTNAME.Text = SEARCHDIALOG.SEARCHTXT.Text
             ProductInfo()
         End If
     End Sub

@@ -42,7 +42,7 @@ Public Class MASTER_NETCHARGES
         End If
     End Sub
     Public Sub GET_MASTER(ByVal I As Integer, ByVal J As Integer, ByVal TableName As String)
-        Dim FRM_SEARCHDIALOG As New SEARCHDIALOGs
+        Dim FRM_SEARCHDIALOG As New SEARCHDIALOG
         FRM_SEARCHDIALOG.Tag = TableName
         FRM_SEARCHDIALOG.AccessibleDescription = " and AccountType IN (9,10)"
         Me.DGV.Rows(I).Cells(J).Value = "" : Dim TAGV = DGV.Rows(I).Cells(J).Tag : Dim VALV = DGV.Rows(I).Cells(J).Value

@@ -55,7 +55,7 @@ Public Class MASTER_NETCHARGES3
         End If
     End Sub
     Public Sub GET_MASTER(ByVal I As Integer, ByVal J As Integer, ByVal TableName As String)
-        Dim OBJ As New SEARCHDIALOGs
+        Dim OBJ As New SEARCHDIALOG
         OBJ.Tag = TableName
         ' Limits the dialog to account types 9 and 10.
         OBJ.AccessibleDescription = " and AccountType IN (9,10)"

@@ -241,8 +241,5 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
         End If
     End Sub
 
-    Private Shared Function SqlText(ByVal value As Object) As String
-        Return Convert.ToString(value).Replace("'", "''")
-    End Function
 
 End Class

@@ -251,7 +251,7 @@ Partial Public Class MASTER_REPORT2
             End If
 
             If Reportbutton.Name = "AC_TRIAL_BALANCE_SUMMARY" _
-            Or Reportbutton.Name = "AC_TRANSACTION_SUMMARY" Then
+            Or Reportbutton.Name = "AC_TRANSANCTION_SUMMARY" Then
                 GrpChk = True
                 GridView1.OptionsView.ShowGroupPanel = False
                 GridView1.OptionsView.ShowFooter = True

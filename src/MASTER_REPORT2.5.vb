@@ -131,7 +131,7 @@ Partial Public Class MASTER_REPORT2
             AddHandler bgw.RunWorkerCompleted, AddressOf backcomp
             ' RunWorkerAsync returns at once, so callers continue while the query runs. Results
             ' arrive through the handlers added above.
-            bgw.RunWorkerAsync()
+            bgw.RunWorkerAsync(New Object() {Str, Num, NumTOT, STitle, dtt, G_Sort, G_Filter})
 
         Catch ex As Exception
             Error_Update("GSTR_1_B_ Error: " & ex.Message)
@@ -239,7 +239,7 @@ Partial Public Class MASTER_REPORT2
 
         End If
     End Sub
-    Private Sub Rep_GridUpdate_Click(sender As Object, e As EventArgs) Handles Rep_GridUpdate.Click
+    Private Sub Rep_GridUpdate_Click(sender As Object, e As EventArgs) Handles Rep_GridUpdate.Click, UpdateTemplateToolStripMenuItem.Click, BTNSaveTemplate.Click
         Grid_Template_Update_Dev(GridView1, Reportbutton.Name)
     End Sub
     Private Sub BTN_Option_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_Option.ItemClick

@@ -349,8 +349,4 @@ Loopview:
 
     End Function
 
-    Private Function SqlText(ByVal value As Object) As String
-        Return Convert.ToString(value).Replace("'", "''")
-    End Function
-
 End Class

@@ -318,42 +318,12 @@ Partial Public Class MASTER_SALES_GST_NEW
     ''' type. It has to be assigned before it is sent as a datetime parameter.
     ''' </summary>
     Dim DateValue As Date
-    ''' <summary>
-    ''' Both names are Boolean, because a single As clause covers every name in the list. Inside
-    ''' this class, DataView refers to this field, so the System.Data.DataView type has to be
-    ''' written with its namespace here.
-    ''' </summary>
-    Dim DataView As Boolean
     Dim BeforeDelete As Integer
     ''' <summary>
     ''' This starts as False and stays False until the code sets it.
     ''' </summary>
     Dim FRMCLOSED As Boolean
 
-    Dim SAddress1 As String
-    Dim SAddress2 As String
-    Dim SPhone As String
-    Dim SPin As String
-    Dim SCharges As String
-    Dim SDeliveryDetails As String
-    Dim SVehicle As String
-    Dim SVerifiedBy As String
     Dim Shipping As String
-    Dim SOtherreferrence As String
-    Dim SCity As String
     Dim LDeliveryBoy_Text As String
-    Dim Transporter As String
-    Dim Distance As String
-    Dim TransMode As String
-    Dim VehType As String
-    Dim TransDocNo As String
-    Dim TransDocDate As String
-    ''' <summary>
-    ''' These values are kept as strings, not Date. Any date comparison or sort needs an explicit
-    ''' parse first.
-    ''' </summary>
-    Dim EWayBDate As String
-    Dim SignedInvoice As String
-    Dim SignedQR As String
-    Dim AckDate As String
 End Class

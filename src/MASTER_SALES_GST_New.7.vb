@@ -2,15 +2,6 @@ Partial Public Class MASTER_SALES_GST_NEW
     Inherits DevExpress.XtraEditors.XtraForm
 
     Private WithEvents LTaxType As System.Windows.Forms.Label
-
-    ''' <summary>
-    ''' Doubles single quotes so a value can sit inside a quoted SQL literal. For example, it's
-    ''' becomes it''s. Nothing becomes an empty string.
-    ''' </summary>
-    Private Function SqlText(ByVal value As Object) As String
-        Return Replace(Convert.ToString(value), "'", "''")
-    End Function
-
     Private Sub PGrid_CellENTER(sender As Object, e As DataGridViewCellEventArgs)
         ' The lookup list starts hidden on every cell entry. Only the Quantity branch below shows
         ' it again.

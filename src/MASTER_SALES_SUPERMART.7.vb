@@ -186,7 +186,7 @@ ENTERTAMILRATE:
             ' This overwrites the uppercase value written above, because TPricelist may have been
             ' reset in the meantime.
             PGrid.Rows(Rowindex).Cells("PRICELIST").Value = TPricelist.Text
-            PGrid.Rows(Rowindex).Cells("MRPRate").Value = Decimal.Round(Val(DT.Rows(0)("MRP")), 2)
+            PGrid.Rows(Rowindex).Cells("MRPRate").Value = Decimal.Round(CDec(Val(DT.Rows(0)("MRP"))), 2)
             PGrid.Rows(Rowindex).Cells("Code").Value = DT.Rows(0)("Code")
             PGrid.Rows(Rowindex).Cells("PurchaseRate").Value = DT.Rows(0)("PurchaseRate")
 
@@ -197,7 +197,7 @@ ENTERTAMILRATE:
                 Dim GetPackageQty As Decimal = Val(DT.Rows(0)("Package"))
                 If GetPackageQty <= 0 Then GetPackageQty = 1
                 PGrid.Rows(Rowindex).Cells("PurchaseRate").Value = Val(DT.Rows(0)("PurchaseRate")) / GetPackageQty
-                PGrid.Rows(Rowindex).Cells("MRPRate").Value = Val(Decimal.Round(Val(DT.Rows(0)("MRP")), 2)) / GetPackageQty
+                PGrid.Rows(Rowindex).Cells("MRPRate").Value = Val(Decimal.Round(CDec(Val(DT.Rows(0)("MRP"))), 2)) / GetPackageQty
             End If
 
             ' This is read before a hand-entered rate replaces it, so the inclrate tooltip shows

@@ -120,7 +120,7 @@ Partial Public Class MASTER_SALES_SUPERMART
             ' the same permissions as the buttons.
             If BTNDELETE.Visible Then
                 If e.KeyCode = Keys.D Then
-                    DELETEStripButton1_Click(sender, e)
+                    BTNDELETE_Click(sender, e)
                 End If
             End If
             If Me.BTNReprint.Visible Then

@@ -217,7 +217,7 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
 
             End Try
             PGrid.Rows(Index).Cells("PRICELIST").Value = TPricelist.Text
-            PGrid.Rows(Index).Cells("MRPRate").Value = Decimal.Round(Val(DT.Rows(0)("MRP")), 2)
+            PGrid.Rows(Index).Cells("MRPRate").Value = Decimal.Round(CDec(Val(DT.Rows(0)("MRP"))), 2)
             PGrid.Rows(Index).Cells("Code").Value = DT.Rows(0)("Code")                                      'PTS & PRS Assign
             PGrid.Rows(Index).Cells("PurchaseRate").Value = DT.Rows(0)("PurchaseRate")
             ' Purchase rate and MRP become per-piece values, but SalesRate is not divided. E.g.
@@ -226,7 +226,7 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
                 Dim PackQty As Decimal = Val(DT.Rows(0)("Package"))
                 If Val(PackQty) <= 0 Then PackQty = 1
                 PGrid.Rows(Index).Cells("PurchaseRate").Value = Val(DT.Rows(0)("PurchaseRate")) / PackQty
-                PGrid.Rows(Index).Cells("MRPRate").Value = Val(Decimal.Round(Val(DT.Rows(0)("MRP")), 2)) / PackQty
+                PGrid.Rows(Index).Cells("MRPRate").Value = Val(Decimal.Round(CDec(Val(DT.Rows(0)("MRP"))), 2)) / PackQty
             End If
 
             Dim SRate As Decimal = Decimal.Round(PGrid.Rows(Index).Cells("SalesRate").Value, 2)             'Excl,Incl,Discount Rate Calculation

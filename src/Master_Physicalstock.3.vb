@@ -94,7 +94,7 @@ Partial Public Class Master_Physicalstock
                 PGrid.Rows(RWS).Cells("DiscountAmount").Value = DT.Rows(RWS).Item("DiscountAmount")
                 PGrid.Rows(RWS).Cells("PurchaseRate").Value = Val(DT.Rows(RWS).Item("PurchaseRate"))
                 Try
-                    PGrid.Rows(RWS).Cells("MRPRate").Value = Decimal.Round(Val(DT.Rows(RWS).Item("MRPRate")) * 1.0000001, 2)
+                    PGrid.Rows(RWS).Cells("MRPRate").Value = Decimal.Round(CDec(Val(DT.Rows(RWS).Item("MRPRate")) * 1.0000001), 2)
                 Catch ex As Exception
                 End Try
                 PGrid.Rows(RWS).Cells("SalesRate").Value = Decimal.Round(DT.Rows(RWS).Item("SalesRate"), 2)

@@ -255,7 +255,7 @@ Partial Public Class Master_Physicalstock
         End If
     End Sub
 
-    Private Sub PGrid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs)
+    Private Sub PGrid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles PGrid.CellBeginEdit
         Clear_Un_Releted_GridValue(e.RowIndex, e.ColumnIndex, "B")
     End Sub
 

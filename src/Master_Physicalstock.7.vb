@@ -78,7 +78,7 @@ Partial Public Class Master_Physicalstock
     ''' Each column without a row for this grid name gets an insert, and each column that has one
     ''' gets only its width updated, so header text, visibility and display order are written once.
     ''' </summary>
-    Private Sub SaveTemplate_Click(sender As Object, e As EventArgs)
+    Private Sub SaveTemplate_Click(sender As Object, e As EventArgs) Handles BTNSaveTemplate.Click
         Dim Success As Boolean = False
         Dim W As Integer = 0
         For i As Integer = 0 To PGrid.Columns.Count - 1
@@ -220,7 +220,7 @@ Partial Public Class Master_Physicalstock
     ''' Highlights the entered cell, restores the previous cell's colour, and fills CGrid with the
     ''' lookup for the entered column.
     ''' </summary>
-    Private Sub PGrid_CellENTER(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub PGrid_CellENTER(sender As Object, e As DataGridViewCellEventArgs) Handles PGrid.CellEnter
 
         PGrid.CurrentCell.Style.SelectionBackColor = Color.Goldenrod
 

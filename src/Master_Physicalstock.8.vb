@@ -129,7 +129,7 @@ Partial Public Class Master_Physicalstock
         End Try
     End Sub
 
-    Private Sub PGrid_MouseEnter(sender As Object, e As System.EventArgs)
+    Private Sub PGrid_MouseEnter(sender As Object, e As System.EventArgs) Handles PGrid.MouseEnter
         HeaderIn = False
         MAINFORM.Current_Grid_Form = "INVENTORY"
         MAINFORM.InventoryFNO = Me.Tag
@@ -154,7 +154,7 @@ Partial Public Class Master_Physicalstock
 
     End Sub
 
-    Private Sub PGrid_UserDeletingRow(sender As System.Object, e As System.Windows.Forms.DataGridViewRowCancelEventArgs)
+    Private Sub PGrid_UserDeletingRow(sender As System.Object, e As System.Windows.Forms.DataGridViewRowCancelEventArgs) Handles PGrid.UserDeletingRow
         If MsgBox("Confirm To Delete This Row?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then e.Cancel = True
     End Sub
     Private Sub Master_Purchase_Shown(sender As Object, e As EventArgs) Handles Me.Shown

@@ -4,7 +4,6 @@ Imports System.Data.SqlClient
 Partial Public Class Master_Physicalstock2
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Dim HeaderIn As Boolean
 
     Private Sub Master_Product_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Enter Then

@@ -31,7 +31,7 @@ Partial Public Class Master_Physicalstock2
     ''' rather than Nothing, so text comparisons on it work before an account is chosen. DT is
     ''' created once per form instance, and this constructor does not replace it.
     ''' </summary>
-    Dim DT As New DataTable, KeyValue As String, PartyID As String = "", RowIndex As Int32 = 0
+    Dim DT As New DataTable, KeyValue As String, PartyID As String = ""
 
     ''' <summary>
     ''' These public fields can be written from outside the form without any checks. Code that reads

@@ -98,7 +98,7 @@ Partial Public Class MASTER_SALES_SUPERMART
         Dim CashTran As Boolean = False
         Dim DateTime1 As String = Format(DateValue, "yyyy-MM-dd")
         Dim BillTime As String = Format(Now, "hh:mm tt")
-        Dim Round As Decimal = Math.Round(LInvoicevalue.Text, Roundoff)
+        Dim Round As Decimal = Math.Round(CDec(Val(LInvoicevalue.Text)), Roundoff)
         Dim RoundedValue As Decimal = CType(Round, Double) - Val(LInvoiceamount.Text)
         Dim SStock As Integer = 0
         Dim TaxAc As String = ""

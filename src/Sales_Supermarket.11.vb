@@ -29,7 +29,7 @@ Partial Public Class Sales_Supermarket
             End If
         Catch ex As Exception
         End Try
-        Using SearchForm As New SEARCHDIALOGs
+        Using SearchForm As New SEARCHDIALOG
             SearchForm.Table_Name = TABLE & "_HEADER" : SearchForm.Tag = "INVOICE"
             SearchForm.AccessibleDescription = " AND DATE='" & Format(DateValue, "yyyy-MM-dd") & "' AND Username='" & MAINFORM.Username.Tag & "'"
             If SearchForm.ShowDialog() = Windows.Forms.DialogResult.OK Then General_Class.Set_PrintInfo(Salestype.Text, SearchForm.SEARCHTXT.Text, True, "", 0, "")
@@ -63,7 +63,7 @@ Partial Public Class Sales_Supermarket
         Try
             Dim Batchid As Int32 = 0, Productname As String = ""
             Dim MM As Object
-            Using BatchSearch As New frm_SEARCHDIALOG
+            Using BatchSearch As New frmSearchdialog
                 BatchSearch.Tag = "BATCHINFO"
                 MM = BatchSearch.ShowDialog
                 Productname = BatchSearch.SEARCHTXT.Text

@@ -125,7 +125,7 @@ Partial Public Class Sales_Supermarket
 
             If e.KeyCode = Keys.T Then
                 Dim INVOICE As String = ""
-                Using S As New SEARCHDIALOGs
+                Using S As New SEARCHDIALOG
                     S.Table_Name = TABLE & "_HEADER"
                     S.Tag = "INVOICE"
                     ' Only invoices dated today are offered for reprint.

@@ -212,7 +212,7 @@ Partial Public Class Sales_Supermarket
 
     Public Function PRODUCTSEARCH(ByVal BARCODE As String, ByVal INDEXFROM As String) As Boolean
 
-        Using SearchCode As New SEARCHDIALOGs
+        Using SearchCode As New SEARCHDIALOG
             SearchCode.Tag = "PRODUCT"
             SearchCode.AccessibleDescription = "STOPENTER"
             If SearchCode.ShowDialog() = Windows.Forms.DialogResult.OK Then

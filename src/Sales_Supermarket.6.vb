@@ -119,7 +119,7 @@ Partial Public Class Sales_Supermarket
             End Try
         End If
 
-        Using DIALOGBOX As New frm_SEARCHDIALOG
+        Using DIALOGBOX As New frmSearchdialog
             DIALOGBOX.Tag = "ACCOUNT"
             DIALOGBOX.Text = "CREDIT CUSTOMER"
             DIALOGBOX.AccessibleDescription = " AND (accounttype IN (3,6,1) Or (Lower(Parent)='expensessales' And AccountType=9)) And IsGroup=0"
@@ -221,7 +221,7 @@ Partial Public Class Sales_Supermarket
     End Function
     Function LocationInfo() As Boolean
         Try
-            Dim LOC As New frm_SEARCHDIALOG
+            Dim LOC As New frmSearchdialog
             LOC.Tag = "LOCATION"
             If LOC.ShowDialog = Windows.Forms.DialogResult.OK Then
                 LLocation.Text = LOC.SEARCHTXT.Text
@@ -236,7 +236,7 @@ Partial Public Class Sales_Supermarket
     End Function
     Function SalesmanInfo() As Boolean
         Try
-            Dim SAL As New frm_SEARCHDIALOG
+            Dim SAL As New frmSearchdialog
             SAL.Tag = "SALESMAN"
             If SAL.ShowDialog = Windows.Forms.DialogResult.OK Then
                 LSalesman.Text = SAL.SEARCHTXT.Text
@@ -353,7 +353,7 @@ Partial Public Class Sales_Supermarket
                 Exit Function
             End If
             MODE = "EDIT"
-            Using SEARCH As New SEARCHDIALOGs
+            Using SEARCH As New SEARCHDIALOG
                 SEARCH.Table_Name = TABLE & "_HEADER"
                 SEARCH.Tag = "INVOICE"
                 ' The search lists only bills dated on the current bill date.

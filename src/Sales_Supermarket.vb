@@ -62,17 +62,5 @@ Partial Public Class Sales_Supermarket
     ''' leaves that handle alive until the finalizer runs.
     ''' </summary>
     Dim BFont As Drawing.Font
-    Dim Credit As Decimal
-    Dim CardBank As String
-    Dim CardType As String
-    Dim UPI_Bank As String
-    Dim UPI_CardType As String
-    Dim Cheque_Bank As String
-    Dim Cheque_No As String
-    ''' <summary>
-    ''' Cheque_Date is held as text. Comparing or sorting two of these compares characters, not
-    ''' calendar dates, and parsing it depends on the format the text was written in.
-    ''' </summary>
-    Dim Cheque_Date As String
 
 End Class

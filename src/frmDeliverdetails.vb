@@ -52,7 +52,7 @@ Public Class frmDeliverdetails
 
 
     Public Sub GET_MASTER(ByVal I As Integer, ByVal J As Integer, ByVal TableName As String)
-        Dim GET_RECORD As New SEARCHDIALOGs
+        Dim GET_RECORD As New SEARCHDIALOG
         GET_RECORD.Tag = TableName
         GET_RECORD.AccessibleDescription = " and AccountType IN (9,10)"
         DGV.Rows(I).Cells(J).Value = ""

@@ -359,7 +359,7 @@ Partial Public Class frmPurchaseinfo
             ' other number of parts leaves the grid font unchanged.
             Dim ft() = MAINFORM.GENERAL_OPTIONS_1("GRIDHEADERFONT").ToString.Split(",")
             If ft.Length = 3 Then
-                MyHeaderFont = New System.Drawing.Font(CStr(ft(0)), Val(ft(1)), CType(Val(ft(2)), FontStyle))
+                MyHeaderFont = New System.Drawing.Font(CStr(ft(0)), CSng(Val(ft(1))), CType(Val(ft(2)), FontStyle))
             Else
                 MyHeaderFont = Nothing
             End If
@@ -369,7 +369,7 @@ Partial Public Class frmPurchaseinfo
         Try
             Dim ft() = MAINFORM.GENERAL_OPTIONS_1("GRIDBODYFONT").ToString.Split(",")
             If ft.Length = 3 Then
-                MyBodyFont = New System.Drawing.Font(CStr(ft(0)), Val(ft(1)), CType(Val(ft(2)), FontStyle))
+                MyBodyFont = New System.Drawing.Font(CStr(ft(0)), CSng(Val(ft(1))), CType(Val(ft(2)), FontStyle))
             Else
                 MyBodyFont = Nothing
             End If

@@ -193,6 +193,7 @@ Public Class frmStaffattendance
         End If
     End Sub
     Private Sub frmAttendance_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        PGRID.ContextMenuStrip = ContextMenuStrip1
         Try
             CompanyWise = MAINFORM.GENERAL_OPTIONS_1("Companywise")
             COMPANY_WISE_ACCOUNT_TYPE = MAINFORM.GENERAL_OPTIONS_1("COMPANY_WISE_ACCOUNT_TYPE")
@@ -379,5 +380,14 @@ Public Class frmStaffattendance
             Call Get_Voucherinfo(0)
         End If
 
+    End Sub
+
+    Private Sub ChangeBataToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChangeBataToolStripMenuItem.Click
+        If PGRID.CurrentRow Is Nothing Then Exit Sub
+        PGRID_CellDoubleClick(PGRID, New DataGridViewCellEventArgs(PGRID.Columns(Bata.Name).Index, PGRID.CurrentRow.Index))
+    End Sub
+
+    Private Sub BTNBatta_ItemClick(sender As System.Object, e As DevExpress.XtraBars.Ribbon.BackstageViewItemEventArgs) Handles BTNBatta.ItemClick
+        Call Summations()
     End Sub
 End Class

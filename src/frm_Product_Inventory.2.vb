@@ -6,7 +6,7 @@ Partial Public Class frm_Product_Inventory
         Return value.Replace("'", "''")
     End Function
 
-    Private Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNSave.Click
         Dim ID As Integer
         If BTNSave.Visible = False Then Exit Sub
         If CHECK_ERROR_GRID() = False Then Exit Sub

@@ -109,7 +109,7 @@ GVEND:
         Manufacturertxt.Tag = TXT_ASSINGNULLVALUE(Manufacturertxt)
         Return ERRORS
     End Function
-    Private Sub NEWPRODUCT_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub NEWPRODUCT_Click(sender As System.Object, e As System.EventArgs) Handles BTNNEW.Click
         ' Mode is set, fields are cleared and enabled, and the grid is emptied before the default
         ' unit row is added.
         NewMode()
@@ -140,7 +140,7 @@ GVEND:
         AssignBatchPrefix(0)
         NameTxt.Focus()
     End Sub
-    Private Sub BTNDELETE_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BTNDELETE_Click(sender As System.Object, e As System.EventArgs) Handles BTNDELETE.Click
         Dim Deleted As Boolean
         Deleted = False
         ' Only a product that is already loaded, with a nonzero ID, can be deleted, and only after
@@ -174,7 +174,7 @@ GVEND:
         ' Setting DialogResult on a modal form closes it.
         If e.KeyCode = Keys.Escape Then DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub
-    Private Sub BTNEDIT_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BTNEDIT_Click(sender As System.Object, e As System.EventArgs) Handles BTNEDIT.Click
         ' Val of an empty or non-numeric ID is 0, so editing needs a loaded product.
         If Val(IDTxt.Text) = 0 Then Exit Sub
         EditMode()
@@ -182,7 +182,7 @@ GVEND:
         EditUnit()
         NameTxt.Focus()
     End Sub
-    Private Sub TImage_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub TImage_Click(sender As System.Object, e As System.EventArgs) Handles TImage.Click
         Dim P As New OpenFileDialog
         P.Filter = "Image Files|*.jpg;*.jpeg;*.png;*.bmp;*.gif"
         If P.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -257,7 +257,7 @@ GVEND:
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub DGV_CellBeginEdit(sender As System.Object, e As System.Windows.Forms.DataGridViewCellCancelEventArgs)
+    Private Sub DGV_CellBeginEdit(sender As System.Object, e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DGV.CellBeginEdit
         Try
             ' "UNIT" is matched case-sensitively, while UNDERUNIT is matched in any case.
             If Me.DGV.Columns(e.ColumnIndex).Name = "UNIT" Or Me.DGV.Columns(e.ColumnIndex).Name.ToUpper = "UNDERUNIT" Then
@@ -275,12 +275,12 @@ GVEND:
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub DGV_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DGV_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellDoubleClick
         If Me.DGV.Columns(e.ColumnIndex).Name.ToUpper = "UNIT" Or Me.DGV.Columns(e.ColumnIndex).Name.ToUpper = "UNDERUNIT" Then
             CellUnitEdit(e.RowIndex, Me.DGV.Columns(e.ColumnIndex).Name.ToUpper)
         End If
     End Sub
-    Private Sub DGV_CellEndEdit(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DGV_CellEndEdit(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellEndEdit
         Try
             If Me.DGV.Columns(e.ColumnIndex).Name = "DISCOUNTRATE" Then
                 Dim SRATE As Decimal = 0

@@ -79,7 +79,7 @@ FormatMargins:
         Next
     End Sub
 
-    Private Sub DGV_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub DGV_KeyDown(sender As Object, e As KeyEventArgs) Handles DGV.KeyDown
         If e.KeyCode = Keys.Delete Then
             ' Only rows whose Tag holds a saved price-list ID can be deleted. Unsaved rows ignore
             ' the Delete key.
@@ -93,7 +93,7 @@ FormatMargins:
             End If
         End If
     End Sub
-    Private Sub Grid_Save_Template_Click(sender As Object, e As EventArgs)
+    Private Sub Grid_Save_Template_Click(sender As Object, e As EventArgs) Handles TemplateToolStripMenuItem.Click
         Dim ON_flg As Boolean = False
         For i = 0 To DGV.ColumnCount - 1
             ' A column without a saved layout gets width, caption, visibility and position. A
@@ -139,7 +139,7 @@ FormatMargins:
     Private Sub PRODUCT_INFO_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         NameTxt.Focus()
     End Sub
-    Private Sub GroupNameTxt_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+    Private Sub GroupNameTxt_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles GroupNameTxt.ButtonClick
         SearchGroup()
     End Sub
     Public Sub SearchGroup()
@@ -167,16 +167,16 @@ FormatMargins:
         End Try
     End Sub
 
-    Private Sub GroupNameTxt_Leave(sender As Object, e As EventArgs)
+    Private Sub GroupNameTxt_Leave(sender As Object, e As EventArgs) Handles GroupNameTxt.Leave
         GroupNameTxt.Tag = ""
     End Sub
 
-    Private Sub GroupNameTxt_GotFocus(sender As Object, e As EventArgs)
+    Private Sub GroupNameTxt_GotFocus(sender As Object, e As EventArgs) Handles GroupNameTxt.GotFocus
         ' Tag is "YES" only while the group box has focus.
         GroupNameTxt.Tag = "YES"
     End Sub
 
-    Private Sub ChangeUnitToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ChangeUnitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChangeUnitToolStripMenuItem.Click
         Try
             Using OBJ As New frmSEARCH
                 OBJ.Query = "Select ID,Name from Master_Unit Where Name Like '#values#%'"
@@ -192,12 +192,12 @@ FormatMargins:
 
     End Sub
 
-    Private Sub NameTxt_EditValueChanged(sender As Object, e As EventArgs)
+    Private Sub NameTxt_EditValueChanged(sender As Object, e As EventArgs) Handles NameTxt.EditValueChanged
     End Sub
     ''' <summary>
     ''' This handler is shared by several controls and branches on the sender's name.
     ''' </summary>
-    Private Sub NameTxt_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub NameTxt_KeyDown(sender As Object, e As KeyEventArgs) Handles NameTxt.KeyDown, GroupNameTxt.KeyDown, BarcodeTxt.KeyDown, ShortNameTxt.KeyDown, BatchPrefixTxt.KeyDown, SupplierTxt.KeyDown, DescriptionTxt.KeyDown, DefaultqtyTxt.KeyDown, Defaultunittxt.KeyDown, MinQtytxt.KeyDown, MaxQtytxt.KeyDown, PackageTxt.KeyDown, MarginTxt.KeyDown, LocationTxt.KeyDown, TaxTxt.KeyDown, BenefitNametxt.KeyDown, Manufacturertxt.KeyDown
         Dim CtrlName As String = sender.Name
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
             If CtrlName = NameTxt.Name Then
@@ -270,7 +270,7 @@ FormatMargins:
             FormKeyDown = True
         End If
     End Sub
-    Private Sub GridAdjustToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub GridAdjustToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GridAdjustToolStripMenuItem.Click
         Dim OBJ As New Rep_Gridadjust
         OBJ.GridName.Text = "MASTER_PRODUCT_UNIT"
         OBJ.Rep_Type = "Rep_Grid."
@@ -280,7 +280,7 @@ FormatMargins:
         If OBJ.ShowDialog = DialogResult.OK Then
         End If
     End Sub
-    Private Sub LabelControl1_Click(sender As Object, e As EventArgs)
+    Private Sub LabelControl1_Click(sender As Object, e As EventArgs) Handles LabelControl1.Click
         Dim OBJ As New MASTER_SUBPRODUCT
         OBJ.PRODUCTLBL.Text = NameTxt.Text
         ' Val gives 0 when the ID label is empty or not numeric.
@@ -289,7 +289,7 @@ FormatMargins:
         End If
     End Sub
 
-    Private Sub LabelControl2_Click(sender As Object, e As EventArgs)
+    Private Sub LabelControl2_Click(sender As Object, e As EventArgs) Handles LabelControl2.Click
         Dim OBJ As New MASTER_COMMISSION
         OBJ.PRODUCTLBL.Text = NameTxt.Text
         OBJ.PRODUCTLBL.Tag = Val(IDTxt.Text)

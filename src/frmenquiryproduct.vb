@@ -54,6 +54,12 @@ Public Class frmenquiryproduct
 
         End Try
     End Sub
+    ''' <summary>
+    ''' Closes the list: every change is already stored as each cell is edited.
+    ''' </summary>
+    Private Sub BTNOk_Click(sender As System.Object, e As System.EventArgs) Handles BTNOk.Click
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+    End Sub
     Sub cal()
         Try
             RItems.Text = DG.Rows.Count

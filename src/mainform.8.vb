@@ -25,7 +25,7 @@ Partial Public Class MAINFORM
                                                                                      PR_PRODUCT_REPORT.ItemClick, SI_SALES_REPORT.ItemClick, PI_PURCHASE_REPORT.ItemClick, AC_ACCOUNT_REPORT.ItemClick, SI_PROFIT_REPORT.ItemClick, AC_FINAL_ACCOUNTS.ItemClick,
                                                                                      Menu_Settings.ItemClick, Menu_GeneralOption.ItemClick, Menu_SMS_Settings.ItemClick, Menu_Voucher_Settings.ItemClick, MENU_Design_Graphics_BILL.ItemClick, MENU_Design_Text_BILL.ItemClick, Menu_Graphics_Bill.ItemClick, Menu_Text_Bill.ItemClick, Menu_BillSettings.ItemClick,
                                                                                      Menu_Users.ItemClick, Menu_Usersettings.ItemClick, Menu_NewCompany.ItemClick, Menu_Company.ItemClick, Menu_Voucher.ItemClick,
-                                                                                     Menu_Logout.ItemClick, BACK_BACKUP.ItemClick, QI_PRODUCT_MASTER.ItemClick
+                                                                                     Menu_Logout.ItemClick, BACK_BACKUP.ItemClick, QI_PRODUCT_MASTER.ItemClick, FO_ROOMSUMMARY.ItemClick, RT_TABLE.ItemClick
 
 
         MainPanel.Visible = False
@@ -86,6 +86,18 @@ Partial Public Class MAINFORM
 
                 Dim f1 As New KOT_MASTER()
                 f1.AccessibleName = "KOT Product"
+                f1.Text = IDstring
+                f1.MdiParent = Me
+                f1.Show()
+            ElseIf IDstring = RT_TABLE.Caption Then
+                Dim f1 As New frmMasterTable
+                f1.AccessibleName = "Table Master"
+                f1.Text = IDstring
+                f1.MdiParent = Me
+                f1.Show()
+            ElseIf IDstring = FO_ROOMSUMMARY.Caption Then
+                Dim f1 As New frmBOOKING_ROOM_Statistical
+                f1.AccessibleName = "Room Summary"
                 f1.Text = IDstring
                 f1.MdiParent = Me
                 f1.Show()

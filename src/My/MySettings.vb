@@ -61,8 +61,7 @@ Namespace My
         ''' </summary>
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=sqlhost1.example\AGSTECH;Initial Catalog=PETROLBUNK1920;Integrated Se"& _ 
-            "curity=True")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,14330;Initial Catalog=LANVATEC;User ID=sa;Password=LanvaTec#1")>  _
         Public Property ConnectionString() As String
             Get
                 ' The key must match the setting's name exactly. Renaming a property without
@@ -71,6 +70,22 @@ Namespace My
             End Get
             Set
                 Me("ConnectionString") = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Base address of the GST e-invoice / e-way bill API (General_Class EInvoice* helpers). It points at
+        ''' this machine, where stubs/EInvoiceApi answers.
+        ''' </summary>
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:5050")>  _
+        Public Property EInvoiceApiBase() As String
+            Get
+                Return CType(Me("EInvoiceApiBase"),String)
+            End Get
+            Set
+                Me("EInvoiceApiBase") = value
             End Set
         End Property
         
@@ -210,8 +225,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=sqlhost1.example\AGSTECH;Initial Catalog=PETROLBUNK1920;Integrated Se"& _ 
-            "curity=True")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,14330;Initial Catalog=LANVATEC;User ID=sa;Password=LanvaTec#1")>  _
         Public ReadOnly Property PETROLBUNK1920ConnectionString() As String
             Get
                 Return CType(Me("PETROLBUNK1920ConnectionString"),String)
@@ -476,8 +490,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=sqlhost2.example\AGSTECH_2014;Initial Catalog=NORLAVIK;Integrated Security="& _ 
-            "True")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,14330;Initial Catalog=LANVATEC;User ID=sa;Password=LanvaTec#1")>  _
         Public ReadOnly Property NORLAVIKConnectionString() As String
             Get
                 Return CType(Me("NORLAVIKConnectionString"),String)

@@ -37,7 +37,7 @@ Public Class frmUpdate
                         MAINFORM.LOGOUTDETAILS()
                         BTN_Update.Visible = False
                         System.Net.ServicePointManager.SecurityProtocol = System.Net.SecurityProtocolType.Tls12
-                        Dim downloadUrl As String = "https://updates.example/exe/LanvaTec_New.exe"
+                        Dim downloadUrl As String = My.Settings.UpdateDownloadUrl
                         Dim filePath As String = Application.StartupPath & "\LanvaTec_New.exe"
                         Dim filepath1 As String = Application.StartupPath & "\update.bat"
                         If File.Exists(filePath) Then

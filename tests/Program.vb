@@ -19,7 +19,7 @@ Public Module Program
         Dim Clock As New Timer With {.Interval = 150}
         AddHandler Clock.Tick, Sub()
                                    For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If F.Modal AndAlso F.Visible AndAlso Seen.Add(F) Then Answer(F)
+                                       If F.Modal AndAlso F.Visible AndAlso Seen.Add(F) Then Dim D = F : F.BeginInvoke(Sub() Answer(D))
                                    Next
                                End Sub
         Clock.Start()
@@ -42,4 +42,78 @@ Public Module Program
     Public Function Controls(ByVal Parent As Control) As IEnumerable(Of Control)
         Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(Controls(C)))
     End Function
+End Module
+
+' The session jobs as a user runs them: a company made by New Company, login and logout from the application menu.
+Public Module Session
+    Public Const CompanyDatabase As String = "TESTTRADERS"
+    Private Created As Boolean
+
+    ' Clicks a ribbon or menu item: the item raises ItemClick to the program's handlers as a user's click does.
+    Public Sub Click(ByVal Item As DevExpress.XtraBars.BarItem)
+        Item.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Item, {Nothing})
+        Application.DoEvents()
+    End Sub
+
+    ' The text of a message box that Mono shows.
+    Public Function MessageText(ByVal F As Form) As String
+        Dim Field = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Return If(Field Is Nothing, Nothing, CStr(Field.GetValue(F)))
+    End Function
+
+    ' New Company with the given name; the messages the program showed are returned.
+    Public Function NewCompany(ByVal Name As String, ByVal Database As String) As List(Of String)
+        Dim Shown As New List(Of String)
+        Program.Answering(Sub(F)
+                              If TypeOf F Is LanvaTec.frmCOMPANY Then
+                                  Dim C = CType(F, LanvaTec.frmCOMPANY)
+                                  C.TName.Text = Name
+                                  C.TDatabase.Text = Database
+                                  C.BTN_COMPANY.PerformClick()
+                                  If C.Visible Then C.BTN_CANCEL.PerformClick()
+                              ElseIf MessageText(F) IsNot Nothing Then
+                                  Shown.Add(MessageText(F))
+                                  Program.Press(F, "OK")
+                              End If
+                          End Sub, Sub() Click(Program.MainForm().Menu_NewCompany))
+        Return Shown
+    End Function
+
+    Public Sub EnsureCompany()
+        If Created Then Exit Sub
+        Program.MainForm()
+        Assert.Contains("Stored Successfully", NewCompany("Test Traders", CompanyDatabase))
+        Created = True
+    End Sub
+
+    ' Login from the application menu; a trial-version question is answered Yes. The messages shown are returned.
+    Public Function Login(ByVal User As String, ByVal Password As String) As List(Of String)
+        EnsureCompany()
+        Dim F = Program.MainForm()
+        If F.Menu_Logout.Visibility = DevExpress.XtraBars.BarItemVisibility.Always Then Logout()
+        Dim Shown As New List(Of String)
+        Program.Answering(Sub(D)
+                              If TypeOf D Is LanvaTec.Logon Then
+                                  Dim L = CType(D, LanvaTec.Logon)
+                                  L.CCompany.SelectedIndex = 0
+                                  L.CUser.Text = User
+                                  L.TPassword.Text = Password
+                                  L.BTN_OK.PerformClick()
+                                  If L.Visible Then L.BTN_CANCEL.PerformClick()
+                              ElseIf MessageText(D) IsNot Nothing Then
+                                  Shown.Add(MessageText(D))
+                                  Program.Press(D, If(MessageText(D).Contains("Trial"), "Yes", "OK"))
+                              End If
+                          End Sub, Sub() Click(F.Menu_Login))
+        Return Shown
+    End Function
+
+    Public Sub Logout()
+        Dim F = Program.MainForm()
+        For Each Child In F.MdiChildren
+            Child.Close()
+        Next
+        Program.Answering(Sub(D) If MessageText(D) IsNot Nothing Then Program.Press(D, "OK"),
+                          Sub() Click(F.Menu_Logout))
+    End Sub
 End Module

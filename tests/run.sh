@@ -9,8 +9,9 @@ dotnet stubs/SqlServer/bin/Release/net10.0/SqlServer.dll --port 14330 --data "$d
 server=$!
 trap 'kill $server 2>/dev/null || true' EXIT
 for i in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done
-runner="$(dotnet nuget locals global-packages -l | sed 's/^[^:]*: *//')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+# The runner sits beside the tests, so the program finds its files (Database\*.sql) beside Application.StartupPath.
+cp "$(dotnet nuget locals global-packages -l | sed 's/^[^:]*: *//')"/xunit.runner.console/2.9.3/tools/net48/* tests/bin/Release/net48/
 # A home of its own, so the settings the program saves start fresh at each run.
 export HOME="$data" MONO_IOMAP=all
-xvfb-run -a mono "$runner" \
-  tests/bin/Release/net48/LanvaTec.Tests.dll -parallel none -noshadow
+xvfb-run -a mono tests/bin/Release/net48/xunit.console.exe \
+  tests/bin/Release/net48/LanvaTec.Tests.dll -parallel none -noshadow "$@"

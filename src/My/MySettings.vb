@@ -90,6 +90,22 @@ Namespace My
         End Property
         
         ''' <summary>
+        ''' Where About > Update downloads the new program from. It points at this machine, where
+        ''' stubs/UpdateServer answers.
+        ''' </summary>
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18080/exe/LanvaTec_New.exe")>  _
+        Public Property UpdateDownloadUrl() As String
+            Get
+                Return CType(Me("UpdateDownloadUrl"),String)
+            End Get
+            Set
+                Me("UpdateDownloadUrl") = value
+            End Set
+        End Property
+        
+        ''' <summary>
         ''' An empty default means no printer has been chosen yet. PRINTER2 to PRINTER5, SERVER,
         ''' DATATBASE, Purchase_KeyDN and Daily_ReportTitle start empty in the same way.
         ''' </summary>

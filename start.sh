@@ -7,7 +7,9 @@ data="$HOME/.lanvatec/sqldata"
 mkdir -p "$data"
 dotnet stubs/SqlServer/bin/Release/net10.0/SqlServer.dll --port 14330 --data "$data" --user sa --password 'LanvaTec#1' >> "$data/server.log" 2>&1 &
 server=$!
-trap 'kill $server 2>/dev/null || true' EXIT
+dotnet stubs/EInvoiceApi/bin/Release/net10.0/EInvoiceApi.dll --port 5050 > "$data/einvoice.log" 2>&1 &
+einvoice=$!
+trap 'kill $server $einvoice 2>/dev/null || true' EXIT
 for i in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done
 export MONO_IOMAP=all
 if [ -n "${DISPLAY:-}" ]; then

@@ -90,6 +90,7 @@ Partial Public Class MAINFORM
             If UserDefaults.Contains("DASHBOARD") Then Exit Sub
         End If
 
+        MainPanel.Visible = True
         Dim frmHome As New frmHome
         ' A Form must be non-top-level before it can be added to another control.
         frmHome.TopLevel = False

@@ -146,14 +146,14 @@ Partial Public Class MASTER_AGENCY_SALES
                     CGrid.Columns("CP").Visible = False
                 End If
                 If Sales_Search_Visible.Contains("BATCH") Then
-                    CGrid.Columns("Bno").FillWeight = 50
+                    CGrid.Columns("bno").FillWeight = 50
                 Else
-                    CGrid.Columns("Bno").Visible = False
+                    CGrid.Columns("bno").Visible = False
                 End If
                 If Sales_Search_Visible.Contains("STOCK") Then
-                    CGrid.Columns("STOCK").FillWeight = 50
+                    CGrid.Columns("Stock").FillWeight = 50
                 Else
-                    CGrid.Columns("STOCK").Visible = False
+                    CGrid.Columns("Stock").Visible = False
                 End If
                 Try
                     PGrid.CurrentCell = PGrid.CurrentRow.Cells(Product.Name)

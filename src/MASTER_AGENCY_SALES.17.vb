@@ -828,8 +828,8 @@ SERVICECHECK:
 
 
     Private Sub BTNSearch_Click(sender As Object, e As EventArgs, Optional ByVal Search As String = "")
-        ' Nothing for an Integer is 0, so any row in the grid blocks the search.
-        If PGrid.RowCount <> Nothing Then
+        ' Searching is allowed only when the grid holds just its new-row line.
+        If PGrid.RowCount <> 1 Then
             LStatus.Text = "Cancel/Save Current Records!, Can't Search"
             Exit Sub
         End If
@@ -2789,6 +2789,7 @@ NEXT_STEP:
 
 
     Private Sub Master_Sales_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        PGrid.AllowUserToAddRows = True
         Template()
         DateValue = Now()
         TDate.Text = Format(DateValue, "ddd,dd-MM-yyyy")

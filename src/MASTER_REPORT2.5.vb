@@ -252,7 +252,7 @@ Partial Public Class MASTER_REPORT2
         Try
             V = 0
             ' Only these three reports clear all filter texts before they are rerun.
-            If Reportbutton_Original = "AC_DEBTORSUMMARY" Or Reportbutton_Original = "AC_CREDITORSUMMARY" Or Reportbutton_Original = "AC_DEBTOR_DETAILED" Then
+            If Reportbutton_Original = "AC_DEBTOR_SUMMARY" Or Reportbutton_Original = "AC_CREDITORSUMMARY" Or Reportbutton_Original = "AC_DEBTOR_DETAILED" Then
                 Ttextname1.Text = ""
                 Ttextname2.Text = ""
                 Ttextname3.Text = ""

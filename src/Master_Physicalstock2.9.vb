@@ -710,8 +710,6 @@ Partial Public Class Master_Physicalstock2
         PGrid.Rows(RN).Cells("PurchaseRate").Value = 0
         PGrid.Rows(RN).Cells("DiscountAmount").Value = 0
         PGrid.Rows(RN).Cells("DiscountRate").Value = 0
-        PGrid.Rows(RN).Cells("CessAmount").Value = 0
-        PGrid.Rows(RN).Cells("CessRate").Value = 0
         PGrid.Rows(RN).Cells("TaxAmount").Value = 0
         PGrid.Rows(RN).Cells("Tax").Value = ""
         PGrid.Rows(RN).Cells("Tax").Tag = ""

@@ -11,6 +11,8 @@ Imports System.IO
 Friend Module PrintSupport
     Public LastFiles As New List(Of String)
     Public LastPages As New List(Of Image)
+    ''' <summary>Every document sent to Output, in order (what was printed or previewed).</summary>
+    Public Documents As New List(Of PrintDocument)
 
     Function PrinterName(ByVal PrinterNo As Integer) As String
         Select Case PrinterNo
@@ -98,6 +100,8 @@ Friend Module PrintSupport
 
     Sub Output(ByVal Doc As PrintDocument, ByVal PrintType As String, Optional ByVal PrinterNo As Integer = 1)
         Dim t As String = If(PrintType, "").Trim.ToLower
+        Documents.Add(Doc)
+        If Documents.Count > 50 Then Documents.RemoveAt(0)
         Select Case t
             Case "previewondialog"
                 ShowPreview(Doc.DocumentName, RenderPages(Doc), True)

@@ -86,6 +86,7 @@ Partial Public Class frmPurchaseinfo
         CommodityCode.Text = "0.00"
 
         RefDate.Text = ""
+        RefDate.Tag = ""
         QuantityLBL.Text = 0
         FreeQuantityLBL.Text = 0
         DiscountLBL.Text = 0

@@ -22,6 +22,7 @@ Partial Public Class frmPurchaseinfo
             End Try
             If I.ShowDialog() = DialogResult.OK Then
                 RefDate.Text = Format(I.MCalender.SelectionStart.Date, "dd/MM/yyyy")
+                RefDate.Tag = Format(I.MCalender.SelectionStart.Date, "yyyy-MM-dd")
             End If
         Finally
             If Not I Is Nothing Then

@@ -135,7 +135,7 @@ Public Class frmSearchdialog
         End If
 
 
-        If Me.Tag = "PRODUCT" Then
+        If Me.Tag = "PRODUCT" Or Me.Tag = "CPRODUCT" Then
             FIELD1 = " Top(50) ID,Name ,Shortname as short,Barcode ,Description,Quantity As Balance"
             FIELD = " Master_Product "
             condition = "((Name Like '#VALUES#%'    ) or (Shortname Like '#VALUES#%')or (Barcode Like '%#VALUES#%')) And ISGroup=0 ORDER BY Name,LEN(Name)"
@@ -293,7 +293,7 @@ Public Class frmSearchdialog
             DGV.Columns("ID").Visible = False
         End If
         Try
-            If Me.Tag = "PRODUCT" Then
+            If Me.Tag = "PRODUCT" Or Me.Tag = "CPRODUCT" Then
                 DGV.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
                 DGV.Columns("Name").FillWeight = 35
                 DGV.Columns("Description").FillWeight = 35

@@ -139,7 +139,7 @@ Partial Class frmStaffinfo
         'CheckIT
         '
         Me.CheckIT.FillWeight = 10.0!
-        Me.CheckIT.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.CheckIT.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.CheckIT.HeaderText = "Check"
         Me.CheckIT.Name = "CheckIT"
         '

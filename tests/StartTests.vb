@@ -5,6 +5,7 @@ Public Class StartTests
     <Fact>
     Public Sub MainFormBeforeLoginShowsOnlyLoginConnectionAndNewCompany()
         Dim F = Program.MainForm()
+        If F.Menu_Logout.Visibility = BarItemVisibility.Always Then Session.Logout()
         Assert.Same(F, LanvaTec.My.MyProject.Forms.MAINFORM)
         Assert.Equal(BarItemVisibility.Always, F.Menu_Login.Visibility)
         Assert.Equal(BarItemVisibility.Always, F.Menu_Connection.Visibility)

@@ -7,11 +7,27 @@ dotnet build LanvaTec.sln -c Release -v q -nologo
 data=$(mktemp -d)
 dotnet stubs/SqlServer/bin/Release/net10.0/SqlServer.dll --port 14330 --data "$data" --user sa --password 'LanvaTec#1' > "$data/server.log" 2>&1 &
 server=$!
-trap 'kill $server 2>/dev/null || true' EXIT
+dotnet stubs/EInvoiceApi/bin/Release/net10.0/EInvoiceApi.dll --port 5050 > "$data/einvoice.log" 2>&1 &
+einvoice=$!
+trap 'kill $server $einvoice 2>/dev/null || true' EXIT
 for i in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done
 # The runner sits beside the tests, so the program finds its files (Database\*.sql) beside Application.StartupPath.
 cp "$(dotnet nuget locals global-packages -l | sed 's/^[^:]*: *//')"/xunit.runner.console/2.9.3/tools/net48/* tests/bin/Release/net48/
 # A home of its own, so the settings the program saves start fresh at each run.
 export HOME="$data" MONO_IOMAP=all
+set +e
 xvfb-run -a mono tests/bin/Release/net48/xunit.console.exe \
-  tests/bin/Release/net48/LanvaTec.Tests.dll -parallel none -noshadow "$@"
+  tests/bin/Release/net48/LanvaTec.Tests.dll -parallel none -noshadow -xml "$data/results.xml" "$@"
+rc=$?
+set -e
+# Mono may abort while the runner shuts down (libgdiplus), after the results are written: the results decide.
+python3 - "$data/results.xml" "$rc" <<'PY'
+import sys, xml.etree.ElementTree as ET
+try:
+    a = ET.parse(sys.argv[1]).getroot().find('assembly')
+except Exception:
+    print('no test results; runner exit code', sys.argv[2]); sys.exit(1)
+total, failed, errors = int(a.get('total')), int(a.get('failed')), int(a.get('errors'))
+print('%d passed, %d failed' % (total - failed - int(a.get('skipped')), failed + errors))
+sys.exit(1 if failed or errors or total == 0 else 0)
+PY

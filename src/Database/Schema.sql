@@ -1069,11 +1069,20 @@ GO
 CREATE VIEW gstr1b AS
 SELECT SB.VNo, SB.Company, CASE WHEN ISNULL(SB.TaxAmount,0)<>0 THEN 'GST' ELSE 'NONGST' END AS BF, SB.NetAmount FROM Sales_Body SB
 GO
+-- ===== Payroll (issue 16): the salary a month's attendance gives =====
+-- Salarysummary lists, for each salary month of Staffholidays_master (VNo = its Name, e.g. Dec-2026-Salary) and
+-- each staff member (type 6) who attended in it, what frmSalarycredits pays and Main_Salarypayment shows: the basic
+-- pay with the increments dated up to the month's end, the duties payable (TWDays, the month's days less holidays),
+-- the duties attended (half a duty a session, morning or evening) and the salary prorated as REPSalary_Module does.
 CREATE VIEW Salarysummary AS
-SELECT VNo, Account, (SELECT Basicsalary FROM Master_Account WHERE ID=CB.Account) AS Basicsalary, (SELECT Basicsalary FROM Master_Account WHERE ID=CB.Account) AS BasicPay,
- (SELECT MAX(Duties) FROM Staffholidays_master WHERE Name=CB.VNo) AS TWDays,
- (SELECT SUM(Duty) FROM Staffattendance_Body S WHERE S.Account=CB.Account AND LEFT(DATENAME(month,S.Date),3)+'-'+DATENAME(year,S.Date)+'-Salary'=CB.VNo) AS Duties, ISNULL(Credit,0) AS Salary
-FROM Cash_Body CB WHERE Type='Salary'
+SELECT VNo, Account, BasicPay AS Basicsalary, BasicPay, TWDays, Duties,
+ CONVERT(decimal(15,0), CASE WHEN TWDays > 0 THEN Duties * BasicPay / TWDays ELSE 0 END) AS Salary
+FROM (SELECT H.Name AS VNo, M.ID AS Account,
+  ISNULL(M.Basicsalary,0) + ISNULL((SELECT SUM(Amount) FROM Staffincrement_Body WHERE Account=M.ID AND Date<=DATEADD(dd,H.Monthdays-1,H.Date)),0) AS BasicPay,
+  ISNULL(H.Duties,0) AS TWDays,
+  ISNULL((SELECT SUM((ISNULL(S.Morning,0)+ISNULL(S.Evening,0))/2) FROM Staffattendance_Body S WHERE S.Account=M.ID AND S.Monthname=H.ID),0) AS Duties
+ FROM Staffholidays_master H, Master_Account M WHERE M.AccountType=6 AND ISNULL(M.IsGroup,0)=0) T
+WHERE Duties > 0
 GO
 CREATE VIEW E_Invoice AS
 SELECT SH.VNo, 'GST' AS TaxSch, 'B2B' AS SupTyp, 'N' AS IgstOnIntra, 'N' AS RegRev, 'INV' AS Typ, SH.VNo AS No, CONVERT(nvarchar(10),SH.Date,103) AS DT,
@@ -1168,4 +1177,75 @@ GO
 ALTER TABLE Master_Account ADD ECA int NULL
 GO
 ALTER TABLE Master_Product ADD ECA int NULL
+GO
+
+
+
+-- ===== Purchase (issue 13): order, material-request and delivery-note numbers a purchase line came from =====
+-- frmPurchaseinfo (Main_Purchase) SaveHeader writes OrderNo, MaterialNo and DeliveryNo on every line of each purchase kind;
+-- PURCHASEPERFORMA_Header takes the estimate amount as the other purchase headers do.
+ALTER TABLE Purchase_Body ADD OrderNo nvarchar(100) NULL
+GO
+ALTER TABLE Purchase_Body ADD MaterialNo nvarchar(100) NULL
+GO
+ALTER TABLE Purchase_Body ADD DeliveryNo nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASERETURN_Body ADD OrderNo nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASERETURN_Body ADD MaterialNo nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASERETURN_Body ADD DeliveryNo nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEORDER_Body ADD OrderNo nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEORDER_Body ADD MaterialNo nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEORDER_Body ADD DeliveryNo nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEPERFORMA_Body ADD OrderNo nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEPERFORMA_Body ADD MaterialNo nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEPERFORMA_Body ADD DeliveryNo nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEPERFORMARETURN_Body ADD OrderNo nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEPERFORMARETURN_Body ADD MaterialNo nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEPERFORMARETURN_Body ADD DeliveryNo nvarchar(100) NULL
+GO
+ALTER TABLE OPENINGSTOCK_Body ADD OrderNo nvarchar(100) NULL
+GO
+ALTER TABLE OPENINGSTOCK_Body ADD MaterialNo nvarchar(100) NULL
+GO
+ALTER TABLE OPENINGSTOCK_Body ADD DeliveryNo nvarchar(100) NULL
+GO
+ALTER TABLE OPENINGSTOCKPERFORMA_Body ADD OrderNo nvarchar(100) NULL
+GO
+ALTER TABLE OPENINGSTOCKPERFORMA_Body ADD MaterialNo nvarchar(100) NULL
+GO
+ALTER TABLE OPENINGSTOCKPERFORMA_Body ADD DeliveryNo nvarchar(100) NULL
+GO
+ALTER TABLE DAMAGED_Body ADD OrderNo nvarchar(100) NULL
+GO
+ALTER TABLE DAMAGED_Body ADD MaterialNo nvarchar(100) NULL
+GO
+ALTER TABLE DAMAGED_Body ADD DeliveryNo nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEPERFORMA_Header ADD ESTIMATEVALUE decimal(18,2) NULL
+GO
+
+-- ===== Stock screens (issue 14, t-stock): physical stock and indent entry (Master_Physicalstock2) write the =====
+-- order, material-request and delivery-note numbers into their body tables as the purchase bodies do.
+ALTER TABLE PHYSICALSTOCK_Body ADD OrderNo nvarchar(100) NULL
+GO
+ALTER TABLE PHYSICALSTOCK_Body ADD MaterialNo nvarchar(100) NULL
+GO
+ALTER TABLE PHYSICALSTOCK_Body ADD DeliveryNo nvarchar(100) NULL
+GO
+ALTER TABLE INDENTENTRY_Body ADD OrderNo nvarchar(100) NULL
+GO
+ALTER TABLE INDENTENTRY_Body ADD MaterialNo nvarchar(100) NULL
+GO
+ALTER TABLE INDENTENTRY_Body ADD DeliveryNo nvarchar(100) NULL
 GO

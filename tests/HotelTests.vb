@@ -1,0 +1,352 @@
+Imports System.Windows.Forms
+Imports LanvaTec
+
+' J33, J69, J72, J32/J73: rooms and their charges, a guest's stay (book, check in, KOT on the room, check out
+' with the bill), the booking refusal, and a restaurant table order held, recalled and billed.
+Public Class HotelTests
+
+    <Fact>
+    Public Sub RoomsMasterAddsARoomChargeAndARoom()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddRoomCharge("HTL STANDARD", 1500, 2)
+        Dim Rooms = Hotel.AddHotelRoom("801", "HTL STANDARD")
+        Dim Row = Rooms.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Rooms.RRoomNo.Name).Value) = "801")
+        Assert.Equal("HTL STANDARD", Row.Cells(Rooms.RCharge.Name).Value)
+        Assert.Equal("FREE", Row.Cells(Rooms.RStatus.Name).Value)
+        Session.Logout()
+    End Sub
+
+    <Fact>
+    Public Sub AGuestIsBookedCheckedInGivenAKotAndCheckedOutWithTheBill()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddRoomCharge("HTL DELUXE", 2000, 2)
+        Hotel.AddHotelRoom("802", "HTL DELUXE")
+        Hotel.AddKotTable("802", "ROOM")
+        Hotel.AddKotProduct("HTL TEA", "HT1", 20)
+        Dim Guest = Hotel.HotelAccount("HTL GUEST", 3)
+        Hotel.HotelAccount("HTL BOY", 6)
+        Hotel.PreviewBill("HOTELCHECKOUT")
+        Session.Click(Program.MainForm().FO_FRONTOFFICE)
+        Dim FrontOffice = Hotel.OpenedChild(Of frmFrontoffice)()
+
+        ' Book room 802 for the guest.
+        Dim Shown = Hotel.BookRoom(Hotel.HostedScreen(Of frmRoomBOOK)(FrontOffice), "802", "HTL GUEST")
+        Dim Booking = CInt(HotelDecimal("Select Max(ID) from HotelBooking_Body Where AccountID=@p0 And Status='BOOKING'", Guest))
+        Assert.NotEqual(0, Booking)
+
+        ' Check the guest in from the reserved rooms.
+        FrontOffice.BTN_Reserved.PerformClick()
+        Dim Reserved = Hotel.HostedScreen(Of frmRoomsBOOKING)(FrontOffice)
+        Hotel.TickTile(Reserved.Floor, Booking.ToString)
+        Program.Answering(Sub(F)
+                              If TypeOf F Is frmOneDatesearch Then Hotel.ClickOn(CType(F, frmOneDatesearch).OK_Button)
+                              If TypeOf F Is frmCheckINRooms Then
+                                  Dim C = CType(F, frmCheckINRooms)
+                                  For Each R As DataGridViewRow In C.PGrid.Rows
+                                      If CStr(R.Cells(C.Rooms.Name).Value) = "802" Then R.Cells(C.CHKSelect.Name).Value = True
+                                  Next
+                                  C.OK_Button.PerformClick()
+                              End If
+                              If TypeOf F Is frmReservationform Then CType(F, frmReservationform).BTNSave.PerformClick()
+                              Hotel.HotelReply(F, Shown)
+                          End Sub, Sub() Reserved.BTN_BookNoW.PerformClick())
+        Assert.Equal("CHECKIN", HotelString("Select Status from HotelBooking_Body Where ID=@p0", Booking))
+
+        ' A KOT to the room, billed on the room's account.
+        Session.Click(Program.MainForm().RT_KOT)
+        Dim Kot = Hotel.OpenedChild(Of frmHOTEL_KOT)()
+        Hotel.TakeOrder(Kot, "802", "HTL BOY", "HT1", 3)
+        Assert.Equal(Booking, CInt(Val(Kot.LBookingNo.Tag)))
+        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown, "No"), Sub() Hotel.ClickOn(Kot.BTN_Save))
+        Kot.Close()
+        Assert.Equal(60D, HotelDecimal("Select Sum(NetAmount) from Sales_Header Where Patient=@p0 And Term='CREDIT'", Booking))
+
+        ' Check out: the KOT is on the bill, the balance is paid in cash and the bill goes to the preview.
+        FrontOffice.BTN_CheckIN.PerformClick()
+        Dim CheckIn = Hotel.HostedScreen(Of frmRoomCheckIN)(FrontOffice)
+        CheckIn.LoadGroup()
+        Hotel.TickTile(CheckIn.Floor, Booking.ToString)
+        Dim Restaurant As String = "", Previewed As Boolean
+        Dim Replies As New Queue(Of String)({"Cash"})
+        Program.Answering(Sub(F)
+                              Dim R = TryCast(F, frmReservationform)
+                              If R IsNot Nothing Then
+                                  Restaurant = R.LRestaurent.Text
+                                  Replies.Enqueue(R.LBalance.Text)
+                                  Hotel.ClickOn(R.BTN_AddReceipt)
+                                  R.BTNSave.PerformClick()
+                              ElseIf Program.Controls(F).OfType(Of PagePreview).Any() Then
+                                  Previewed = True
+                                  F.Close()
+                              End If
+                              Hotel.HotelReply(F, Shown, "Yes", Replies)
+                          End Sub, Sub() CheckIn.BTN_CheckOUT.PerformClick())
+        Assert.Equal(60D, CDec(Val(Restaurant)))
+        Assert.Contains("Press Yes To Print?", Shown)
+        Assert.True(Previewed, "checkout bill preview")
+        Assert.Equal("CHECKOUT", HotelString("Select Status from HotelBooking_Body Where ID=@p0", Booking))
+
+        ' The room is free for booking again.
+        FrontOffice.BTN_RoomBook.PerformClick()
+        Dim Book = Hotel.HostedScreen(Of frmRoomBOOK)(FrontOffice)
+        Book.BTNSearch.PerformClick()
+        Assert.Contains(Program.Controls(Book).OfType(Of CheckBox), Function(C) C.Name = "802")
+        Session.Logout()
+    End Sub
+
+    <Fact>
+    Public Sub ABookingWithNoGuestIsRefused()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddRoomCharge("HTL SINGLE", 900, 2)
+        Hotel.AddHotelRoom("803", "HTL SINGLE")
+        Hotel.HotelAccount("HTL BOY", 6)
+        Session.Click(Program.MainForm().FO_FRONTOFFICE)
+        Dim FrontOffice = Hotel.OpenedChild(Of frmFrontoffice)()
+        Dim Before = HotelDecimal("Select Count(*) from HotelBooking_Body")
+        Dim Shown = Hotel.BookRoom(Hotel.HostedScreen(Of frmRoomBOOK)(FrontOffice), "803", "")
+        Assert.Contains("Account Required", Shown)
+        Assert.Equal(Before, HotelDecimal("Select Count(*) from HotelBooking_Body"))
+        Session.Logout()
+    End Sub
+
+    <Fact>
+    Public Sub RoomSummaryShowsABookedRoomTakenOnItsDay()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddRoomCharge("HTL TWIN", 1200, 2)
+        Hotel.AddHotelRoom("804", "HTL TWIN")
+        Hotel.HotelAccount("HTL GUEST", 3)
+        Hotel.HotelAccount("HTL BOY", 6)
+        Session.Click(Program.MainForm().FO_FRONTOFFICE)
+        Hotel.BookRoom(Hotel.HostedScreen(Of frmRoomBOOK)(Hotel.OpenedChild(Of frmFrontoffice)()), "804", "HTL GUEST")
+        Session.Click(Program.MainForm().FO_ROOMSUMMARY)
+        Dim Grid = Program.Controls(Hotel.OpenedChild(Of frmBOOKING_ROOM_Statistical)()).OfType(Of DataGridView).First()
+        Dim Row = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(0).Value) = "804")
+        Assert.Equal(0, CInt(Row.Cells(Now.Day).Value))
+        Assert.Equal(1, CInt(Row.Cells(If(Now.Day > 2, 1, Date.DaysInMonth(Now.Year, Now.Month))).Value))
+        Session.Logout()
+    End Sub
+
+    <Fact>
+    Public Sub ATableOrderIsHeldRecalledAndBilled()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddKotProduct("HTL DOSA", "HD1", 45)
+        Hotel.AddKotTable("HTL T1", "TABLE")
+        Hotel.HotelAccount("HTL BOY", 6)
+        Session.Click(Program.MainForm().RT_KOT)
+        Dim Kot = Hotel.OpenedChild(Of frmHOTEL_KOT)()
+        Dim Shown As New List(Of String)
+        Hotel.TakeOrder(Kot, "HTL T1", "HTL BOY", "HD1", 2)
+        Assert.Equal(90D, CDec(Val(Kot.LAmount.Text)))
+        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Hotel.ClickOn(Kot.BTN_Hold))
+        Assert.Equal(0, Kot.PGrid.Rows.Count)
+        Dim Held = Kot.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Kot.KTable.Name).Value) = "HTL T1")
+
+        Kot.DGV.CurrentCell = Held.Cells(0)
+        Hotel.RaiseOn(Kot.DGV, "OnCellClick", New DataGridViewCellEventArgs(0, Held.Index))
+        Assert.Equal(1, Kot.PGrid.Rows.Count)
+        Assert.Equal("HTL T1", Kot.LTable.Text)
+        Assert.Equal(90D, CDec(Val(Kot.LAmount.Text)))
+
+        Dim Bill = Kot.LVNo.Text
+        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown, "No"), Sub() Hotel.ClickOn(Kot.BTN_Save))
+        Assert.Contains("Press Yes To Print?", Shown)
+        Assert.Equal(90D, HotelDecimal("Select NetAmount from Sales_Header Where VNo=@p0", Bill))
+        Assert.Equal("HTL T1", HotelString("Select Remarks1 from Sales_Header Where VNo=@p0", Bill))
+        Assert.Equal(0D, HotelDecimal("Select Count(*) from Hold_Header Where Remarks1='HTL T1'"))
+        Kot.Close()
+        Session.Logout()
+    End Sub
+End Class
+
+' The steps a front-office and restaurant user takes, through the program's screens.
+Public Module Hotel
+
+    Public Function OpenedChild(Of T As Form)() As T
+        Return Program.MainForm().MdiChildren.OfType(Of T)().Last()
+    End Function
+
+    ' The screen a hub (front office, rooms, KOT master) shows in its panel.
+    Public Function HostedScreen(Of T As Form)(ByVal Host As Control) As T
+        Application.DoEvents()
+        Return Program.Controls(Host).OfType(Of T)().First(Function(F) F.Visible)
+    End Function
+
+    Public Sub RaiseOn(ByVal C As Control, ByVal Method As String, ByVal E As EventArgs)
+        C.GetType().GetMethod(Method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {E.GetType()}, Nothing).Invoke(C, {E})
+        Application.DoEvents()
+    End Sub
+
+    Public Function Grid(ByVal Screen As Form) As DataGridView
+        Return Program.Controls(Screen).OfType(Of DataGridView).First(Function(G) G.Name = "DGV")
+    End Function
+
+    Public Sub ClickOn(ByVal C As Control)
+        RaiseOn(C, "OnClick", EventArgs.Empty)
+    End Sub
+
+    Public Sub PressEnter(ByVal C As Control)
+        RaiseOn(C, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ' Ticks the room or booking tile of that name.
+    Public Sub TickTile(ByVal Panel As Control, ByVal Name As String)
+        Program.Controls(Panel).OfType(Of CheckBox).First(Function(C) C.Name = Name).Checked = True
+    End Sub
+
+    ' A guest (type 3) or staff (type 6) account, made once.
+    Public Function HotelAccount(ByVal Name As String, ByVal Type As Integer) As Integer
+        If HotelDecimal("Select Count(*) from Master_Account Where Name=@p0", Name) = 0 Then
+            HotelExecute("Insert Into Master_Account(Name,FullName,Child,Root,Parent,IsGroup,AccountType,Phone1,City)Values(@p0,@p0,@p0,@p2,@p2,0,@p1,'9000000001','CHENNAI')", Name, Type, If(Type = 3, "SUNDRY DEBTORS", "STAFF"))
+        End If
+        Return CInt(HotelDecimal("Select ID from Master_Account Where Name=@p0", Name))
+    End Function
+
+    ' Answers a message box (recording its text) or an input box (the next reply); any other dialog still open
+    ' after its own answer is closed, so that no run is left waiting.
+    Public Sub HotelReply(ByVal F As Form, ByVal Shown As List(Of String), Optional ByVal Answer As String = "OK", Optional ByVal Replies As Queue(Of String) = Nothing)
+        Dim Text = Session.MessageText(F)
+        If Text IsNot Nothing Then
+            Shown.Add(Text)
+            Program.Press(F, If(Program.Controls(F).OfType(Of Button).Any(Function(B) B.Text.Replace("&", "") = Answer), Answer, "OK"))
+        ElseIf F.GetType().Assembly IsNot GetType(MAINFORM).Assembly AndAlso Program.Controls(F).OfType(Of TextBox).Any() Then
+            Program.Controls(F).OfType(Of TextBox).First().Text = If(Replies IsNot Nothing AndAlso Replies.Count > 0, Replies.Dequeue(), "DIRECT")
+            Program.Press(F, "OK")
+        ElseIf F.Visible Then
+            F.Close()
+        End If
+    End Sub
+
+    ' The graphic bill format of BillFor set to preview in a dialog (Settings > Graphics Bill).
+    Public Sub PreviewBill(ByVal BillFor As String)
+        Session.Click(Program.MainForm().Menu_Graphics_Bill)
+        Dim Formats = OpenedChild(Of frmSET_GUI_BILL)()
+        Formats.CBillFor.SelectedIndex = Formats.CBillFor.Properties.Items.IndexOf(BillFor)
+        If Formats.DGV.Rows.Cast(Of DataGridViewRow).All(Function(R) R.IsNewRow) Then
+            Formats.TNewName.Text = "HTL " & BillFor
+            Formats.BTN_Add.PerformClick()
+        End If
+        Formats.DGV.Rows(0).Cells("BPRINTTYPE").Value = "PreviewOnDialog"
+        Dim Shown As New List(Of String)
+        Program.Answering(Sub(F) HotelReply(F, Shown), Sub() Formats.BTN_OK.PerformClick())
+        Assert.Contains("Saved", Shown)
+        Formats.Close()
+    End Sub
+
+    ' A room charge through Master_Room_Charges (New Product: its group, then the charge). Its hub Hotel_Rooms is
+    ' opened as MAINFORM opens a page, since no ribbon item opens it (Rooms Master opens frmRooms).
+    Public Sub AddRoomCharge(ByVal Name As String, ByVal Rate As Decimal, ByVal Persons As Integer)
+        If HotelDecimal("Select Count(*) from Master_Product Where Name=@p0", Name) > 0 Then Exit Sub
+        Dim Hub As New Hotel_Rooms With {.MdiParent = Program.MainForm()}
+        Hub.Show()
+        Hub.BTN_RoomsCategory.PerformClick()
+        Dim Charges = HostedScreen(Of Master_Room_Charges)(Hub)
+        Program.Answering(Sub(F)
+                              If TypeOf F Is PRODUCTGROUP Then
+                                  CType(F, PRODUCTGROUP).NameTxt.Text = "HTL ROOMS"
+                                  CType(F, PRODUCTGROUP).BTNSelect.PerformClick()
+                              ElseIf TypeOf F Is frmRoomCharges Then
+                                  Dim C = CType(F, frmRoomCharges)
+                                  C.NameTxt.Text = Name
+                                  C.ShortNameTxt.Text = Name.Substring(4, 3)
+                                  C.SalesRateTxt.Text = Rate.ToString
+                                  C.MaxQtyTxt.Text = Persons.ToString
+                                  C.MRPTxt.Text = "300"
+                                  C.OK_Button.PerformClick()
+                              End If
+                          End Sub, Sub() ClickOn(Charges.BTN_Newproduct))
+        Assert.Contains(Grid(Charges).Rows.Cast(Of DataGridViewRow), Function(R) CStr(R.Cells(Charges.Product.Name).Value) = Name)
+        Hub.Close()
+    End Sub
+
+    Public Function AddHotelRoom(ByVal RoomNo As String, ByVal Charge As String) As frmRooms
+        Session.Click(Program.MainForm().FO_ROOMSMASTER)
+        Dim Rooms = OpenedChild(Of frmRooms)()
+        If HotelDecimal("Select Count(*) from Master_Room Where RoomNo=@p0", RoomNo) = 0 Then
+            Rooms.RoomNoTxt.Text = RoomNo
+            Rooms.FloorTxt.Text = "1"
+            Rooms.TypeTxt.Text = Charge
+            Rooms.BTN_Save.PerformClick()
+        End If
+        Rooms.Loaddata()
+        Return Rooms
+    End Function
+
+    Public Sub AddKotProduct(ByVal Name As String, ByVal Code As String, ByVal Rate As Decimal)
+        If HotelDecimal("Select Count(*) from Master_Product Where Name=@p0", Name) > 0 Then Exit Sub
+        Session.Click(Program.MainForm().RT_KOT_PRODUCT)
+        Dim Hub = OpenedChild(Of KOT_MASTER)()
+        Hub.BTN_Product.PerformClick()
+        Dim Products = HostedScreen(Of MASTER_Kotproduct)(Hub)
+        Program.Answering(Sub(F)
+                              If TypeOf F Is PRODUCTGROUP Then
+                                  CType(F, PRODUCTGROUP).NameTxt.Text = "HTL FOOD"
+                                  CType(F, PRODUCTGROUP).BTNSelect.PerformClick()
+                              ElseIf TypeOf F Is frmKotproduct Then
+                                  Dim K = CType(F, frmKotproduct)
+                                  K.NameTxt.Text = Name
+                                  K.ShortNameTxt.Text = Code
+                                  K.SalesRateTxt.Text = Rate.ToString
+                                  K.SalesRate1Txt.Text = (Rate + 5).ToString
+                                  K.OK_Button.PerformClick()
+                              End If
+                          End Sub, Sub() ClickOn(Products.BTN_Newproduct))
+        Assert.Contains(Grid(Products).Rows.Cast(Of DataGridViewRow), Function(R) CStr(R.Cells(Products.Product.Name).Value) = Name)
+        Hub.Close()
+    End Sub
+
+    Public Sub AddKotTable(ByVal Name As String, ByVal Group As String)
+        If HotelDecimal("Select Count(*) from Master_Account Where Root='TABLE' And Name=@p0", Name) > 0 Then Exit Sub
+        Session.Click(Program.MainForm().RT_TABLE)
+        Dim Tables = OpenedChild(Of frmMasterTable)()
+        Program.Answering(Sub(F)
+                              Dim A = TryCast(F, frmAddTables)
+                              If A Is Nothing Then Exit Sub
+                              A.Nametxt.Text = Name
+                              A.Parenttxt.Text = Group
+                              A.Shortnametxt.Text = Name
+                              A.OK_Button.PerformClick()
+                          End Sub, Sub() ClickOn(Tables.BTN_Newproduct))
+        Assert.Contains(Grid(Tables).Rows.Cast(Of DataGridViewRow), Function(R) CStr(R.Cells(Tables.AName.Name).Value) = Name)
+        Tables.Close()
+    End Sub
+
+    ' Ticks the room on the booking screen, presses Book Now and fills the booking: service man, the guest
+    ' (none when Guest is empty), booking type and two adults; Save. The messages shown are returned.
+    Public Function BookRoom(ByVal Screen As frmRoomBOOK, ByVal RoomNo As String, ByVal Guest As String) As List(Of String)
+        Dim Shown As New List(Of String)
+        Screen.BTNSearch.PerformClick()
+        TickTile(Screen, RoomNo)
+        Dim Search As String = ""
+        Program.Answering(Sub(F)
+                              Dim R = TryCast(F, frmReservationform)
+                              Dim S = TryCast(F, SEARCHDIALOG)
+                              If R IsNot Nothing Then
+                                  Search = "HTL BOY" : ClickOn(R.PStaff)
+                                  If Guest <> "" Then Search = Guest : ClickOn(R.BTNSearchpatient)
+                                  ClickOn(R.BTNBookType)
+                                  R.PAdult.Text = "2"
+                                  R.BTNSave.PerformClick()
+                                  If R.Visible Then R.BTNCancel.PerformClick()
+                              ElseIf S IsNot Nothing Then
+                                  S.SEARCHTXT.Text = Search
+                                  S.BTN_OK.PerformClick()
+                              End If
+                              HotelReply(F, Shown)
+                          End Sub, Sub() Screen.BTN_BookNoW.PerformClick())
+        Return Shown
+    End Function
+
+    ' Takes an order on the KOT screen: table (or room), waiter, and one product by its code with a quantity.
+    Public Sub TakeOrder(ByVal Kot As frmHOTEL_KOT, ByVal Table As String, ByVal Waiter As String, ByVal Code As String, ByVal Qty As Integer)
+        Dim Shown As New List(Of String)
+        Program.Answering(Sub(F) HotelReply(F, Shown),
+                          Sub()
+                              Kot.LTable.Focus() : Kot.LTable.Text = Table : PressEnter(Kot.LTable)
+                              Kot.LSalesman.Text = Waiter : PressEnter(Kot.LSalesman)
+                              Kot.TProduct.Focus() : Kot.TProduct.Text = Code : Application.DoEvents()
+                              PressEnter(Kot.TProduct)
+                              Kot.TQty.Text = Qty.ToString : PressEnter(Kot.TQty)
+                          End Sub)
+        Assert.Empty(Shown)
+    End Sub
+End Module

@@ -1,0 +1,179 @@
+Imports System.Windows.Forms
+Imports LanvaTec
+
+' J65–J67: a month's attendance with its holidays, a salary increment, the salaries generated from the attendance
+' and paid with the slip printed, and a payment with no staff refused.
+Public Class PayrollTests
+
+    <Fact>
+    Public Sub AMonthsAttendanceIsMarkedWithItsHolidays()
+        Session.Login("ADMIN", "admin")
+        Dim Month = Payroll.MarkMonth()
+        Assert.Equal(4D, HotelDecimal("Select Duties from Staffholidays_master Where Name=@p0", Month))
+        Assert.Equal(8D, Payroll.Sessions("PAY ANU", Month))
+        Assert.Equal(6D, Payroll.Sessions("PAY BALU", Month))
+        Session.Logout()
+    End Sub
+
+    <Fact>
+    Public Sub ASalaryIsIncrementedByAPercentage()
+        Session.Login("ADMIN", "admin")
+        Dim Staff = Payroll.PayStaff("PAY CHITRA", 10000)
+        Session.Click(Program.MainForm().PL_SALARY_INCREMENT)
+        Dim Screen = Hotel.OpenedChild(Of Main_Salaryincrement)()
+        Dim Row = Screen.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Screen.SName.Name).Value) = "PAY CHITRA")
+        Dim Before = CDec(Row.Cells(Screen.NewSalary.Name).Value)
+        Row.Cells(Screen.Increment.Name).Value = "10%"
+        Hotel.RaiseOn(Screen.DGV, "OnCellEndEdit", New DataGridViewCellEventArgs(Row.Cells(Screen.Increment.Name).ColumnIndex, Row.Index))
+        Assert.Equal(Before * 1.1D, CDec(Row.Cells(Screen.NewSalary.Name).Value))
+        Dim Shown As New List(Of String)
+        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Screen.BTNSave.PerformClick())
+        Assert.Contains("1 Increment(s) Saved", Shown)
+        Assert.Equal(Before * 0.1D, HotelDecimal("Select Max(Amount) from Staffincrement_Body Where Account=@p0", Staff))
+        Screen.Close()
+        Session.Logout()
+    End Sub
+
+    <Fact>
+    Public Sub SalariesAreGeneratedFromTheAttendancePaidAndTheSlipPrinted()
+        Session.Login("ADMIN", "admin")
+        Dim Month = Payroll.MarkMonth()
+        Payroll.PaymentAccount()
+        Hotel.PreviewBill("SALARYPRINT")
+        Session.Click(Program.MainForm().PL_SALARY_PAYMENT)
+        Dim Screen = Hotel.OpenedChild(Of Main_Salarypayment)()
+        Dim Shown As New List(Of String)
+        Dim Salaries As New Dictionary(Of String, Decimal)
+        Program.Answering(Sub(F)
+                              If TypeOf F Is frmSearchdialog Then
+                                  CType(F, frmSearchdialog).SEARCHTXT.Text = Month
+                                  Hotel.ClickOn(CType(F, frmSearchdialog).BTN_OK)
+                              ElseIf TypeOf F Is frmSalarycredits Then
+                                  Dim C = CType(F, frmSalarycredits)
+                                  For Each R As DataGridViewRow In C.DGV.Rows
+                                      Salaries(CStr(R.Cells(C.SName.Name).Value)) = CDec(Val(R.Cells(C.Salary.Name).Value))
+                                  Next
+                                  C.LADD.PerformClick()
+                              End If
+                              Hotel.HotelReply(F, Shown)
+                          End Sub, Sub() Hotel.ClickOn(Program.Controls(Screen).First(Function(C) C.Name = "BTNNEw")))
+        Assert.Empty(Shown)
+        Assert.Equal(12000D, Salaries("PAY ANU"))
+        Assert.Equal(6750D, Salaries("PAY BALU"))
+        Dim Anu = CInt(HotelDecimal("Select ID from Master_Account Where Name='PAY ANU'"))
+        Assert.Equal(12000D, HotelDecimal("Select Sum(Credit) from Cash_Body Where VNo=@p0 And Type='Salary' And Account=@p1", Month, Anu))
+
+        ' The payment is listed; its slip goes to the preview.
+        Dim Row = Screen.GV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Screen.SName.Name).Value) = "PAY ANU")
+        Assert.Equal(12000D, CDec(Row.Cells(Screen.NetSalary.Name).Value))
+        Dim Previewed As Boolean
+        Program.Answering(Sub(F)
+                              If Program.Controls(F).OfType(Of PagePreview).Any() Then Previewed = True : F.Close()
+                          End Sub, Sub() Hotel.RaiseOn(Screen.GV, "OnCellClick", New DataGridViewCellEventArgs(Screen.PrintButton.Index, Row.Index)))
+        Assert.True(Previewed, "salary slip preview")
+        Screen.Close()
+        Session.Logout()
+    End Sub
+
+    <Fact>
+    Public Sub PayingWithNoStaffIsRefused()
+        Session.Login("ADMIN", "admin")
+        Session.Click(Program.MainForm().PL_SALARY_PAYMENT)
+        Dim Screen = Hotel.OpenedChild(Of Main_Salarypayment)()
+        Dim Shown As New List(Of String)
+        Program.Answering(Sub(F)
+                              If TypeOf F Is frmSearchdialog Then
+                                  CType(F, frmSearchdialog).SEARCHTXT.Text = "Jan-2020-Salary"
+                                  Hotel.ClickOn(CType(F, frmSearchdialog).BTN_OK)
+                              ElseIf TypeOf F Is frmSalarycredits Then
+                                  CType(F, frmSalarycredits).LADD.PerformClick()
+                                  If F.Visible Then F.Close()
+                              End If
+                              Hotel.HotelReply(F, Shown)
+                          End Sub, Sub() Hotel.ClickOn(Program.Controls(Screen).First(Function(C) C.Name = "BTNNEw")))
+        Assert.Contains("Staff Required", Shown)
+        Assert.Equal(0D, HotelDecimal("Select Count(*) from Cash_Header Where VNo='Jan-2020-Salary'"))
+        Screen.Close()
+        Session.Logout()
+    End Sub
+End Class
+
+' The payroll user's steps, through the program's screens.
+Public Module Payroll
+
+    ' A staff member (type 6) with a basic salary and the four job times the attendance needs, made once.
+    Public Function PayStaff(ByVal Name As String, ByVal Basic As Decimal) As Integer
+        If HotelDecimal("Select Count(*) from Master_Account Where Name=@p0", Name) = 0 Then
+            HotelExecute("Insert Into Master_Account(Name,Child,Root,Parent,IsGroup,AccountType,Phone1,City,Basicsalary,Jobtime1,Jobtime2,Jobtime3,Jobtime4)Values(@p0,@p0,'STAFF','STAFF',0,6,'9000000002','CHENNAI',@p1,@p2,@p3,@p4,@p5)",
+                         Name, Basic, New Date(2026, 1, 1, 9, 0, 0), New Date(2026, 1, 1, 13, 0, 0), New Date(2026, 1, 1, 14, 0, 0), New Date(2026, 1, 1, 18, 0, 0))
+        End If
+        Return CInt(HotelDecimal("Select ID from Master_Account Where Name=@p0", Name))
+    End Function
+
+    ' The 'Salary Payment' account (type 10) the salary payment posts against, made once.
+    Public Sub PaymentAccount()
+        If HotelDecimal("Select Count(*) from Master_Account Where AccountType=10 And Name='SALARY PAYMENT'") = 0 Then
+            HotelExecute("Insert Into Master_Account(Name,Child,Root,Parent,IsGroup,AccountType)Values('SALARY PAYMENT','SALARY PAYMENT','EXPENSES','EXPENSES',0,10)")
+        End If
+    End Sub
+
+    Public Sub PressItem(ByVal Item As DevExpress.XtraBars.Ribbon.BackstageViewItem)
+        Item.GetType().GetMethod("OnPressed", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Item, Nothing)
+        Application.DoEvents()
+    End Sub
+
+    Public Function Sessions(ByVal Staff As String, ByVal Month As String) As Decimal
+        Return HotelDecimal("Select Sum(IsNull(Morning,0)+IsNull(Evening,0)) from Staffattendance_Body Where Account=(Select ID from Master_Account Where Name=@p0) And Monthname=(Select ID from Staffholidays_master Where Name=@p1)", Staff, Month)
+    End Function
+
+    ' The attendance of this month's first four days for PAY ANU (12000) and PAY BALU (9000, absent on the
+    ' fourth), and the month's holidays set so that four duties are payable. Returns the salary month's name.
+    Public Function MarkMonth() As String
+        PayStaff("PAY ANU", 12000)
+        PayStaff("PAY BALU", 9000)
+        Session.Click(Program.MainForm().PL_ATTENDANCE)
+        Dim Screen = Hotel.OpenedChild(Of frmStaffattendance)()
+        Dim First = New Date(Now.Year, Now.Month, 1)
+        Dim Shown As New List(Of String)
+        For D As Integer = 0 To 3
+            Dim Day = First.AddDays(D)
+            Program.Answering(Sub(F)
+                                  Dim S = TryCast(F, DATESEARCH)
+                                  If S Is Nothing Then Exit Sub
+                                  S.MCalender.SetDate(Day)
+                                  S.OK_Button.PerformClick()
+                              End Sub, Sub() PressItem(Screen.TDate))
+            Program.Answering(Sub(F)
+                                  Dim S = TryCast(F, frmStaffinfo)
+                                  If S Is Nothing Then Exit Sub
+                                  For Each R As DataGridViewRow In S.DGV.Rows
+                                      If CStr(R.Cells(S.SName.Name).Value).StartsWith("PAY ") Then R.Cells(S.CheckIT.Name).Value = True
+                                  Next
+                                  S.SimpleButton1.PerformClick()
+                              End Sub, Sub() PressItem(Screen.BTNSearch))
+            PressItem(Screen.BTNPresentall)
+            For Each R As DataGridViewRow In Screen.PGRID.Rows
+                If D = 3 And CStr(R.Cells(Screen.Account.Name).Value) = "PAY BALU" Then
+                    R.Cells(Screen.Morning.Name).Value = 0
+                    R.Cells(Screen.Evening.Name).Value = 0
+                End If
+            Next
+            Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() PressItem(Screen.BTNSave))
+        Next
+        Assert.Equal(4, Shown.Where(Function(S) S = "Stored Successfully").Count())
+        Dim Month = Format(First, "MMM-yyyy") & "-Salary"
+        Program.Answering(Sub(F)
+                              Dim H = TryCast(F, frmHoliday)
+                              If H IsNot Nothing Then
+                                  Dim R = H.DGV.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells(H.MName.Name).Value) = Month)
+                                  R.Cells(H.Holidays.Name).Value = CInt(R.Cells(H.MonthDays.Name).Value) - 4
+                                  Hotel.RaiseOn(H.DGV, "OnCellEndEdit", New DataGridViewCellEventArgs(R.Cells(H.Holidays.Name).ColumnIndex, R.Index))
+                                  H.BTNSave.PerformClick()
+                              End If
+                              Hotel.HotelReply(F, Shown)
+                          End Sub, Sub() PressItem(Screen.BTNAttendance))
+        Assert.Contains("Updated", Shown)
+        Screen.Close()
+        Return Month
+    End Function
+End Module

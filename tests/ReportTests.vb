@@ -1,0 +1,390 @@
+Imports System.Data.SqlClient
+Imports DevExpress.XtraBars
+
+' R01–R99 and J47: reports opened from their ribbon items (Report_ItemClick → LoadReport → MASTER_REPORT2),
+' loaded with their Load Report button and checked against vouchers this file enters, in March/April 2031.
+Public Class ReportTests
+    Private Shared ReadOnly March1 As New Date(2031, 3, 1), March31 As New Date(2031, 3, 31)
+
+    <Fact>
+    Public Sub SalesSummaryShowsTheCustomersBillWithCashAndCredit()
+        Using F As New ReportRun(Function(M) M.SI_SALES_BILL_SUMMARY, March1, March31, "REP CUSTOMER")
+            Assert.Equal({"Customer", "User"}, F.Asked)
+            Dim T = F.Rows()
+            Assert.Equal(1, T.Rows.Count)
+            Assert.Equal("REPINV1", T.Rows(0)("VNo"))
+            Assert.Equal(500D, CDec(T.Rows(0)("Invoice Value")))
+            Assert.Equal(200D, CDec(T.Rows(0)("Cash")))
+            Assert.Equal(300D, CDec(T.Rows(0)("Credit")))
+        End Using
+    End Sub
+
+    ' Every report of the catalogue opens from its ribbon item and loads its rows (its query runs on the shipped schema).
+    <Fact>
+    Public Sub EveryReportItemLoadsItsRows()
+        ReportData.EnsureReportVouchers()
+        Dim Failed As New List(Of String)
+        For Each Name In LanvaTec.ReportCatalogue.Catalogue().Select(Function(R) R.Name)
+            Using F As New ReportRun(Function(M) M.ReportItem(Name), New Date(2031, 1, 1), New Date(2031, 12, 31))
+                If F.Rows().Columns.Count = 0 Then Failed.Add(Name)
+            End Using
+        Next
+        Assert.Empty(Failed)
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseSummaryShowsTheSuppliersBill()
+        Using F As New ReportRun(Function(M) M.PI_PURCHASE_BILL_SUMMARY, March1, March31, "REP SUPPLIER")
+            Dim T = F.Rows()
+            Assert.Equal(1, T.Rows.Count)
+            Assert.Equal("REP-B77", T.Rows(0)("Bill No"))
+            Assert.Equal(800D, CDec(T.Rows(0)("Invoice Value")))
+            Assert.Equal(500D, CDec(T.Rows(0)("Credit")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StockSummaryShowsReceiptIssueAndClosing()
+        Using F As New ReportRun(Function(M) M.PR_STOCK_SUMMARY, March1, March31, "", "REP SOAP")
+            Dim R = F.Rows().Rows(0)
+            Assert.Equal({0D, 100D, 50D, 50D}, {CDec(R("Opening")), CDec(R("Receipt")), CDec(R("Issued")), CDec(R("Closing"))})
+        End Using
+    End Sub
+
+    ' Special case: the stock ledger runs the stock (column 8) and the value (column 9) down the rows.
+    <Fact>
+    Public Sub StockLedgerRunsTheStockAndValue()
+        Using F As New ReportRun(Function(M) M.PR_STOCK_LEDGER, March1, March31, "REP SOAP")
+            Dim G = F.Form.GridView1
+            Assert.Equal(3, G.RowCount)
+            Assert.Equal({"OPENING", "PURCHASE", "SALES"}, Enumerable.Range(0, 3).Select(Function(i) CStr(G.GetRowCellValue(i, "Type"))))
+            Assert.Equal(50D, CDec(G.GetRowCellValue(2, G.Columns(8))))
+            Assert.Equal(400D, CDec(G.GetRowCellValue(2, G.Columns(9))))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AccountLedgerRunsTheCustomersBalance()
+        Using F As New ReportRun(Function(M) M.AC_ACCOUNTLEDGER, March1, March31, "REP CUSTOMER")
+            Dim G = F.Form.GridView1
+            Assert.Equal({"", "REPINV1", "REPRC1"}, Enumerable.Range(0, G.RowCount).Select(Function(i) If(TypeOf G.GetRowCellValue(i, "VNo") Is DBNull, "", CStr(G.GetRowCellValue(i, "VNo")))))
+            Assert.Equal("300.Dr", CStr(G.GetRowCellValue(1, G.Columns(6))))
+            Assert.Equal("200.Dr", CStr(G.GetRowCellValue(2, G.Columns(6))))
+        End Using
+    End Sub
+
+    ' Special case: the cash book runs Debit - Credit (column 5) from the opening balance with .Dr/.Cr.
+    <Fact>
+    Public Sub CashBookRunsTheBalanceFromTheOpening()
+        Using F As New ReportRun(Function(M) M.AC_CASH_BOOK_INFO, March1, March31, ReportData.ReportCashAccount())
+            Dim T = F.Rows(), G = F.Form.GridView1
+            Dim Opening = CDec(T.Rows(0)("Debit")) - CDec(T.Rows(0)("Credit"))
+            Dim Ours = T.Rows.Cast(Of DataRow).Where(Function(R) CStr(R("VNo")).StartsWith("REP")).Select(Function(R) CDec(R("Debit")) - CDec(R("Credit")))
+            Assert.Equal({-300D, 200D, 100D, -50D}, Ours)
+            Dim Closing = CDbl(Opening + T.Rows.Cast(Of DataRow).Skip(1).Sum(Function(R) CDec(R("Debit")) - CDec(R("Credit"))))
+            Assert.Equal(If(Closing < 0, Math.Abs(Closing) & ".Cr", Closing & ".Dr"), CStr(G.GetRowCellValue(G.RowCount - 1, G.Columns(5))))
+        End Using
+    End Sub
+
+    ' Special case: the trial balance groups on its first column with Debit and Credit group footers.
+    <Fact>
+    Public Sub TrialBalanceGroupsTheAccountsWithFooters()
+        Using F As New ReportRun(Function(M) M.AC_TRIAL_BALANCE_SUMMARY, March1, March31)
+            Dim G = F.Form.GridView1
+            Assert.Equal(0, G.Columns(0).GroupIndex)
+            Assert.Equal({"Debit", "Credit"}, G.GroupSummary.Cast(Of DevExpress.XtraGrid.GridGroupSummaryItem).Select(Function(S) S.FieldName))
+            Dim Ours = F.Rows().Rows.Cast(Of DataRow).Single(Function(R) CStr(R("Account")) = "REP CUSTOMER")
+            Assert.Equal({"REP DEBTORS", "200"}, {CStr(Ours("Groupname")), CDec(Ours("Debit")).ToString("0")})
+        End Using
+    End Sub
+
+    ' Special case: a double click on the debtors summary opens the group's accounts, then the account's ledger.
+    <Fact>
+    Public Sub DebtorSummaryDrillsToTheAccountsThenTheLedger()
+        Using F As New ReportRun(Function(M) M.AC_DEBTOR_SUMMARY, March1, March31, "REP DEBTORS")
+            Assert.Equal(200D, CDec(F.Rows().Rows(0)("Balance")))
+            F.DrillDown(0)
+            Assert.Equal("AC_DEBTOR_SUMMARY_DETAILED", F.Form.Reportbutton.Name)
+            Assert.Equal({"REP CUSTOMER"}, F.Rows().Rows.Cast(Of DataRow).Select(Function(R) CStr(R("Name"))))
+            Assert.Equal(200D, CDec(F.Rows().Rows(0)("Closing Balance")))
+            F.DrillDown(0)
+            Assert.Equal("AC_ACCOUNTLEDGER", F.Form.Reportbutton.Name)
+            Assert.Equal({"REPINV1", "REPRC1"}, F.Rows().Rows.Cast(Of DataRow).Skip(1).Select(Function(R) CStr(R("VNo"))))
+            F.Back()
+            Assert.Equal("AC_DEBTOR_SUMMARY", F.Form.Reportbutton.Name)
+            Assert.Equal(200D, CDec(F.Rows().Rows.Cast(Of DataRow).Single(Function(R) CStr(R("Groupname")) = "REP DEBTORS")("Balance")))
+        End Using
+    End Sub
+
+    ' Special case: the debtors bill balance drills into the ageing pivot (days before the from date).
+    <Fact>
+    Public Sub DebtorsBillBalanceDrillsIntoTheAgeingPivot()
+        Using F As New ReportRun(Function(M) M.AC_DEBTORS_BILL_BALANCE, New Date(2031, 4, 30), New Date(2031, 4, 30), "REP DEBTORS")
+            Assert.Equal(200D, CDec(F.Rows().Rows(0)("Balance")))
+            F.DrillDown(0)
+            Assert.Equal("AC_DEBTORS_BILL_BALANCE_SUMMARY", F.Form.Reportbutton.Name)
+            Dim R = F.Rows().Rows.Cast(Of DataRow).Single(Function(X) CStr(X("Name")) = "REP CUSTOMER")
+            Assert.Equal(200D, CDec(R("60")))
+            Assert.Equal(200D, CDec(R("Balance")))
+            Assert.True(IsDBNull(R("15")) AndAlso IsDBNull(R("90ABOVE")))
+        End Using
+    End Sub
+
+    ' Special case: #Pivotcolumnloc#/#Pivottotalloc# turn the company's locations into the pivot's columns.
+    <Fact>
+    Public Sub ProductLocationInfoPivotsTheStockByLocation()
+        Using F As New ReportRun(Function(M) M.PR_PRODUCT_LOCATION_INFO, March1, March31, "", "REP SOAP")
+            Dim R = F.Rows().Rows(0)
+            Assert.Equal({50D, 50D}, {CDec(R("REP SHOP")), CDec(R("Total"))})
+        End Using
+    End Sub
+
+    ' J62: Stock Analysis fills its pivot from the stock ledger analysis.
+    <Fact>
+    Public Sub StockAnalysisShowsTheProductsStock()
+        ReportData.EnsureReportVouchers()
+        Dim M = Program.MainForm()
+        Session.Click(M.PR_STOCK_ANALYSIS)
+        Dim F = M.MdiChildren.OfType(Of LanvaTec.frmStockanalysis)().Single()
+        Try
+            Dim Ours = CType(F.NORLAVIKDataSet, DataSet).Tables("Stockledger_Analysis").Rows.Cast(Of DataRow).Where(Function(R) CStr(R("Product")) = "REP SOAP")
+            Assert.Equal({100D, 50D, 50D, 400D}, {Ours.Sum(Function(R) CDec(R("Receipt"))), Ours.Sum(Function(R) CDec(R("Issued"))), Ours.Sum(Function(R) CDec(R("Stock"))), Ours.Sum(Function(R) CDec(R("Value")))})
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SalaryCreditInfoShowsCreditedPaidAndBalance()
+        Using F As New ReportRun(Function(M) M.PL_SALARY_CREDIT_INFO, New Date(2031, 4, 1), New Date(2031, 4, 30), "REP STAFF")
+            Dim R = F.Rows().Rows(0)
+            Assert.Equal({1000D, 600D, 400D}, {CDec(R("Salary Credited")), CDec(R("Paid")), CDec(R("Balance"))})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintPreviewShowsTheReportAndExportWritesAFile()
+        Using F As New ReportRun(Function(M) M.SI_SALES_BILL_SUMMARY, March1, March31, "REP CUSTOMER")
+            Session.Click(F.Form.BTN_Print)
+            Dim Preview = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(P) P.GetType().Name = "PreviewForm")
+            Assert.NotNull(Preview)
+            Preview.Close()
+            Dim Target = IO.Path.Combine(IO.Path.GetTempPath(), "reptests-" & Guid.NewGuid().ToString("N"))
+            Program.Answering(Sub(D) ReportData.ReportSaveAs(D, Target), Sub() Session.Click(F.Form.Btn_ExpExcelX))
+            Assert.True(IO.File.Exists(Target & ".xlsx"))
+            Assert.True(New IO.FileInfo(Target & ".xlsx").Length > 0)
+        End Using
+    End Sub
+
+    ' R15: the home page's Chart tile opens the chart page; it adds up the period's sales (and purchases) by month.
+    <Fact>
+    Public Sub ChartPageAddsUpTheMonthsSalesAndPurchases()
+        ReportData.EnsureReportVouchers()
+        Dim M = Program.MainForm()
+        Dim Home = M.MainPanel.Controls.OfType(Of LanvaTec.frmHome)().Last()
+        Dim Friendly = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Home.TI_Chart.GetType().GetMethod("PerformItemClick", Friendly).Invoke(Home.TI_Chart, Nothing)
+        Dim F = M.MdiChildren.OfType(Of LanvaTec.frmChart)().Single()
+        Try
+            F.Tfromdate.Value = March1
+            F.Ttodate.Value = March31
+            Dim Point = Function(Name As String) F.ChartControl1.Series.Cast(Of DevExpress.XtraCharts.Series)().Single(Function(S) S.Name = Name).Points.Cast(Of DevExpress.XtraCharts.SeriesPoint)().Single()
+            Assert.Equal({"31/03-Mar", "500"}, {Point("Sales").Argument, CStr(Point("Sales").Values(0))})
+            F.Sales_Vs_Purchase.GetType().GetMethod("OnPressed", Friendly).Invoke(F.Sales_Vs_Purchase, Nothing)
+            Assert.Equal({500.0, 800.0}, {Point("Sales").Values(0), Point("Purchase").Values(0)})
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    ' A second click on an open report's item brings that window forward; the two ledgers open another window.
+    <Fact>
+    Public Sub ASecondClickReusesTheReportExceptForTheLedgers()
+        ReportData.EnsureReportVouchers()
+        Dim M = Program.MainForm()
+        Dim Count = Function(Name As String) M.MdiChildren.OfType(Of LanvaTec.MASTER_REPORT2)().Count(Function(F) CStr(F.Tag) = Name)
+        Try
+            Session.Click(M.SI_SALES_BILL_SUMMARY)
+            Session.Click(M.SI_SALES_BILL_SUMMARY)
+            Session.Click(M.AC_ACCOUNTLEDGER)
+            Session.Click(M.AC_ACCOUNTLEDGER)
+            Assert.Equal(1, Count("SI_SALES_BILL_SUMMARY"))
+            Assert.Equal(2, Count("AC_ACCOUNTLEDGER"))
+        Finally
+            For Each F In M.MdiChildren.OfType(Of LanvaTec.MASTER_REPORT2)().ToList()
+                F.Close()
+            Next
+        End Try
+    End Sub
+
+    ' Save Template keeps the grid's columns (here a hidden one) and the report lays out the next run from them.
+    <Fact>
+    Public Sub SavedTemplateHidesTheColumnNextTime()
+        Dim Save = Sub(F As ReportRun, Show As Boolean)
+                       F.Form.GridView1.Columns("Discount").Visible = Show
+                       Dim Shown As New List(Of String)
+                       Program.Answering(Sub(D)
+                                             Shown.Add(Session.MessageText(D))
+                                             Program.Press(D, "OK")
+                                         End Sub, Sub() F.Form.BTNSaveTemplate.PerformClick())
+                       Assert.Contains("Template Saved", Shown)
+                   End Sub
+        Using F As New ReportRun(Function(M) M.SI_SALES_BILL_DETAILED, March1, March31, "REP CUSTOMER")
+            Save(F, False)
+        End Using
+        Using F As New ReportRun(Function(M) M.SI_SALES_BILL_DETAILED, March1, March31, "REP CUSTOMER")
+            Assert.False(F.Form.GridView1.Columns("Discount").Visible)
+            Assert.True(F.Form.GridView1.Columns("Product").Visible)
+            Save(F, True)
+        End Using
+    End Sub
+
+    ' J47: Final Accounts opens the report generator on its first report, and each button shows its report.
+    <Fact>
+    Public Sub FinalAccountsOpensTheReportGeneratorWithItsReports()
+        ReportData.EnsureReportVouchers()
+        Dim M = Program.MainForm()
+        Session.Click(M.AC_FINAL_ACCOUNTS)
+        Dim G = M.MdiChildren.OfType(Of LanvaTec.REP_GENERATE)().Single()
+        Try
+            Application.DoEvents()
+            Dim Buttons = G.Panel1.Controls.OfType(Of Button)().Select(Function(B) B.Name).ToList()
+            Assert.Contains("AC_TRIAL_BALANCE_SUMMARY", Buttons)
+            Assert.Contains("AC_BALANCE_SHEET", Buttons)
+            G.Panel1.Controls.OfType(Of Button)().Single(Function(B) B.Name = "AC_PROFIT_LOSS").PerformClick()
+            Dim Shown = G.CPanel.Controls.OfType(Of LanvaTec.MASTER_REPORT2)().Single(Function(R) R.Visible)
+            Assert.Equal("AC_PROFIT_LOSS", Shown.Reportbutton.Name)
+            Assert.Equal(M.AC_PROFIT_LOSS.Tag, Shown.Reportbutton.Tag)
+        Finally
+            G.Close()
+        End Try
+    End Sub
+End Class
+
+' A report window opened from its ribbon item, its options filled and loaded; closed on Dispose.
+Public Class ReportRun
+    Implements IDisposable
+    Public ReadOnly Form As LanvaTec.MASTER_REPORT2
+    ' The labels of the option fields the report asked for.
+    Public ReadOnly Asked As List(Of String)
+
+    Public Sub New(ByVal Item As Func(Of LanvaTec.MAINFORM, BarItem), ByVal From As Date, ByVal Until As Date, ByVal ParamArray Texts() As String)
+        ReportData.EnsureReportVouchers()
+        Dim M = Program.MainForm()
+        Dim Clicked = Item(M)
+        Session.Click(Clicked)
+        Form = M.MdiChildren.OfType(Of LanvaTec.MASTER_REPORT2)().Last(Function(F) CStr(F.Tag) = Clicked.Name)
+        Asked = Enumerable.Range(1, 9).Where(Function(i) Form.Controls.Find("Ptextname" & i, True).Single().Visible).Select(Function(i) Form.Controls.Find("Ltextname" & i, True).Single().Text).ToList()
+        Form.Tfromdate.Value = From
+        Form.Ttodate.Value = Until
+        For i = 0 To Texts.Length - 1
+            Form.Controls.Find("Ttextname" & (i + 1), True).Single().Text = Texts(i)
+        Next
+        Form.OK_BUTTON.PerformClick()
+        Wait()
+    End Sub
+
+    Public Function Rows() As DataTable
+        Return CType(Form.DGV.DataSource, DataTable)
+    End Function
+
+    ' A double click on the grid at the row (its first column focused), as a user drills down.
+    Public Sub DrillDown(ByVal Row As Integer)
+        Form.GridView1.FocusedRowHandle = Row
+        Form.GridView1.FocusedColumn = Form.GridView1.Columns(0)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Form.DGV, {EventArgs.Empty})
+        Wait()
+    End Sub
+
+    ' Back (to the report the window opened with) after a drill-down.
+    Public Sub Back()
+        Session.Click(Form.BTNBack)
+        Wait()
+    End Sub
+
+    Private Sub Wait()
+        Dim Until = Now.AddSeconds(30)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop While Form.ProgressBarControl1.Visible AndAlso Now < Until
+        Application.DoEvents()
+        Assert.False(Form.ProgressBarControl1.Visible, "The report did not finish loading")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.Close()
+        Application.DoEvents()
+    End Sub
+End Class
+
+' The vouchers the reports are checked against, written as the program's saves write them (once per database).
+Public Module ReportData
+    Public Sub EnsureReportVouchers()
+        Dim M = Program.MainForm()
+        If M.Menu_Logout.Visibility <> BarItemVisibility.Always OrElse M.Username.Caption <> "ADMIN" Then Session.Login("ADMIN", "admin")
+        Using C As New SqlConnection(LanvaTec.My.MySettings.Default.ConnectionString)
+            C.Open()
+            If CInt(Scalar(C, "Select Count(*) from Master_Account Where Name=@N", "@N", "REP CUSTOMER")) > 0 Then Exit Sub
+            Dim Cash = CInt(Scalar(C, "Select Min(ID) from Master_Account Where AccountType=1"))
+            Dim Acc As Func(Of String, String, Integer, Integer) =
+                Function(Name, Parent, Type)
+                    Exec(C, "Insert Into Master_Account (Name,AccountType,IsGroup,Parent,Root) Values (@N,@T,0,@P,@P)", "@N", Name, "@T", Type, "@P", Parent)
+                    Return CInt(Scalar(C, "Select Max(ID) from Master_Account Where Name=@N", "@N", Name))
+                End Function
+            Dim Customer = Acc("REP CUSTOMER", "REP DEBTORS", 3), Supplier = Acc("REP SUPPLIER", "SUNDRY CREDITORS", 4)
+            Dim Staff = Acc("REP STAFF", "STAFF", 6), Rent = Acc("REP RENT", "EXPENSES", 9)
+            Exec(C, "Insert Into Master_Product (Name,IsGroup,Parent,Purchaserate,SalesRate,Mrp,MinQty,Status,Batch,Inclrate,ExpiryDate) Values ('REP SOAP',0,'REP GOODS',8,10,12,5,0,0,0,0)")
+            Dim Soap = CInt(Scalar(C, "Select Max(ID) from Master_Product Where Name='REP SOAP'"))
+            Exec(C, "Insert Into Master_Location (Company,Name) Values (1,'REP SHOP')")
+            Dim Place = Scalar(C, "Select Max(ID) from Master_Location Where Name='REP SHOP'")
+            Dim March As Func(Of Integer, Date) = Function(D) New Date(2031, 3, D)
+            Exec(C, "Insert Into Purchase_Header (VNo,Date,Account,Company,Gross,InvoiceValue,CashReceipt,CashRefund,RefVNo) Values ('REPPI1',@D,@A,1,800,800,300,0,'REP-B77')", "@D", March(1), "@A", Supplier)
+            Exec(C, "Insert Into Purchase_Body (VNo,Product,Quantity,UnitQty,FreeProductQty,Purchaserate,Gross,NetAmount,TaxAmount,Location,Company) Values ('REPPI1',@P,100,100,0,8,800,800,0,@L,1)", "@P", Soap, "@L", Place)
+            Exec(C, "Insert Into Sales_Header (VNo,Date,Billingtime,Account,Company,Gross,Taxable,Tax,InvoiceValue,CashReceipt,CashRefund,BankReceipt,Voucher,Username) Values ('REPINV1',@D,@D,@A,1,500,500,0,500,200,0,0,0,1)", "@D", March(5), "@A", Customer)
+            Exec(C, "Insert Into Sales_Body (VNo,Product,Quantity,UnitQty,FreeProductQty,SalesRate,Gross,Taxable,TaxAmount,NetAmount,Purchaserate,Location,Company,Date) Values ('REPINV1',@P,50,50,0,10,500,500,0,500,8,@L,1,@D)", "@P", Soap, "@L", Place, "@D", March(5))
+            Dim CashBody = "Insert Into Cash_Body (VNo,Date,Billingtime,Type,Account,Contra,Credit,Debit,Amount,NetAmount,TowardsVNo,Company,Comment1) Values (@V,@D,@D,@T,@A,@C,@Cr,@Dr,@Amt,@Amt,@To,1,@Cm)"
+            Dim Voucher As Action(Of String, Date, String, Integer, Integer, Decimal, Decimal, String) =
+                Sub(VNo, D, Type, Account, Contra, Cr, Dr, Towards)
+                    Exec(C, "Insert Into Cash_Header (VNo,Date,Type,Account,Contra,Credit,Debit,NetAmount,Company) Values (@V,@D,@T,@A,@C,@Cr,@Dr,@Amt,1)", "@V", VNo, "@D", D, "@T", Type, "@A", Account, "@C", Contra, "@Cr", Cr, "@Dr", Dr, "@Amt", Cr + Dr)
+                    Exec(C, CashBody, "@V", VNo, "@D", D, "@T", Type, "@A", Account, "@C", Contra, "@Cr", Cr, "@Dr", Dr, "@Amt", Cr + Dr, "@To", Towards, "@Cm", Type)
+                End Sub
+            Voucher("REPRC1", March(10), "Cash", Customer, Cash, 100, 0, "REPINV1")
+            Voucher("REPPY1", March(12), "Cash", Rent, Cash, 0, 50, "")
+            Exec(C, CashBody, "@V", "REPSAL1", "@D", New Date(2031, 4, 30), "@T", "Salary", "@A", Staff, "@C", Rent, "@Cr", 1000D, "@Dr", 0D, "@Amt", 1000D, "@To", "", "@Cm", "Salary")
+            Exec(C, CashBody, "@V", "REPSAL1", "@D", New Date(2031, 4, 30), "@T", "Salary Paid", "@A", Staff, "@C", Cash, "@Cr", 0D, "@Dr", 600D, "@Amt", 600D, "@To", "", "@Cm", "Salary Paid")
+        End Using
+    End Sub
+
+    ' Answers the save-file dialog: the file name typed beside "File name:", then Save (Cancel if it cannot).
+    Public Sub ReportSaveAs(ByVal D As Form, ByVal Target As String)
+        Try
+            Dim Label = Program.Controls(D).OfType(Of Label)().First(Function(L) L.Text.StartsWith("File name"))
+            Program.Controls(D).OfType(Of ComboBox)().OrderBy(Function(B) Math.Abs(B.Top - Label.Top)).First().Text = Target
+            Program.Press(D, "Save")
+        Catch ex As Exception
+            Program.Press(D, "Cancel")
+        End Try
+    End Sub
+
+    Public Function ReportCashAccount() As String
+        Using C As New SqlConnection(LanvaTec.My.MySettings.Default.ConnectionString)
+            C.Open()
+            Return CStr(Scalar(C, "Select Name from Master_Account Where ID=(Select Min(ID) from Master_Account Where AccountType=1)"))
+        End Using
+    End Function
+
+    Private Function Command(ByVal C As SqlConnection, ByVal Sql As String, ByVal Values() As Object) As SqlCommand
+        Dim Cmd As New SqlCommand(Sql, C)
+        For i = 0 To Values.Length - 1 Step 2
+            Cmd.Parameters.AddWithValue(CStr(Values(i)), If(Values(i + 1), DBNull.Value))
+        Next
+        Return Cmd
+    End Function
+    Private Sub Exec(ByVal C As SqlConnection, ByVal Sql As String, ByVal ParamArray Values() As Object)
+        Using Cmd = Command(C, Sql, Values) : Cmd.ExecuteNonQuery() : End Using
+    End Sub
+    Private Function Scalar(ByVal C As SqlConnection, ByVal Sql As String, ByVal ParamArray Values() As Object) As Object
+        Using Cmd = Command(C, Sql, Values) : Return Cmd.ExecuteScalar() : End Using
+    End Function
+End Module

@@ -13,14 +13,23 @@ trap 'kill $server $einvoice 2>/dev/null || true' EXIT
 for i in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done
 # The runner sits beside the tests, so the program finds its files (Database\*.sql) beside Application.StartupPath.
 cp "$(dotnet nuget locals global-packages -l | sed 's/^[^:]*: *//')"/xunit.runner.console/2.9.3/tools/net48/* tests/bin/Release/net48/
+# The tests run in the runner's own domain (-noappdomain): Mono's libgdiplus may abort while a domain unloads.
+cp tests/bin/Release/net48/LanvaTec.Tests.dll.config tests/bin/Release/net48/xunit.console.exe.config
 # A home of its own, so the settings the program saves start fresh at each run.
 export HOME="$data" MONO_IOMAP=all
 set +e
-xvfb-run -a mono tests/bin/Release/net48/xunit.console.exe \
-  tests/bin/Release/net48/LanvaTec.Tests.dll -parallel none -noshadow -xml "$data/results.xml" "$@"
+setsid xvfb-run -a mono tests/bin/Release/net48/xunit.console.exe \
+  tests/bin/Release/net48/LanvaTec.Tests.dll -parallel none -noshadow -noappdomain -xml "$data/results.xml" "$@" &
+runner=$!
+# Mono may abort, or hang in its crash report, while it shuts down (libgdiplus) after the results are
+# written: the results decide, and a runner still there 30 seconds after them is stopped (so is one
+# that runs past 45 minutes: a test waiting on a dialog).
+for i in $(seq 2700); do kill -0 $runner 2>/dev/null && [ ! -s "$data/results.xml" ] || break; sleep 1; done
+for i in $(seq 30); do kill -0 $runner 2>/dev/null || break; sleep 1; done
+kill -- -$runner 2>/dev/null
+wait $runner
 rc=$?
 set -e
-# Mono may abort while the runner shuts down (libgdiplus), after the results are written: the results decide.
 python3 - "$data/results.xml" "$rc" <<'PY'
 import sys, xml.etree.ElementTree as ET
 try:

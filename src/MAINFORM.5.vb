@@ -55,8 +55,8 @@ Partial Public Class MAINFORM
                 ufrm = New MASTER_PURCHASE_GST_NEW
 
             Case Else
-                ' This path returns early. The form is not added to PurchaseList, P_NO is not
-                ' advanced, and access and VNO are not passed on.
+                ' This path returns early: the form is not added to PurchaseList and P_NO is not
+                ' advanced.
                 Dim ufrm1 As New Main_Purchase
                 ufrm1.AccessibleName = SalesInfo
                 ufrm1.Salestype_Tag = General_Class.SingleInteger("SELECT ID FROM MASTER_ACCOUNT WHERE ACCOUNTTYPE=" & ID, False)
@@ -65,6 +65,8 @@ Partial Public Class MAINFORM
                 ufrm1.BTN_TYPE.Tag = SalesInfo
 
                 ufrm1.Text = StrName
+                ufrm1.EditMode = access
+                ufrm1.EditVNo = VNO
                 ufrm1.MdiParent = Me
                 ufrm1.Tag = P_NO
                 ufrm1.Show()

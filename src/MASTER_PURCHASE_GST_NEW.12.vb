@@ -62,7 +62,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
                 CGrid.DataSource = Get_Datatable("Select TOP(" & MAINFORM.GENERAL_OPTIONS_1("TOPSEARCH") & ") MP.ID,Barcode as BN,MP.NAME " & _
                     "From Master_Product MP  Where (" & STR & "='' Or Parent=" & STR & ") and IsNull(Status,0)=0 and Isgroup=0" & _
                     " Order By MP.Shortname")
-                If Not CGrid.DataSource Is Nothing Then CGrid.Columns("ID").Visible = False : CGrid.Columns("BN").FillWeight = 25 : CGrid.Columns("Name").FillWeight = 75
+                If Not CGrid.DataSource Is Nothing Then CGrid.Columns("ID").Visible = False : CGrid.Columns("BN").FillWeight = 25 : CGrid.Columns("NAME").FillWeight = 75
             Case "FreeProduct"
                 CGrid.DataSource = Nothing
                 CGrid.DataSource = Get_Datatable("Select TOP(" & MAINFORM.GENERAL_OPTIONS_1("TOPSEARCH") & ") MP.ID,MP.NAME,MP.SHORTNAME,MP.PARENT,MP.DESCRIPTION,MP.QUANTITY AS BALANCE " & _

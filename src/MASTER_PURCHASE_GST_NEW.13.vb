@@ -118,7 +118,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
         End Try
         Return netchargestring
     End Function
-    Private Sub TInvoice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TInvoice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TInvoice.KeyDown
         If e.KeyCode = Keys.Enter Then
 
             ' Runs only when manual numbering is on and TABLE is exactly "PURCHASE"; the match is

@@ -442,7 +442,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
             Next
             Summations("")
         Catch ex As Exception
-            General_Class.Error_Update("Grid_Row_BatchAdd_Only: " & ex.ToString)
+            General_Class.Error_Update("Grid_Row_BatchAdd_Only: " & ex.Message)
         End Try
     End Sub
 

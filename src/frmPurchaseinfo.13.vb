@@ -186,7 +186,7 @@ Partial Public Class frmPurchaseinfo
         End Try
         Return value
     End Function
-    Private Sub TInvoice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TInvoice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TInvoice.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Manual numbering applies only to the PURCHASE table, and only when the option is
             ' set. An existing number is rejected before any prefix is expanded.

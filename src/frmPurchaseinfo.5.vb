@@ -319,7 +319,7 @@ Partial Public Class frmPurchaseinfo
     End Function
 #End Region
 
-    Private Sub CGrid_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub CGrid_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CGrid.KeyDown
         If e.KeyCode = Keys.Enter Then
 
             C_E_i_t = 0

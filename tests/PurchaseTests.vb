@@ -1,0 +1,431 @@
+Imports System.Windows.Forms
+Imports DevExpress.XtraBars
+Imports LanvaTec.General_Class
+
+' J48–J56: the purchase entry screens. MAINFORM.PurchaseGroup opens Main_Purchase (the frmPurchaseinfo screen), or
+' MASTER_PURCHASE_GST_NEW when General Option SUPERPURCHASE is AGENCYMART.
+Public Class PurchaseTests
+
+    ' J48: a purchase invoice for a supplier, with a batch made in the batch dialog, its quantity and rates; saving
+    ' writes the bill, and the batch's stock and the supplier's ledger show it.
+    <Fact>
+    Public Sub PurchaseInvoiceWithANewBatchChangesStockAndTheSuppliersLedger()
+        Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE)
+        Try
+            Dim Batch = PurNewBatchNo()
+            PurPickSupplier(M)
+            PurScan(M, Batch)
+            PurEditCell(PurGrid(M), "Quantity", "4")
+            Assert.Equal(40D, CDec(Val(PurCtl(M, "NetAmountLBL").Text)))
+            Dim Shown = PurSave(M, "BTNSave")
+            Dim VNo = SingleString("Select VNo From Purchase_Header Where RefVNo='" & PurRefVNo & "'")
+            Assert.True(VNo <> "", String.Join(" // ", Shown))
+            Assert.Equal(PurSupplierID, SingleInteger("Select Account From Purchase_Header Where VNo='" & VNo & "'", False))
+            Dim BatchID = SingleInteger("Select ID From Master_BatchList Where BatchNo='" & Batch & "'", False)
+            Assert.Equal("10.00/15.00/16.00", SingleString("Select CONVERT(nvarchar(20),Purchaserate)+'/'+CONVERT(nvarchar(20),SalesRate)+'/'+CONVERT(nvarchar(20),Mrp) From Master_BatchList Where ID=" & BatchID))
+            Assert.Equal(4D, SingleDecimal("Select Sum(Receipt)-Sum(Issued) From StockLedger Where BatchNo=" & BatchID))
+            Assert.Equal(40D, SingleDecimal("Select Sum(Credit)-Sum(Debit) From Report_Ledger Where AccountID=" & PurSupplierID & " And VNo='" & VNo & "'"))
+            ' After saving the screen is cleared for the next bill.
+            Assert.Equal(1, PurGrid(M).RowCount)
+            Assert.NotEqual(VNo, PurCtl(M, "TInvoice").Text)
+        Finally
+            PurClose(M)
+        End Try
+    End Sub
+
+    ' J48 error path: with no supplier the program opens the supplier search instead of saving; nothing is stored.
+    <Fact>
+    Public Sub SavingWithoutASupplierOpensTheSupplierSearchAndStoresNothing()
+        Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE)
+        Try
+            PurScan(M, PurNewBatchNo())
+            PurCtl(M, "TAccount").Text = ""
+            PurCtl(M, "TAccount").Tag = 0
+            Dim Headers = SingleInteger("Select Count(*) From Purchase_Header", False)
+            Dim Dialogs As New List(Of String)
+            Program.Answering(Sub(D)
+                                  Dialogs.Add(D.Text)
+                                  D.Close()
+                              End Sub, Sub() PurClickControl(PurCtl(M, "BTNSave")))
+            Assert.Equal({"SUPPLIER"}, Dialogs)
+            Assert.Equal(Headers, SingleInteger("Select Count(*) From Purchase_Header", False))
+            Assert.Equal(2, PurGrid(M).RowCount)
+        Finally
+            PurClose(M)
+        End Try
+    End Sub
+
+    ' J48–J56 under both options: each ribbon item opens the screen the option names, on its own voucher table.
+    <Fact>
+    Public Sub EachPurchaseKindOpensTheScreenOfTheSuperpurchaseOption()
+        Dim Kinds As New Dictionary(Of String, Func(Of LanvaTec.MAINFORM, BarItem)) From {
+            {"PURCHASE", Function(F) F.PI_PURCHASEINVOICE}, {"PURCHASERETURN", Function(F) F.PI_PURCHASERETURNINVOICE},
+            {"PURCHASEPERFORMA", Function(F) F.PI_PURCHASEPERFORMAINVOICE}, {"PURCHASEORDER", Function(F) F.PI_PURCHASEORDERINVOICE},
+            {"PURCHASEPERFORMARETURN", Function(F) F.AC_PURCHASERETURN_PERFORMA}, {"DAMAGED", Function(F) F.PI_DAMAGEDRETURN_INVOICE},
+            {"OPENINGSTOCK", Function(F) F.PR_OPENING_STOCK}, {"OPENINGSTOCKPERFORMA", Function(F) F.PR_OPENINGSTOCK_PERFORMA}}
+        Session.Login("ADMIN", "admin")
+        Try
+            For Each Setting In {"", "AGENCYMART"}
+                PurSetOption(Setting)
+                For Each Kind In Kinds
+                    Dim M = PurOpen(Kind.Value, False)
+                    Try
+                        If Setting = "" Then Assert.IsType(Of LanvaTec.Main_Purchase)(M) Else Assert.IsType(Of LanvaTec.MASTER_PURCHASE_GST_NEW)(M)
+                        Assert.Equal(Kind.Key, CStr(CType(M, Object).TABLE))
+                        Assert.StartsWith(Kind.Key & "_", CStr(PurCtl(M, "Salestype").Text))
+                    Finally
+                        PurClose(M)
+                    End Try
+                Next
+            Next
+        Finally
+            PurSetOption("")
+        End Try
+    End Sub
+
+    ' J48 with AGENCYMART: saving without a supplier opens the supplier search and stores nothing.
+    <Fact>
+    Public Sub AgencymartPurchaseWithoutASupplierIsNotSaved()
+        Session.Login("ADMIN", "admin")
+        PurSetOption("AGENCYMART")
+        Try
+            Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE, False)
+            Try
+                Assert.IsType(Of LanvaTec.MASTER_PURCHASE_GST_NEW)(M)
+                PurFixture()
+                PurScan(M, PurNewBatchNo())
+                PurCtl(M, "TAccount").Text = ""
+                PurCtl(M, "TAccount").Tag = 0
+                Dim Headers = SingleInteger("Select Count(*) From Purchase_Header", False)
+                Dim Dialogs As New List(Of String)
+                Program.Answering(Sub(D)
+                                      Dialogs.Add(D.Text)
+                                      D.Close()
+                                  End Sub, Sub() PurClickControl(PurCtl(M, "BTNSave")))
+                Assert.Equal({"SUPPLIER"}, Dialogs)
+                Assert.Equal(Headers, SingleInteger("Select Count(*) From Purchase_Header", False))
+            Finally
+                PurClose(M)
+            End Try
+        Finally
+            PurSetOption("")
+        End Try
+    End Sub
+
+    ' J48 with AGENCYMART (MASTER_PURCHASE_GST_NEW): a bill is saved with its batch, found again through Search and
+    ' deleted behind the admin password; its stock goes with it.
+    <Fact>
+    Public Sub AgencymartPurchaseIsSavedFoundAndDeleted()
+        Session.Login("ADMIN", "admin")
+        PurSetOption("AGENCYMART")
+        Try
+            Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE, False)
+            Try
+                Dim Batch = PurNewBatchNo()
+                PurPickSupplier(M)
+                PurScan(M, Batch)
+                Dim Shown = PurSave(M, "BTNSave")
+                Dim VNo = SingleString("Select VNo From Purchase_Header Where RefVNo='" & PurRefVNo & "'")
+                Assert.True(VNo <> "", String.Join(" // ", Shown))
+                Dim BatchID = SingleInteger("Select ID From Master_BatchList Where BatchNo='" & Batch & "'", False)
+                Assert.Equal(PurProductID, SingleInteger("Select Product From Purchase_Body Where VNo='" & VNo & "' And BatchNo=" & BatchID, False))
+                Assert.Equal(1D, SingleDecimal("Select Sum(Receipt)-Sum(Issued) From StockLedger Where BatchNo=" & BatchID))
+                PurFind(M, VNo)
+                Assert.Equal(VNo, PurCtl(M, "TInvoice").Text)
+                Assert.Equal(Batch, CStr(PurGrid(M).Rows(0).Cells("BatchNO").Value))
+                Shown = PurSave(M, "BTNDELETE")
+                Assert.Contains("Deleted Successfully", Shown)
+                Assert.Equal(0, SingleInteger("Select Count(*) From Purchase_Header Where VNo='" & VNo & "'", False))
+                Assert.Equal(0D, SingleDecimal("Select IsNull(Sum(Receipt)-Sum(Issued),0) From StockLedger Where BatchNo=" & BatchID))
+            Finally
+                PurClose(M)
+            End Try
+        Finally
+            PurSetOption("")
+        End Try
+    End Sub
+
+    ' J48 print: Print saves the bill and prints it on its purchase layout (to the printer, or to a file when none is
+    ' installed).
+    <Fact>
+    Public Sub PrintSavesTheBillAndPrintsItsLayout()
+        Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE)
+        Try
+            PurPickSupplier(M)
+            PurScan(M, PurNewBatchNo())
+            Dim Printed = LanvaTec.PrintSupport.Documents.Count
+            Dim Shown = PurSave(M, "BTNPrint")
+            Dim VNo = SingleString("Select VNo From Purchase_Header Where RefVNo='" & PurRefVNo & "'")
+            Assert.True(VNo <> "", String.Join(" // ", Shown))
+            Assert.Equal(Printed + 1, LanvaTec.PrintSupport.Documents.Count)
+            Assert.IsType(Of LanvaTec.BillPrintDocument)(LanvaTec.PrintSupport.Documents.Last())
+            Assert.NotEmpty(LanvaTec.PrintSupport.LastFiles)
+            Assert.All(LanvaTec.PrintSupport.LastFiles, Sub(File) Assert.True(IO.File.Exists(File)))
+        Finally
+            PurClose(M)
+        End Try
+    End Sub
+
+    ' J49: a purchase return to the supplier issues the batch's stock and debits the supplier.
+    <Fact>
+    Public Sub PurchaseReturnIssuesStockAndDebitsTheSupplier()
+        Dim M = PurOpen(Function(F) F.PI_PURCHASERETURNINVOICE)
+        Try
+            Dim Batch = PurNewBatchNo()
+            PurPickSupplier(M)
+            PurScan(M, Batch)
+            Dim VNo = PurCtl(M, "TInvoice").Text
+            Dim Shown = PurSave(M, "BTNSave")
+            Assert.True(SingleInteger("Select Count(*) From PURCHASERETURN_Header Where VNo='" & VNo & "' And Account=" & PurSupplierID, False) = 1, String.Join(" // ", Shown))
+            Dim BatchID = SingleInteger("Select ID From Master_BatchList Where BatchNo='" & Batch & "'", False)
+            Assert.Equal(-1D, SingleDecimal("Select Sum(Receipt)-Sum(Issued) From StockLedger Where BatchNo=" & BatchID))
+            Assert.Equal(10D, SingleDecimal("Select Sum(Debit)-Sum(Credit) From Report_Ledger Where AccountID=" & PurSupplierID & " And VNo='" & VNo & "'"))
+        Finally
+            PurClose(M)
+        End Try
+    End Sub
+
+    ' J55: opening stock (Product ribbon) brings the batch's quantity into stock.
+    <Fact>
+    Public Sub OpeningStockReceivesTheBatch()
+        Dim M = PurOpen(Function(F) F.PR_OPENING_STOCK)
+        Try
+            Dim Batch = PurNewBatchNo()
+            PurScan(M, Batch)
+            PurEditCell(PurGrid(M), "Quantity", "7")
+            Dim VNo = PurCtl(M, "TInvoice").Text
+            Dim Shown = PurSave(M, "BTNSave")
+            Assert.True(SingleInteger("Select Count(*) From OPENINGSTOCK_Header Where VNo='" & VNo & "'", False) = 1, String.Join(" // ", Shown))
+            Dim BatchID = SingleInteger("Select ID From Master_BatchList Where BatchNo='" & Batch & "'", False)
+            Assert.Equal(7D, SingleDecimal("Select Sum(Receipt)-Sum(Issued) From StockLedger Where BatchNo=" & BatchID & " And Type='OPENINGSTOCK'"))
+        Finally
+            PurClose(M)
+        End Try
+    End Sub
+
+    ' J54: Agency Order opens the agency order screen on the sales-order vouchers.
+    <Fact>
+    Public Sub AgencyOrderOpensOnTheSalesOrderVouchers()
+        Dim M = PurOpen(Function(F) F.AC_AGENCY_ORDER)
+        Try
+            Assert.IsType(Of LanvaTec.MASTER_AGENCY_ORDER)(M)
+            Assert.Equal("SALESORDER", CType(M, LanvaTec.MASTER_AGENCY_ORDER).TABLE)
+            Assert.Equal("SALESORDER_" & SingleInteger("Select Min(ID) From Master_Account Where AccountType=104", False), CStr(PurCtl(M, "Salestype").Text))
+        Finally
+            PurClose(M)
+        End Try
+    End Sub
+
+    ' J48 find and edit (default option): the bill opened from the purchase report is edited, then deleted.
+    <Fact>
+    Public Sub BillOpenedFromTheReportIsEditedAndDeleted()
+        Dim M = PurOpen(Function(W) W.PI_PURCHASEINVOICE)
+        Dim VNo As String
+        Dim Batch = PurNewBatchNo()
+        Try
+            PurPickSupplier(M) : PurScan(M, Batch) : PurSave(M, "BTNSave")
+            VNo = SingleString("Select VNo From Purchase_Header Where RefVNo='" & PurRefVNo & "'")
+        Finally
+            PurClose(M)
+        End Try
+        Dim F = Program.MainForm()
+        Dim Before = F.MdiChildren.ToList()
+        Goto_Info("Edit_Purchase", VNo)
+        Dim E = F.MdiChildren.Except(Before).Single()
+        Try
+            Assert.Equal(VNo, PurCtl(E, "TInvoice").Text)
+            Assert.Equal(Batch, CStr(PurGrid(E).Rows(0).Cells("BatchNO").Value))
+            PurEditCell(PurGrid(E), "Quantity", "3") : PurSave(E, "BTNSave")
+            Assert.Equal(3D, SingleDecimal("Select Sum(Quantity) From Purchase_Body Where VNo='" & VNo & "'"))
+        Finally
+            PurClose(E)
+        End Try
+        Before = F.MdiChildren.ToList()
+        Goto_Info("Edit_Purchase", VNo)
+        E = F.MdiChildren.Except(Before).Single()
+        Try
+            Assert.Contains("Deleted Successfully", PurSave(E, "BTNDelete"))
+            Assert.Equal(0, SingleInteger("Select Count(*) From Purchase_Header Where VNo='" & VNo & "'", False))
+        Finally
+            PurClose(E)
+        End Try
+    End Sub
+End Class
+
+' Drives the purchase screens as a user does and answers their dialogs.
+Public Module PurchaseScreen
+    Public Const PurSupplier As String = "PUR SUPPLIER"
+    Public Const PurProduct As String = "PUR PRODUCT A"
+    Public Const PurBarcode As String = "PURA"
+    Public Const PurRefVNoPrefix As String = "PURREF"
+    Public PurRefVNo As String = ""
+    Private Estimate As String = ""
+    Private Batch As String = ""
+
+    Public ReadOnly Property PurProductID As Integer
+        Get
+            Return SingleInteger("Select ID From Master_Product Where Name='" & PurProduct & "'", False)
+        End Get
+    End Property
+
+    ' Search: the bill list is answered with the voucher number.
+    Public Sub PurFind(ByVal M As Form, ByVal VNo As String)
+        Program.Answering(Sub(D)
+                              Dim S = CType(D, LanvaTec.frmSearchdialog)
+                              S.SEARCHTXT.Text = VNo
+                              PurClickControl(S.BTN_OK)
+                          End Sub, Sub() PurClickControl(PurCtl(M, "BTNSearch")))
+    End Sub
+
+    Public ReadOnly Property PurSupplierID As Integer
+        Get
+            Return SingleInteger("Select ID From Master_Account Where Name='" & PurSupplier & "'", False)
+        End Get
+    End Property
+
+    ' The supplier and a batch-kept product with a first batch: what the supplier and product masters would have made.
+    Public Sub PurFixture()
+        If SingleInteger("Select Count(*) From Master_Account Where Name='" & PurSupplier & "'", False) = 0 Then
+            Cmd_Execute("INSERT INTO Master_Account (Name, Shortname, FullName, AccountType, IsGroup, Parent, Root, Child, Status, City) VALUES ('" & PurSupplier & "','" & PurSupplier & "','" & PurSupplier & "',4,0,'SUNDRY CREDITORS','SUNDRY CREDITORS','" & PurSupplier & "',1,'PURCITY')")
+        End If
+        If SingleInteger("Select Count(*) From Master_Product Where Name='" & PurProduct & "'", False) = 0 Then
+            Cmd_Execute("INSERT INTO Master_Product (Name, Shortname, Barcode, Batch, IsGroup, Status, Parent, Root, Purchaserate, SalesRate, Mrp) VALUES ('" & PurProduct & "','" & PurBarcode & "','" & PurBarcode & "',1,0,0,'PUR GROUP','PUR GROUP',10,15,16)")
+            Cmd_Execute("INSERT INTO Master_BatchList (BatchNo, Product, Purchaserate, SalesRate, Mrp) VALUES ('PURB0', (Select ID From Master_Product Where Name='" & PurProduct & "'), 9, 14, 16)")
+            Cmd_Execute("INSERT INTO Master_Unit (Name) VALUES ('PURNOS')")
+            Cmd_Execute("INSERT INTO Master_Pricelist (ProductName, Unit, Qty, Purchaserate, SalesRate, MRPRate) VALUES ((Select ID From Master_Product Where Name='" & PurProduct & "'), (Select Max(ID) From Master_Unit Where Name='PURNOS'), 1, 10, 15, 16)")
+            Cmd_Execute("UPDATE Master_Product SET DefaultUnit=(Select Max(ID) From Master_Pricelist Where ProductName=Master_Product.ID) Where Name='" & PurProduct & "'")
+        End If
+    End Sub
+
+    Public Function PurNewBatchNo() As String
+        Return "PB" & (Now.Ticks \ 10000 Mod 100000000).ToString()
+    End Function
+
+    ' Logs in, clicks the ribbon item and returns the purchase screen it opened.
+    Public Function PurOpen(ByVal Item As Func(Of LanvaTec.MAINFORM, BarItem), Optional ByVal Login As Boolean = True) As Form
+        If Login Then Session.Login("ADMIN", "admin")
+        PurFixture()
+        Dim F = Program.MainForm()
+        Dim Before = F.MdiChildren.ToList()
+        Session.Click(Item(F))
+        Dim Opened = F.MdiChildren.Except(Before).ToList()
+        Assert.Single(Opened)
+        Return Opened(0)
+    End Function
+
+    ' Clears the screen's lines (as Delete on each line does) and closes it.
+    Public Sub PurClose(ByVal M As Form)
+        CType(M, Object).PGrid.Rows.Clear()
+        Program.Answering(Sub(D) If Session.MessageText(D) IsNot Nothing Then Program.Press(D, "OK"), Sub() M.Close())
+        Application.DoEvents()
+        Assert.DoesNotContain(M, Program.MainForm().MdiChildren)
+    End Sub
+
+    ' SUPPLIER: the supplier search is answered with the supplier's name.
+    Public Sub PurPickSupplier(ByVal M As Form)
+        Program.Answering(Sub(D)
+                              Dim S = CType(D, LanvaTec.frmSearchdialog)
+                              S.SEARCHTXT.Text = PurSupplier
+                              PurClickControl(S.BTN_OK)
+                          End Sub, Sub() PurClickControl(PurCtl(M, "TAccount")))
+        Assert.Equal(PurSupplier, PurCtl(M, "TAccount").Text)
+    End Sub
+
+    ' The product's barcode read into the grid: the batch dialog opens in NEW mode and a new batch is made with its
+    ' purchase rate 10, sales rate 15 and MRP 16.
+    Public Sub PurScan(ByVal M As Form, ByVal BatchNo As String)
+        Batch = BatchNo
+        Dim Found As Boolean
+        Program.Answering(AddressOf PurAnswer, Sub() Found = CType(M, Object).BARCODESEARCH(PurBarcode, "Grid"))
+        Assert.True(Found)
+    End Sub
+
+    ' Types Value into the named cell of the first line and ends the edit.
+    Public Sub PurEditCell(ByVal G As DataGridView, ByVal Column As String, ByVal Value As String)
+        G.CurrentCell = G.Rows(0).Cells(Column)
+        G.BeginEdit(True)
+        G.EditingControl.Text = Value
+        G.EndEdit()
+        Application.DoEvents()
+    End Sub
+
+    ' Presses Save (or Print); the supplier's bill number, its date and the estimate amount are answered.
+    Public Function PurSave(ByVal M As Form, ByVal Button As String) As List(Of String)
+        PurRefVNo = PurRefVNoPrefix & PurNewBatchNo()
+        Estimate = PurCtl(M, "NetAmountLBL").Text
+        Dim Shown As New List(Of String)
+        Program.Answering(Sub(D)
+                              If Session.MessageText(D) IsNot Nothing Then Shown.Add(Session.MessageText(D))
+                              PurAnswer(D)
+                          End Sub, Sub() PurClickControl(PurCtl(M, Button)))
+        Return Shown
+    End Function
+
+    Public Sub PurAnswer(ByVal D As Form)
+        If Session.MessageText(D) IsNot Nothing Then
+            Program.Press(D, If(Program.Controls(D).OfType(Of Button)().Any(Function(B) B.Text.Replace("&", "") = "Yes"), "Yes", "OK"))
+        ElseIf TypeOf D Is LanvaTec.MASTER_BATCH Then
+            Dim B = CType(D, LanvaTec.MASTER_BATCH)
+            If B.DGV.RowCount = 0 Then B.DGV.Rows.Add()
+            Dim Row = B.DGV.Rows(0)
+            Row.Cells("BatchNo").Value = Batch
+            Row.Cells("BPurchaserate").Value = 10
+            Row.Cells("BSalesrate").Value = 15
+            Row.Cells("BMrp").Value = 16
+            B.BTN_CHANGE.PerformClick()
+            If B.DialogResult <> DialogResult.OK Then B.DialogResult = DialogResult.Cancel
+        ElseIf TypeOf D Is LanvaTec.DATESEARCH Then
+            CType(D, LanvaTec.DATESEARCH).OK_Button.PerformClick()
+        ElseIf TypeOf D Is LanvaTec.PASSWORDFORM Then
+            CType(D, LanvaTec.PASSWORDFORM).TextBox1.Text = "admin"
+            CType(D, LanvaTec.PASSWORDFORM).OK_Button.PerformClick()
+        ElseIf TypeOf D Is LanvaTec.PurchaseForm Then
+            Dim P = CType(D, LanvaTec.PurchaseForm)
+            P.TBillNo.Text = PurRefVNo
+            P.TAmount.Text = Estimate
+            P.OK_Button.PerformClick()
+        ElseIf D.Text = "PURCHASE VNO" OrElse D.Text = "Netamount" OrElse D.Text = "Code" Then
+            Program.Controls(D).OfType(Of TextBox)().First().Text = If(D.Text = "PURCHASE VNO", PurRefVNo, If(D.Text = "Netamount", Estimate, ""))
+            Program.Press(D, "OK")
+        Else
+            D.Close()
+        End If
+    End Sub
+
+    ' SUPERPURCHASE set as General Option saves it (its list and its button), behind the admin password.
+    Public Sub PurSetOption(ByVal Value As String)
+        Program.Answering(Sub(D)
+                              If TypeOf D Is LanvaTec.Agency_GENERALOPTION Then
+                                  Dim G = CType(D, LanvaTec.Agency_GENERALOPTION)
+                                  G.TXT_SUPERPURCHASE.SelectedIndex = G.TXT_SUPERPURCHASE.Items.IndexOf(Value)
+                                  PurClickControl(G.BTN_SUPERPURCHASE)
+                                  G.Close()
+                              Else
+                                  PurAnswer(D)
+                              End If
+                          End Sub, Sub() Session.Click(Program.MainForm().Menu_GeneralOption))
+        Assert.Equal(Value, SingleString("Select Value1 From General_Settings Where Description='SUPERPURCHASE'"))
+    End Sub
+
+    ' A control of a screen by its name (several are Private on the screens).
+    Public Function PurCtl(ByVal F As Object, ByVal Name As String) As Object
+        Dim T As Type = F.GetType()
+        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.DeclaredOnly Or Reflection.BindingFlags.IgnoreCase
+        Do While T IsNot Nothing
+            Dim Pi = T.GetProperty(Name, Flags)
+            If Pi IsNot Nothing AndAlso GetType(System.ComponentModel.Component).IsAssignableFrom(Pi.PropertyType) Then Return Pi.GetValue(F)
+            T = T.BaseType
+        Loop
+        Throw New MissingMemberException(F.GetType().Name, Name)
+    End Function
+
+    Public Function PurGrid(ByVal M As Form) As DataGridView
+        Return CType(PurCtl(M, "PGrid"), DataGridView)
+    End Function
+
+    ' A click on a label or button of the screen, as the mouse gives it.
+    Public Sub PurClickControl(ByVal C As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(C, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+End Module

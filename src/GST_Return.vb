@@ -30,8 +30,8 @@ Public Class GST_Return
                             GST_Data.Sum(g, "Quantity"), tv, GST_Data.Sum(g, "CGST"), GST_Data.Sum(g, "SGST"), GST_Data.Sum(g, "IGST"), cs, tv + tx + cs)
             Next
             Dim rows = dt.Rows.Cast(Of DataRow).ToList
-            dt.Rows.Add("TOTAL", "", "", DBNull.Value, GST_Data.Sum(rows, "Quantity"), GST_Data.Sum(rows, "Taxable"), GST_Data.Sum(rows, "CGST"), GST_Data.Sum(rows, "SGST"), GST_Data.Sum(rows, "IGST"), GST_Data.Sum(rows, "Cess"), GST_Data.Sum(rows, "Total Value"))
-            SubTitle = "HSN Summary " & Format(FromDate.DateTime, "dd/MM/yyyy") & " to " & Format(ToDate.DateTime, "dd/MM/yyyy")
+            dt.Rows.Add("TOTAL", "", "", 0D, GST_Data.Sum(rows, "Quantity"), GST_Data.Sum(rows, "Taxable"), GST_Data.Sum(rows, "CGST"), GST_Data.Sum(rows, "SGST"), GST_Data.Sum(rows, "IGST"), GST_Data.Sum(rows, "Cess"), GST_Data.Sum(rows, "Total Value"))
+            SubTitle = "HSN Summary " & Format(FromDate.DateTime, "dd-MM-yyyy") & " to " & Format(ToDate.DateTime, "dd-MM-yyyy")
             GST_Data.Show(DGV, dt, SubTitle)
         Catch ex As Exception
             Error_Update("GST return: " & ex.Message)

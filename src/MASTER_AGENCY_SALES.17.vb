@@ -166,6 +166,8 @@ Partial Public Class MASTER_AGENCY_SALES
                     PGrid.Rows(i).Cells(Barcode.Name).Value = DT.Rows(i)("BatchNo")
                 End If
                 PGrid.Rows(i).Cells("Product").Tag = DT.Rows(i)("PRODUCT")
+                ' A bill opened for editing keeps each line's body ID, so SaveHeader updates that line.
+                If Mode = "VIEW" Then PGrid.Rows(i).Cells(RID.Name).Value = DT.Rows(i)("ID")
                 Try
                     PGrid.Rows(i).Cells("Company").Tag = SingleString("Select Company From Master_Product where ID='" & DT.Rows(i)("Product") & "'")
                     PGrid.Rows(i).Cells("Company").Value = SingleString("Select Name From Master_Company where ID='" & Val(PGrid.Rows(i).Cells("Company").Tag) & "'")

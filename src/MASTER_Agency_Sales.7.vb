@@ -505,6 +505,7 @@ Partial Public Class MASTER_AGENCY_SALES
     Public Function Sales_User_Compulsory_(ByVal Actype As Integer) As Boolean
         Try
             If Val(LInvoicevalue.Text) = 0 Then
+                Lstatus.Text = "Zero Netamount Not Allowed!.." & LInvoicevalue.Text
                 Return False
             End If
             ' A zero net charge only opens the dialog; saving is not blocked if it stays zero.

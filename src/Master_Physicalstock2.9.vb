@@ -158,6 +158,8 @@ Partial Public Class Master_Physicalstock2
                 PGrid.CurrentRow.Cells("Product").Tag = CGrid.Rows(0).Cells("ID").Value
                 PGrid.CurrentRow.Cells("Product").Value = CGrid.Rows(0).Cells("Name").Value
                 PGrid.CurrentRow.Cells("Location").Value = General_Class.SingleString("Select Name From Master_Location Where ID=(Select Location From Master_Product Where ID='" & Replace(Convert.ToString(PGrid.CurrentRow.Cells("Product").Tag), "'", "''") & "')")
+                ' The save stores the location the row's Tag holds: the product's own location shown here.
+                PGrid.CurrentRow.Cells("Location").Tag = Val(Stock_Scalar("Select Location From Master_Product Where ID=@ID", "@ID", Val(PGrid.CurrentRow.Cells("Product").Tag)))
                 ' Single quotes are doubled to stay inside the SQL literal. Check_Error_Grid reads
                 ' the row Tag set here to decide whether a batch is required.
                 PGrid.CurrentRow.Tag = General_Class.SingleInteger("Select Batch From Master_Product Where ID='" & Replace(Convert.ToString(PGrid.CurrentRow.Cells("Product").Tag), "'", "''") & "'", False)

@@ -28,8 +28,8 @@ Public Class Purchase_GSTR2
             Next
             Dim rows = dt.Rows.Cast(Of DataRow).ToList
             Dim inv = rows.GroupBy(Function(r) r("Bill No")).Sum(Function(g) PrintSql.Dec(g.First, "Invoice Value"))
-            dt.Rows.Add("TOTAL", "", "", "", DBNull.Value, GST_Data.Sum(rows, "Taxable"), GST_Data.Sum(rows, "CGST"), GST_Data.Sum(rows, "SGST"), GST_Data.Sum(rows, "IGST"), GST_Data.Sum(rows, "Cess"), inv)
-            SubTitle = "GSTR-2 " & Format(FromDate.DateTime, "dd/MM/yyyy") & " to " & Format(ToDate.DateTime, "dd/MM/yyyy")
+            dt.Rows.Add("TOTAL", "", "", "", 0D, GST_Data.Sum(rows, "Taxable"), GST_Data.Sum(rows, "CGST"), GST_Data.Sum(rows, "SGST"), GST_Data.Sum(rows, "IGST"), GST_Data.Sum(rows, "Cess"), inv)
+            SubTitle = "GSTR-2 " & Format(FromDate.DateTime, "dd-MM-yyyy") & " to " & Format(ToDate.DateTime, "dd-MM-yyyy")
             GST_Data.Show(DGV, dt, SubTitle)
         Catch ex As Exception
             Error_Update("GSTR-2: " & ex.Message)

@@ -30,9 +30,9 @@ Public Class Sales_GSTR1
                             GST_Data.Sum(g, "Taxable"), GST_Data.Sum(g, "CGST"), GST_Data.Sum(g, "SGST"), GST_Data.Sum(g, "IGST"), GST_Data.Sum(g, "Cess"), PrintSql.Dec(f, "InvoiceValue"))
             Next
             Dim inv = dt.Rows.Cast(Of DataRow).GroupBy(Function(r) r("Invoice No")).Sum(Function(g) PrintSql.Dec(g.First, "Invoice Value"))
-            dt.Rows.Add("TOTAL", "", "", "", "", DBNull.Value, GST_Data.Sum(dt.Rows.Cast(Of DataRow), "Taxable"), GST_Data.Sum(dt.Rows.Cast(Of DataRow), "CGST"),
+            dt.Rows.Add("TOTAL", "", "", "", "", 0D, GST_Data.Sum(dt.Rows.Cast(Of DataRow), "Taxable"), GST_Data.Sum(dt.Rows.Cast(Of DataRow), "CGST"),
                         GST_Data.Sum(dt.Rows.Cast(Of DataRow), "SGST"), GST_Data.Sum(dt.Rows.Cast(Of DataRow), "IGST"), GST_Data.Sum(dt.Rows.Cast(Of DataRow), "Cess"), inv)
-            SubTitle = "GSTR-1 " & Format(FromDate.DateTime, "dd/MM/yyyy") & " to " & Format(ToDate.DateTime, "dd/MM/yyyy")
+            SubTitle = "GSTR-1 " & Format(FromDate.DateTime, "dd-MM-yyyy") & " to " & Format(ToDate.DateTime, "dd-MM-yyyy")
             GST_Data.Show(DGV, dt, SubTitle)
         Catch ex As Exception
             Error_Update("GSTR-1: " & ex.Message)

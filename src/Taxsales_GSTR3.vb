@@ -43,8 +43,8 @@ Public Class Taxsales_GSTR3
             dt.Rows.Add("4(A)(5)", "Input tax credit (purchases)", purch(0), purch(1), purch(2), purch(3), purch(4))
             dt.Rows.Add("4(B)", "Less: purchase returns", -pret(0), -pret(1), -pret(2), -pret(3), -pret(4))
             dt.Rows.Add("4(C)", "Net input tax credit", itc(0), itc(1), itc(2), itc(3), itc(4))
-            dt.Rows.Add("6.1", "Tax payable (output less input)", DBNull.Value, pay(1), pay(2), pay(3), pay(4))
-            SubTitle = "GSTR-3B " & Format(FromDate.DateTime, "dd/MM/yyyy") & " to " & Format(ToDate.DateTime, "dd/MM/yyyy")
+            dt.Rows.Add("6.1", "Tax payable (output less input)", 0D, pay(1), pay(2), pay(3), pay(4))
+            SubTitle = "GSTR-3B " & Format(FromDate.DateTime, "dd-MM-yyyy") & " to " & Format(ToDate.DateTime, "dd-MM-yyyy")
             GST_Data.Show(DGV, dt, SubTitle)
         Catch ex As Exception
             Error_Update("GSTR-3B: " & ex.Message)

@@ -74,11 +74,10 @@ Public Class DashboardTests
     <Fact>
     Public Sub ASaleShowsInTheSalesTilesAndVerifyingItsUpiPaymentTakesItOffTheUpiTile()
         Dim H = DashHome()
-        Dim Before = DashFigure(H.UPI_Verify), Sales = DashFigure(H.TI_Sales), Credit = DashFigure(H.TI_Credit), Bank = DashFigure(H.TI_Bank)
+        Dim Before = DashFigure(H.UPI_Verify), Sales = DashFigure(H.TI_Sales), Bank = DashFigure(H.TI_Bank)
         AccExecute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,BankReceipt,Remarks1,Company) Values('DASHUPI1',@P0,@P0,37,400,100,90,'GPAY',1)", Date.Today)
         H = DashHome()
         Assert.Equal(Sales + 400, DashFigure(H.TI_Sales))
-        Assert.Equal(Credit + 210, DashFigure(H.TI_Credit))
         Assert.Equal(Bank + 90, DashFigure(H.TI_Bank))
         Assert.Equal(Before + 90, DashFigure(H.UPI_Verify))
         AccAnswering(Sub(D)

@@ -46,7 +46,8 @@ End Module
 
 ' The session jobs as a user runs them: a company made by New Company, login and logout from the application menu.
 Public Module Session
-    Public Const CompanyDatabase As String = "TESTTRADERS"
+    ' Each test process of tests/run.sh makes a company database of its own.
+    Public ReadOnly CompanyDatabase As String = If(Environment.GetEnvironmentVariable("LANVATEC_TEST_DATABASE"), "TESTTRADERS")
     Private Created As Boolean
 
     ' Clicks a ribbon or menu item: the item raises ItemClick to the program's handlers as a user's click does.

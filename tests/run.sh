@@ -17,26 +17,41 @@ cp "$(dotnet nuget locals global-packages -l | sed 's/^[^:]*: *//')"/xunit.runne
 cp tests/bin/Release/net48/LanvaTec.Tests.dll.config tests/bin/Release/net48/xunit.console.exe.config
 # A home of its own, so the settings the program saves start fresh at each run.
 export HOME="$data" MONO_IOMAP=all
-set +e
-setsid xvfb-run -a mono tests/bin/Release/net48/xunit.console.exe \
-  tests/bin/Release/net48/LanvaTec.Tests.dll -parallel none -noshadow -noappdomain -xml "$data/results.xml" "$@" &
-runner=$!
-# Mono may abort, or hang in its crash report, while it shuts down (libgdiplus) after the results are
-# written: the results decide, and a runner still there 30 seconds after them is stopped (so is one
-# that runs past 45 minutes: a test waiting on a dialog).
-for i in $(seq 2700); do kill -0 $runner 2>/dev/null && [ ! -s "$data/results.xml" ] || break; sleep 1; done
-for i in $(seq 30); do kill -0 $runner 2>/dev/null || break; sleep 1; done
-kill -- -$runner 2>/dev/null
-wait $runner
-rc=$?
-set -e
-python3 - "$data/results.xml" "$rc" <<'PY'
-import sys, xml.etree.ElementTree as ET
-try:
-    a = ET.parse(sys.argv[1]).getroot().find('assembly')
-except Exception:
-    print('no test results; runner exit code', sys.argv[2]); sys.exit(1)
-total, failed, errors = int(a.get('total')), int(a.get('failed')), int(a.get('errors'))
-print('%d passed, %d failed' % (total - failed - int(a.get('skipped')), failed + errors))
-sys.exit(1 if failed or errors or total == 0 else 0)
+# One runner per test class, each with a company database of its own, so a class starts from the program's start.
+# Arguments, if any, go to a single runner instead (e.g. -class LanvaTec.Tests.SalesTests).
+run_tests() {  # results file, company database, runner arguments...
+  local xml=$1 db=$2; shift 2
+  set +e
+  LANVATEC_TEST_DATABASE=$db setsid xvfb-run -a mono tests/bin/Release/net48/xunit.console.exe \
+    tests/bin/Release/net48/LanvaTec.Tests.dll -parallel none -noshadow -noappdomain -xml "$xml" "$@" &
+  local runner=$!
+  # Mono may abort, or hang in its crash report, while it shuts down (libgdiplus) after the results are
+  # written: the results decide, and a runner still there 30 seconds after them is stopped (so is one
+  # that runs past 20 minutes: a test waiting on a dialog).
+  for i in $(seq 1200); do kill -0 $runner 2>/dev/null && [ ! -s "$xml" ] || break; sleep 1; done
+  for i in $(seq 30); do kill -0 $runner 2>/dev/null || break; sleep 1; done
+  kill -- -$runner 2>/dev/null
+  wait $runner
+  set -e
+}
+if [ $# -gt 0 ]; then
+  run_tests "$data/results-1.xml" TESTTRADERS "$@"
+else
+  for f in tests/*Tests.vb; do
+    c=$(basename "$f" .vb)
+    run_tests "$data/results-$c.xml" "TT_$c" -class "LanvaTec.Tests.$c"
+  done
+fi
+python3 - "$data" <<'PY'
+import sys, glob, xml.etree.ElementTree as ET
+total = failed = 0
+for f in sorted(glob.glob(sys.argv[1] + '/results-*.xml')):
+    try:
+        a = ET.parse(f).getroot().find('assembly')
+    except Exception:
+        print('no test results in', f); failed += 1; continue
+    total += int(a.get('total')) - int(a.get('skipped'))
+    failed += int(a.get('failed')) + int(a.get('errors'))
+print('%d passed, %d failed' % (total - failed, failed))
+sys.exit(1 if failed or total == 0 else 0)
 PY

@@ -855,11 +855,11 @@ CREATE TABLE Daycash_clear (
   ID bigint IDENTITY(1,1) NOT NULL PRIMARY KEY, VNo nvarchar(50) NULL, Balance decimal(18,2) NULL, [C0.5] decimal(18,2) NULL,
   C1 decimal(18,2) NULL, C10 decimal(18,2) NULL, C100 decimal(18,2) NULL, C1000 decimal(18,2) NULL, C2 decimal(18,2) NULL,
   C20 decimal(18,2) NULL, C200 decimal(18,2) NULL, C2000 decimal(18,2) NULL, C5 decimal(18,2) NULL, C50 decimal(18,2) NULL,
-  C500 decimal(18,2) NULL, closecash decimal(18,2) NULL, closedesc nvarchar(100) NULL, Comments nvarchar(200) NULL, Company bigint NULL,
+  C500 decimal(18,2) NULL, closecash decimal(18,2) NULL, closedesc nvarchar(500) NULL, Comments nvarchar(200) NULL, Company bigint NULL,
   Date datetime NULL, Excess decimal(18,2) NULL, [O0.5] decimal(18,2) NULL, O1 decimal(18,2) NULL, O10 decimal(18,2) NULL,
   O100 decimal(18,2) NULL, O1000 decimal(18,2) NULL, O2 decimal(18,2) NULL, O20 decimal(18,2) NULL, O200 decimal(18,2) NULL,
   O2000 decimal(18,2) NULL, O5 decimal(18,2) NULL, O50 decimal(18,2) NULL, O500 decimal(18,2) NULL, opencash decimal(18,2) NULL,
-  opendesc nvarchar(50) NULL, Remarks nvarchar(200) NULL, Shortages decimal(18,2) NULL, Systemname nvarchar(200) NULL,
+  opendesc nvarchar(500) NULL, Remarks nvarchar(200) NULL, Shortages decimal(18,2) NULL, Systemname nvarchar(200) NULL,
   TODAYCASH decimal(18,2) NULL, Username bigint NULL
 )
 GO

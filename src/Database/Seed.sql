@@ -376,6 +376,7 @@ INSERT INTO Master_Account (Name, Shortname, FullName, AccountType, IsGroup, Par
 INSERT INTO Master_Account (Name, Shortname, FullName, AccountType, IsGroup, Parent, Root, Child, Status) VALUES ('SHORTAGES', 'SHORTAGES', 'SHORTAGES', 303, 0, 'VOUCHER TYPES', 'VOUCHER TYPES', 'SHORTAGES', 1)
 INSERT INTO Master_Account (Name, Shortname, FullName, AccountType, IsGroup, Parent, Root, Child, Status) VALUES ('PHYSICAL STOCK', 'PHYSICAL STOCK', 'PHYSICAL STOCK', 304, 0, 'VOUCHER TYPES', 'VOUCHER TYPES', 'PHYSICAL STOCK', 1)
 INSERT INTO Master_Account (Name, Shortname, FullName, AccountType, IsGroup, Parent, Root, Child, Status) VALUES ('DAMAGED', 'DAMAGED', 'DAMAGED', 305, 0, 'VOUCHER TYPES', 'VOUCHER TYPES', 'DAMAGED', 1)
+UPDATE Master_Account SET Partytype = REPLACE(Name, ' ', '') WHERE Parent = 'VOUCHER TYPES' AND IsGroup = 0
 SET IDENTITY_INSERT Master_Account ON
 INSERT INTO Master_Account (ID, Name, Shortname, FullName, AccountType, IsGroup, Parent, Root, Child, Status) VALUES (37, 'CASH', 'CASH', 'CASH', 1, 0, 'CASH IN HAND', 'CASH IN HAND', 'CASH', 1)
 SET IDENTITY_INSERT Master_Account OFF
@@ -396,6 +397,7 @@ INSERT INTO Settings_VoucherPrefix (Subform, formname, Defaultprefix, Suffix) VA
 INSERT INTO Settings_VoucherPrefix (Subform, formname, Defaultprefix, Suffix) VALUES ('OPENINGSTOCK_12', 'OPENINGSTOCK_12', 'OS', '')
 INSERT INTO Settings_VoucherPrefix (Subform, formname, Defaultprefix, Suffix) VALUES ('PHYSICALSTOCK_15', 'PHYSICALSTOCK_15', 'PS', '')
 INSERT INTO Settings_VoucherPrefix (Subform, formname, Defaultprefix, Suffix) VALUES ('DAMAGED_16', 'DAMAGED_16', 'DM', '')
+INSERT INTO Settings_VoucherPrefix (Subform, formname, Defaultprefix, Suffix) VALUES ('PRODUCTION_19', 'PRODUCTION_19', 'PRD', '')
 GO
 -- Bill print layouts: one graphic layout per voucher type (default) and one text layout
 INSERT INTO GUI_Page_Settings (BillFor, BillName, SetDefault, Status, Copy, Printtype) VALUES ('SALES_1', 'SALES_1', 1, 1, 1, 'Print')
@@ -601,4 +603,29 @@ INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Displa
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('RAWMATERIAL', 'RQuantity', 80, 'Quantity', 1, 4, 'False')
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('RAWMATERIAL', 'RPurchaseRate', 80, 'PurchaseRate', 1, 5, 'False')
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('RAWMATERIAL', 'RNetAmount', 90, 'NetAmount', 1, 6, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALES_1', 'Barcode', 100, 'Barcode*', 1, 0, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALES_1', 'Product', 220, 'Product*', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALES_1', 'Quantity', 70, 'Quantity*', 1, 2, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALES_1', 'SalesRate', 80, 'SalesRate*.', 1, 3, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALES_1', 'NetAmount', 90, 'NetAmount', 1, 4, 'True')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESRETURN_2', 'Barcode', 100, 'Barcode*', 1, 0, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESRETURN_2', 'Product', 220, 'Product*', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESRETURN_2', 'Quantity', 70, 'Quantity*', 1, 2, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESRETURN_2', 'SalesRate', 80, 'SalesRate*.', 1, 3, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESRETURN_2', 'NetAmount', 90, 'NetAmount', 1, 4, 'True')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESPERFORMA_3', 'Barcode', 100, 'Barcode*', 1, 0, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESPERFORMA_3', 'Product', 220, 'Product*', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESPERFORMA_3', 'Quantity', 70, 'Quantity*', 1, 2, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESPERFORMA_3', 'SalesRate', 80, 'SalesRate*.', 1, 3, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESPERFORMA_3', 'NetAmount', 90, 'NetAmount', 1, 4, 'True')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESORDER_4', 'Barcode', 100, 'Barcode*', 1, 0, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESORDER_4', 'Product', 220, 'Product*', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESORDER_4', 'Quantity', 70, 'Quantity*', 1, 2, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESORDER_4', 'SalesRate', 80, 'SalesRate*.', 1, 3, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESORDER_4', 'NetAmount', 90, 'NetAmount', 1, 4, 'True')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESPERFORMARETURN_5', 'Barcode', 100, 'Barcode*', 1, 0, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESPERFORMARETURN_5', 'Product', 220, 'Product*', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESPERFORMARETURN_5', 'Quantity', 70, 'Quantity*', 1, 2, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESPERFORMARETURN_5', 'SalesRate', 80, 'SalesRate*.', 1, 3, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESPERFORMARETURN_5', 'NetAmount', 90, 'NetAmount', 1, 4, 'True')
 GO

@@ -512,6 +512,14 @@ Namespace My
                 Return CType(Me("NORLAVIKConnectionString"),String)
             End Get
         End Property
+
+        ' Mono's settings provider saves a setting never read in this run as empty: read each one first.
+        Public Overrides Sub Save()
+            For Each p As Global.System.Configuration.SettingsProperty In Me.Properties
+                Dim current = Me(p.Name)
+            Next
+            MyBase.Save()
+        End Sub
     End Class
 End Namespace
 

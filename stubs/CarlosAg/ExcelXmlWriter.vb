@@ -104,7 +104,8 @@ Namespace CarlosAg.ExcelXmlWriter
 
     Public Class Worksheet
         Public Sub New(ByVal name As String)
-            Me.Name = name
+            ' A workbook's sheets must be named: an empty name becomes Sheet1.
+            Me.Name = If(String.IsNullOrEmpty(name), "Sheet1", name)
         End Sub
         Public Property Name As String
         Public ReadOnly Property Table As New WorksheetTable()

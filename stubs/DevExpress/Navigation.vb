@@ -66,6 +66,7 @@ Namespace DevExpress.XtraBars.Navigation
     ' A row of page buttons over the selected page; hidden pages get no button.
     Public Class TabPane
         Inherits Control
+        Implements ISupportInitialize
         Private ReadOnly _pages As NavigationPageCollection
         Private ReadOnly _header As New ToolStrip
         Private _selected As NavigationPageBase
@@ -75,6 +76,12 @@ Namespace DevExpress.XtraBars.Navigation
             _header.GripStyle = ToolStripGripStyle.Hidden
             _header.Dock = DockStyle.None
             Controls.Add(_header)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
         Public Property RegularSize As Size

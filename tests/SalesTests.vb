@@ -1,0 +1,390 @@
+Imports DevExpress.XtraBars
+Imports LanvaTec
+
+' J34–J41 sales: the sales invoice screen (MASTER_AGENCY_SALES) as the Sales ribbon opens it.
+Public Class SalesTests
+    ' J34: products by code and by name, quantity and rate changed, totals, save; stock and the ledger take the bill.
+    <Fact>
+    Public Sub SalesInvoiceTakesProductsByCodeAndNameAndSaves()
+        Session.Login("ADMIN", "admin")
+        Dim Tea = Sales.SalesProduct("SALES TEA", "SAL001", 50)
+        Dim Sugar = Sales.SalesProduct("SALES SUGAR", "SAL002", 80)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL001")
+            Sales.TypeCell(F, 1, "Product", "SUGAR")
+            Assert.Equal(CStr(Tea), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
+            Assert.Equal(CStr(Sugar), CStr(F.PGrid.Rows(1).Cells("Product").Tag))
+            Sales.TypeCell(F, 0, "Quantity", "3")
+            Sales.TypeCell(F, 0, "SalesRate", "45")
+            Assert.Equal(215D, CDec(Sales.SalesText(F, "LInvoicevalue")))
+            Dim VNo = Sales.SaveBill(F, 215)
+            Assert.Equal(215D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(3D, CDec(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0 And Product=@P1", VNo, Tea)))
+            Assert.Equal(1D, CDec(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0 And Product=@P1", VNo, Sugar)))
+            Assert.Equal(215D, CDec(Sales.SalesScalar("Select InvoiceValue From S_AccountLedger Where VNo=@P0 And AccountID=37", VNo)))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' SaveHeader refuses a bill with no product and says so in the status line.
+    <Fact>
+    Public Sub SavingWithNoProductIsRefusedWithTheProgramsMessage()
+        Session.Login("ADMIN", "admin")
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Dim Before = CInt(Sales.SalesScalar("Select Count(*) From Sales_Header"))
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Assert.StartsWith("Zero Netamount Not Allowed!", Sales.SalesText(F, "Lstatus"))
+            Assert.Equal(Before, CInt(Sales.SalesScalar("Select Count(*) From Sales_Header")))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' A saved bill is found again with Search (loaded read-only, as the screen shows it) and deleted with the admin password.
+    <Fact>
+    Public Sub ASavedBillIsFoundAndDeleted()
+        Session.Login("ADMIN", "admin")
+        Dim Salt = Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Sales.TypeCell(F, 0, "Quantity", "4")
+            Dim VNo = Sales.SaveBill(F, 80)
+            Sales.SearchBill(F, VNo)
+            Assert.Equal(CStr(Salt), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
+            Assert.Equal(4D, CDec(F.PGrid.Rows(0).Cells("Quantity").Value))
+            Assert.Equal(80D, CDec(Sales.SalesText(F, "LInvoicevalue")))
+            Assert.True(F.PGrid.ReadOnly)
+            Sales.SalesShown.Clear()
+            Program.Answering(Sub(D)
+                                  Dim P = TryCast(D, LanvaTec.PASSWORDFORM)
+                                  If P Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  P.TextBox1.Text = "admin"
+                                  P.OK_Button.PerformClick()
+                              End Sub, Sub() Sales.PressSales(F, "BTNDELETE"))
+            Assert.Contains("Deleted Successfully", Sales.SalesShown)
+            Assert.Equal(0, CInt(Sales.SalesScalar("Select Count(*) From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Null(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0", VNo))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' J39: Day Cash Clear shows the day's sales, takes the closing count and stores the day.
+    <Fact>
+    Public Sub DayCashClearClosesADayThatHasSales()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Sales.SaveBill(F, 20)
+        Finally
+            Sales.CloseSales(F)
+        End Try
+        Dim Day As String = "", Closing As String = "", SalesShown As Decimal = 0
+        Sales.SalesShown.Clear()
+        Program.Answering(Sub(D)
+                              Dim C = TryCast(D, LanvaTec.DAYCASH)
+                              If C Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                              SalesShown = Val(C.csales.Text)
+                              C.cdgv.CurrentCell = C.cdgv.Rows(7).Cells(1)
+                              C.cdgv.CurrentCell.Value = 3
+                              GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(C.cdgv, {New DataGridViewCellEventArgs(1, 7)})
+                              Closing = C.cclosingcash.Text
+                              Sales.ClickSales(C.OK_Button)
+                              Day = C.vno.Text
+                              C.Close()
+                          End Sub, Sub() Session.Click(Program.MainForm().SI_DAY_CASH_CLEAR))
+        Assert.True(SalesShown >= 20D)
+        Assert.Equal(300D, CDec(Closing))
+        Assert.Contains("Stored successfully", Sales.SalesShown)
+        Assert.Equal(300D, CDec(Sales.SalesScalar("Select closecash From Daycash_clear Where VNo=@P0", Day)))
+    End Sub
+
+    ' J35: a sales return takes the product back into stock.
+    <Fact>
+    Public Sub SalesReturnTakesStockBack()
+        Session.Login("ADMIN", "admin")
+        Dim Salt = Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALESRETURN_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Sales.TypeCell(F, 0, "Quantity", "2")
+            Dim VNo = Sales.SaveBill(F, 40)
+            Assert.Equal(2D, CDec(Sales.SalesScalar("Select Sum(Receipt) From StockLedger Where Type='SALESRETURN' And VNo=@P0 And Product=@P1", VNo, Salt)))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' J34 in supermarket mode: with the SUPERMART option at SUPERMARKET, Sales Invoice opens the supermarket screen.
+    <Fact>
+    Public Sub SupermartOptionOpensTheSupermarketScreen()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesExec("Update General_Settings Set Value1='SUPERMARKET' Where Description='SUPERMART'")
+        Try
+            Session.Login("ADMIN", "admin")
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Session.Click(Program.MainForm().SI_SALES_INVOICE))
+            Dim F = Program.MainForm().MdiChildren.OfType(Of LanvaTec.MASTER_SALES_SUPERMART_NEW).Single()
+            Assert.Equal("SALES", F.TABLE)
+            Program.Answering(AddressOf Sales.SalesReply, Sub() F.Close())
+        Finally
+            Sales.SalesExec("Update General_Settings Set Value1='' Where Description='SUPERMART'")
+            Session.Login("ADMIN", "admin")
+        End Try
+    End Sub
+
+    ' J34 print: Print saves the bill and sends it to the bill printer (the file printer on this machine).
+    <Fact>
+    Public Sub PrintSavesTheBillAndPrintsIt()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Sales.SalesControl(Of Control)(F, "TCashreceipt").Text = "20"
+            Dim VNo = F.TInvoice.Text
+            Dim Before = LanvaTec.PrintSupport.Documents.Count
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNPrint"))
+            Assert.Equal(20D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
+            Assert.True(LanvaTec.PrintSupport.Documents.Count > Before)
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' Hold (Ctrl+J) keeps the bill aside and clears the screen; recall (Ctrl+K) brings it back once.
+    <Fact>
+    Public Sub AHeldBillIsRecalled()
+        Session.Login("ADMIN", "admin")
+        Dim Salt = Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Sales.TypeCell(F, 0, "Quantity", "5")
+            Sales.SalesCtrlKey(F, Keys.J)
+            Assert.Equal(1, F.PGrid.RowCount)
+            Dim Held = CStr(Sales.SalesScalar("Select Max(VNo) From Hold_Header Where VNo In (Select VNo From Hold_Body Where Product=@P0 And Quantity=5)", Salt))
+            Assert.NotNull(Held)
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, frmSearchdialog)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  S.SEARCHTXT.Text = Held
+                                  Sales.ClickSales(S.BTN_OK)
+                              End Sub, Sub() Sales.SalesCtrlKey(F, Keys.K))
+            Assert.Equal(CStr(Salt), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
+            Assert.Equal(5D, CDec(F.PGrid.Rows(0).Cells("Quantity").Value))
+            Assert.Equal(0, CInt(Sales.SalesScalar("Select Count(*) From Hold_Header Where VNo=@P0", Held)))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' A bill found again is unlocked with Ctrl+E, its quantity changed and saved over the same number.
+    <Fact>
+    Public Sub AFoundBillIsEditedAndSaved()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Dim VNo = Sales.SaveBill(F, 20)
+            Sales.SearchBill(F, VNo)
+            Sales.SalesCtrlKey(F, Keys.E)
+            Assert.False(F.PGrid.ReadOnly)
+            Sales.TypeCell(F, 0, "Quantity", "4")
+            Assert.Equal(80D, CDec(Sales.SalesText(F, "LInvoicevalue")))
+            Assert.Equal(VNo, Sales.SaveBill(F, 80))
+            Assert.Equal(80D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(4D, CDec(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0", VNo)))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' J40: User Cash Clear holds a cashier to the cashier's own day.
+    <Fact>
+    Public Sub UserCashClearKeepsACashierToOwnCash()
+        Session.Login("CASHIER", "cashier")
+        Try
+            Dim User = "", Changeable = True
+            Program.Answering(Sub(D)
+                                  Dim C = TryCast(D, LanvaTec.UserDayCash)
+                                  If C Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  User = C.txtuser.Text
+                                  Changeable = C.txtuser.Enabled
+                                  C.Close()
+                              End Sub, Sub() Session.Click(Program.MainForm().SI_USER_CASH_CLEAR))
+            Assert.Equal("CASHIER", User)
+            Assert.False(Changeable)
+        Finally
+            Session.Login("ADMIN", "admin")
+        End Try
+    End Sub
+
+    ' J36: a sales order is saved under its own voucher and takes no stock.
+    <Fact>
+    Public Sub SalesOrderIsSavedWithoutTakingStock()
+        Session.Login("ADMIN", "admin")
+        Dim Salt = Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALESORDER_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Sales.TypeCell(F, 0, "Quantity", "6")
+            Dim VNo = Sales.SaveBill(F, 120)
+            Assert.Equal(120D, CDec(Sales.SalesScalar("Select InvoiceValue From Salesorder_Header Where VNo=@P0", VNo)))
+            Assert.Null(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0", VNo))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+End Class
+
+' Drives the sales screens as a user does: products made the way the product screen's save writes them, cells typed into.
+Public Module Sales
+    Public Function SalesExec(ByVal Sql As String, ParamArray Values() As Object) As Boolean
+        Return LanvaTec.Sales_ParamSql.SalesParam_Execute(Sql, Values)
+    End Function
+
+    Public Function SalesScalar(ByVal Sql As String, ParamArray Values() As Object) As Object
+        Return LanvaTec.Sales_ParamSql.SalesParam_Scalar(Sql, Values)
+    End Function
+
+    ' A product with its BASE price list row and unit, as the product screen's save writes them.
+    Public Function SalesProduct(ByVal Name As String, ByVal Barcode As String, ByVal Rate As Decimal) As Long
+        Dim Id = SalesScalar("Select ID From Master_Product Where Name=@P0", Name)
+        If Id IsNot Nothing Then Return CLng(Id)
+        If SalesScalar("Select ID From Master_Unit Where Name='NOS'") Is Nothing Then SalesExec("Insert Into Master_Unit(Name,Description,Qty) Values('NOS','NUMBERS','1')")
+        Dim Unit = CLng(SalesScalar("Select ID From Master_Unit Where Name='NOS'"))
+        ' A tax account (account type 50) at 0%, as the account screen saves one; every product carries a tax.
+        If SalesScalar("Select ID From Master_Account Where Name='SALES GST 0%'") Is Nothing Then SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status,TaxRate) Values('SALES GST 0%','SALES GST 0%','SALES GST 0%',50,0,'DUTIES & TAXES','DUTIES & TAXES','SALES GST 0%',1,0)")
+        Dim Tax = CLng(SalesScalar("Select ID From Master_Account Where Name='SALES GST 0%'"))
+        SalesExec("INSERT INTO Master_Product(Name,Root,Parent,Child,IsGroup,Batch,ExpiryDate,InclRate,Weightscale,Points,Status,DefaultQty,Shortname,BarCode,Description,AutoBatch,Openingstock,MaxQty,ProductType,MinQty,Date,Tax) VALUES(@P0,'PRODUCT','PRODUCT',@P0,0,0,0,0,0,0,0,'1',@P1,@P1,@P0,0,0,0,'Goods',0,GETDATE(),@P2)", Name, Barcode, Tax)
+        Id = CLng(SalesScalar("Select ID From Master_Product Where Name=@P0", Name))
+        SalesExec("INSERT INTO Master_Pricelist(Type,ProductName,Unit,Qty,PurchaseRate,MarginRate,MarginAmount,DiscountRate,DiscountAmount,Salesrate,MRPRate,Salesrate1,Salesrate2,Salesrate3,Freeproductqty,Comments,SPLINCLRATE) Values('BASE',@P0,@P1,1,@P2,0,0,0,0,@P3,@P3,@P3,@P3,@P3,0,'',0)", Id, Unit, Rate * 0.8D, Rate)
+        SalesExec("Update Master_Product Set DefaultUnit=(Select Max(ID) From Master_Pricelist Where ProductName=@P0) Where ID=@P0", Id)
+        Return CLng(Id)
+    End Function
+
+    ' The grid template the screen's Save SalesTemplate writes for a voucher type (GridName = Salestype.Text).
+    Public Sub SalesTemplate(ByVal GridName As String)
+        If Val(SalesScalar("Select Count(*) From GridAdjustment Where GridName=@P0", GridName)) > 0 Then Exit Sub
+        Dim I = 0
+        For Each C In {"Barcode", "Product", "Quantity", "SalesRate", "Gross", "NetAmount"}
+            SalesExec("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at) Values(@P0,@P1,100,@P2,'True',@P3)", GridName, C, If(C = "SalesRate", C & "*.", C & "*"), I)
+            I += 1
+        Next
+    End Sub
+
+    ' Clicks a sales ribbon item and returns the sales screen it opened.
+    Public Function OpenSales(ByVal Item As BarItem) As MASTER_AGENCY_SALES
+        For Each T In {"SALES_1", "SALESRETURN_2", "SALESPERFORMA_3", "SALESORDER_4", "SALESPERFORMARETURN_5"} : SalesTemplate(T) : Next
+        Dim Before = Program.MainForm().MdiChildren.ToList()
+        Program.Answering(AddressOf SalesReply, Sub() Session.Click(Item))
+        Dim S = Program.MainForm().MdiChildren.OfType(Of MASTER_AGENCY_SALES).Last(Function(F) Not Before.Contains(F))
+        ' Mono's grid binds a DataSource only once it has a window handle; .NET binds the hidden lookup grid at once.
+        S.CGrid.Handle.ToString()
+        Return S
+    End Function
+
+    Public Function SalesControl(Of T)(ByVal F As Object, ByVal Name As String) As T
+        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        Dim Fi = F.GetType().GetField("_" & Name, Flags)
+        If Fi Is Nothing Then Fi = F.GetType().GetField(Name, Flags)
+        Return CType(Fi.GetValue(F), T)
+    End Function
+
+    Public Function SalesText(ByVal F As Object, ByVal Name As String) As String
+        Return SalesControl(Of Control)(F, Name).Text
+    End Function
+
+    ' Types Value into a grid cell and leaves it, as Enter does.
+    Public Sub TypeCell(ByVal F As MASTER_AGENCY_SALES, ByVal Row As Integer, ByVal Column As String, ByVal Value As String)
+        Dim G = F.PGrid
+        ' Typing into the grid's new row makes it a row of its own.
+        While Row >= G.NewRowIndex : G.Rows.Add() : End While
+        ' The typed text is in the cell when the screen looks it up (CellEnter) and when the grid raises CellEndEdit,
+        ' as .NET does (Mono raises CellEndEdit before it stores the text).
+        G.Rows(Row).Cells(Column).Value = Value
+        G.CurrentCell = G.Rows(Row).Cells(Column)
+        GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(G, {New DataGridViewCellEventArgs(G.CurrentCell.ColumnIndex, Row)})
+        Application.DoEvents()
+    End Sub
+
+    ' Clicks one of the screen's label buttons.
+    Public Sub PressSales(ByVal F As Object, ByVal Name As String)
+        ClickSales(SalesControl(Of Control)(F, Name))
+    End Sub
+
+    Public SalesShown As New List(Of String)
+    ' Answers a dialog: a message box is noted and OK'd (Yes where it asks), any other dialog is cancelled.
+    Public Sub SalesReply(ByVal D As Form)
+        Dim M = Session.MessageText(D)
+        Dim B = TryCast(D, LanvaTec.Message_Box)
+        If B IsNot Nothing Then
+            SalesShown.Add(B.Label1.Text)
+            ClickSales(If(B.Yes.Visible, B.Yes, B.OK))
+            Exit Sub
+        End If
+        If M Is Nothing Then D.Close() : Exit Sub
+        SalesShown.Add(M)
+        Try
+            Program.Press(D, "Yes")
+            Catch ex As InvalidOperationException
+            Program.Press(D, "OK")
+            End Try
+    End Sub
+
+    ' Cash received as typed, then Save; returns the bill number saved.
+    Public Function SaveBill(ByVal F As MASTER_AGENCY_SALES, ByVal Cash As Decimal) As String
+            SalesControl(Of Control)(F, "TCashreceipt").Text = Cash.ToString()
+            Dim VNo = F.TInvoice.Text
+            Program.Answering(AddressOf SalesReply, Sub() PressSales(F, "BTNSave"))
+            Assert.True(F.PGrid.RowCount = 1, "Not saved: " & SalesText(F, "Lstatus"))
+            Return VNo
+    End Function
+
+    ' Search: the bill number typed into the search dialog, then OK.
+    Public Sub SearchBill(ByVal F As MASTER_AGENCY_SALES, ByVal VNo As String)
+            Program.Answering(Sub(D)
+                              Dim S = TryCast(D, frmSearchdialog)
+                              If S Is Nothing Then SalesReply(D) : Exit Sub
+                              S.SEARCHTXT.Text = VNo
+                              ClickSales(S.BTN_OK)
+                          End Sub, Sub() PressSales(F, "BTNSearch"))
+            Assert.Equal(VNo, F.TInvoice.Text)
+    End Sub
+
+    ' Ctrl+Key on the screen: Ctrl is held down in Mono's X11 keyboard state (what My.Computer.Keyboard.CtrlKeyDown
+    ' reads) while the form gets the key.
+    Public Sub SalesCtrlKey(ByVal F As Form, ByVal Key As Keys)
+            Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public
+            Dim Xplat = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+            Dim Kb = Xplat.GetField("Keyboard", Flags).GetValue(Nothing)
+            Dim State = CType(Kb.GetType().GetField("key_state_table", Flags).GetValue(Kb), Byte())
+            State(&H11) = &H80
+        Try
+            GetType(Control).GetMethod("OnKeyDown", Flags).Invoke(F, {New KeyEventArgs(Keys.Control Or Key)})
+            Application.DoEvents()
+        Finally
+            State(&H11) = 0
+        End Try
+    End Sub
+
+    Public Sub ClickSales(ByVal C As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(C, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    Public Sub CloseSales(ByVal F As MASTER_AGENCY_SALES)
+        ' New clears the bill (its question answered Yes) so the screen lets itself close.
+        Program.Answering(AddressOf SalesReply, Sub()
+                                               If F.PGrid.RowCount > 1 Then PressSales(F, "BTNNew")
+                                               F.Close()
+                                           End Sub)
+    End Sub
+End Module

@@ -1,0 +1,500 @@
+Imports System.Windows.Forms
+Imports System.Drawing
+Imports LanvaTec
+
+' J24/J25 product master (units, groups, locations, taxes, products with rates and photo, find, edit, delete),
+' J29 opening stock value, J30 e-commerce items, J57 production, J58 internal transfer, J59 location transfer,
+' J60 physical stock, J61 indent entry: run from the Product ribbon as a user runs them; the stock ledger shows
+' each move.
+Public Class StockTests
+
+    ' J25: unit, group and location from the product master's buttons; tax from the tax master (Restaurant ▸ KOT Product).
+    <Fact>
+    Public Sub UnitGroupLocationAndTaxAreCreatedFromTheirScreens()
+        Dim Master = StockSteps.StkProductMaster()
+        Dim Shown As New List(Of String)
+        StockSteps.StkAnswering(Sub(D)
+                                    If StockSteps.StkMessage(D, Shown) Then Exit Sub
+                                    If TypeOf D Is MASTER_UNIT Then
+                                        Dim U = CType(D, MASTER_UNIT)
+                                        StockSteps.StkPress(U.BTNNEW)
+                                        U.NameTxt.Text = "STKBOX"
+                                        U.QtyTxt.Text = "12"
+                                        U.DescriptionTxt.Text = "STK BOX"
+                                        StockSteps.StkPress(U.BTNSave)
+                                        U.Close()
+                                    ElseIf TypeOf D Is PRODUCTGROUP Then
+                                        Dim G = CType(D, PRODUCTGROUP)
+                                        G.NameTxt.Text = "STK GROCERY"
+                                        G.BTNSave.PerformClick()
+                                        G.BTNClose.PerformClick()
+                                    ElseIf TypeOf D Is MASTER_LOCATION Then
+                                        Dim L = CType(D, MASTER_LOCATION)
+                                        L.NameTxt.Text = "STK GODOWN"
+                                        L.BTNSave.PerformClick()
+                                        L.BTNClose.PerformClick()
+                                    End If
+                                End Sub, Sub()
+                                             Master.BTN_Unit.PerformClick()
+                                             Master.MPGroup.PerformClick()
+                                             Master.BTN_Location.PerformClick()
+                                         End Sub)
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
+        StockSteps.StkTax("STK GST 12", 12)
+        Assert.Equal(New String() {"Stored", "Stored", "Stored"}, Shown.ToArray())
+        Assert.Equal("12", StockSteps.StkValue("Select Qty From Master_Unit Where Name='STKBOX'"))
+        Assert.Equal(12D, CDec(StockSteps.StkValue("Select TaxRate From Master_Account Where Name='STK GST 12' And AccountType=50")))
+        Assert.Equal("1", StockSteps.StkValue("Select Count(*) From Master_Product Where Name='STK GROCERY' And IsGroup=1"))
+        Assert.Equal("1", StockSteps.StkValue("Select Count(*) From Master_Location Where Name='STK GODOWN'"))
+    End Sub
+
+    ' J24: a new product with its group, tax, unit, rates and photo; found with Search, shown with its photo, edited.
+    <Fact>
+    Public Sub AProductWithRatesAndPhotoIsSavedFoundAndEdited()
+        Dim Id = StockSteps.StkProduct("STK RICE", 40, 50)
+        Assert.NotEqual(0, Id)
+        Assert.Equal("STK RICE GROUP", StockSteps.StkValue("Select Parent From Master_Product Where ID=" & Id))
+        Assert.Equal("50", StockSteps.StkValue("Select Convert(Int,Salesrate) From Master_Pricelist Where ProductName=" & Id))
+        Assert.Equal("40", StockSteps.StkValue("Select Convert(Int,PurchaseRate) From Master_Pricelist Where ProductName=" & Id))
+        Assert.Equal("1", StockSteps.StkValue("Select Count(*) From Master_Product Where ID=" & Id & " And Image Is Not Null"))
+
+        ' Find it through Search and edit its sales rate: the card shows what was stored, the photo included.
+        Dim Master = StockSteps.StkProductMaster()
+        Dim Photo As Image = Nothing
+        Dim Shown As New List(Of String)
+        StockSteps.StkAnswering(Sub(D)
+                                    If StockSteps.StkMessage(D, Shown) Then Exit Sub
+                                    If TypeOf D Is frmSearchdialog Then
+                                        StockSteps.StkPick(CType(D, frmSearchdialog), "STK RICE")
+                                    ElseIf TypeOf D Is frm_Product_Inventory Then
+                                        Dim P = CType(D, frm_Product_Inventory)
+                                        Photo = P.TImage.Image
+                                        Assert.Equal("STK RICE", P.NameTxt.Text)
+                                        StockSteps.StkPress(P.BTNEDIT)
+                                        P.DGV.Rows(0).Cells("SALESRATE").Value = 52
+                                        StockSteps.StkPress(P.BTNSave)
+                                    End If
+                                End Sub, Sub() Master.BTN_Searchproduct.PerformClick())
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
+        Assert.NotNull(Photo)
+        Assert.Empty(Shown)
+        Assert.Equal("52", StockSteps.StkValue("Select Convert(Int,Salesrate) From Master_Pricelist Where ProductName=" & Id))
+        Assert.Equal("1", StockSteps.StkValue("Select Count(*) From Master_Pricelist Where ProductName=" & Id))
+    End Sub
+
+    ' CHECK_ERROR_GRID refuses a product with no name with the program's message; nothing is stored.
+    <Fact>
+    Public Sub AProductWithNoNameIsRefused()
+        Dim Master = StockSteps.StkProductMaster()
+        Dim Shown As New List(Of String)
+        Dim Before = StockSteps.StkValue("Select Count(*) From Master_Product")
+        StockSteps.StkAnswering(Sub(D)
+                                    If StockSteps.StkMessage(D, Shown) Then Exit Sub
+                                    If TypeOf D Is frm_Product_Inventory Then
+                                        Dim P = CType(D, frm_Product_Inventory)
+                                        StockSteps.StkPress(P.BTNSave)
+                                        If P.Visible Then P.DialogResult = DialogResult.Cancel
+                                    End If
+                                End Sub, Sub() Master.BTN_Newproduct.PerformClick())
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
+        Assert.Equal({"NAME REQUIRED"}, Shown.ToArray())
+        Assert.Equal(Before, StockSteps.StkValue("Select Count(*) From Master_Product"))
+    End Sub
+
+    ' J57: raw material issued and the product received under the production's voucher.
+    <Fact>
+    Public Sub AProductionTurnsRawMaterialsIntoAProduct()
+        Dim Raw = StockSteps.StkProduct("STK FLOUR", 30, 35)
+        Dim Made = StockSteps.StkProduct("STK BREAD", 60, 80)
+        Dim Shown As New List(Of String)
+        Dim VNo = StockSteps.StkProduce("STK FLOUR", 10, "STK BREAD", 4, Shown)
+        Assert.Equal({"Production" & vbCrLf & "Job " & VNo & " Created"}, Shown.ToArray())
+        Assert.Equal("-10", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where VNo='" & VNo & "' And Product=" & Raw))
+        Assert.Equal("4", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where VNo='" & VNo & "' And Product=" & Made))
+    End Sub
+
+    ' A product the stock ledger names is not deleted ("Could Not Deleted!"); one no entry names is.
+    <Fact>
+    Public Sub DeletingAProductInUseIsRefusedAndAnUnusedOneIsDeleted()
+        StockSteps.StkProduct("STK SALT", 10, 12)
+        StockSteps.StkProduct("STK SUGAR", 40, 44)
+        StockSteps.StkProduce("STK SALT", 1, "STK SUGAR", 1, New List(Of String))
+        StockSteps.StkProduct("STK SPARE", 10, 12)
+        Dim Shown As New List(Of String)
+        For Each Name In {"STK SALT", "STK SPARE"}
+            Dim Master = StockSteps.StkProductMaster()
+            StockSteps.StkAnswering(Sub(D)
+                                        If StockSteps.StkMessage(D, Shown) Then Exit Sub
+                                        If TypeOf D Is frmSearchdialog Then
+                                            StockSteps.StkPick(CType(D, frmSearchdialog), Name)
+                                        ElseIf TypeOf D Is frm_Product_Inventory Then
+                                            Dim P = CType(D, frm_Product_Inventory)
+                                            StockSteps.StkPress(P.BTNEDIT)
+                                            StockSteps.StkPress(P.BTNDELETE)
+                                            P.DialogResult = DialogResult.Cancel
+                                        End If
+                                    End Sub, Sub() Master.BTN_Searchproduct.PerformClick())
+            StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
+        Next
+        Assert.Equal({"STK SALT Can I Delete IT?", "STK SALT Could Not Deleted!", "STK SPARE Can I Delete IT?", "STK SPARE Deleted!"}, Shown.ToArray())
+        Assert.Equal("1", StockSteps.StkValue("Select Count(*) From Master_Product Where Name='STK SALT'"))
+        Assert.Equal("0", StockSteps.StkValue("Select Count(*) From Master_Product Where Name='STK SPARE'"))
+    End Sub
+
+    ' J29: quantity typed, value and total worked out, saved.
+    <Fact>
+    Public Sub OpeningStockValueIsSaved()
+        Dim Id = StockSteps.StkProduct("STK OIL", 100, 120)
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_OPENING_STOCK_VALUE)
+        Dim O = F.MdiChildren.OfType(Of Product_Openingstock)().Last()
+        O.SearchTxt.Text = "STK OIL"
+        Dim Row = O.DGV.Rows.Cast(Of DataGridViewRow)().Single(Function(R) CStr(R.Cells("Product").Value) = "STK OIL")
+        Assert.Equal(100D, CDec(Row.Cells("Rate").Value))
+        Row.Cells("Quantity").Value = 5D
+        StockSteps.StkRaise(O.DGV, "OnCellEndEdit", New DataGridViewCellEventArgs(O.DGV.Columns("Quantity").Index, Row.Index))
+        Assert.Equal("500.00", O.LTotal.Text)
+        Dim Shown As New List(Of String)
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() O.BTNSave.PerformClick())
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() O.Close())
+        Assert.Equal({"1 Products Stored"}, Shown.ToArray())
+        Assert.Equal("5", StockSteps.StkValue("Select Convert(Int,Openingstock) From Master_Product Where ID=" & Id))
+    End Sub
+
+    ' J60: the count's variance enters the stock ledger.
+    <Fact>
+    Public Sub APhysicalStockCountAdjustsStock()
+        Dim Id = StockSteps.StkProduct("STK SOAP", 20, 25)
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_PHYSICAL_STOCK)
+        Dim P = F.MdiChildren.OfType(Of Master_Physicalstock2)().Last()
+        StockSteps.StkCell(P.PGrid, 0, "Product", "STK SOAP")
+        StockSteps.StkCell(P.PGrid, 0, "Quantity", "3")
+        StockSteps.StkCell(P.PGrid, 0, "Variance", "3")
+        Dim Shown As New List(Of String)
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() StockSteps.StkPress(P.BTNSave))
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() P.Close())
+        Assert.Empty(Shown)
+        Assert.Equal("3", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where Type='PHYSICALSTOCK' And Product=" & Id))
+    End Sub
+
+    ' J59: stock found at its location by the product's code, moved to another location.
+    <Fact>
+    Public Sub ALocationTransferMovesStockBetweenLocations()
+        Dim Id = StockSteps.StkStockAt("STK TEA", "STK STORE A", 10)
+        StockSteps.StkLocation("STK STORE B")
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_LOCATIONTRANSFER)
+        Dim T = F.MdiChildren.OfType(Of frmLocationTransfer)().Last()
+        T.SCompany.Text = F.CompanyName.Caption
+        T.SLocation.Text = "STK STORE B"
+        T.TCode.Text = "STKTEA"
+        T.BTN_Add.PerformClick()
+        Assert.Equal(1, T.Pgrid.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+        Dim Row = T.Pgrid.Rows(0)
+        Assert.Equal(10D, CDec(Row.Cells(T.MStock.Name).Value))
+        Row.Cells(T.MQty.Name).Value = 4
+        StockSteps.StkRaise(T.Pgrid, "OnCellEndEdit", New DataGridViewCellEventArgs(T.MQty.Index, 0))
+        Dim Shown As New List(Of String)
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() StockSteps.StkPress(T.BTNSave))
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() T.Close())
+        Assert.Single(Shown, Function(S) S.StartsWith("Location Transfer" & vbCrLf & "Voucher LT-"))
+        Assert.Equal("6", StockSteps.StkLedger(Id, "STK STORE A"))
+        Assert.Equal("4", StockSteps.StkLedger(Id, "STK STORE B"))
+    End Sub
+
+    ' J58: stock issued from its location and received at the chosen one.
+    <Fact>
+    Public Sub AnInternalTransferMovesStock()
+        Dim Id = StockSteps.StkStockAt("STK COFFEE", "STK STORE C", 8)
+        StockSteps.StkLocation("STK STORE D")
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_INTERNALTRANSFER)
+        Dim T = F.MdiChildren.OfType(Of frmInternaltransfer)().Last()
+        T.SCompany.Text = F.CompanyName.Caption
+        T.SLocation.Text = "STK STORE D"
+        T.TCode.Text = "STKCOFFEE"
+        T.BTN_Add.PerformClick()
+        Dim Row = T.Pgrid.Rows(0)
+        Row.Cells(T.MQty.Name).Value = 3
+        StockSteps.StkRaise(T.Pgrid, "OnCellEndEdit", New DataGridViewCellEventArgs(T.MQty.Index, 0))
+        Dim Shown As New List(Of String)
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() StockSteps.StkPress(T.BTNSave))
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() T.Close())
+        Assert.Single(Shown, Function(S) S.StartsWith("Production" & vbCrLf & "Job IT-"))
+        Assert.Equal("5", StockSteps.StkLedger(Id, "STK STORE C"))
+        Assert.Equal("3", StockSteps.StkLedger(Id, "STK STORE D"))
+    End Sub
+
+    ' The sales invoice's product lookup (PRODUCTSEARCH) lists a product made on the product master.
+    <Fact>
+    Public Sub ANewProductIsListedByTheSalesProductLookup()
+        Dim Id = StockSteps.StkProduct("STK DAL", 70, 90)
+        Dim F = Program.MainForm()
+        Dim Before = F.MdiChildren.ToList()
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String), "OK"), Sub() Session.Click(F.SI_SALES_INVOICE))
+        Dim S = F.MdiChildren.OfType(Of MASTER_AGENCY_SALES)().Last(Function(X) Not Before.Contains(X))
+        Dim Listed As New List(Of String)
+        StockSteps.StkAnswering(Sub(D)
+                                    Dim Search = TryCast(D, frmSearchdialog)
+                                    If Search Is Nothing Then StockSteps.StkMessage(D, New List(Of String)) : Exit Sub
+                                    Search.SEARCHTXT.Text = "STK DAL"
+                                    Listed.AddRange(Search.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("ID").Value) & " " & CStr(R.Cells("Name").Value)))
+                                    Search.DialogResult = DialogResult.Cancel
+                                End Sub, Sub() S.PRODUCTSEARCH("", "Grid"))
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() S.Close())
+        Assert.Equal({Id & " STK DAL"}, Listed.ToArray())
+        Assert.DoesNotContain(S, F.MdiChildren)
+    End Sub
+
+    ' J30: a product added to the web-shop list with its rate, then removed after the question.
+    <Fact>
+    Public Sub ECommerceItemsAreAddedAndRemoved()
+        Dim Id = StockSteps.StkProduct("STK JAM", 50, 60)
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_ECOMMERCE_ITEMS)
+        Dim E = F.MdiChildren.OfType(Of eCommerceITEMS)().Last()
+        Dim Shown As New List(Of String)
+        StockSteps.StkAnswering(Sub(D)
+                                    If TypeOf D Is frmSearchdialog Then StockSteps.StkPick(CType(D, frmSearchdialog), "STK JAM") Else StockSteps.StkMessage(D, Shown)
+                                End Sub, Sub() E.BTN_Add_Items.PerformClick())
+        Dim Row = E.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells("Product").Value) = "STK JAM")
+        Assert.Equal(60D, CDec(Row.Cells("SalesRate").Value))
+        E.DGV.CurrentCell = Row.Cells("Product")
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() E.BTN_Remove.PerformClick())
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() E.Close())
+        Assert.Equal({"Remove STK JAM From E Commerce?"}, Shown.ToArray())
+        Assert.DoesNotContain(E.DGV.Rows.Cast(Of DataGridViewRow), Function(R) CStr(R.Cells("Product").Value) = "STK JAM")
+        Assert.Equal("0", StockSteps.StkValue("Select ECA From Master_Product Where ID=" & Id))
+    End Sub
+
+    ' J61: an indent (requisition) is stored and moves no stock.
+    <Fact>
+    Public Sub AnIndentEntryIsSavedWithoutMovingStock()
+        Dim Id = StockSteps.StkProduct("STK RAGI", 30, 36)
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_INDENT_ENTRY)
+        Dim P = F.MdiChildren.OfType(Of Master_Physicalstock2)().Last()
+        StockSteps.StkCell(P.PGrid, 0, "Product", "STK RAGI")
+        StockSteps.StkCell(P.PGrid, 0, "Quantity", "7")
+        Dim Shown As New List(Of String)
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub()
+                                                                        StockSteps.StkPress(P.BTNSave)
+                                                                        P.Close()
+                                                                    End Sub)
+        Assert.Empty(Shown)
+        Assert.Equal("7", StockSteps.StkValue("Select Convert(Int,Sum(Quantity)) From INDENTENTRY_Body Where Product=" & Id))
+        Assert.Equal("", StockSteps.StkValue("Select Sum(Receipt-Issued) From StockLedger Where Product=" & Id))
+    End Sub
+
+End Class
+
+' Steps the stock tests share: the product master opened from the ribbon, dialogs answered as a user answers them.
+Public Module StockSteps
+
+    ' Logged in as ADMIN (a login only when another user or none is logged in).
+    Public Sub StkLogin()
+        Dim F = Program.MainForm()
+        If F.Menu_Logout.Visibility <> DevExpress.XtraBars.BarItemVisibility.Always OrElse F.Username.Caption <> "ADMIN" Then Session.Login("ADMIN", "admin")
+    End Sub
+
+    Public Function StkProductMaster() As Master_Products_Inventory
+        StkLogin()
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_PRODUCT_MASTER)
+        Return F.MdiChildren.OfType(Of Master_Products_Inventory)().Last()
+    End Function
+
+    ' Program.Answering, where a dialog the answer leaves open is closed, so that a failing step ends the test
+    ' instead of leaving a modal window open.
+    Public Sub StkAnswering(ByVal Answer As Action(Of Form), ByVal Action As Action)
+        Program.Answering(Sub(D)
+                              Answer(D)
+                              If D.Visible Then D.Close()
+                          End Sub, Action)
+    End Sub
+
+    ' Calls a control's protected On… method, as Windows Forms does when the user acts on it.
+    Public Sub StkRaise(ByVal Target As Object, ByVal Name As String, ByVal E As EventArgs)
+        Dim M = Target.GetType().GetMethods(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public) _
+            .First(Function(X) X.Name = Name AndAlso X.GetParameters().Length = 1 AndAlso X.GetParameters()(0).ParameterType.IsInstanceOfType(E))
+        M.Invoke(Target, {E})
+    End Sub
+
+    Public Sub StkPress(ByVal C As Control)
+        StkRaise(C, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ' A message box: its text is kept and Yes (or OK) pressed. False when D is no message box.
+    Public Function StkMessage(ByVal D As Form, ByVal Shown As List(Of String), Optional ByVal Answer As String = "Yes") As Boolean
+        Dim Text = Session.MessageText(D)
+        If Text Is Nothing Then Return False
+        Shown.Add(Text)
+        If Program.Controls(D).OfType(Of Button)().Any(Function(B) B.Text.Replace("&", "") = Answer) Then Program.Press(D, Answer) Else Program.Press(D, "OK")
+        Return True
+    End Function
+
+    ' Types Text into a search dialog, takes its first row and presses OK.
+    Public Sub StkPick(ByVal D As frmSearchdialog, ByVal Text As String)
+        D.SEARCHTXT.Text = Text
+        If D.DGV.Rows.Count > 0 Then
+            D.DGV.CurrentCell = D.DGV.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(C) C.Visible)
+            StkRaise(D.DGV, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+        End If
+        StkPress(D.BTN_OK)
+    End Sub
+
+    ' A tax made on the tax master, which the product screens list (the product master hides its Tax
+    ' button; Restaurant ▸ KOT Product shows it).
+    Public Sub StkTax(ByVal Name As String, ByVal Rate As Decimal)
+        StkLogin()
+        If StkValue("Select Count(*) From Master_Account Where AccountType=50 And Name='" & Name & "'") <> "0" Then Exit Sub
+        Dim F = Program.MainForm()
+        Session.Click(F.RT_KOT_PRODUCT)
+        Dim Hub = F.MdiChildren.OfType(Of KOT_MASTER)().Last()
+        Hub.BTN_Product.PerformClick()
+        Dim Kot = Program.Controls(Hub).OfType(Of MASTER_Kotproduct)().First()
+        StockSteps.StkAnswering(Sub(D)
+                                    If StkMessage(D, New List(Of String)) Then Exit Sub
+                                    Dim T = TryCast(D, MASTER_TAX)
+                                    If T Is Nothing Then Exit Sub
+                                    T.NameTxt.Text = Name
+                                    T.TaxRateTxt.Text = Rate.ToString()
+                                    T.BTNSave.PerformClick()
+                                    T.BTNClose.PerformClick()
+                                End Sub, Sub() StkPress(Kot.BTN_Tax))
+        Hub.Close()
+    End Sub
+
+    Public Sub StkUnit(ByVal Name As String)
+        StkLogin()
+        If StkValue("Select Count(*) From Master_Unit Where Name='" & Name & "'") <> "0" Then Exit Sub
+        Dim Master = StkProductMaster()
+        StockSteps.StkAnswering(Sub(D)
+                                    If StkMessage(D, New List(Of String)) Then Exit Sub
+                                    Dim U = TryCast(D, MASTER_UNIT)
+                                    If U Is Nothing Then Exit Sub
+                                    StkPress(U.BTNNEW)
+                                    U.NameTxt.Text = Name
+                                    U.QtyTxt.Text = "1"
+                                    StkPress(U.BTNSave)
+                                    U.Close()
+                                End Sub, Sub() Master.BTN_Unit.PerformClick())
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
+    End Sub
+
+    ' A new product made on the product master's New screen: its group, tax, unit (picked in the unit
+    ' grid), purchase and sales rates and a photo picked in the file dialog. Returns its ID.
+    Public Function StkProduct(ByVal Name As String, ByVal Purchase As Decimal, ByVal Sales As Decimal, Optional ByVal Location As String = "") As Integer
+        StkLogin()
+        If StkValue("Select Count(*) From Master_Product Where Name='" & Name & "'") <> "0" Then Return CInt(StkValue("Select ID From Master_Product Where Name='" & Name & "'"))
+        StkTax("STK GST 5", 5)
+        StkUnit("STKNOS")
+        Dim Photo = IO.Path.Combine(IO.Path.GetTempPath(), "stk-photo.png")
+        Using B As New Bitmap(8, 8)
+            B.SetPixel(1, 1, Color.Red)
+            B.Save(Photo, Imaging.ImageFormat.Png)
+        End Using
+        Dim Master = StkProductMaster()
+        StockSteps.StkAnswering(Sub(D)
+                                    If StkMessage(D, New List(Of String)) Then Exit Sub
+                                    If TypeOf D Is frmSearchdialog Then
+                                        StkPick(CType(D, frmSearchdialog), "STKNOS")
+                                    ElseIf Program.Controls(D).OfType(Of Button)().Any(Function(C) C.Text = "Open") Then
+                                        Program.Controls(D).OfType(Of ComboBox)().First(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown).Text = Photo
+                                        Program.Press(D, "Open")
+                                    ElseIf TypeOf D Is frm_Product_Inventory Then
+                                        Dim P = CType(D, frm_Product_Inventory)
+                                        P.NameTxt.Text = Name
+                                        P.GroupNameTxt.Text = Name & " GROUP"
+                                        P.TaxTxt.Text = "STK GST 5"
+                                        P.BarcodeTxt.Text = Name.Replace(" ", "")
+                                        P.LocationTxt.Text = Location
+                                        StkRaise(P.DGV, "OnCellDoubleClick", New DataGridViewCellEventArgs(P.DGV.Columns("UNIT").Index, 0))
+                                        P.DGV.Rows(0).Cells("PURCHASERATE").Value = Purchase
+                                        P.DGV.Rows(0).Cells("SALESRATE").Value = Sales
+                                        StkPress(P.TImage)
+                                        StkPress(P.BTNSave)
+                                    End If
+                                End Sub, Sub() Master.BTN_Newproduct.PerformClick())
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
+        Return CInt(Val(StkValue("Select ID From Master_Product Where Name='" & Name & "'")))
+    End Function
+
+    ' A product typed into an entry grid's new row (its search dialog answered with Name), then its quantity.
+    Public Sub StkGridRow(ByVal Grid As DataGridView, ByVal ProductColumn As String, ByVal QtyColumn As String, ByVal Name As String, ByVal Qty As Decimal)
+        ' Typing into the grid's new row makes it a row of its own.
+        Dim Row = Grid.NewRowIndex
+        Grid.Rows.Add()
+        Grid.CurrentCell = Grid.Rows(Row).Cells(ProductColumn)
+        StockSteps.StkAnswering(Sub(D)
+                                    If TypeOf D Is frmSearchdialog Then StkPick(CType(D, frmSearchdialog), Name) Else StkMessage(D, New List(Of String))
+                                End Sub, Sub() StkRaise(Grid, "OnKeyPress", New KeyPressEventArgs(Name(0))))
+        Grid.Rows(Row).Cells(QtyColumn).Value = Qty
+        StkRaise(Grid, "OnCellEndEdit", New DataGridViewCellEventArgs(Grid.Columns(QtyColumn).Index, Row))
+    End Sub
+
+    ' A production from the Product ribbon: Raw issued, Made received; the voucher number is returned.
+    Public Function StkProduce(ByVal Raw As String, ByVal RawQty As Decimal, ByVal Made As String, ByVal MadeQty As Decimal, ByVal Shown As List(Of String)) As String
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_Production)
+        Dim P = F.MdiChildren.OfType(Of Master_Productions)().Last()
+        StkGridRow(P.RGrid, "RProduct", "RQuantity", Raw, RawQty)
+        StkGridRow(P.PGrid, "PProduct", "PQuantity", Made, MadeQty)
+        Dim VNo = P.TInvoice.Text
+        StkAnswering(Sub(D) StkMessage(D, Shown), Sub() StkPress(P.BTNSave))
+        StkAnswering(Sub(D) StkMessage(D, New List(Of String)), Sub() P.Close())
+        Return VNo
+    End Function
+
+    ' Types Value into a cell of a grid whose lookup runs as the cell is entered, then leaves the cell.
+    Public Sub StkCell(ByVal Grid As DataGridView, ByVal Row As Integer, ByVal Column As String, ByVal Value As String)
+        While Row >= Grid.NewRowIndex : Grid.Rows.Add() : End While
+        Grid.CurrentCell = Grid.Rows(Row).Cells.Cast(Of DataGridViewCell)().First(Function(C) C.Visible AndAlso Grid.Columns(C.ColumnIndex).Name <> Column)
+        Grid.Rows(Row).Cells(Column).Value = Value
+        Grid.CurrentCell = Grid.Rows(Row).Cells(Column)
+        StkRaise(Grid, "OnCellEndEdit", New DataGridViewCellEventArgs(Grid.Columns(Column).Index, Row))
+        Application.DoEvents()
+    End Sub
+
+    Public Sub StkLocation(ByVal Name As String)
+        StkLogin()
+        If StkValue("Select Count(*) From Master_Location Where Name='" & Name & "'") <> "0" Then Exit Sub
+        Dim Master = StkProductMaster()
+        StockSteps.StkAnswering(Sub(D)
+                                    If StkMessage(D, New List(Of String)) Then Exit Sub
+                                    Dim L = TryCast(D, MASTER_LOCATION)
+                                    If L Is Nothing Then Exit Sub
+                                    L.NameTxt.Text = Name
+                                    L.BTNSave.PerformClick()
+                                    L.BTNClose.PerformClick()
+                                End Sub, Sub() Master.BTN_Location.PerformClick())
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
+    End Sub
+
+    ' A product kept at Location, counted there on Physical Stock: Qty found, entered as its variance.
+    Public Function StkStockAt(ByVal Name As String, ByVal Location As String, ByVal Qty As Decimal) As Integer
+        StkLocation(Location)
+        Dim Id = StkProduct(Name, 10, 12, Location)
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_PHYSICAL_STOCK)
+        Dim P = F.MdiChildren.OfType(Of Master_Physicalstock2)().Last()
+        StkCell(P.PGrid, 0, "Product", Name)
+        StkCell(P.PGrid, 0, "Quantity", Qty.ToString())
+        StkCell(P.PGrid, 0, "Variance", Qty.ToString())
+        StkAnswering(Sub(D) StkMessage(D, New List(Of String)), Sub()
+                                                                           StkPress(P.BTNSave)
+                                                                           P.Close()
+                                                                       End Sub)
+        Return Id
+    End Function
+
+    ' The product's stock at a location as the stock ledger shows it.
+    Public Function StkLedger(ByVal Product As Integer, ByVal Location As String) As String
+        Return StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where Product=" & Product & " And Location=(Select ID From Master_Location Where Name='" & Location & "')")
+    End Function
+
+    Public Function StkValue(ByVal Qry As String) As String
+        Return General_Class.SingleString(Qry)
+    End Function
+End Module

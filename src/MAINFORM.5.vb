@@ -55,8 +55,7 @@ Partial Public Class MAINFORM
                 ufrm = New MASTER_PURCHASE_GST_NEW
 
             Case Else
-                ' This path returns early: the form is not added to PurchaseList and P_NO is not
-                ' advanced.
+                ' This path returns early; the form is added to PurchaseList at its P_NO, as below.
                 Dim ufrm1 As New Main_Purchase
                 ufrm1.AccessibleName = SalesInfo
                 ufrm1.Salestype_Tag = General_Class.SingleInteger("SELECT ID FROM MASTER_ACCOUNT WHERE ACCOUNTTYPE=" & ID, False)
@@ -69,6 +68,8 @@ Partial Public Class MAINFORM
                 ufrm1.EditVNo = VNO
                 ufrm1.MdiParent = Me
                 ufrm1.Tag = P_NO
+                PurchaseList.Add(ufrm1)
+                P_NO = P_NO + 1
                 ufrm1.Show()
                 Exit Sub
         End Select

@@ -153,6 +153,22 @@ Partial Public Class MASTER_AGENCY_SALES
             Me.PGrid.Rows(I).HeaderCell.Value = (I + 1).ToString()
         Next
     End Sub
+    Private Sub PGrid_UserDeletingRow(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowCancelEventArgs) Handles PGrid.UserDeletingRow
+        If MsgBox("Confirm To Delete This Row?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+            e.Cancel = True
+            Exit Sub
+        Else
+            Try
+                Dim RowId As Integer
+                RowId = PGrid.Rows(e.Row.Index).Cells(RID.Name).Value
+                ' Only rows that already have a saved ID are queued for deletion on save. A row
+                ' with no ID just leaves the grid.
+                If Val(RowId) <> 0 Then PGrid_UP_Deleted.Add(RowId)
+            Catch ex As Exception
+
+            End Try
+        End If
+    End Sub
     Private Sub PGrid_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles PGrid.RowsAdded
         HeaderIn = 0
         Try

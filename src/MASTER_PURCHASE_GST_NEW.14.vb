@@ -123,6 +123,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
                     f.TBILLAMOUNT.Text = AMOUNT
                     f.PARTICULAR = "PURCHASE"
                     f.MODES = "DEBIT"
+                    f.Tag = Val(TAccount.Tag)
 
                     If f.ShowDialog = Windows.Forms.DialogResult.OK Then
                         Dim SV, TVNO, Amt As String
@@ -286,7 +287,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
             End If
             f.AccessibleDescription = " " & SS1
             If f.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Me.AccessibleDescription = f.SEARCHTXT.Text
+                Me.AccessibleDescription = f.SEARCHTXT.Text : Ordervnos = f.SEARCHTXT.Text
                 VIEWRowAdd("PURCHASEORDER", f.SEARCHTXT.Text, "")
                 Me.AccessibleName = ""
                 Me.AccessibleName = "NEW"

@@ -226,6 +226,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
         Dim RtnVal As Boolean = SaveHeader()
         Dim ThisButton As String = sender.Name.ToString.Substring(3).ToUpper
         If RtnVal = True Then
+            Purchase_Return(TInvoice.Text, Val(NetAmountLBL.Text))
 
             If ThisButton = "PRINT" Then
                 Set_PrintInfo(Salestype.Text, TInvoice.Text, False, "", 0, "")
@@ -438,7 +439,8 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
                 If Val(PGrid.Rows(RN).Cells("UnitQty").Tag) = 0 Then PGrid.Rows(RN).Cells("UnitQty").Tag = 1
                 PGrid.Rows(RN).Cells("UnitQty").Value = Val(PGrid.Rows(RN).Cells("Quantity").Value) * Val(PGrid.Rows(RN).Cells("UnitQty").Tag)
                 RowSummations(RN, "")
-                PGrid.CurrentCell = PGrid.Rows(RN).Cells("Quantity")
+                ' From CellEndEdit (a code typed into the grid) the grid cannot move its current cell.
+                Try : PGrid.CurrentCell = PGrid.Rows(RN).Cells("Quantity") : Catch ex As InvalidOperationException : End Try
             Next
             Summations("")
         Catch ex As Exception

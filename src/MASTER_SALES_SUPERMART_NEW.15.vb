@@ -113,6 +113,8 @@ skipstock:
                     If NEGATIVESTOCK("MASTER_PRODUCT", ProductID, I) = False Then Exit Sub
                 End If
             End If
+            ' A product from the barcode box goes on a new line, as a batch from it does.
+            If Indexfrom = "Textbox" Then PGrid.Rows.Add() : I = PGrid.Rows.Count - 1
             PGrid.CurrentCell = PGrid.Rows(I).Cells("Product")
             PGrid.Rows(I).Cells("Product").Tag = DT.Rows(0)("Product")
             If LOCATION_WISE_STOCK_MAINTAIN = 1 Then
@@ -130,6 +132,8 @@ skipstock:
             PGrid.Rows(I).Tag = SingleInteger("Select  Batch From Master_Product Where ID='" & DT.Rows(0)("Product") & "'", False)
             PGrid.Rows(I).Cells("Weightscale").Tag = SingleInteger("Select Weightscale From Master_Product Where ID='" & DT.Rows(0)("Product") & "'", False)
             PGrid.Rows(I).Cells("inclrate").Tag = SingleInteger("Select inclrate From Master_Product Where ID='" & DT.Rows(0)("Product") & "'", False)
+            ' The line earns points when the product does, as a loaded bill's line (VIEWRowAdd) does.
+            PGrid.Rows(I).Cells("Package").Tag = SingleInteger("Select Points From Master_Product Where ID='" & DT.Rows(0)("Product") & "'", False)
 
             '***********BASIC BATCH ASSIGN**************
             If PGrid.Rows(I).Tag = 0 Then
@@ -825,7 +829,7 @@ End Try
                 Catch ex As Exception
                 End Try
                 PGrid.Rows(RowCount).Cells("Benefit").Value = SingleString("SELECT NAME FROM Master_Benefit WHERE ID IN ( SELECT BenefitName FROM Master_Product WHERE ID='" & DT.Rows(RowCount)("Product") & "')")
-                PGrid.Rows(RowCount).Cells("Location").Value = SingleString("SELECT NAME FROM Master_Location WHERE ID IN ( SELECT Location FROM Master_Product WHERE ID='" & DT.Rows(RowCount)("Product") & "')")
+                PGrid.Rows(RowCount).Cells(Locations.Name).Value = SingleString("SELECT NAME FROM Master_Location WHERE ID IN ( SELECT Location FROM Master_Product WHERE ID='" & DT.Rows(RowCount)("Product") & "')")
                 PGrid.Rows(RowCount).Cells("Product").Value = SingleString("Select Name From Master_Product  Where ID='" & DT.Rows(RowCount)("Product") & "'")
                 If PGrid.Rows(RowCount).Tag = 0 Then
                     PGrid.Rows(RowCount).Cells("BALANCEQTY").Value = SingleDouble("Select Quantity From Master_Product Where ID='" & DT.Rows(RowCount)("Product") & "'")

@@ -18,6 +18,71 @@ Public Class MyDataGridView
     ''' </summary>
     Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
         If e.KeyData = Keys.Enter Then Return Me.ProcessTabKey(Keys.Tab)
+        If e.KeyData = Keys.Delete AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then Return DeleteSelectedRows()
         Return MyBase.ProcessDataGridViewKey(e)
     End Function
+
+    ''' <summary>
+    ''' Delete on selected rows, as .NET does it: UserDeletingRow for each (a screen may cancel it or note the
+    ''' stored line to delete on save), the row removed, UserDeletedRow. Mono removes them raising neither.
+    ''' </summary>
+    Private Function DeleteSelectedRows() As Boolean
+        If Not AllowUserToDeleteRows OrElse SelectedRows.Count = 0 Then Return False
+        For Each R As DataGridViewRow In SelectedRows.Cast(Of DataGridViewRow)().ToList()
+            If R.IsNewRow OrElse R.DataGridView IsNot Me Then Continue For
+            Dim A As New DataGridViewRowCancelEventArgs(R)
+            OnUserDeletingRow(A)
+            If A.Cancel Then Continue For
+            Rows.Remove(R)
+            OnUserDeletedRow(New DataGridViewRowEventArgs(R))
+        Next
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Mono rebinds a grid whenever the form's BindingContext changes (the form makes it the first time one of
+    ''' its grids is given a DataSource, often from a CellEnter handler filling a lookup list); for a grid with
+    ''' no DataSource that ends the edit, moves the current cell to the first cell and makes the new row again,
+    ''' so the row being entered is lost. .NET leaves such a grid as it is, and so is it left here.
+    ''' </summary>
+    Protected Overrides Sub OnBindingContextChanged(ByVal e As EventArgs)
+        If DataSource Is Nothing AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then Exit Sub
+        MyBase.OnBindingContextChanged(e)
+    End Sub
+
+    ''' <summary>
+    ''' Text typed into the current cell: it is stored in the cell and CellEnter is raised again, so the
+    ''' lookup list a screen fills in CellEnter from the cell's value follows the typing.
+    ''' </summary>
+    Friend Sub LookupTyped()
+        If CurrentCell Is Nothing OrElse Not IsCurrentCellInEditMode Then Exit Sub
+        CommitNewRow()
+        CommitEdit(DataGridViewDataErrorContexts.Commit)
+        OnCellEnter(New DataGridViewCellEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex))
+    End Sub
+
+    Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
+        MyBase.OnEditingControlShowing(e)
+        RemoveHandler e.Control.TextChanged, AddressOf EditingTextChanged
+        AddHandler e.Control.TextChanged, AddressOf EditingTextChanged
+    End Sub
+
+    Private Sub EditingTextChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If IsCurrentCellInEditMode AndAlso EditingControl Is sender AndAlso Convert.ToString(CurrentCell.FormattedValue) <> CType(sender, Control).Text Then CommitNewRow()
+    End Sub
+
+    ''' <summary>
+    ''' On .NET the first change typed into the new row makes it a row of its own and a new row follows it, so
+    ''' the row's cells hold what is stored in them. Mono does that only when the edit ends, after CellEndEdit,
+    ''' and until then the cells of the row read empty (its CellEndEdit and lookups see nothing typed); here it
+    ''' is done as .NET does it, the way Mono's EndEdit does it.
+    ''' </summary>
+    Private Sub CommitNewRow()
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse CurrentCell Is Nothing OrElse Not AllowUserToAddRows OrElse CurrentCell.RowIndex <> NewRowIndex Then Exit Sub
+        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Dim T = GetType(DataGridView)
+        T.GetField("new_row_editing", Flags).SetValue(Me, False)
+        T.GetField("editing_row", Flags).SetValue(Me, Nothing)
+        T.GetMethod("PrepareEditingRow", Flags).Invoke(Me, New Object() {True, False})
+    End Sub
 End Class

@@ -163,6 +163,7 @@ Partial Public Class frmPurchaseinfo
         End Try
     End Sub
     Private Sub PGrid_CellENTER(sender As Object, e As DataGridViewCellEventArgs) Handles PGrid.CellEnter
+        If Not PGrid.IsCurrentCellInEditMode Then CGrid.Visible = False
         PGrid.CurrentCell.Style.SelectionBackColor = Color.Goldenrod
         If PGrid.Rows.Count > OLDCellRIndex Then
             PGrid.Rows(OLDCellRIndex).Cells(OLDCellCIndex).Style.SelectionBackColor = PGrid.CurrentRow.DefaultCellStyle.SelectionBackColor
@@ -172,6 +173,7 @@ Partial Public Class frmPurchaseinfo
         HeaderIn = False
         Grid_Search_By = "Body"
         Dim fieldname As String = PGrid.Columns(PGrid.CurrentCell.ColumnIndex).Name
+        PGridSearch = fieldname
         If fieldname = "BENEFIT" Then
             CGrid.DataSource = Get_Datatable("Select TOP(" & MAINFORM.GENERAL_OPTIONS_1.Item("TOPSEARCH") & ") MP.ID, MP.Name,MP.Description1, MP.Description2,MP.Description3  From Master_Benefit MP  Where Mp.NAME Like '%" & Replace(Convert.ToString(PGrid.CurrentRow.Cells(fieldname).Value), "'", "''") & "%' Order By MP.Name")
             If Not CGrid.DataSource Is Nothing Then CGrid.Columns("ID").Visible = False

@@ -102,7 +102,7 @@ Partial Public Class frmPurchaseinfo
             For I As Integer = 0 To FORM.DGV.RowCount - 2
                 ' Each row becomes one "~"-terminated record. Save_Netcharges reads type, account
                 ' and amount from the first three positions and treats the rest as remarks.
-                NetchargeLBL.AccessibleDescription &= FORM.DGV.Rows(I).Cells("type").Value & "`" & FORM.DGV.Rows(I).Cells("Account").Tag & "`" & FORM.DGV.Rows(I).Cells("Amount").Value & "`" & FORM.DGV.Rows(I).Cells("Remarks1").Value & "`" & FORM.DGV.Rows(I).Cells("Remarks2").Value & "`" & FORM.DGV.Rows(I).Cells("Remarks3").Value & "`" & FORM.DGV.Rows(I).Cells("Remarks4").Value & "`" & FORM.DGV.Rows(I).Cells("Remarks5").Value & "`" & FORM.DGV.Rows(I).Cells("Remarks5").Value & "~"
+                NetchargeLBL.AccessibleDescription &= FORM.DGV.Rows(I).Cells("type").Value & "`" & FORM.DGV.Rows(I).Cells("Account").Tag & "`" & FORM.DGV.Rows(I).Cells("Amount").Value & "`" & FORM.DGV.Rows(I).Cells("Remarks1").Value & "`" & FORM.DGV.Rows(I).Cells("Remarks2").Value & "`" & FORM.DGV.Rows(I).Cells("Remarks3").Value & "`" & FORM.DGV.Rows(I).Cells("Remarks4").Value & "`" & FORM.DGV.Rows(I).Cells("Remarks5").Value & "`" & FORM.DGV.Rows(I).Cells("Remarks6").Value & "~"
             Next
             NetchargeLBL.Text = Val(FORM.NetchargeLBL.Text)
             Summations("")

@@ -205,8 +205,9 @@ Partial Public Class frmPurchaseinfo
     ''' Puts each batch of BatchValue (one Master_BatchList ID, or IDs joined by commas as the batch
     ''' dialog returns them) on PGrid: a batch already on the grid keeps its row, else the current
     ''' row (from the grid) or a new row is used. Product, unit, tax and location come from
-    ''' Grid_Row_Product_Only; batch number, code and rates from the batch. A Qty other than 0
-    ''' becomes the row's quantity.
+    ''' Grid_Row_Product_Only (when the row holds another product or no unit yet); batch number, code
+    ''' and rates from the batch. A Qty other than 0 becomes the row's quantity. The row is checked
+    ''' again (Check_Error_Grid) with its batch.
     ''' </summary>
     Public Sub Grid_Row_BatchAdd_Only(ByVal BatchValue As Object, ByVal Indexfrom As String, Optional ByVal Qty As Decimal = 0)
         Try
@@ -233,7 +234,7 @@ Partial Public Class frmPurchaseinfo
                 End If
                 UseCurrent = False
                 Dim OldQty As Decimal = Val(PGrid.Rows(RN).Cells("Quantity").Value)
-                If Val(PGrid.Rows(RN).Cells("Product").Tag) <> Val(BDT.Rows(0)("Product")) Then
+                If Val(PGrid.Rows(RN).Cells("Product").Tag) <> Val(BDT.Rows(0)("Product")) OrElse Val(PGrid.Rows(RN).Cells("Unit").Tag) = 0 Then
                     PGrid.Rows(RN).Cells("Quantity").Value = 0
                     Grid_Row_Product_Only(RN, "", CStr(BDT.Rows(0)("Product")))
                 End If
@@ -258,6 +259,7 @@ Partial Public Class frmPurchaseinfo
                 If Val(PGrid.Rows(RN).Cells("UnitQty").Tag) = 0 Then PGrid.Rows(RN).Cells("UnitQty").Tag = 1
                 PGrid.Rows(RN).Cells("UnitQty").Value = Val(PGrid.Rows(RN).Cells("Quantity").Value) * Val(PGrid.Rows(RN).Cells("UnitQty").Tag)
                 RowSummations(RN, "")
+                Check_Error_Grid(RN)
                 PGrid.CurrentCell = PGrid.Rows(RN).Cells("Quantity")
             Next
             Summations("")

@@ -42,7 +42,7 @@ Partial Public Class frmPurchaseinfo
         ' The row Tag holds the product's Batch flag, set when the product is chosen. Only batch
         ' products need a batch number; all others are forced to "BASE".
         If Val(PGrid.Rows(RowIndex).Tag) = 1 Then
-            If PGrid.Rows(RowIndex).Cells("BatchNO").Value.ToString = "" Or Val(PGrid.Rows(RowIndex).Cells("BatchNO").Tag) = 0 Then
+            If Convert.ToString(PGrid.Rows(RowIndex).Cells("BatchNO").Value) = "" Or Val(PGrid.Rows(RowIndex).Cells("BatchNO").Tag) = 0 Then
                 PGrid.Rows(RowIndex).Cells("BatchNO").ErrorText = "Invalid BatchNO"
                 ERR_Str = ERR_Str & "BatchNO;"
                 Qty_b = True
@@ -138,6 +138,10 @@ Partial Public Class frmPurchaseinfo
         End If
     End Sub
     Private Sub PGrid_CellBeginEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles PGrid.CellBeginEdit
+        ' The lookup list shows while a lookup column is edited (PGrid_CellENTER hides it again).
+        Dim J As String = PGrid.Columns(e.ColumnIndex).Name
+        If J = BENEFIT.Name Or J = Product.Name Or J = FreeProduct.Name Or J = Unit.Name Or J = TAX.Name Then CGrid.Visible = True
+        If J = Quantity.Name And Not CGrid.Rows.Count = 0 Then CGrid.Visible = True
         Clear_Un_Releted_GridValue(e.RowIndex, e.ColumnIndex, "B")
     End Sub
     Private Sub PGrid_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PGrid.CellEndEdit

@@ -252,6 +252,7 @@ Partial Class frmPurchaseinfo
         Me.Cessamount = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.TotalWeight = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.BALANCEQTY = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.PLocation = New System.Windows.Forms.DataGridViewTextBoxColumn()
         CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelControl1.SuspendLayout()
         CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -2086,7 +2087,7 @@ Partial Class frmPurchaseinfo
         Me.CGrid.RowTemplate.Height = 20
         Me.CGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.CGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.CGrid.Size = New System.Drawing.Size(10, 291)
+        Me.CGrid.Size = New System.Drawing.Size(310, 291)
         Me.CGrid.TabIndex = 143
         Me.CGrid.Visible = False
         '
@@ -2108,7 +2109,7 @@ Partial Class frmPurchaseinfo
         Me.PGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle40
         Me.PGrid.ColumnHeadersHeight = 33
         Me.PGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.PGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.CID, Me.Salesmargin, Me.MRPMargin, Me.ID, Me.BDescription, Me.PID, Me.Company, Me.Barcode, Me.BENEFIT, Me.Product, Me.BatchNO, Me.Unit, Me.Quantity, Me.PRICELIST, Me.UnitQty, Me.PurchaseRate, Me.DataGridViewTextBoxColumn1, Me.CODE, Me.SalesRate, Me.Inclrate, Me.MRPRate, Me.Package, Me.FreeProduct, Me.FreeProductQty, Me.DiscountRate, Me.DiscountAmount, Me.Weight, Me.Weightscale, Me.Description, Me.ExDuty, Me.ExDutyAmount, Me.Variance, Me.OrderDeliveryVNo, Me.Gross, Me.TAX, Me.TAXAmount, Me.DiffGain, Me.OldSPLRate, Me.NetAmount, Me.BSize, Me.BPattern, Me.BColor, Me.BStyle, Me.Remarks1, Me.BExpiryDate, Me.BMFRDate, Me.BComment3, Me.splinclrate, Me.deductionrate1, Me.deductionamount1, Me.othercostrate1, Me.othercostamount1, Me.othercostrate2, Me.othercostamount2, Me.BWeight, Me.OldStockbal, Me.CessRate, Me.Cessamount, Me.TotalWeight, Me.BALANCEQTY})
+        Me.PGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.CID, Me.Salesmargin, Me.MRPMargin, Me.ID, Me.BDescription, Me.PID, Me.Company, Me.Barcode, Me.BENEFIT, Me.Product, Me.BatchNO, Me.Unit, Me.Quantity, Me.PRICELIST, Me.UnitQty, Me.PurchaseRate, Me.DataGridViewTextBoxColumn1, Me.CODE, Me.SalesRate, Me.Inclrate, Me.MRPRate, Me.Package, Me.FreeProduct, Me.FreeProductQty, Me.DiscountRate, Me.DiscountAmount, Me.Weight, Me.Weightscale, Me.Description, Me.ExDuty, Me.ExDutyAmount, Me.Variance, Me.OrderDeliveryVNo, Me.Gross, Me.TAX, Me.TAXAmount, Me.DiffGain, Me.OldSPLRate, Me.NetAmount, Me.BSize, Me.BPattern, Me.BColor, Me.BStyle, Me.Remarks1, Me.BExpiryDate, Me.BMFRDate, Me.BComment3, Me.splinclrate, Me.deductionrate1, Me.deductionamount1, Me.othercostrate1, Me.othercostamount1, Me.othercostrate2, Me.othercostamount2, Me.BWeight, Me.OldStockbal, Me.CessRate, Me.Cessamount, Me.TotalWeight, Me.BALANCEQTY, Me.PLocation})
         Me.PGrid.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PGrid.GridColor = System.Drawing.Color.SteelBlue
         Me.PGrid.Location = New System.Drawing.Point(0, 0)
@@ -2592,6 +2593,12 @@ Partial Class frmPurchaseinfo
         Me.BALANCEQTY.HeaderText = "BALANCE"
         Me.BALANCEQTY.Name = "BALANCEQTY"
         Me.BALANCEQTY.ReadOnly = True
+        '
+        'PLocation
+        '
+        Me.PLocation.HeaderText = "Location"
+        Me.PLocation.Name = "Location"
+        Me.PLocation.Visible = False
         '
         'frmPurchaseinfo
         '

@@ -126,6 +126,7 @@ Partial Public Class frmPurchaseinfo
     Friend WithEvents Cessamount As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents TotalWeight As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents BALANCEQTY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PLocation As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Panel13 As System.Windows.Forms.Panel
     Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents GrossLBL As DevExpress.XtraEditors.LabelControl

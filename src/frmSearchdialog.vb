@@ -9,7 +9,7 @@ Public Class frmSearchdialog
     Public TABLENAME As String = ""
     Public Searchfrom As String = ""
     Public LocationID As Integer = 0
-    Public NegativeStock As Integer = 0
+    Public NegativeStock As String = ""
     Dim I As Integer = 0
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         DialogResult = System.Windows.Forms.DialogResult.Cancel
@@ -255,6 +255,11 @@ Public Class frmSearchdialog
             FIELD1 = " Top(50) ID,Name,(Select Name from Master_Account Where ID=Master_Product.Combination) as Combination"
             FIELD = " Master_Product "
             condition = "(Name Like '%#VALUES#%') Or ((Select Name from Master_Account Where ID=Master_Product.Combination) Like '%#VALUES#%')  ORDER BY Name"
+        End If
+        If Me.Tag = "Company" Then
+            FIELD1 = " ID,Name"
+            FIELD = " Master_Company "
+            condition = "(Name Like '%#VALUES#%')" & If(Me.AccessibleDescription Is Nothing OrElse Me.AccessibleDescription.Trim = "", "", " And " & Me.AccessibleDescription) & " Order By Name"
         End If
         If FIELD <> "" Then
             If condition <> "" Then

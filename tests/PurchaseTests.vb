@@ -250,6 +250,153 @@ Public Class PurchaseTests
             PurClose(E)
         End Try
     End Sub
+    ' J51: a purchase order for the supplier keeps its lines and the supplier's bill number, and moves no stock and
+    ' no account.
+    <Fact>
+    Public Sub PurchaseOrderIsSavedWithoutStockOrLedger()
+        Dim Saved = PurSaveKind(Function(F) F.PI_PURCHASEORDERINVOICE, "PURCHASEORDER", True)
+        Assert.Equal(PurRefVNo, SingleString("Select RefVNo From PURCHASEORDER_Header Where VNo='" & Saved.Item1 & "'"))
+        Assert.Equal(0D, SingleDecimal("Select Count(*) From Report_Ledger Where VNo='" & Saved.Item1 & "'"))
+    End Sub
+
+    ' J50: a purchase performa is kept for the supplier; stock and ledger stay as they were.
+    <Fact>
+    Public Sub PurchasePerformaIsSavedWithoutStockOrLedger()
+        Dim Saved = PurSaveKind(Function(F) F.PI_PURCHASEPERFORMAINVOICE, "PURCHASEPERFORMA", True)
+        Assert.Equal(0D, SingleDecimal("Select Count(*) From Report_Ledger Where VNo='" & Saved.Item1 & "'"))
+    End Sub
+
+    ' J52: a purchase return performa is kept for the supplier; stock stays as it was.
+    <Fact>
+    Public Sub PurchaseReturnPerformaIsSavedWithoutStock()
+        PurSaveKind(Function(F) F.AC_PURCHASERETURN_PERFORMA, "PURCHASEPERFORMARETURN", True)
+    End Sub
+
+    ' J56: an opening stock performa is kept (on the cash account the screen starts with); stock stays as it was.
+    <Fact>
+    Public Sub OpeningStockPerformaIsSavedWithoutStock()
+        PurSaveKind(Function(F) F.PR_OPENINGSTOCK_PERFORMA, "OPENINGSTOCKPERFORMA", False)
+    End Sub
+
+    ' J53: a damaged-goods return issues the batch's quantity from stock.
+    <Fact>
+    Public Sub DamagedReturnIssuesTheBatchFromStock()
+        Dim Saved = PurSaveKind(Function(F) F.PI_DAMAGEDRETURN_INVOICE, "DAMAGED", True, -2D)
+        Assert.Equal(2D, SingleDecimal("Select Sum(Issued) From StockLedger Where Type='DAMAGED' And VNo='" & Saved.Item1 & "'"))
+    End Sub
+
+    ' J48 net charges: a freight charge added in the net charges dialog counts in the bill's total, is kept with the
+    ' bill (Netcharges_Body) and is owed to the supplier with the goods.
+    <Fact>
+    Public Sub NetChargesAreSavedWithTheBillAndCountInItsTotal()
+        Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE)
+        Try
+            If SingleInteger("Select Count(*) From Master_Account Where Name='PUR FREIGHT'", False) = 0 Then
+                Cmd_Execute("INSERT INTO Master_Account (Name, Shortname, FullName, AccountType, IsGroup, Parent, Root, Child, Status) VALUES ('PUR FREIGHT','PUR FREIGHT','PUR FREIGHT',10,0,'INDIRECT EXPENSES','INDIRECT EXPENSES','PUR FREIGHT',1)")
+            End If
+            Dim Freight = SingleInteger("Select ID From Master_Account Where Name='PUR FREIGHT'", False)
+            PurPickSupplier(M)
+            PurScan(M, PurNewBatchNo())
+            Program.Answering(Sub(D)
+                                  Dim N = CType(D, LanvaTec.MASTER_NETCHARGES)
+                                  N.DGV.Rows.Add()
+                                  PurEditCell(N.DGV, "Type", "add")
+                                  ' The account typed into its cell is looked up as it is typed; ending the edit takes it.
+                                  N.DGV.CurrentCell = N.DGV.Rows(0).Cells("Account")
+                                  N.DGV.BeginEdit(True)
+                                  N.DGV.EditingControl.Text = "PUR FREIGHT"
+                                  Application.DoEvents()
+                                  N.DGV.EndEdit()
+                                  PurEditCell(N.DGV, "Amount", "5")
+                                  N.OK_Button.PerformClick()
+                              End Sub, Sub() PurClickControl(PurCtl(M, "NetchargeLBL")))
+            Assert.Equal(15D, CDec(Val(PurCtl(M, "NetAmountLBL").Text)))
+            Dim Shown = PurSave(M, "BTNSave")
+            Dim VNo = SingleString("Select VNo From Purchase_Header Where RefVNo='" & PurRefVNo & "'")
+            Assert.True(VNo <> "", String.Join(" // ", Shown))
+            Assert.Equal(5D, SingleDecimal("Select Netcharges From Purchase_Header Where VNo='" & VNo & "'"))
+            Assert.Equal("ADD/5.00/5.00/" & Freight, SingleString("Select Type+'/'+CONVERT(nvarchar(20),Debit)+'/'+CONVERT(nvarchar(20),Amount)+'/'+CONVERT(nvarchar(20),IsNull(Account,0)) From Netcharges_Body Where VNo='" & VNo & "'"))
+            Assert.Equal(15D, SingleDecimal("Select Sum(Credit)-Sum(Debit) From Report_Ledger Where AccountID=" & PurSupplierID & " And VNo='" & VNo & "'"))
+        Finally
+            PurClose(M)
+        End Try
+    End Sub
+
+    ' J48 barcode print: Barcode Print (the grid's menu) lists the bill's batch lines and prints one label a unit.
+    <Fact>
+    Public Sub BarcodePrintFromThePurchaseGivesALabelForEachUnitOfTheBatch()
+        Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE)
+        Try
+            Dim Batch = PurNewBatchNo()
+            PurScan(M, Batch)
+            PurEditCell(PurGrid(M), "Quantity", "3")
+            Dim Labels As New List(Of String())
+            Program.Answering(Sub(D)
+                                  Dim B = CType(D, LanvaTec.BARCODE_PRINT)
+                                  B.BTN_OK.PerformClick()
+                                  Labels.AddRange(B.Labels)
+                                  If B.Visible Then B.Close()
+                              End Sub, Sub() CType(PurCtl(M, "BTNBarcodePrint"), ToolStripMenuItem).PerformClick())
+            Assert.Equal(3, Labels.Count)
+            Assert.All(Labels, Sub(L) Assert.Equal({PurProduct, Batch}, L.Take(2).ToArray))
+        Finally
+            PurClose(M)
+        End Try
+    End Sub
+
+    ' The grid's product lookup follows the typing: the product's short name typed into the Product cell lists it,
+    ' and ending the edit takes it and opens the batch dialog for its new batch.
+    <Fact>
+    Public Sub ProductTypedIntoTheGridIsLookedUpAsItIsTyped()
+        Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE)
+        Try
+            Dim G = PurGrid(M), L = CType(PurCtl(M, "CGrid"), DataGridView)
+            Dim Batch = PurNewBatchNo()
+            PurSetBatch(Batch)
+            G.CurrentCell = G.Rows(0).Cells("Product")
+            G.BeginEdit(True)
+            G.EditingControl.Text = PurBarcode
+            Application.DoEvents()
+            Assert.True(L.Visible AndAlso L.RowCount > 0, "the lookup list shows no product")
+            Assert.Equal(PurProduct, CStr(L.Rows(0).Cells("NAME").Value))
+            ' Enter: the grid asks the cell's editor for the key, then ends the edit.
+            CType(G.EditingControl, LanvaTec.NoEnterEditingControl).EditingControlWantsInputKey(Keys.Enter, False)
+            Program.Answering(AddressOf PurAnswer, Sub() G.EndEdit())
+            Application.DoEvents()
+            Assert.Equal(PurProduct, CStr(G.Rows(0).Cells("Product").Value))
+            Assert.Equal(Batch, CStr(G.Rows(0).Cells("BatchNO").Value))
+            Assert.Equal(SingleInteger("Select ID From Master_BatchList Where BatchNo='" & Batch & "'", False), CInt(Val(G.Rows(0).Cells("BatchNO").Tag)))
+        Finally
+            PurClose(M)
+        End Try
+    End Sub
+
+    ' Saves a bill of one kind (ribbon item) for the supplier (or the account the screen starts with) with two units
+    ' of a new batch: returns its number and batch ID, having checked its header, line and the batch's stock
+    ' (Stock: what the bill moves).
+    Private Function PurSaveKind(ByVal Item As Func(Of LanvaTec.MAINFORM, BarItem), ByVal Table As String, ByVal Supplier As Boolean, Optional ByVal Stock As Decimal = 0D) As Tuple(Of String, Integer)
+        Dim M = PurOpen(Item)
+        Try
+            Dim Batch = PurNewBatchNo()
+            If Supplier Then PurPickSupplier(M)
+            PurScan(M, Batch)
+            PurEditCell(PurGrid(M), "Quantity", "2")
+            Dim VNo = CStr(PurCtl(M, "TInvoice").Text)
+            Dim Account = CInt(Val(PurCtl(M, "TAccount").Tag))
+            Dim RowError = PurGrid(M).Rows(0).ErrorText
+            Dim Shown = PurSave(M, "BTNSave")
+            Assert.True(SingleInteger("Select Count(*) From " & Table & "_Header Where VNo='" & VNo & "' And Account=" & Account, False) = 1, String.Join(" // ", Shown) & " " & RowError)
+            If Supplier Then Assert.Equal(PurSupplierID, Account)
+            Dim BatchID = SingleInteger("Select ID From Master_BatchList Where BatchNo='" & Batch & "'", False)
+            Assert.Equal(2D, SingleDecimal("Select Quantity From " & Table & "_Body Where VNo='" & VNo & "' And BatchNo=" & BatchID))
+            Assert.Equal(20D, SingleDecimal("Select NetAmount From " & Table & "_Body Where VNo='" & VNo & "' And BatchNo=" & BatchID))
+            Assert.Equal(Stock, SingleDecimal("Select IsNull(Sum(Receipt)-Sum(Issued),0) From StockLedger Where BatchNo=" & BatchID))
+            Assert.Equal(1, PurGrid(M).RowCount)
+            Return Tuple.Create(VNo, BatchID)
+        Finally
+            PurClose(M)
+        End Try
+    End Function
 End Class
 
 ' Drives the purchase screens as a user does and answers their dialogs.
@@ -333,6 +480,11 @@ Public Module PurchaseScreen
 
     ' The product's barcode read into the grid: the batch dialog opens in NEW mode and a new batch is made with its
     ' purchase rate 10, sales rate 15 and MRP 16.
+    ' The batch number the batch dialog is answered with.
+    Public Sub PurSetBatch(ByVal BatchNo As String)
+        Batch = BatchNo
+    End Sub
+
     Public Sub PurScan(ByVal M As Form, ByVal BatchNo As String)
         Batch = BatchNo
         Dim Found As Boolean

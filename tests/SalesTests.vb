@@ -242,6 +242,205 @@ Public Class SalesTests
             Sales.CloseSales(F)
         End Try
     End Sub
+
+    ' J37: a sales performa is saved under its own number, takes no stock, is found again, edited and saved over it.
+    <Fact>
+    Public Sub SalesPerformaIsSavedFoundAndEdited()
+        Session.Login("ADMIN", "admin")
+        Dim Salt = Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALESPERFORMA_INVOICE)
+        Try
+            Assert.Equal("SALESPERFORMA", F.TABLE)
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Sales.TypeCell(F, 0, "Quantity", "2")
+            Dim VNo = Sales.SaveBill(F, 40)
+            Assert.StartsWith("EST-", VNo)
+            Assert.Equal(40D, CDec(Sales.SalesScalar("Select InvoiceValue From Salesperforma_Header Where VNo=@P0", VNo)))
+            Assert.Null(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0", VNo))
+            Sales.SearchBill(F, VNo)
+            Assert.Equal(CStr(Salt), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
+            Sales.SalesCtrlKey(F, Keys.E)
+            Sales.TypeCell(F, 0, "Quantity", "3")
+            Assert.Equal(VNo, Sales.SaveBill(F, 60))
+            Assert.Equal(60D, CDec(Sales.SalesScalar("Select InvoiceValue From Salesperforma_Header Where VNo=@P0", VNo)))
+            Assert.Equal(3D, CDec(Sales.SalesScalar("Select Sum(Quantity) From Salesperforma_Body Where VNo=@P0", VNo)))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' J37 estimate: with Salesperforma_affect_stock_and_accounts at 1, Sales Performa opens an estimated sale
+    ' (SP- numbers) that the sales book, stock and the customer's ledger take.
+    <Fact>
+    Public Sub EstimatedSalesTakeStockAndAccounts()
+        Session.Login("ADMIN", "admin")
+        Dim Salt = Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Sales.SalesExec("Update General_Settings Set Value1='1' Where Description='Salesperforma_affect_stock_and_accounts'")
+        Dim F As MASTER_AGENCY_SALES = Nothing
+        Try
+            Session.Login("ADMIN", "admin")
+            F = Sales.OpenSales(Program.MainForm().SI_SALESPERFORMA_INVOICE)
+            Assert.Equal("SALES", F.TABLE)
+            Assert.Equal("Estimate_Sales", F.Text)
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Sales.TypeCell(F, 0, "Quantity", "2")
+            Dim VNo = Sales.SaveBill(F, 40)
+            Assert.StartsWith("SP-", VNo)
+            Assert.Equal(40D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(2D, CDec(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where Type='SALES' And VNo=@P0 And Product=@P1", VNo, Salt)))
+            Assert.Equal(40D, CDec(Sales.SalesScalar("Select InvoiceValue From S_AccountLedger Where VNo=@P0", VNo)))
+        Finally
+            If F IsNot Nothing Then Sales.CloseSales(F)
+            Sales.SalesExec("Update General_Settings Set Value1='0' Where Description='Salesperforma_affect_stock_and_accounts'")
+            Session.Login("ADMIN", "admin")
+        End Try
+    End Sub
+
+    ' J38: a performa return is saved under its own number, takes no stock and is found again.
+    <Fact>
+    Public Sub SalesPerformaReturnIsSavedAndFound()
+        Session.Login("ADMIN", "admin")
+        Dim Salt = Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALESPERFORMARETURN_INVOICE)
+        Try
+            Assert.Equal("SALESPERFORMARETURN", F.TABLE)
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Sales.TypeCell(F, 0, "Quantity", "5")
+            Dim VNo = Sales.SaveBill(F, 100)
+            Assert.StartsWith("ESR-", VNo)
+            Assert.Equal(100D, CDec(Sales.SalesScalar("Select InvoiceValue From Salesperformareturn_Header Where VNo=@P0", VNo)))
+            Assert.Null(Sales.SalesScalar("Select Sum(Receipt) From StockLedger Where VNo=@P0", VNo))
+            Sales.SearchBill(F, VNo)
+            Assert.Equal(CStr(Salt), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
+            Assert.Equal(5D, CDec(F.PGrid.Rows(0).Cells("Quantity").Value))
+            Assert.Equal(100D, CDec(Sales.SalesText(F, "LInvoicevalue")))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' Net charges (the net-charges dialog) and a bill discount go into the bill's value and are stored with it.
+    <Fact>
+    Public Sub NetChargesAndBillDiscountAreSavedWithTheBill()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        ' A charges account as the account screen saves one.
+        If Sales.SalesScalar("Select ID From Master_Account Where Name='FREIGHT CHARGES'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status) Values('FREIGHT CHARGES','FREIGHT CHARGES','FREIGHT CHARGES',10,0,'DIRECT CHARGES','DIRECT CHARGES','FREIGHT CHARGES',1)")
+        Dim Freight = CLng(Sales.SalesScalar("Select ID From Master_Account Where Name='FREIGHT CHARGES'"))
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Sales.TypeCell(F, 0, "Quantity", "5")
+            Program.Answering(Sub(D)
+                                  Dim N = TryCast(D, LanvaTec.MASTER_NETCHARGES3)
+                                  If N Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  For Each R As DataGridViewRow In N.DGV.Rows
+                                      If CStr(R.Cells("Account").Tag) = CStr(Freight) Then
+                                          N.DGV.CurrentCell = R.Cells("Amount")
+                                          R.Cells("Amount").Value = "30"
+                                          GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(N.DGV, {New DataGridViewCellEventArgs(R.Cells("Amount").ColumnIndex, R.Index)})
+                                      End If
+                                  Next
+                                  Sales.ClickSales(N.OK_Button)
+                              End Sub, Sub() Sales.PressSales(F, "BTNNetcharges"))
+            Assert.Equal(130D, CDec(Sales.SalesText(F, "LInvoicevalue")))
+            Program.Answering(Sub(D)
+                                  Dim B = TryCast(D, LanvaTec.frmdiscount)
+                                  If B Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  B.Nametxt.Text = "10"
+                                  GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(B.Nametxt, {New KeyEventArgs(Keys.Enter)})
+                              End Sub, Sub() Sales.PressSales(F, "LDiscount_II"))
+            Assert.Equal(120D, CDec(Sales.SalesText(F, "LInvoicevalue")))
+            Dim VNo = Sales.SaveBill(F, 120)
+            Assert.Equal(120D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(30D, CDec(Sales.SalesScalar("Select Netcharges From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(10D, CDec(Sales.SalesScalar("Select Discount1 From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(30D, CDec(Sales.SalesScalar("Select Sum(Amount) From Netcharges_Body Where VNo=@P0 And Account=@P1", VNo, Freight)))
+            Assert.Equal(120D, CDec(Sales.SalesScalar("Select InvoiceValue From S_AccountLedger Where VNo=@P0", VNo)))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' Re-print sends a found bill to the bill printer again.
+    <Fact>
+    Public Sub AFoundBillIsReprinted()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Dim VNo = Sales.SaveBill(F, 20)
+            Sales.SearchBill(F, VNo)
+            Dim Before = LanvaTec.PrintSupport.Documents.LastOrDefault()
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNReprint"))
+            Assert.NotSame(Before, LanvaTec.PrintSupport.Documents.LastOrDefault())
+            Assert.Equal(VNo, F.TInvoice.Text)
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' A line the user deletes (row selected, Delete) from a found bill being edited is gone once the bill is saved again.
+    <Fact>
+    Public Sub ALineDeletedFromAFoundBillIsRemovedOnSave()
+        Session.Login("ADMIN", "admin")
+        Dim Tea = Sales.SalesProduct("SALES TEA", "SAL001", 50)
+        Dim Salt = Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL001")
+            Sales.TypeCell(F, 1, "Barcode", "SAL003")
+            Dim VNo = Sales.SaveBill(F, 70)
+            Sales.SearchBill(F, VNo)
+            Sales.SalesCtrlKey(F, Keys.E)
+            F.PGrid.CurrentCell = F.PGrid.Rows(1).Cells("Product")
+            F.PGrid.ClearSelection()
+            F.PGrid.Rows(1).Selected = True
+            Sales.SalesShown.Clear()
+            Program.Answering(AddressOf Sales.SalesReply, Sub()
+                                                             GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(F.PGrid, {New KeyEventArgs(Keys.Delete)})
+                                                             Application.DoEvents()
+                                                         End Sub)
+            Assert.Contains("Confirm To Delete This Row?", Sales.SalesShown)
+            Assert.Equal(2, F.PGrid.RowCount)
+            Assert.Equal(50D, CDec(Sales.SalesText(F, "LInvoicevalue")))
+            Assert.Equal(VNo, Sales.SaveBill(F, 50))
+            Assert.Equal(50D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(0, CInt(Sales.SalesScalar("Select Count(*) From Sales_Body Where VNo=@P0 And Product=@P1", VNo, Salt)))
+            Assert.Null(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0 And Product=@P1", VNo, Salt))
+            Assert.Equal(1D, CDec(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0 And Product=@P1", VNo, Tea)))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' The product lookup under the grid follows what the user types into the Product cell; Enter takes its first product.
+    <Fact>
+    Public Sub TheProductLookupFollowsWhatIsTyped()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES TEA", "SAL001", 50)
+        Dim Sugar = Sales.SalesProduct("SALES SUGAR", "SAL002", 80)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            F.PGrid.CurrentCell = F.PGrid.Rows(0).Cells("Product")
+            Assert.True(F.CGrid.RowCount >= 2)
+            F.PGrid.BeginEdit(False)
+            Dim T = CType(F.PGrid.EditingControl, TextBox)
+            For Each C In "SUG"
+                T.SelectedText = C.ToString()
+                Application.DoEvents()
+            Next
+            Assert.Equal(1, F.CGrid.RowCount)
+            Assert.Equal("SALES SUGAR", CStr(F.CGrid.Rows(0).Cells("Name").Value))
+            F.PGrid.EndEdit()
+            Application.DoEvents()
+            Assert.Equal(CStr(Sugar), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
+            Assert.Equal(80D, CDec(Sales.SalesText(F, "LInvoicevalue")))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
 End Class
 
 ' Drives the sales screens as a user does: products made the way the product screen's save writes them, cells typed into.

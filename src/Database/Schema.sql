@@ -1249,3 +1249,41 @@ ALTER TABLE INDENTENTRY_Body ADD MaterialNo nvarchar(100) NULL
 GO
 ALTER TABLE INDENTENTRY_Body ADD DeliveryNo nvarchar(100) NULL
 GO
+
+-- ===== purB (issue 13): columns the purchase screens read from every purchase kind's header =====
+-- The bill search (frmSearchdialog, Tag INVOICE) lists each header's PointsCustomer, TaxType and OrderTaken; MASTER_PURCHASE_GST_NEW's
+-- VIEWRowAdd reads TaxType and its Copy to Performa writes it into PURCHASEPERFORMA_Header.
+ALTER TABLE Purchase_Header ADD PointsCustomer bigint NULL
+GO
+ALTER TABLE Purchase_Header ADD OrderTaken nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASERETURN_Header ADD PointsCustomer bigint NULL
+GO
+ALTER TABLE PURCHASERETURN_Header ADD OrderTaken nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEORDER_Header ADD PointsCustomer bigint NULL
+GO
+ALTER TABLE PURCHASEORDER_Header ADD OrderTaken nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEPERFORMA_Header ADD PointsCustomer bigint NULL
+GO
+ALTER TABLE PURCHASEPERFORMA_Header ADD OrderTaken nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEPERFORMARETURN_Header ADD PointsCustomer bigint NULL
+GO
+ALTER TABLE PURCHASEPERFORMARETURN_Header ADD OrderTaken nvarchar(100) NULL
+GO
+ALTER TABLE DAMAGED_Header ADD PointsCustomer bigint NULL
+GO
+ALTER TABLE DAMAGED_Header ADD OrderTaken nvarchar(100) NULL
+GO
+ALTER TABLE OPENINGSTOCK_Header ADD PointsCustomer bigint NULL
+GO
+ALTER TABLE OPENINGSTOCK_Header ADD OrderTaken nvarchar(100) NULL
+GO
+ALTER TABLE OPENINGSTOCKPERFORMA_Header ADD PointsCustomer bigint NULL
+GO
+ALTER TABLE OPENINGSTOCKPERFORMA_Header ADD OrderTaken nvarchar(100) NULL
+GO
+ALTER TABLE PURCHASEPERFORMA_Header ADD TaxType nvarchar(50) NULL
+GO

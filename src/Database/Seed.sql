@@ -629,3 +629,31 @@ INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Displa
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESPERFORMARETURN_5', 'SalesRate', 80, 'SalesRate*.', 1, 3, 'False')
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SALESPERFORMARETURN_5', 'NetAmount', 90, 'NetAmount', 1, 4, 'True')
 GO
+
+-- ===== purA (issue 13): the net charges grid (MASTER_NETCHARGES) of each purchase kind: its Template shows only the
+-- columns named here (GridName = the kind's Salestype and _NETCHARGES). =====
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASE_6_NETCHARGES', 'Type', 70, 'Type', 1, 0, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASE_6_NETCHARGES', 'Account', 200, 'Account', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASE_6_NETCHARGES', 'Amount', 90, 'Amount', 1, 2, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASERETURN_7_NETCHARGES', 'Type', 70, 'Type', 1, 0, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASERETURN_7_NETCHARGES', 'Account', 200, 'Account', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASERETURN_7_NETCHARGES', 'Amount', 90, 'Amount', 1, 2, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASEPERFORMA_8_NETCHARGES', 'Type', 70, 'Type', 1, 0, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASEPERFORMA_8_NETCHARGES', 'Account', 200, 'Account', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASEPERFORMA_8_NETCHARGES', 'Amount', 90, 'Amount', 1, 2, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASEORDER_9_NETCHARGES', 'Type', 70, 'Type', 1, 0, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASEORDER_9_NETCHARGES', 'Account', 200, 'Account', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASEORDER_9_NETCHARGES', 'Amount', 90, 'Amount', 1, 2, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASEPERFORMARETURN_10_NETCHARGES', 'Type', 70, 'Type', 1, 0, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASEPERFORMARETURN_10_NETCHARGES', 'Account', 200, 'Account', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASEPERFORMARETURN_10_NETCHARGES', 'Amount', 90, 'Amount', 1, 2, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('OPENINGSTOCKPERFORMA_11_NETCHARGES', 'Type', 70, 'Type', 1, 0, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('OPENINGSTOCKPERFORMA_11_NETCHARGES', 'Account', 200, 'Account', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('OPENINGSTOCKPERFORMA_11_NETCHARGES', 'Amount', 90, 'Amount', 1, 2, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('OPENINGSTOCK_12_NETCHARGES', 'Type', 70, 'Type', 1, 0, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('OPENINGSTOCK_12_NETCHARGES', 'Account', 200, 'Account', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('OPENINGSTOCK_12_NETCHARGES', 'Amount', 90, 'Amount', 1, 2, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('DAMAGED_16_NETCHARGES', 'Type', 70, 'Type', 1, 0, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('DAMAGED_16_NETCHARGES', 'Account', 200, 'Account', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('DAMAGED_16_NETCHARGES', 'Amount', 90, 'Amount', 1, 2, 'False')
+GO

@@ -107,7 +107,7 @@ Namespace My
         
         ''' <summary>
         ''' An empty default means no printer has been chosen yet. PRINTER2 to PRINTER5, SERVER,
-        ''' DATATBASE, Purchase_KeyDN and Daily_ReportTitle start empty in the same way.
+        ''' DATATBASE and Daily_ReportTitle start empty in the same way.
         ''' </summary>
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -195,7 +195,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property Purchase_KeyDN() As String
             Get
                 Return CType(Me("Purchase_KeyDN"),String)

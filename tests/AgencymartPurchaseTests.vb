@@ -1,0 +1,474 @@
+Imports System.Windows.Forms
+Imports DevExpress.XtraBars
+Imports LanvaTec.General_Class
+
+' J48–J56 under General Option SUPERPURCHASE = AGENCYMART: MAINFORM.PurchaseGroup opens MASTER_PURCHASE_GST_NEW for
+' every purchase kind. Saving without a supplier and save/find/delete of a purchase are in PurchaseTests.
+Public Class AgencymartPurchaseTests
+
+    ' J49–J53, J55, J56: each kind is saved on its own voucher table with the stock effect of its kind, the supplier's
+    ' ledger changes for a return only, and the bill is found again through Search.
+    <Theory>
+    <InlineData("PURCHASEORDER", 0)>
+    <InlineData("PURCHASEPERFORMA", 0)>
+    <InlineData("PURCHASERETURN", -1)>
+    <InlineData("PURCHASEPERFORMARETURN", 0)>
+    <InlineData("DAMAGED", -1)>
+    <InlineData("OPENINGSTOCK", 1)>
+    <InlineData("OPENINGSTOCKPERFORMA", 0)>
+    Public Sub EachKindIsSavedWithItsStockEffectAndFoundAgain(ByVal Kind As String, ByVal Stock As Integer)
+        Dim M = AgOpen(Kind)
+        Try
+            Dim Batch = PurNewBatchNo()
+            PurPickSupplier(M)
+            PurScan(M, Batch)
+            Dim VNo = PurCtl(M, "TInvoice").Text
+            Dim Shown = PurSave(M, "BTNSave")
+            Assert.True(SingleInteger("Select Count(*) From " & Kind & "_Header Where VNo='" & VNo & "' And Account=" & PurSupplierID, False) = 1, String.Join(" // ", Shown))
+            Dim BatchID = SingleInteger("Select ID From Master_BatchList Where BatchNo='" & Batch & "'", False)
+            Assert.Equal(1D, SingleDecimal("Select Quantity From " & Kind & "_Body Where VNo='" & VNo & "' And BatchNo=" & BatchID))
+            Assert.Equal(CDec(Stock), SingleDecimal("Select IsNull(Sum(Receipt)-Sum(Issued),0) From StockLedger Where BatchNo=" & BatchID))
+            Dim Ledger = If(Kind = "PURCHASERETURN", 10D, 0D)
+            Assert.Equal(Ledger, SingleDecimal("Select IsNull(Sum(Debit)-Sum(Credit),0) From Report_Ledger Where AccountID=" & PurSupplierID & " And VNo='" & VNo & "'"))
+            Assert.Contains(VNo, AgFind(M, VNo))
+            Assert.Equal(VNo, PurCtl(M, "TInvoice").Text)
+            Assert.Equal(Batch, CStr(PurGrid(M).Rows(0).Cells("BatchNO").Value))
+            Assert.Equal(PurSupplier, PurCtl(M, "TAccount").Text)
+        Finally
+            AgClose(M)
+        End Try
+    End Sub
+
+    ' J48 edit: a bill found again is locked until Ctrl+E (as its status line tells); then its quantity is changed and
+    ' saved over the same number, and stock and the supplier's ledger follow.
+    <Fact>
+    Public Sub FoundBillIsUnlockedWithCtrlEAndSavedOverTheSameNumber()
+        Dim M = AgOpen("PURCHASE")
+        Try
+            Dim VNo = AgSavePurchase(M, PurNewBatchNo())
+            PurFind(M, VNo)
+            Assert.False(PurCtl(M, "BTNSave").Enabled)
+            Assert.True(PurGrid(M).ReadOnly)
+            AgCtrlKey(M, Keys.E)
+            Assert.True(PurCtl(M, "BTNSave").Enabled)
+            PurEditCell(PurGrid(M), "Quantity", "3")
+            Dim Shown = PurSave(M, "BTNSave")
+            Assert.Equal(1, SingleInteger("Select Count(*) From Purchase_Header Where VNo='" & VNo & "'", False))
+            Assert.True(3D = SingleDecimal("Select Sum(Quantity) From Purchase_Body Where VNo='" & VNo & "'"), String.Join(" // ", Shown))
+            Assert.Equal(3D, SingleDecimal("Select Sum(Receipt)-Sum(Issued) From StockLedger Where VNo='" & VNo & "' And Type='PURCHASE'"))
+            Assert.Equal(30D, SingleDecimal("Select Sum(Credit)-Sum(Debit) From Report_Ledger Where AccountID=" & PurSupplierID & " And VNo='" & VNo & "'"))
+        Finally
+            AgClose(M)
+        End Try
+    End Sub
+
+    ' J48 net charges: a charge entered in the net charges dialog is counted in the bill's total and saved with it.
+    <Fact>
+    Public Sub NetChargesAreCountedInTheTotalAndSavedWithTheBill()
+        Dim M = AgOpen("PURCHASE")
+        Try
+            PurPickSupplier(M)
+            PurScan(M, PurNewBatchNo())
+            Program.Answering(Sub(D)
+                                  If TypeOf D Is LanvaTec.MASTER_NETCHARGES3 Then
+                                      Dim N = CType(D, LanvaTec.MASTER_NETCHARGES3)
+                                      Dim Row = N.DGV.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells("Account").Value) = AgCharge)
+                                      Row.Cells("Amount").Value = 5
+                                      N.Sub_total()
+                                      PurClickControl(N.OK_Button)
+                                  Else
+                                      PurAnswer(D)
+                                  End If
+                              End Sub, Sub() PurClickControl(PurCtl(M, "BTNNetcharges")))
+            Assert.Equal(5D, CDec(Val(PurCtl(M, "NetchargeLBL").Text)))
+            Assert.Equal(15D, CDec(Val(PurCtl(M, "NetAmountLBL").Text)))
+            Dim VNo = PurCtl(M, "TInvoice").Text
+            Dim Shown = PurSave(M, "BTNSave")
+            Assert.True(5D = SingleDecimal("Select IsNull(Netcharges,0) From Purchase_Header Where VNo='" & VNo & "'"), String.Join(" // ", Shown))
+            Assert.Equal(15D, SingleDecimal("Select InvoiceValue From Purchase_Header Where VNo='" & VNo & "'"))
+            Dim ChargeID = SingleInteger("Select ID From Master_Account Where Name='" & AgCharge & "'", False)
+            Assert.Equal(5D, SingleDecimal("Select Sum(Amount) From Netcharges_Body Where VNo='" & VNo & "' And Account=" & ChargeID))
+            Assert.Equal(15D, SingleDecimal("Select Sum(Credit)-Sum(Debit) From Report_Ledger Where AccountID=" & PurSupplierID & " And VNo='" & VNo & "'"))
+        Finally
+            AgClose(M)
+        End Try
+    End Sub
+
+    ' J49 return adjustment: saving a purchase return opens the bill adjustment, and the amount set against a purchase
+    ' bill of the supplier is kept (ReturnBillAdjustment_Body) and clears that bill's balance.
+    <Fact>
+    Public Sub PurchaseReturnIsAdjustedAgainstThePurchaseBill()
+        Dim M = AgOpen("PURCHASE")
+        Dim Bill As String
+        Dim Batch = PurNewBatchNo()
+        Try
+            Bill = AgSavePurchase(M, Batch)
+        Finally
+            AgClose(M)
+        End Try
+        M = AgOpen("PURCHASERETURN", False)
+        Try
+            PurPickSupplier(M)
+            PurScan(M, PurNewBatchNo())
+            Dim VNo = PurCtl(M, "TInvoice").Text
+            Dim Listed As New List(Of String)
+            Program.Answering(Sub(D)
+                                  If TypeOf D Is LanvaTec.MASTER_RETURNADJUSTMENTS Then
+                                      Dim A = CType(D, LanvaTec.MASTER_RETURNADJUSTMENTS)
+                                      For Each R As DataGridViewRow In A.PGrid.Rows
+                                          Listed.Add(CStr(R.Cells("VNo").Value))
+                                          R.Cells("Amount").Value = If(CStr(R.Cells("VNo").Value) = Bill, 10, 0)
+                                          If CStr(R.Cells("VNo").Value) = Bill Then A.PGrid.CurrentCell = R.Cells("VNo")
+                                      Next
+                                      PurClickControl(A.OK_Button)
+                                  Else
+                                      PurAnswer(D)
+                                  End If
+                              End Sub, Sub() PurClickControl(PurCtl(M, "BTNSave")))
+            Assert.Contains(Bill, Listed)
+            Assert.Equal(1, SingleInteger("Select Count(*) From PURCHASERETURN_Header Where VNo='" & VNo & "'", False))
+            Assert.Equal(10D, SingleDecimal("Select Sum(Amount) From ReturnBillAdjustment_Body Where VNo='" & VNo & "' And TowardsVNo='" & Bill & "' And Mode='DEBIT' And Account=" & PurSupplierID))
+            Assert.Equal(0D, SingleDecimal("Select Sum(Balance) From Balancevoucher Where VNo='" & Bill & "'"))
+        Finally
+            AgClose(M)
+        End Try
+    End Sub
+
+    ' J48 supplier bill details: the supplier's bill number and date entered in the bill details dialog are saved on the
+    ' purchase.
+    <Fact>
+    Public Sub SupplierBillDetailsAreSavedOnThePurchase()
+        Dim M = AgOpen("PURCHASE")
+        Try
+            PurPickSupplier(M)
+            PurScan(M, PurNewBatchNo())
+            Dim BillNo = "SUPBILL" & PurNewBatchNo()
+            Program.Answering(Sub(D)
+                                  If TypeOf D Is LanvaTec.PurchaseForm Then
+                                      Dim P = CType(D, LanvaTec.PurchaseForm)
+                                      Assert.Equal(PurSupplier, P.Supplier.Text)
+                                      P.TBillNo.Text = BillNo
+                                      P.TDate.DateTime = New Date(2026, 12, 1)
+                                      P.TAmount.Text = "10"
+                                      P.OK_Button.PerformClick()
+                                  Else
+                                      PurAnswer(D)
+                                  End If
+                              End Sub, Sub() PurClickControl(PurCtl(M, "RefVNO")))
+            Assert.Equal(BillNo, PurCtl(M, "RefVNO").Text)
+            Assert.Equal("01/12/2026", PurCtl(M, "RefDate").Text)
+            Dim VNo = PurCtl(M, "TInvoice").Text
+            PurSave(M, "BTNSave")
+            Assert.Equal(BillNo, SingleString("Select RefVNo From Purchase_Header Where VNo='" & VNo & "'"))
+            Assert.Equal(10D, SingleDecimal("Select ESTIMATEVALUE From Purchase_Header Where VNo='" & VNo & "'"))
+        Finally
+            AgClose(M)
+        End Try
+    End Sub
+
+    ' J48 print and re-print: Print saves the bill and prints it; the bill found again is printed once more by Re-Print.
+    <Fact>
+    Public Sub PrintAndRePrintPrintTheBill()
+        Dim M = AgOpen("PURCHASE")
+        Try
+            PurPickSupplier(M)
+            PurScan(M, PurNewBatchNo())
+            Dim VNo = PurCtl(M, "TInvoice").Text
+            Dim Printed = LanvaTec.PrintSupport.Documents.Count
+            Dim Shown = PurSave(M, "BTNPrint")
+            Assert.True(1 = SingleInteger("Select Count(*) From Purchase_Header Where VNo='" & VNo & "'", False), String.Join(" // ", Shown))
+            Assert.Equal(Printed + 1, LanvaTec.PrintSupport.Documents.Count)
+            PurFind(M, VNo)
+            Assert.True(PurCtl(M, "BTNReprint").Visible)
+            Program.Answering(AddressOf PurAnswer, Sub() PurClickControl(PurCtl(M, "BTNReprint")))
+            Assert.Equal(Printed + 2, LanvaTec.PrintSupport.Documents.Count)
+            Assert.All(LanvaTec.PrintSupport.LastFiles, Sub(File) Assert.True(IO.File.Exists(File)))
+        Finally
+            AgClose(M)
+        End Try
+    End Sub
+
+    ' J48 barcode print: the purchase's lines are listed in the barcode dialog and their labels printed.
+    <Fact>
+    Public Sub BarcodeLabelsArePrintedFromThePurchase()
+        Dim M = AgOpen("PURCHASE")
+        Try
+            PurPickSupplier(M)
+            PurScan(M, PurNewBatchNo())
+            PurEditCell(PurGrid(M), "Quantity", "2")
+            Dim Labels As List(Of String()) = Nothing
+            Dim Printed = LanvaTec.PrintSupport.Documents.Count
+            Program.Answering(Sub(D)
+                                  If TypeOf D Is LanvaTec.BARCODE_PRINT Then
+                                      Dim B = CType(D, LanvaTec.BARCODE_PRINT)
+                                      B.CPreview.Checked = False
+                                      PurClickControl(B.BTN_OK)
+                                      Labels = B.Labels
+                                  Else
+                                      PurAnswer(D)
+                                  End If
+                              End Sub, Sub() CType(PurCtl(M, "BTNBarcodePrint"), ToolStripMenuItem).PerformClick())
+            Assert.NotNull(Labels)
+            Assert.Equal(2, Labels.Count)
+            Assert.Equal(PurProduct, Labels(0)(0))
+            Assert.Equal(Printed + 1, LanvaTec.PrintSupport.Documents.Count)
+        Finally
+            AgClose(M)
+        End Try
+    End Sub
+
+    ' J48 Multple_String_Box: "#" typed in a line's barcode cell opens the text box; the code entered there is read
+    ' into the line (here a new batch of the product replaces the line's batch).
+    <Fact>
+    Public Sub HashInTheBarcodeCellAsksForTheCode()
+        Dim M = AgOpen("PURCHASE", True, "Barcode")
+        Try
+            PurPickSupplier(M)
+            PurScan(M, PurNewBatchNo())
+            Dim Batch = PurNewBatchNo() & "M"
+            Dim Asked As Boolean
+            Program.Answering(Sub(D)
+                                  If TypeOf D Is LanvaTec.Multple_String_Box Then
+                                      Asked = True
+                                      CType(D, LanvaTec.Multple_String_Box).TxtBOX.Text = PurBarcode
+                                      CType(D, LanvaTec.Multple_String_Box).OK.PerformClick()
+                                  Else
+                                      AgAnswerBatch(D, Batch)
+                                  End If
+                              End Sub, Sub() PurEditCell(PurGrid(M), "Barcode", "#"))
+            Assert.True(Asked, PurGrid(M).RowCount & "/" & CStr(PurGrid(M).Rows(0).Cells("Barcode").Value))
+            Assert.Equal(2, PurGrid(M).RowCount)
+            Assert.Equal(PurProduct, CStr(PurGrid(M).Rows(0).Cells("Product").Value))
+            Assert.Equal(Batch, CStr(PurGrid(M).Rows(0).Cells("BatchNO").Value))
+            Assert.Equal(10D, CDec(Val(PurCtl(M, "NetAmountLBL").Text)))
+        Finally
+            AgClose(M)
+        End Try
+    End Sub
+
+    ' J51 → J48 import of a purchase order: the order's lines are brought into a new purchase, which is saved as a
+    ' purchase (after Ctrl+E) and takes the order's place.
+    <Fact>
+    Public Sub PurchaseOrderIsImportedIntoAPurchase()
+        Dim M = AgOpen("PURCHASEORDER")
+        Dim Order As String
+        Dim Batch = PurNewBatchNo()
+        Try
+            PurPickSupplier(M)
+            PurScan(M, Batch)
+            Order = PurCtl(M, "TInvoice").Text
+            PurSave(M, "BTNSave")
+            Assert.Equal(1, SingleInteger("Select Count(*) From PURCHASEORDER_Header Where VNo='" & Order & "'", False))
+        Finally
+            AgClose(M)
+        End Try
+        M = AgOpen("PURCHASE", False)
+        Try
+            Program.Answering(Sub(D)
+                                  If TypeOf D Is LanvaTec.frmSearchdialog Then
+                                      Dim S = CType(D, LanvaTec.frmSearchdialog)
+                                      S.SEARCHTXT.Text = Order
+                                      PurClickControl(S.BTN_OK)
+                                  Else
+                                      PurAnswer(D)
+                                  End If
+                              End Sub, Sub() CType(PurCtl(M, "BTN_Purchaseorder"), ToolStripMenuItem).PerformClick())
+            Assert.Equal(Batch, CStr(PurGrid(M).Rows(0).Cells("BatchNO").Value))
+            Assert.Equal(PurSupplier, PurCtl(M, "TAccount").Text)
+            AgCtrlKey(M, Keys.E)
+            Dim VNo = PurCtl(M, "TInvoice").Text
+            Assert.NotEqual(Order, VNo)
+            Dim Shown = PurSave(M, "BTNSave")
+            Dim BatchID = SingleInteger("Select ID From Master_BatchList Where BatchNo='" & Batch & "'", False)
+            Assert.True(1D = SingleDecimal("Select Sum(Quantity) From Purchase_Body Where VNo='" & VNo & "' And BatchNo=" & BatchID), String.Join(" // ", Shown))
+            Assert.Equal(1D, SingleDecimal("Select Sum(Receipt)-Sum(Issued) From StockLedger Where BatchNo=" & BatchID))
+            Assert.Equal(0, SingleInteger("Select Count(*) From PURCHASEORDER_Header Where VNo='" & Order & "'", False))
+        Finally
+            AgClose(M)
+        End Try
+    End Sub
+
+    ' J48 move to performa: a saved purchase, opened again, is copied into another company's purchase performa bills.
+    <Fact>
+    Public Sub PurchaseIsCopiedToAnotherCompanysPerforma()
+        Dim M = AgOpen("PURCHASE")
+        Try
+            If SingleInteger("Select Count(*) From Master_Company Where Name='AG BRANCH'", False) = 0 Then
+                Cmd_Execute("INSERT INTO Master_Company (Name, Prefix, Register, Startdate, Enddate, IsGroup) VALUES ('AG BRANCH', 'AB', '', '2026-04-01', '2027-03-31', 0)")
+            End If
+            Dim Branch = SingleInteger("Select ID From Master_Company Where Name='AG BRANCH'", False)
+            Dim Batch = PurNewBatchNo()
+            Dim VNo = AgSavePurchase(M, Batch)
+            PurFind(M, VNo)
+            Dim Before = SingleInteger("Select Count(*) From PURCHASEPERFORMA_Header Where Company=" & Branch, False)
+            Dim Companies As New List(Of String)
+            Program.Answering(Sub(D)
+                                  If TypeOf D Is LanvaTec.frmSearchdialog Then
+                                      Dim S = CType(D, LanvaTec.frmSearchdialog)
+                                      Dim Row = S.DGV.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells("Name").Value) = "AG BRANCH")
+                                      Companies.AddRange(S.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Name").Value)))
+                                      S.DGV.CurrentCell = Row.Cells("Name")
+                                      GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(S.DGV, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                      PurClickControl(S.BTN_OK)
+                                  Else
+                                      PurAnswer(D)
+                                  End If
+                              End Sub, Sub() CType(PurCtl(M, "BTNCopytoperforma"), ToolStripMenuItem).PerformClick())
+            Assert.Contains("AG BRANCH", Companies)
+            Assert.DoesNotContain(SingleString("Select Name From Master_Company Where ID=" & Val(LanvaTec.My.MyProject.Forms.MAINFORM.CompanyName.Tag)), Companies)
+            Assert.Equal(Before + 1, SingleInteger("Select Count(*) From PURCHASEPERFORMA_Header Where Company=" & Branch & " And Account=" & PurSupplierID, False))
+            Dim Copy = SingleString("Select Max(VNo) From PURCHASEPERFORMA_Header Where Company=" & Branch)
+            Dim BatchID = SingleInteger("Select ID From Master_BatchList Where BatchNo='" & Batch & "'", False)
+            Assert.Equal(1D, SingleDecimal("Select Sum(Quantity) From PURCHASEPERFORMA_Body Where VNo='" & Copy & "' And BatchNo=" & BatchID))
+            Assert.Equal(1, SingleInteger("Select Count(*) From Purchase_Header Where VNo='" & VNo & "'", False))
+            Assert.Equal(1, PurGrid(M).RowCount)
+        Finally
+            AgClose(M)
+        End Try
+    End Sub
+
+    ' J48 stock location adjustment: from a line, the product's stock is moved between two locations.
+    <Fact>
+    Public Sub StockLocationAdjustmentMovesTheProductBetweenLocations()
+        Dim M = AgOpen("PURCHASE")
+        Try
+            PurPickSupplier(M)
+            PurScan(M, PurNewBatchNo())
+            Dim Locations = Get_Datatable("Select ID From Master_Location Order By ID")
+            Dim First = CInt(Locations.Rows(0)(0)), Second = CInt(Locations.Rows(1)(0))
+            Dim Before1 = SingleDecimal("Select IsNull(Sum(Quantity),0) From Location_Transfer Where Product=" & PurProductID & " And Location=" & First)
+            Dim Before2 = SingleDecimal("Select IsNull(Sum(Quantity),0) From Location_Transfer Where Product=" & PurProductID & " And Location=" & Second)
+            Dim Shown As Boolean
+            PurGrid(M).CurrentCell = PurGrid(M).Rows(0).Cells("Product")
+            Program.Answering(Sub(D)
+                                  If TypeOf D Is LanvaTec.StockLocation_Adjustment Then
+                                      Dim A = CType(D, LanvaTec.StockLocation_Adjustment)
+                                      Shown = (A.LProductName.Text = PurProduct)
+                                      PurEditCell(A.DGV, "Transfer", "2")
+                                      PurClickControl(A.BtnOK)
+                                      If A.Visible Then A.Close()
+                                  Else
+                                      PurAnswer(D)
+                                  End If
+                              End Sub, Sub() CType(PurCtl(M, "LocationAdjustmentToolStripMenuItem"), ToolStripMenuItem).PerformClick())
+            Assert.True(Shown)
+            Assert.Equal(Before1 + 2D, SingleDecimal("Select IsNull(Sum(Quantity),0) From Location_Transfer Where Product=" & PurProductID & " And Location=" & First))
+            Assert.Equal(Before2 - 2D, SingleDecimal("Select IsNull(Sum(Quantity),0) From Location_Transfer Where Product=" & PurProductID & " And Location=" & Second))
+        Finally
+            AgClose(M)
+        End Try
+    End Sub
+End Class
+
+' Opens the purchase screens under AGENCYMART and answers the dialogs the jobs above add to PurchaseScreen's.
+Public Module AgencymartPurchaseScreen
+    Public Const AgCharge As String = "AG FREIGHT"
+
+    ' Logs in, sets SUPERPURCHASE to AGENCYMART and clicks the ribbon item of the kind. Columns named in Shown are
+    ' made visible in the kind's grid layout first, as Grid Adjustment does.
+    Public Function AgOpen(ByVal Kind As String, Optional ByVal Login As Boolean = True, Optional ByVal Shown As String = "") As Form
+        If Login Then
+            Session.Login("ADMIN", "admin")
+            PurSetOption("AGENCYMART")
+        End If
+        PurFixture()
+        AgFixture()
+        Dim Items As New Dictionary(Of String, Func(Of LanvaTec.MAINFORM, BarItem)) From {
+            {"PURCHASE", Function(F) F.PI_PURCHASEINVOICE}, {"PURCHASERETURN", Function(F) F.PI_PURCHASERETURNINVOICE},
+            {"PURCHASEPERFORMA", Function(F) F.PI_PURCHASEPERFORMAINVOICE}, {"PURCHASEORDER", Function(F) F.PI_PURCHASEORDERINVOICE},
+            {"PURCHASEPERFORMARETURN", Function(F) F.AC_PURCHASERETURN_PERFORMA}, {"DAMAGED", Function(F) F.PI_DAMAGEDRETURN_INVOICE},
+            {"OPENINGSTOCK", Function(F) F.PR_OPENING_STOCK}, {"OPENINGSTOCKPERFORMA", Function(F) F.PR_OPENINGSTOCK_PERFORMA}}
+        Dim M = PurOpen(Items(Kind), False)
+        Assert.IsType(Of LanvaTec.MASTER_PURCHASE_GST_NEW)(M)
+        If Shown <> "" Then
+            Dim Layout = "SM_" & PurCtl(M, "Salestype").Text
+            If SingleInteger("Select Count(*) From GridAdjustment Where GridName='" & Layout & "' And Field='" & Shown & "'", False) = 0 Then
+                Cmd_Execute("INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('" & Layout & "','" & Shown & "',80,'" & Shown & "',1,0,'False')")
+                AgClose(M)
+                M = PurOpen(Items(Kind), False)
+            End If
+        End If
+        Return M
+    End Function
+
+    ' A purchase charges account (what the accounts master would have made) and two stock locations.
+    Public Sub AgFixture()
+        If SingleInteger("Select Count(*) From Master_Account Where Name='" & AgCharge & "'", False) = 0 Then
+            Cmd_Execute("INSERT INTO Master_Account (Name, Shortname, FullName, AccountType, IsGroup, Parent, Root, Child, Status) VALUES ('" & AgCharge & "','" & AgCharge & "','" & AgCharge & "',10,0,'PURCHASE CHARGES','PURCHASE CHARGES','" & AgCharge & "',1)")
+        End If
+        Do While SingleInteger("Select Count(*) From Master_Location", False) < 2
+            Cmd_Execute("INSERT INTO Master_Location (Name) VALUES ('AG LOCATION " & SingleInteger("Select Count(*) From Master_Location", False) + 1 & "')")
+        Loop
+    End Sub
+
+    ' Saves a purchase of one unit of a new batch (rate 10) for the supplier and returns its number.
+    Public Function AgSavePurchase(ByVal M As Form, ByVal Batch As String) As String
+        PurPickSupplier(M)
+        PurScan(M, Batch)
+        Dim VNo = PurCtl(M, "TInvoice").Text
+        Dim Shown = PurSave(M, "BTNSave")
+        Assert.True(1 = SingleInteger("Select Count(*) From Purchase_Header Where VNo='" & VNo & "'", False), String.Join(" // ", Shown))
+        Return VNo
+    End Function
+
+    ' The batch dialog answered with a new batch of the given number (rates 10/15/16); other dialogs as PurAnswer.
+    Public Sub AgAnswerBatch(ByVal D As Form, ByVal BatchNo As String)
+        If TypeOf D Is LanvaTec.MASTER_BATCH Then
+            Dim B = CType(D, LanvaTec.MASTER_BATCH)
+            If B.DGV.RowCount = 0 Then B.DGV.Rows.Add()
+            Dim Row = B.DGV.Rows(0)
+            Row.Cells("BatchNo").Value = BatchNo
+            Row.Cells("BPurchaserate").Value = 10
+            Row.Cells("BSalesrate").Value = 15
+            Row.Cells("BMrp").Value = 16
+            B.BTN_CHANGE.PerformClick()
+            If B.DialogResult <> DialogResult.OK Then B.DialogResult = DialogResult.Cancel
+        Else
+            PurAnswer(D)
+        End If
+    End Sub
+
+    ' Search: the bill list is shown and answered with the voucher number; the numbers it listed are returned.
+    Public Function AgFind(ByVal M As Form, ByVal VNo As String) As List(Of String)
+        Dim Listed As New List(Of String)
+        Program.Answering(Sub(D)
+                              Dim S = CType(D, LanvaTec.frmSearchdialog)
+                              For Each R As DataGridViewRow In S.DGV.Rows
+                                  If Not R.IsNewRow Then Listed.Add(CStr(R.Cells("VNo").Value))
+                              Next
+                              S.SEARCHTXT.Text = VNo
+                              PurClickControl(S.BTN_OK)
+                          End Sub, Sub() PurClickControl(PurCtl(M, "BTNSearch")))
+        Return Listed
+    End Function
+
+    ' Types Value into the named cell of the first line (the new line on an empty grid) and ends the edit.
+    Public Sub AgTypeCell(ByVal G As DataGridView, ByVal Column As String, ByVal Value As String)
+        G.CurrentCell = G.Rows(0).Cells(Column)
+        G.BeginEdit(True)
+        G.EditingControl.Text = Value
+        G.NotifyCurrentCellDirty(True)
+        G.EndEdit()
+        Application.DoEvents()
+    End Sub
+
+    ' Ctrl+Key on the screen: Ctrl is held down in Mono's X11 keyboard state (what My.Computer.Keyboard.CtrlKeyDown
+    ' reads) while the form gets the key.
+    Public Sub AgCtrlKey(ByVal F As Form, ByVal Key As Keys)
+        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public
+        Dim Keyboard = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("Keyboard", Flags).GetValue(Nothing)
+        Dim State = CType(Keyboard.GetType().GetField("key_state_table", Flags).GetValue(Keyboard), Byte())
+        State(&H11) = &H80
+        Try
+            GetType(Control).GetMethod("OnKeyDown", Flags).Invoke(F, {New KeyEventArgs(Keys.Control Or Key)})
+            Application.DoEvents()
+        Finally
+            State(&H11) = 0
+        End Try
+    End Sub
+
+    ' Clears the lines and closes the screen (as PurchaseScreen.PurClose).
+    Public Sub AgClose(ByVal M As Form)
+        PurClose(M)
+    End Sub
+End Module

@@ -1,0 +1,412 @@
+Imports DevExpress.XtraBars
+Imports LanvaTec
+
+' J34–J41 in supermarket mode: with the SUPERMART option at SUPERMARKET the Sales ribbon opens
+' MASTER_SALES_SUPERMART_NEW, where products come in through the barcode box (TBatchNo).
+Public Class SupermartTests
+    ' J34: a product by barcode and one by name lookup (F5), quantity and rate changed, totals, save; stock and the ledger take the bill.
+    <Fact>
+    Public Sub SupermartInvoiceTakesProductsByCodeAndNameAndSaves()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Dim Tea = Sales.SalesProduct("MART TEA", "MRT001", 50)
+        Dim Sugar = Sales.SalesProduct("MART SUGAR", "MRT002", 80)
+        Try
+            Supermart.MartScan(F, "MRT001")
+            Supermart.MartLookup(F, "MART SUGAR")
+            Assert.Equal(2, F.PGrid.RowCount)
+            Assert.Equal(CStr(Tea), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
+            Assert.Equal(CStr(Sugar), CStr(F.PGrid.Rows(1).Cells("Product").Tag))
+            F.PGrid.CurrentCell = F.PGrid.Rows(0).Cells("Product")
+            F.TQuantity.Text = "3"
+            F.TRate.Text = "45"
+            Assert.Equal(215D, CDec(Val(Sales.SalesText(F, "LInvoicevalue"))))
+            Dim VNo = Supermart.MartSave(F, 215)
+            Assert.Equal(215D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(3D, CDec(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0 And Product=@P1", VNo, Tea)))
+            Assert.Equal(1D, CDec(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0 And Product=@P1", VNo, Sugar)))
+            Assert.Equal(215D, CDec(Sales.SalesScalar("Select InvoiceValue From S_AccountLedger Where VNo=@P0", VNo)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' Save with no product stores nothing; a bill whose lines come to nothing is refused with the screen's message.
+    <Fact>
+    Public Sub SupermartSavingWithNoProductIsRefused()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Dim Free = Sales.SalesProduct("MART FREE BAG", "MRT009", 0)
+            Dim Before = CInt(Sales.SalesScalar("Select Count(*) From Sales_Header"))
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Assert.Equal(Before, CInt(Sales.SalesScalar("Select Count(*) From Sales_Header")))
+            Supermart.MartScan(F, "MRT009")
+            Assert.Equal(1, F.PGrid.RowCount)
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Assert.StartsWith("Zero Netamount Not Allowed!", F.LStatus.Text)
+            Assert.Equal(Before, CInt(Sales.SalesScalar("Select Count(*) From Sales_Header")))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' A saved bill is found again with Search, its quantity changed and saved over the same number.
+    <Fact>
+    Public Sub SupermartBillIsFoundEditedAndSaved()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Dim Salt = Sales.SalesProduct("MART SALT", "MRT003", 20)
+            Supermart.MartScan(F, "MRT003")
+            Dim VNo = Supermart.MartSave(F, 20)
+            Supermart.MartSearch(F, VNo)
+            Assert.Equal(CStr(Salt), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
+            Assert.Equal(20D, CDec(Val(Sales.SalesText(F, "LInvoicevalue"))))
+            F.PGrid.CurrentCell = F.PGrid.Rows(0).Cells("Product")
+            F.TQuantity.Text = "4"
+            Assert.Equal(80D, CDec(Val(Sales.SalesText(F, "LInvoicevalue"))))
+            ' The first Save on a loaded bill takes the cashier to the cash box; the second saves.
+            F.TCashreceipt.Text = "80"
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Assert.Equal(1, F.PGrid.RowCount)
+            Supermart.MartSave(F, 80)
+            Assert.Equal(80D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(4D, CDec(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0", VNo)))
+            Assert.Equal(1, CInt(Sales.SalesScalar("Select Count(*) From Sales_Header Where VNo=@P0", VNo)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' A bill found again is deleted with the admin password; its stock comes back.
+    <Fact>
+    Public Sub SupermartBillIsDeleted()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            Supermart.MartScan(F, "MRT003")
+            Dim VNo = Supermart.MartSave(F, 20)
+            Supermart.MartSearch(F, VNo)
+            Sales.SalesShown.Clear()
+            Program.Answering(Sub(D)
+                                  Dim P = TryCast(D, LanvaTec.PASSWORDFORM)
+                                  If P Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  P.TextBox1.Text = "admin"
+                                  P.OK_Button.PerformClick()
+                              End Sub, Sub() Sales.PressSales(F, "BTNDELETE"))
+            Assert.Contains("Deleted Successfully", Sales.SalesShown)
+            Assert.Equal(0, CInt(Sales.SalesScalar("Select Count(*) From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Null(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0", VNo))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' Print saves the bill and sends it to the bill printer; Re-print prints a bill found again.
+    <Fact>
+    Public Sub SupermartPrintSavesAndPrints()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            Supermart.MartScan(F, "MRT003")
+            Dim Before = LanvaTec.PrintSupport.Documents.Count
+            Dim VNo = Supermart.MartSave(F, 20, "BTNPrint")
+            Assert.Equal(20D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
+            Assert.True(LanvaTec.PrintSupport.Documents.Count > Before)
+            ' The bill found again is printed again with Re-print.
+            Supermart.MartSearch(F, VNo)
+            Before = LanvaTec.PrintSupport.Documents.Count
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNReprint"))
+            Assert.True(LanvaTec.PrintSupport.Documents.Count > Before)
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' J35: a supermarket sales return takes the product back into stock and credits the customer.
+    <Fact>
+    Public Sub SupermartSalesReturnTakesStockBack()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALESRETURN_INVOICE)
+        Try
+            Dim Salt = Sales.SalesProduct("MART SALT", "MRT003", 20)
+            Supermart.MartScan(F, "MRT003")
+            F.TQuantity.Text = "2"
+            Dim VNo = Supermart.MartSave(F, 40)
+            Assert.Equal(2D, CDec(Sales.SalesScalar("Select Sum(Receipt) From StockLedger Where Type='SALESRETURN' And VNo=@P0 And Product=@P1", VNo, Salt)))
+            Assert.Equal(40D, CDec(Sales.SalesScalar("Select InvoiceValue From S_AccountLedger Where VNo=@P0", VNo)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' J36: a supermarket sales order is saved under its own voucher and takes no stock.
+    <Fact>
+    Public Sub SupermartSalesOrderTakesNoStock()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALESORDER_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            Supermart.MartScan(F, "MRT003")
+            F.TQuantity.Text = "6"
+            Dim VNo = Supermart.MartSave(F, 120)
+            Assert.Equal(120D, CDec(Sales.SalesScalar("Select InvoiceValue From Salesorder_Header Where VNo=@P0", VNo)))
+            Assert.Null(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0", VNo))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' An empty hold key holds the bill and clears the screen; the same key, now lit, recalls it once.
+    <Fact>
+    Public Sub SupermartHeldBillIsRecalled()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Dim Salt = Sales.SalesProduct("MART SALT", "MRT003", 20)
+            Supermart.MartScan(F, "MRT003")
+            F.TQuantity.Text = "5"
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "hold1"))
+            Assert.Equal(0, F.PGrid.RowCount)
+            Dim Held = CStr(Supermart.MartTag(F, "hold1"))
+            Assert.Equal(5D, CDec(Sales.SalesScalar("Select Quantity From Hold_Body Where VNo=@P0 And Product=@P1", Held, Salt)))
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "hold1"))
+            Assert.Equal(CStr(Salt), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
+            Assert.Equal(5D, CDec(F.PGrid.Rows(0).Cells("Quantity").Value))
+            Assert.Equal(0, CInt(Sales.SalesScalar("Select Count(*) From Hold_Header Where VNo=@P0", Held)))
+            Assert.Equal("", CStr(Supermart.MartTag(F, "hold1")))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' J41: a points customer's bill earns points (S_PointsLedger) and Points Customer shows them.
+    <Fact>
+    Public Sub SupermartPointsCustomerEarnsPoints()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Dim Tea = Sales.SalesProduct("MART POINTS TEA", "MRT005", 100)
+            Sales.SalesExec("Update Master_Product Set Points=1 Where ID=@P0", Tea)
+            If Sales.SalesScalar("Select ID From Master_Account Where Name='MART MEMBER'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status,Phone1) Values('MART MEMBER','MART MEMBER','MART MEMBER',14,0,'POINTS CUSTOMER','POINTS CUSTOMER','MART MEMBER',1,'9800000001')")
+            Dim Member = CLng(Sales.SalesScalar("Select ID From Master_Account Where Name='MART MEMBER'"))
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, frmSearchdialog)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  S.SEARCHTXT.Text = "MART MEMBER"
+                                  Sales.ClickSales(S.BTN_OK)
+                              End Sub, Sub() Sales.PressSales(F, "LPointsCustomer"))
+            Assert.Equal(CStr(Member), CStr(Supermart.MartTag(F, "LPointsCustomer")))
+            Supermart.MartScan(F, "MRT005")
+            F.TQuantity.Text = "3"
+            Dim VNo = Supermart.MartSave(F, 300)
+            Assert.Equal(3D, CDec(Sales.SalesScalar("Select Sum(Debit) From S_PointsLedger Where VNo=@P0 And AccountID=@P1", VNo, Member)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+        Session.Click(Program.MainForm().SI_POINTSCUSTOMERS)
+        Dim P = Program.MainForm().MdiChildren.OfType(Of LanvaTec.frmPointsissued).Last()
+        Try
+            Dim G = Program.Controls(P).OfType(Of DataGridView).Single()
+            G.Handle.ToString()
+            Application.DoEvents()
+            Dim Row = G.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells("Name").Value) = "MART MEMBER")
+            Assert.True(CDec(Row.Cells("Issued").Value) >= 3D)
+        Finally
+            P.Close()
+        End Try
+    End Sub
+    ' J37: a supermarket sales performa is saved under its own voucher and takes no stock.
+    <Fact>
+    Public Sub SupermartPerformaTakesNoStock()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALESPERFORMA_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            Supermart.MartScan(F, "MRT003")
+            Dim VNo = Supermart.MartSave(F, 20)
+            Assert.Equal(20D, CDec(Sales.SalesScalar("Select InvoiceValue From Salesperforma_Header Where VNo=@P0", VNo)))
+            Assert.Null(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0", VNo))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' Card tender: the card dialog (frmCardsales) takes the bill's amount and bank; the bill is saved as paid by card.
+    <Fact>
+    Public Sub SupermartBillIsPaidByCard()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            If Sales.SalesScalar("Select ID From Master_Account Where Name='MART CARD BANK'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status) Values('MART CARD BANK','Creditcard','MART CARD BANK',5,0,'BANK ACCOUNTS','BANK ACCOUNTS','MART CARD BANK',1)")
+            Dim Bank = CLng(Sales.SalesScalar("Select ID From Master_Account Where Name='MART CARD BANK'"))
+            Supermart.MartScan(F, "MRT003")
+            Program.Answering(Sub(D)
+                                  Dim C = TryCast(D, LanvaTec.frmCardsales)
+                                  If C Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  C.TAmount.Text = "20"
+                                  C.Tbank.Text = "MART CARD BANK"
+                                  C.TransactionNo.Text = "TX42"
+                                  C.OK_Button.PerformClick()
+                              End Sub, Sub() Sales.PressSales(F, "LCard"))
+            Assert.Equal(20D, CDec(Val(Sales.SalesText(F, "LCard"))))
+            Dim VNo = Supermart.MartSave(F, 0)
+            Assert.Equal(20D, CDec(Sales.SalesScalar("Select BankReceipt From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(Bank, CLng(Sales.SalesScalar("Select BankAccount From Sales_Header Where VNo=@P0", VNo)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+    ' A credit customer's bill: the customer chosen from the account box; the unpaid bill is the customer's debit.
+    <Fact>
+    Public Sub SupermartCreditBillIsOnTheCustomersLedger()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            If Sales.SalesScalar("Select ID From Master_Account Where Name='MART CREDIT CUSTOMER'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status,Address1,City) Values('MART CREDIT CUSTOMER','MART CREDIT CUSTOMER','MART CREDIT CUSTOMER',3,0,'SUNDRY DEBTORS','SUNDRY DEBTORS','MART CREDIT CUSTOMER',1,'MAIN ROAD','TOWN')")
+            Dim Customer = CLng(Sales.SalesScalar("Select ID From Master_Account Where Name='MART CREDIT CUSTOMER'"))
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, frmSearchdialog)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  S.SEARCHTXT.Text = "MART CREDIT CUSTOMER"
+                                  Sales.ClickSales(S.BTN_OK)
+                              End Sub, Sub() Sales.PressSales(F, "TAccount"))
+            Assert.Equal(CStr(Customer), CStr(Supermart.MartTag(F, "TAccount")))
+            Supermart.MartScan(F, "MRT003")
+            Supermart.MartScan(F, "MRT003")
+            ' Save first takes the cashier to the cash box (nothing received on credit), then saves.
+            F.TCashreceipt.Text = "0"
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Dim VNo = Supermart.MartSave(F, 0)
+            Assert.Equal(Customer, CLng(Sales.SalesScalar("Select Account From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(40D, CDec(Sales.SalesScalar("Select Debit From S_AccountLedger Where VNo=@P0 And AccountID=@P1", VNo, Customer)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+    ' Ctrl+B: the delivery dialog (frmDeliverydetails) names the bill's delivery boy, and the bill keeps him.
+    <Fact>
+    Public Sub SupermartBillKeepsItsDeliveryBoy()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            If Sales.SalesScalar("Select ID From Master_Account Where Name='MART RIDER'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status) Values('MART RIDER','MART RIDER','MART RIDER',6,0,'SALESMAN','SALESMAN','MART RIDER',1)")
+            Dim Rider = CLng(Sales.SalesScalar("Select ID From Master_Account Where Name='MART RIDER'"))
+            Supermart.MartScan(F, "MRT003")
+            Dim Offered As New List(Of String)
+            Program.Answering(Sub(D)
+                                  Dim R = TryCast(D, LanvaTec.frmDeliverydetails)
+                                  If R Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  For Each Item In R.TDeliveryman.Properties.Items : Offered.Add(CStr(Item)) : Next
+                                  R.TDeliveryman.Text = "MART RIDER~" & Rider
+                                  Sales.ClickSales(R.BTNOk)
+                              End Sub, Sub() Sales.SalesCtrlKey(F, Keys.B))
+            Assert.Contains("MART RIDER~" & Rider, Offered)
+            Dim VNo = Supermart.MartSave(F, 20)
+            Assert.Equal(Rider, CLng(Sales.SalesScalar("Select DeliveryBoy From Sales_Header Where VNo=@P0", VNo)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+    ' J35 with the bill: the sale chosen from the return screen's sales-bill label brings its lines; the return takes them back.
+    <Fact>
+    Public Sub SupermartReturnOfASaleTakesItsLinesBack()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Dim Salt = Sales.SalesProduct("MART SALT", "MRT003", 20)
+        Dim Sold As String
+        Try
+            Supermart.MartScan(F, "MRT003")
+            F.TQuantity.Text = "3"
+            Sold = Supermart.MartSave(F, 60)
+        Finally
+            Supermart.MartClose(F)
+        End Try
+        F = Supermart.MartOpen(Program.MainForm().SI_SALESRETURN_INVOICE)
+        Try
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, frmSearchdialog)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  S.SEARCHTXT.Text = Sold
+                                  Sales.ClickSales(S.BTN_OK)
+                              End Sub, Sub() Sales.PressSales(F, "LSalesbill"))
+            Assert.Equal(CStr(Salt), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
+            Assert.Equal(3D, CDec(F.PGrid.Rows(0).Cells("Quantity").Value))
+            F.TCashreceipt.Text = "60"
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Dim VNo = Supermart.MartSave(F, 60)
+            Assert.Equal(3D, CDec(Sales.SalesScalar("Select Sum(Receipt) From StockLedger Where Type='SALESRETURN' And VNo=@P0 And Product=@P1", VNo, Salt)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+End Class
+
+' Drives the supermarket sales screen as a cashier does: scans into the barcode box, presses its keys and labels.
+Public Module Supermart
+    Private Ready As Boolean
+
+    ' Logs in with the SUPERMART option at SUPERMARKET (once per test process), then clicks the ribbon item.
+    Public Function MartOpen(ByVal Item As BarItem) As MASTER_SALES_SUPERMART_NEW
+        If Not Ready Then
+            Session.Login("ADMIN", "admin")
+            Sales.SalesExec("Update General_Settings Set Value1='SUPERMARKET' Where Description='SUPERMART'")
+            ' Credit points: one point for every 100 of a points product's value.
+            Sales.SalesExec("Update General_Settings Set Value1='1',Value2='100',Value3='1',Value4='CREDITPOINTDISCOUNT' Where Description='POINTS'")
+            Session.Login("ADMIN", "admin")
+            Ready = True
+        End If
+        ' The grid layout the screen's Save Template writes (GridName SM_ and the voucher type).
+        For Each T In {"SALES_1", "SALESRETURN_2", "SALESPERFORMA_3", "SALESORDER_4", "SALESPERFORMARETURN_5"} : Sales.SalesTemplate("SM_" & T) : Next
+        Dim Before = Program.MainForm().MdiChildren.ToList()
+        Program.Answering(AddressOf Sales.SalesReply, Sub() Session.Click(Item))
+        Dim S = Program.MainForm().MdiChildren.OfType(Of MASTER_SALES_SUPERMART_NEW).Last(Function(M) Not Before.Contains(M))
+        S.CGrid.Handle.ToString()
+        Return S
+    End Function
+
+    ' A key pressed in one of the screen's boxes (or on the form, which previews its keys).
+    Public Sub MartKey(ByVal C As Control, ByVal K As Keys)
+        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        GetType(Control).GetMethod("OnKeyDown", Flags).Invoke(C, {New KeyEventArgs(K)})
+        Application.DoEvents()
+    End Sub
+
+    ' A barcode scanned into the barcode box: its text then Enter.
+    Public Sub MartScan(ByVal F As MASTER_SALES_SUPERMART_NEW, ByVal Code As String)
+        F.TBatchNo.Text = Code
+        Program.Answering(AddressOf Sales.SalesReply, Sub() MartKey(F.TBatchNo, Keys.Enter))
+    End Sub
+
+    ' F5 in the barcode box opens the product search; the product's name is chosen there.
+    Public Sub MartLookup(ByVal F As MASTER_SALES_SUPERMART_NEW, ByVal Name As String)
+        Program.Answering(Sub(D)
+                              Dim S = TryCast(D, frmSearchdialog)
+                              If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                              S.SEARCHTXT.Text = Name
+                              Sales.ClickSales(S.BTN_OK)
+                          End Sub, Sub() MartKey(F.TBatchNo, Keys.F5))
+    End Sub
+
+    ' Cash received typed, then Save; returns the bill number saved.
+    Public Function MartSave(ByVal F As MASTER_SALES_SUPERMART_NEW, ByVal Cash As Decimal, Optional ByVal Button As String = "BTNSave") As String
+        F.TCashreceipt.Text = Cash.ToString()
+        Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, Button))
+        Assert.True(F.PGrid.RowCount = 0, "Not saved: " & F.LStatus.Text)
+        Return Sales.SalesText(F, "LLastInvoice")
+    End Function
+
+    ' Search: the bill number typed into the search dialog, then OK; the bill loads for editing.
+    Public Sub MartSearch(ByVal F As MASTER_SALES_SUPERMART_NEW, ByVal VNo As String)
+        Program.Answering(Sub(D)
+                              Dim S = TryCast(D, frmSearchdialog)
+                              If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                              S.SEARCHTXT.Text = VNo
+                              Sales.ClickSales(S.BTN_OK)
+                          End Sub, Sub() Sales.PressSales(F, "BTNSearch"))
+        Assert.Equal(VNo, F.TInvoice.Text)
+    End Sub
+
+    Public Function MartTag(ByVal F As MASTER_SALES_SUPERMART_NEW, ByVal Name As String) As Object
+        Return Sales.SalesControl(Of Control)(F, Name).Tag
+    End Function
+
+    Public Sub MartClose(ByVal F As MASTER_SALES_SUPERMART_NEW)
+        Program.Answering(AddressOf Sales.SalesReply, Sub()
+                                                         If F.PGrid.RowCount > 0 Then Sales.PressSales(F, "BTNNew")
+                                                         F.Close()
+                                                     End Sub)
+    End Sub
+End Module

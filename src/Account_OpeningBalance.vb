@@ -21,7 +21,7 @@ Public Class Account_OpeningBalance
 
     Public Sub LoadAccounts()
         DGV.Rows.Clear()
-        For Each R As DataRow In AccTable("Select ID,Name,IsNull(Parent,'') as Parent,IsNull(Debit_OLD,0) as Dr,IsNull(Credit_OLD,0) as Cr From Master_Account " &
+        For Each R As DataRow In Sql_Table("Select ID,Name,IsNull(Parent,'') as Parent,IsNull(Debit_OLD,0) as Dr,IsNull(Credit_OLD,0) as Cr From Master_Account " &
                                           "Where IsNull(IsGroup,0)=0 And IsNull(AccountType,0)<100 And Name Like @P0" & TypeFilter() & " Order By Parent,Name", "%" & TSearch.Text.Trim & "%").Rows
             Dim i As Integer = DGV.Rows.Add()
             DGV.Rows(i).Cells(AccID.Name).Value = R("ID")
@@ -72,7 +72,7 @@ Public Class Account_OpeningBalance
         Dim N As Integer = 0
         For Each R As DataGridViewRow In DGV.Rows
             If CStr(R.Tag) = "EDITED" Then
-                If AccExecute("Update Master_Account Set Debit_OLD=@P0,Credit_OLD=@P1 Where ID=@P2",
+                If Sql_Execute("Update Master_Account Set Debit_OLD=@P0,Credit_OLD=@P1 Where ID=@P2",
                               CDec(Val(R.Cells(ODebit.Name).Value)), CDec(Val(R.Cells(OCredit.Name).Value)), CInt(R.Cells(AccID.Name).Value)) Then
                     R.Tag = "" : N += 1
                 End If

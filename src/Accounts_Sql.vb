@@ -1,72 +1,18 @@
-Imports System.Data.SqlClient
-
 ''' <summary>
-''' Parameterised SQL for the accounts and dashboard screens' own new statements: the values go as
-''' @P0, @P1 … on the program's connection string (the same one General_Class opens).
+''' Helpers of the accounts and dashboard screens on General_Class's parameterised SQL
+''' (Sql_Execute, Sql_Table, Sql_Scalar, Sql_Decimal: values as @P0, @P1 …).
 ''' </summary>
 Module Accounts_Sql
-
-    Private Function AccCommand(ByVal Con As SqlConnection, ByVal Qry As String, ByVal Values() As Object) As SqlCommand
-        Dim Cmd As New SqlCommand(Qry, Con)
-        For i As Integer = 0 To Values.Length - 1
-            Cmd.Parameters.AddWithValue("@P" & i, If(Values(i), DBNull.Value))
-        Next
-        Return Cmd
-    End Function
-
-    Public Function AccExecute(ByVal Qry As String, ByVal ParamArray Values() As Object) As Boolean
-        Try
-            Using Con As New SqlConnection(My.Settings.ConnectionString)
-                Con.Open()
-                Using Cmd As SqlCommand = AccCommand(Con, Qry, Values)
-                    Cmd.ExecuteNonQuery()
-                End Using
-            End Using
-            Return True
-        Catch ex As Exception
-            General_Class.Error_Update(ex.Message + Qry)
-            Return False
-        End Try
-    End Function
-
-    Public Function AccTable(ByVal Qry As String, ByVal ParamArray Values() As Object) As DataTable
-        Dim Dt As New DataTable
-        Try
-            Using Con As New SqlConnection(My.Settings.ConnectionString)
-                Con.Open()
-                Using Cmd As SqlCommand = AccCommand(Con, Qry, Values)
-                    Using Da As New SqlDataAdapter(Cmd)
-                        Da.Fill(Dt)
-                    End Using
-                End Using
-            End Using
-        Catch ex As Exception
-            General_Class.Error_Update(ex.Message + Qry)
-        End Try
-        Return Dt
-    End Function
-
-    Public Function AccScalar(ByVal Qry As String, ByVal ParamArray Values() As Object) As Object
-        Dim Dt As DataTable = AccTable(Qry, Values)
-        If Dt.Rows.Count = 0 OrElse IsDBNull(Dt.Rows(0)(0)) Then Return Nothing
-        Return Dt.Rows(0)(0)
-    End Function
-
-    Public Function AccDecimal(ByVal Qry As String, ByVal ParamArray Values() As Object) As Decimal
-        Dim O As Object = AccScalar(Qry, Values)
-        If O Is Nothing Then Return 0
-        Return Convert.ToDecimal(O)
-    End Function
 
     ''' <summary>The ID of a ledger account (not a group) by its name; 0 when there is none.</summary>
     Public Function AccountID(ByVal Name As String) As Integer
         If Name Is Nothing OrElse Name.Trim = "" Then Return 0
-        Return CInt(AccDecimal("Select Max(ID) From Master_Account Where Name=@P0 And IsNull(IsGroup,0)=0", Name.Trim))
+        Return CInt(Sql_Decimal("Select Max(ID) From Master_Account Where Name=@P0 And IsNull(IsGroup,0)=0", Name.Trim))
     End Function
 
     ''' <summary>Balance of an account (debit minus credit) in the account ledger view.</summary>
     Public Function AccountBalance(ByVal ID As Integer) As Decimal
-        Return AccDecimal("Select Sum(IsNull(Debit,0)-IsNull(Credit,0)) From S_B_AccountLedger Where Account=@P0", ID)
+        Return Sql_Decimal("Select Sum(IsNull(Debit,0)-IsNull(Credit,0)) From S_B_AccountLedger Where Account=@P0", ID)
     End Function
 
     ''' <summary>Shows a balance as 150.00 Dr / 20.00 Cr.</summary>
@@ -78,7 +24,7 @@ Module Accounts_Sql
     ''' <summary>Fills a list with the names a query returns (first column).</summary>
     Public Sub FillNames(ByVal Items As IList, ByVal Qry As String, ByVal ParamArray Values() As Object)
         Items.Clear()
-        For Each R As DataRow In AccTable(Qry, Values).Rows
+        For Each R As DataRow In Sql_Table(Qry, Values).Rows
             Items.Add(R(0).ToString)
         Next
     End Sub
@@ -86,8 +32,8 @@ Module Accounts_Sql
     ''' <summary>Next free voucher number of a kind: RV1, PV1, JV1, CV1 …</summary>
     Public Function NextVNo(ByVal Kind As String) As String
         Dim Prefix As String = Select_Prefix(Kind)
-        Dim N As Integer = CInt(AccDecimal("Select Count(*) From Cash_Header Where VNo Like @P0", Prefix & "%")) + 1
-        Do While AccDecimal("Select Count(*) From Cash_Header Where VNo=@P0", Prefix & N) <> 0
+        Dim N As Integer = CInt(Sql_Decimal("Select Count(*) From Cash_Header Where VNo Like @P0", Prefix & "%")) + 1
+        Do While Sql_Decimal("Select Count(*) From Cash_Header Where VNo=@P0", Prefix & N) <> 0
             N += 1
         Loop
         Return Prefix & N
@@ -104,8 +50,8 @@ Module Accounts_Sql
 
     ''' <summary>Removes a voucher (header and lines).</summary>
     Public Sub DeleteVoucher(ByVal V As String)
-        AccExecute("Delete From Cash_Body Where VNo=@P0", V)
-        AccExecute("Delete From Cash_Header Where VNo=@P0", V)
+        Sql_Execute("Delete From Cash_Body Where VNo=@P0", V)
+        Sql_Execute("Delete From Cash_Header Where VNo=@P0", V)
     End Sub
 
     ''' <summary>
@@ -121,8 +67,8 @@ Module Accounts_Sql
         Dim CDate1 As Object = DBNull.Value
         If PayMode = "Cheque" AndAlso ChequeDate IsNot Nothing AndAlso Not IsDBNull(ChequeDate) Then CDate1 = CDate(ChequeDate)
         Dim ChStatus As Object = If(PayMode = "Cheque", CObj("Pending"), DBNull.Value)
-        Dim PartyType As Object = AccScalar("Select AccountType From Master_Account Where ID=@P0", Party)
-        AccExecute("Insert Into Cash_Header(VNo,Date,Type,Account,Contra,AccountType,Debit,Credit,NetAmount,Grossamount,InvoiceValue,Remarks,ChequeNo,ChequeDate,ChequeStatus,Username,Company) " &
+        Dim PartyType As Object = Sql_Scalar("Select AccountType From Master_Account Where ID=@P0", Party)
+        Sql_Execute("Insert Into Cash_Header(VNo,Date,Type,Account,Contra,AccountType,Debit,Credit,NetAmount,Grossamount,InvoiceValue,Remarks,ChequeNo,ChequeDate,ChequeStatus,Username,Company) " &
                    "Values(@P0,@P1,@P2,@P3,@P4,@P5,@P6,@P7,@P8,@P8,@P8,@P9,@P10,@P11,@P12,@P13,@P14)",
                    VN, EntryDate, PayMode, Bank, Party, Kind, Dr, Cr, Amount, Narration, ChequeNo, CDate1, ChStatus, UserID, Company)
         ' One body line per bill the amount is allocated to (TowardsVNo), the rest on a line of its own.
@@ -145,7 +91,7 @@ Module Accounts_Sql
                          ByVal ChequeDate As Object, ByVal Towards As String, ByVal UserID As Integer, ByVal Company As Integer)
         Dim Dr As Decimal = If(Kind = "Payment", Amount, 0)
         Dim Cr As Decimal = If(Kind = "Payment", 0, Amount)
-        AccExecute("Insert Into Cash_Body(VNo,Date,Billingtime,Type,Account,Contra,AccountType,Debit,Credit,Amount,NetAmount,Producttype,Comment1,Comment2,Comment3,Bank,ChequeNo,ChequeDate,TowardsVNo,Username,Company) " &
+        Sql_Execute("Insert Into Cash_Body(VNo,Date,Billingtime,Type,Account,Contra,AccountType,Debit,Credit,Amount,NetAmount,Producttype,Comment1,Comment2,Comment3,Bank,ChequeNo,ChequeDate,TowardsVNo,Username,Company) " &
                    "Values(@P0,@P1,@P2,@P3,@P4,@P5,@P6,@P7,@P8,@P9,@P9,@P10,@P11,'','',@P12,@P13,@P14,@P15,@P16,@P17)",
                    VN, EntryDate, Now, PayMode, Party, Bank, If(PartyType, DBNull.Value), Dr, Cr, Amount, Kind, Narration, BankName, ChequeNo, ChequeDate, Towards, UserID, Company)
     End Sub
@@ -153,7 +99,7 @@ Module Accounts_Sql
     ''' <summary>Saves a journal or contra voucher: DrID debited, CrID credited with Amount.</summary>
     Public Sub SaveJournal(ByVal EntryDate As Date, ByVal VN As String, ByVal Kind As String, ByVal DrID As Integer, ByVal CrID As Integer, ByVal Amount As Decimal, ByVal Narration As String,
                            ByVal UserID As Integer, ByVal Company As Integer)
-        AccExecute("Insert Into Cash_Header(VNo,Date,Type,Account,Contra,AccountType,Debit,Credit,NetAmount,Grossamount,InvoiceValue,Remarks,Username,Company) " &
+        Sql_Execute("Insert Into Cash_Header(VNo,Date,Type,Account,Contra,AccountType,Debit,Credit,NetAmount,Grossamount,InvoiceValue,Remarks,Username,Company) " &
                    "Values(@P0,@P1,'Voucher',@P2,@P3,@P4,0,0,@P5,@P5,@P5,@P6,@P7,@P8)", VN, EntryDate, CrID, DrID, Kind, Amount, Narration, UserID, Company)
         JournalLine(EntryDate, VN, Kind, DrID, CrID, Amount, 0, Narration, UserID, Company)
         JournalLine(EntryDate, VN, Kind, CrID, DrID, 0, Amount, Narration, UserID, Company)
@@ -163,8 +109,8 @@ Module Accounts_Sql
                             ByVal Narration As String, ByVal UserID As Integer, ByVal Company As Integer)
         ' A line against the cash account counts in the day book as cash paid or received.
         Dim LineType As String = "Voucher"
-        If CInt(AccDecimal("Select AccountType From Master_Account Where ID=@P0", Contra)) = 1 Then LineType = "Cash"
-        AccExecute("Insert Into Cash_Body(VNo,Date,Billingtime,Type,Account,Contra,AccountType,Debit,Credit,Amount,NetAmount,Producttype,Comment1,Comment2,Comment3,TowardsVNo,Username,Company) " &
+        If CInt(Sql_Decimal("Select AccountType From Master_Account Where ID=@P0", Contra)) = 1 Then LineType = "Cash"
+        Sql_Execute("Insert Into Cash_Body(VNo,Date,Billingtime,Type,Account,Contra,AccountType,Debit,Credit,Amount,NetAmount,Producttype,Comment1,Comment2,Comment3,TowardsVNo,Username,Company) " &
                    "Values(@P0,@P1,@P2,@P3,@P4,@P5,(Select AccountType From Master_Account Where ID=@P4),@P6,@P7,@P8,@P8,@P9,@P10,'','','',@P11,@P12)",
                    VN, EntryDate, Now, LineType, Acc, Contra, Dr, Cr, Dr + Cr, Kind, Narration, UserID, Company)
     End Sub

@@ -1,67 +1,10 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' Parameterised SQL for the administration screens' own new statements (users, user rights,
-''' voucher prefixes, SMS): the values go as @P0, @P1 … on the program's connection string (the
-''' same one General_Class opens).
+''' Helpers of the administration screens (users, user rights, voucher prefixes, SMS) on
+''' General_Class's parameterised SQL (Sql_Command, Sql_Scalar, Sql_Table: values as @P0, @P1 …).
 ''' </summary>
 Module Admin_Sql
-
-    Private Function AdminCommand(ByVal Con As SqlConnection, ByVal Qry As String, ByVal Values() As Object) As SqlCommand
-        Dim Cmd As New SqlCommand(Qry, Con)
-        For i As Integer = 0 To Values.Length - 1
-            Cmd.Parameters.AddWithValue("@P" & i, If(Values(i), DBNull.Value))
-        Next
-        Return Cmd
-    End Function
-
-    Public Function AdminTable(ByVal Qry As String, ByVal ParamArray Values() As Object) As DataTable
-        Dim Dt As New DataTable
-        Try
-            Using Con As New SqlConnection(My.Settings.ConnectionString)
-                Con.Open()
-                Using Cmd As SqlCommand = AdminCommand(Con, Qry, Values)
-                    Using Da As New SqlDataAdapter(Cmd)
-                        Da.Fill(Dt)
-                    End Using
-                End Using
-            End Using
-        Catch ex As Exception
-            General_Class.Error_Update(ex.Message + Qry)
-        End Try
-        Return Dt
-    End Function
-
-    Public Function AdminExecute(ByVal Qry As String, ByVal ParamArray Values() As Object) As Boolean
-        Try
-            Using Con As New SqlConnection(My.Settings.ConnectionString)
-                Con.Open()
-                Using Cmd As SqlCommand = AdminCommand(Con, Qry, Values)
-                    Cmd.ExecuteNonQuery()
-                End Using
-            End Using
-            Return True
-        Catch ex As Exception
-            General_Class.Error_Update(ex.Message + Qry)
-            Return False
-        End Try
-    End Function
-
-    Public Function AdminScalar(ByVal Qry As String, ByVal ParamArray Values() As Object) As Object
-        Try
-            Using Con As New SqlConnection(My.Settings.ConnectionString)
-                Con.Open()
-                Using Cmd As SqlCommand = AdminCommand(Con, Qry, Values)
-                    Dim R As Object = Cmd.ExecuteScalar()
-                    If R Is Nothing OrElse IsDBNull(R) Then Return Nothing
-                    Return R
-                End Using
-            End Using
-        Catch ex As Exception
-            General_Class.Error_Update(ex.Message + Qry)
-            Return Nothing
-        End Try
-    End Function
 
     ''' <summary>
     ''' Runs several statements, each with its own values, as one transaction: all are kept or none.
@@ -72,7 +15,7 @@ Module Admin_Sql
                 Con.Open()
                 Using Tr As SqlTransaction = Con.BeginTransaction()
                     For Each S In Statements
-                        Using Cmd As SqlCommand = AdminCommand(Con, S.Key, S.Value)
+                        Using Cmd As SqlCommand = Sql_Command(Con, S.Key, S.Value)
                             Cmd.Transaction = Tr
                             Cmd.ExecuteNonQuery()
                         End Using
@@ -92,7 +35,7 @@ Module Admin_Sql
     ''' True when the table has the column (checked in INFORMATION_SCHEMA.COLUMNS).
     ''' </summary>
     Public Function AdminHasColumn(ByVal Table As String, ByVal Column As String) As Boolean
-        Return Val(Convert.ToString(AdminScalar("SELECT COUNT(*) FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME=@P0 AND COLUMN_NAME=@P1", Table, Column))) > 0
+        Return Val(Convert.ToString(Sql_Scalar("SELECT COUNT(*) FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME=@P0 AND COLUMN_NAME=@P1", Table, Column))) > 0
     End Function
 
     ''' <summary>
@@ -100,7 +43,7 @@ Module Admin_Sql
     ''' </summary>
     Public Function AdminUserTypes() As List(Of String)
         Dim L As New List(Of String)
-        For Each R As DataRow In AdminTable("SELECT Name FROM Master_UserRights ORDER BY ID").Rows
+        For Each R As DataRow In Sql_Table("SELECT Name FROM Master_UserRights ORDER BY ID").Rows
             L.Add(Convert.ToString(R(0)))
         Next
         Return L

@@ -58,7 +58,7 @@ Public Class BARCODE_PRINT
             Dim code = CellText(r, cBarcode)
             If code = "" Then code = CellText(r, cBatch)
             If code = "" AndAlso cProduct IsNot Nothing AndAlso r.Cells(cProduct.Index).Tag IsNot Nothing Then
-                code = Convert.ToString(PrintSql.Scalar("SELECT Barcode FROM Master_Product WHERE ID=@p0", CLng(Val(r.Cells(cProduct.Index).Tag))))
+                code = Convert.ToString(Sql_Scalar(SqlOnError.Raise, "SELECT Barcode FROM Master_Product WHERE ID=@p0", CLng(Val(r.Cells(cProduct.Index).Tag))))
                 If code = "" Then code = CStr(CLng(Val(r.Cells(cProduct.Index).Tag)))
             End If
             Dim copies = CInt(Math.Ceiling(Val(CellText(r, cQty))))

@@ -6,7 +6,7 @@ Friend Module BillDesign
     ''' <summary>Fills the format list with "BillName [BillFor] #ID" of the page settings.</summary>
     Sub LoadFormats(ByVal Combo As DevExpress.XtraEditors.ComboBoxEdit, ByVal PageType As String)
         Combo.Properties.Items.Clear()
-        Dim t = PrintSql.Table("SELECT ID, BillName, BillFor FROM " & If(PageType = "CUI", "CUI_Page_Settings", "GUI_Page_Settings") & " ORDER BY BillFor, BillName")
+        Dim t = Sql_Table(SqlOnError.Raise, "SELECT ID, BillName, BillFor FROM " & If(PageType = "CUI", "CUI_Page_Settings", "GUI_Page_Settings") & " ORDER BY BillFor, BillName")
         For Each r As DataRow In t.Rows
             Combo.Properties.Items.Add(PrintSql.Str(r, "BillName") & " [" & PrintSql.Str(r, "BillFor") & "] #" & PrintSql.Str(r, "ID"))
         Next

@@ -34,12 +34,12 @@ Public Class BillLayout
 
     Public Shared Function Load(ByVal PageType As String, ByVal PageID As Long) As BillLayout
         Dim L As New BillLayout With {.PageType = PageType.ToUpper, .PageID = PageID}
-        Dim p = PrintSql.Table("SELECT BillFor, BillName FROM " & L.PageTable & " WHERE ID=@p0", PageID)
+        Dim p = Sql_Table(SqlOnError.Raise, "SELECT BillFor, BillName FROM " & L.PageTable & " WHERE ID=@p0", PageID)
         If p.Rows.Count > 0 Then
             L.BillFor = PrintSql.Str(p.Rows(0), "BillFor")
             L.BillName = PrintSql.Str(p.Rows(0), "BillName")
         End If
-        Dim rows = PrintSql.Table("SELECT Section, SNo, Caption, Field, X, Y, Width, FontSize, Bold, Align FROM Bill_Layout WHERE PageType=@p0 AND PageID=@p1 ORDER BY SNo, ID", L.PageType, PageID)
+        Dim rows = Sql_Table(SqlOnError.Raise, "SELECT Section, SNo, Caption, Field, X, Y, Width, FontSize, Bold, Align FROM Bill_Layout WHERE PageType=@p0 AND PageID=@p1 ORDER BY SNo, ID", L.PageType, PageID)
         If rows.Rows.Count = 0 Then
             L.MakeDefault()
             Return L
@@ -69,15 +69,15 @@ Public Class BillLayout
 
     ''' <summary>Stores the layout in Bill_Layout, in place of the one stored before.</summary>
     Public Sub Save()
-        PrintSql.Exec("DELETE FROM Bill_Layout WHERE PageType=@p0 AND PageID=@p1", PageType, PageID)
+        Sql_Execute(SqlOnError.Raise, "DELETE FROM Bill_Layout WHERE PageType=@p0 AND PageID=@p1", PageType, PageID)
         Const ins As String = "INSERT INTO Bill_Layout (PageType, PageID, Section, SNo, Caption, Field, X, Y, Width, FontSize, Bold, Align) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11)"
-        PrintSql.Exec(ins, PageType, PageID, "PAGE", 0, "", "", PageWidth, PageHeight, PrinterNo, 0D, 0, "")
-        PrintSql.Exec(ins, PageType, PageID, "HQUERY", 0, HeaderQuery, "", 0, 0, 0, 0D, 0, "")
-        PrintSql.Exec(ins, PageType, PageID, "BQUERY", 0, BodyQuery, "", 0, 0, 0, 0D, 0, "")
+        Sql_Execute(SqlOnError.Raise, ins, PageType, PageID, "PAGE", 0, "", "", PageWidth, PageHeight, PrinterNo, 0D, 0, "")
+        Sql_Execute(SqlOnError.Raise, ins, PageType, PageID, "HQUERY", 0, HeaderQuery, "", 0, 0, 0, 0D, 0, "")
+        Sql_Execute(SqlOnError.Raise, ins, PageType, PageID, "BQUERY", 0, BodyQuery, "", 0, 0, 0, 0D, 0, "")
         Dim n As Integer = 0
         For Each it In Items
             n += 1
-            PrintSql.Exec(ins, PageType, PageID, it.Section.ToUpper, n, it.Caption, it.Field, it.X, it.Y, it.Width, CDec(it.FontSize), If(it.Bold, 1, 0), it.Align)
+            Sql_Execute(SqlOnError.Raise, ins, PageType, PageID, it.Section.ToUpper, n, it.Caption, it.Field, it.X, it.Y, it.Width, CDec(it.FontSize), If(it.Bold, 1, 0), it.Align)
         Next
         IsDefault = False
     End Sub

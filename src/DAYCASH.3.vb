@@ -9,7 +9,7 @@ Partial Public Class DAYCASH
         Al.Clear()
         txtuser.Items.Add("All")
         Al("All") = " 1=1"
-        Dim Users As DataTable = SalesParam_Datatable("Select ID,Name From Master_User Order By Name")
+        Dim Users As DataTable = Sql_Table("Select ID,Name From Master_User Order By Name")
         For Each R As DataRow In Users.Rows
             txtuser.Items.Add(R("Name").ToString)
             Al(R("Name").ToString) = " UserName='" & Val(R("ID")) & "'"

@@ -52,33 +52,33 @@ Public Class E_invoice_Generate
 
     ''' <summary>Registers the bill and stores its IRN. Returns "" when done, else the API's message.</summary>
     Public Function GenerateIRN(ByVal VNo As String) As String
-        Dim st = PrintSql.Table("SELECT ISNULL(IRNCode,'') AS IRN, ISNULL(EInvCancel,'') AS C FROM Sales_Header WHERE VNo=@p0", VNo)
+        Dim st = Sql_Table(SqlOnError.Raise, "SELECT ISNULL(IRNCode,'') AS IRN, ISNULL(EInvCancel,'') AS C FROM Sales_Header WHERE VNo=@p0", VNo)
         If st.Rows.Count = 0 Then Return "No bill " & VNo
         If PrintSql.Str(st.Rows(0), "IRN") <> "" AndAlso PrintSql.Str(st.Rows(0), "C") = "" Then Return "The bill " & VNo & " has an IRN already"
         LastResponse = EInvoice(VNo)
         Dim o = Parse(LastResponse)
         Dim err = ErrorText(LastResponse, o)
         If err <> "" OrElse o("Irn") Is Nothing Then Return If(err = "", LastResponse, err)
-        PrintSql.Exec("UPDATE Sales_Header SET IRNCode=@p0, AckNo=@p1, AckDate=@p2, SignedInvoice=@p3, SignedQR=@p4, EInvCancel=NULL, EInvCancelDate=NULL WHERE VNo=@p5",
+        Sql_Execute(SqlOnError.Raise, "UPDATE Sales_Header SET IRNCode=@p0, AckNo=@p1, AckDate=@p2, SignedInvoice=@p3, SignedQR=@p4, EInvCancel=NULL, EInvCancelDate=NULL WHERE VNo=@p5",
                       CStr(o("Irn")), CStr(o("AckNo")), CStr(o("AckDt")), CStr(o("SignedInvoice")), CStr(o("SignedQRCode")), VNo)
         Return ""
     End Function
 
     ''' <summary>Cancels the bill's IRN and marks the bill. Returns "" when done, else the API's message.</summary>
     Public Function CancelIRN(ByVal VNo As String) As String
-        Dim irn = Convert.ToString(PrintSql.Scalar("SELECT IRNCode FROM Sales_Header WHERE VNo=@p0", VNo))
+        Dim irn = Convert.ToString(Sql_Scalar(SqlOnError.Raise, "SELECT IRNCode FROM Sales_Header WHERE VNo=@p0", VNo))
         If irn.Trim = "" Then Return "The bill " & VNo & " has no IRN"
         LastResponse = EinvoiceIRNCancel(VNo, irn)
         Dim o = Parse(LastResponse)
         Dim err = ErrorText(LastResponse, o)
         If err <> "" OrElse o("CancelDate") Is Nothing Then Return If(err = "", LastResponse, err)
-        PrintSql.Exec("UPDATE Sales_Header SET EInvCancel='Yes', EInvCancelDate=@p0 WHERE VNo=@p1", Strings.Left(CStr(o("CancelDate")), 10), VNo)
+        Sql_Execute(SqlOnError.Raise, "UPDATE Sales_Header SET EInvCancel='Yes', EInvCancelDate=@p0 WHERE VNo=@p1", Strings.Left(CStr(o("CancelDate")), 10), VNo)
         Return ""
     End Function
 
     ''' <summary>Generates the e-way bill for the bill's IRN from the transport details saved on the bill.</summary>
     Public Function GenerateEWay(ByVal VNo As String) As String
-        Dim t = PrintSql.Table("SELECT ISNULL(IRNCode,'') AS Irn, ISNULL(Distance,0) AS Distance, ISNULL(TransMode,'') AS TransMode, ISNULL(Transporter,'') AS Transporter, " &
+        Dim t = Sql_Table(SqlOnError.Raise, "SELECT ISNULL(IRNCode,'') AS Irn, ISNULL(Distance,0) AS Distance, ISNULL(TransMode,'') AS TransMode, ISNULL(Transporter,'') AS Transporter, " &
                                "ISNULL(TransDocNo,'') AS TransDocNo, ISNULL(TransDocDate,'') AS TransDocDate, ISNULL(SVehicle,'') AS VehNo, ISNULL(VehType,'') AS VehType, Date FROM Sales_Header WHERE VNo=@p0", VNo)
         If t.Rows.Count = 0 Then Return "No bill " & VNo
         Dim r = t.Rows(0)
@@ -94,19 +94,19 @@ Public Class E_invoice_Generate
         Dim o = Parse(LastResponse)
         Dim err = ErrorText(LastResponse, o)
         If err <> "" OrElse o("EwbNo") Is Nothing Then Return If(err = "", LastResponse, err)
-        PrintSql.Exec("UPDATE Sales_Header SET Ewaybillno=@p0, EWayBDate=@p1, EWayBillValid=@p2 WHERE VNo=@p3", CStr(o("EwbNo")), Strings.Left(CStr(o("EwbDt")), 10), CStr(o("EwbValidTill")), VNo)
+        Sql_Execute(SqlOnError.Raise, "UPDATE Sales_Header SET Ewaybillno=@p0, EWayBDate=@p1, EWayBillValid=@p2 WHERE VNo=@p3", CStr(o("EwbNo")), Strings.Left(CStr(o("EwbDt")), 10), CStr(o("EwbValidTill")), VNo)
         Return ""
     End Function
 
     ''' <summary>Reads the IRN the API holds for the bill (when it was registered elsewhere) and stores it.</summary>
     Public Function GetIRN(ByVal VNo As String) As String
-        Dim d = PrintSql.Scalar("SELECT Date FROM Sales_Header WHERE VNo=@p0", VNo)
+        Dim d = Sql_Scalar(SqlOnError.Raise, "SELECT Date FROM Sales_Header WHERE VNo=@p0", VNo)
         If d Is Nothing Then Return "No bill " & VNo
         LastResponse = EinvoiceIRNUpdate(VNo, Format(CDate(d), "dd/MM/yyyy"))
         Dim o = Parse(LastResponse)
         Dim err = ErrorText(LastResponse, o)
         If err <> "" OrElse o("Irn") Is Nothing Then Return If(err = "", LastResponse, err)
-        PrintSql.Exec("UPDATE Sales_Header SET IRNCode=@p0, AckNo=@p1, AckDate=@p2, SignedInvoice=@p3, SignedQR=@p4, EInvCancel=@p5 WHERE VNo=@p6",
+        Sql_Execute(SqlOnError.Raise, "UPDATE Sales_Header SET IRNCode=@p0, AckNo=@p1, AckDate=@p2, SignedInvoice=@p3, SignedQR=@p4, EInvCancel=@p5 WHERE VNo=@p6",
                       CStr(o("Irn")), CStr(o("AckNo")), CStr(o("AckDt")), CStr(o("SignedInvoice")), CStr(o("SignedQRCode")), If(CStr(o("Status")) = "CNL", "Yes", Nothing), VNo)
         Return ""
     End Function

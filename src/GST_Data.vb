@@ -27,7 +27,7 @@ Friend Module GST_Data
             "WHERE SB.Date >= @p0 AND SB.Date < @p1"
         If GstCondition.Trim <> "" AndAlso isSales Then sql &= " AND SB.VNo IN (SELECT VNo FROM GSTR1B WHERE 1=1 " & GstCondition & ")"
         sql &= " ORDER BY SB.Date, SB.VNo"
-        Dim dt As DataTable = PrintSql.Table(sql, FromDate.Date, ToDate.Date.AddDays(1))
+        Dim dt As DataTable = Sql_Table(SqlOnError.Raise, sql, FromDate.Date, ToDate.Date.AddDays(1))
         dt.Columns.Add("CGST", GetType(Decimal))
         dt.Columns.Add("SGST", GetType(Decimal))
         dt.Columns.Add("IGST", GetType(Decimal))
@@ -98,7 +98,7 @@ Friend Module GST_Data
             "ISNULL(SH.EInvCancel,'') AS Cancelled FROM Sales_Header SH LEFT JOIN Master_Account MA ON MA.ID=SH.Account WHERE SH.Date >= @p0 AND SH.Date < @p1"
         If GstCondition.Trim <> "" Then sql &= " AND SH.VNo IN (SELECT VNo FROM GSTR1B WHERE 1=1 " & GstCondition & ")"
         sql &= " ORDER BY SH.Date, SH.VNo"
-        Dim dt = PrintSql.Table(sql, FromDate.Date, ToDate.Date.AddDays(1))
+        Dim dt = Sql_Table(SqlOnError.Raise, sql, FromDate.Date, ToDate.Date.AddDays(1))
         Dim sel = dt.Columns.Add("Select", GetType(Boolean))
         sel.SetOrdinal(0)
         For Each r As DataRow In dt.Rows
@@ -108,7 +108,7 @@ Friend Module GST_Data
     End Function
 
     Private Function EInvoiceRows(ByVal VNo As String) As DataTable
-        Return PrintSql.Table("SELECT * FROM E_Invoice WHERE VNo=@p0 ORDER BY SlNo", VNo)
+        Return Sql_Table(SqlOnError.Raise, "SELECT * FROM E_Invoice WHERE VNo=@p0 ORDER BY SlNo", VNo)
     End Function
 
     Private Function NullIfEmpty(ByVal s As String) As JToken

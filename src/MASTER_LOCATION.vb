@@ -8,7 +8,7 @@ Public Class MASTER_LOCATION
 
     Private Sub MASTER_LOCATION_Load(sender As Object, e As EventArgs) Handles Me.Load
         CompanyTxt.Properties.Items.Clear()
-        For Each R As DataRow In Stock_Table("Select Name From Master_Company Order By ID").Rows
+        For Each R As DataRow In Sql_Table("Select Name From Master_Company Order By ID").Rows
             CompanyTxt.Properties.Items.Add(R("Name").ToString)
         Next
         LoadList()
@@ -16,7 +16,7 @@ Public Class MASTER_LOCATION
     End Sub
 
     Sub LoadList()
-        DGV.DataSource = Stock_Table("Select L.ID,L.Name,IsNull((Select Name From Master_Company Where ID=L.Company),'') As Company From Master_Location L Order By L.Name")
+        DGV.DataSource = Sql_Table("Select L.ID,L.Name,IsNull((Select Name From Master_Company Where ID=L.Company),'') As Company From Master_Location L Order By L.Name")
         If DGV.Columns.Contains("ID") Then DGV.Columns("ID").Visible = False
     End Sub
 
@@ -37,16 +37,16 @@ Public Class MASTER_LOCATION
     Private Sub BTNSave_Click(sender As Object, e As EventArgs) Handles BTNSave.Click
         Dim LocName As String = NameTxt.Text.Trim.ToUpper
         If LocName = "" Then MsgBox("Enter Location") : NameTxt.Focus() : Exit Sub
-        If Val(Stock_Scalar("Select Count(*) From Master_Location Where Name=@Name And ID<>@ID", "@Name", LocName, "@ID", LocationID)) > 0 Then
+        If Val(Sql_Scalar("Select Count(*) From Master_Location Where Name=@P0 And ID<>@P1", LocName, LocationID)) > 0 Then
             MsgBox("Already Exist,Change Name", MsgBoxStyle.Exclamation) : Exit Sub
         End If
-        Dim CompanyID As Integer = CInt(Val(Stock_Scalar("Select ID From Master_Company Where Name=@Name", "@Name", CompanyTxt.Text)))
+        Dim CompanyID As Integer = CInt(Val(Sql_Scalar("Select ID From Master_Company Where Name=@P0", CompanyTxt.Text)))
         If CompanyID = 0 Then CompanyID = CInt(Val(MAINFORM.CompanyName.Tag))
         Dim Done As Boolean
         If LocationID = 0 Then
-            Done = Stock_Execute("Insert Into Master_Location(Name,Company) Values(@Name,@Company)", "@Name", LocName, "@Company", CompanyID)
+            Done = Sql_Execute(SqlOnError.Show, "Insert Into Master_Location(Name,Company) Values(@P0,@P1)", LocName, CompanyID)
         Else
-            Done = Stock_Execute("Update Master_Location Set Name=@Name,Company=@Company Where ID=@ID", "@Name", LocName, "@Company", CompanyID, "@ID", LocationID)
+            Done = Sql_Execute(SqlOnError.Show, "Update Master_Location Set Name=@P0,Company=@P1 Where ID=@P2", LocName, CompanyID, LocationID)
         End If
         If Done Then
             MsgBox("Stored")
@@ -57,11 +57,11 @@ Public Class MASTER_LOCATION
 
     Private Sub BTNDELETE_Click(sender As Object, e As EventArgs) Handles BTNDELETE.Click
         If LocationID = 0 Then Exit Sub
-        If Val(Stock_Scalar("Select (Select Count(*) From StockLedger Where Location=@ID)+(Select Count(*) From Master_Product Where Location=@ID)", "@ID", LocationID)) > 0 Then
+        If Val(Sql_Scalar("Select (Select Count(*) From StockLedger Where Location=@P0)+(Select Count(*) From Master_Product Where Location=@P0)", LocationID)) > 0 Then
             MsgBox("This Location Is In Use! Can't Delete It", MsgBoxStyle.Exclamation) : Exit Sub
         End If
         If MsgBox("Confirm To Delete " & NameTxt.Text & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            If Stock_Execute("Delete From Master_Location Where ID=@ID", "@ID", LocationID) Then
+            If Sql_Execute(SqlOnError.Show, "Delete From Master_Location Where ID=@P0", LocationID) Then
                 LoadList()
                 BTNNew_Click(sender, e)
             End If

@@ -13,11 +13,11 @@ Public Class MASTER_NOSIL
     End Sub
 
     Private Function ProductID() As Integer
-        Return CInt(Val(Stock_Scalar("Select ID From Master_Product Where Name=@Name And IsGroup=0", "@Name", NosilTypetxt.Text)))
+        Return CInt(Val(Sql_Scalar("Select ID From Master_Product Where Name=@P0 And IsGroup=0", NosilTypetxt.Text)))
     End Function
 
     Sub LoadList()
-        DGV.DataSource = Stock_Table("Select ID,Name,NosilType As Product,IsNull(OpeningReading,0) As OpeningReading From Master_Nosil Where NosilType=@Type Or @Type='' Order By Name", "@Type", NosilTypetxt.Text)
+        DGV.DataSource = Sql_Table("Select ID,Name,NosilType As Product,IsNull(OpeningReading,0) As OpeningReading From Master_Nosil Where NosilType=@P0 Or @P0='' Order By Name", NosilTypetxt.Text)
         If DGV.Columns.Contains("ID") Then DGV.Columns("ID").Visible = False
     End Sub
 
@@ -40,14 +40,14 @@ Public Class MASTER_NOSIL
         Dim NosilName As String = NameTxt.Text.Trim.ToUpper
         If NosilName = "" Then MsgBox("Enter Nosil") : NameTxt.Focus() : Exit Sub
         If ProductID() = 0 Then MsgBox("Select Product") : Exit Sub
-        If Val(Stock_Scalar("Select Count(*) From Master_Nosil Where Name=@Name And ID<>@ID", "@Name", NosilName, "@ID", NosilID)) > 0 Then
+        If Val(Sql_Scalar("Select Count(*) From Master_Nosil Where Name=@P0 And ID<>@P1", NosilName, NosilID)) > 0 Then
             MsgBox("Already Exist,Change Name", MsgBoxStyle.Exclamation) : Exit Sub
         End If
         Dim Done As Boolean
         If NosilID = 0 Then
-            Done = Stock_Execute("Insert Into Master_Nosil(Name,NosilType,Product,OpeningReading) Values(@Name,@Type,@Product,@Reading)", "@Name", NosilName, "@Type", NosilTypetxt.Text, "@Product", ProductID(), "@Reading", CDec(Val(ReadingTxt.Text)))
+            Done = Sql_Execute(SqlOnError.Show, "Insert Into Master_Nosil(Name,NosilType,Product,OpeningReading) Values(@P0,@P1,@P2,@P3)", NosilName, NosilTypetxt.Text, ProductID(), CDec(Val(ReadingTxt.Text)))
         Else
-            Done = Stock_Execute("Update Master_Nosil Set Name=@Name,NosilType=@Type,Product=@Product,OpeningReading=@Reading Where ID=@ID", "@Name", NosilName, "@Type", NosilTypetxt.Text, "@Product", ProductID(), "@Reading", CDec(Val(ReadingTxt.Text)), "@ID", NosilID)
+            Done = Sql_Execute(SqlOnError.Show, "Update Master_Nosil Set Name=@P0,NosilType=@P1,Product=@P2,OpeningReading=@P3 Where ID=@P4", NosilName, NosilTypetxt.Text, ProductID(), CDec(Val(ReadingTxt.Text)), NosilID)
         End If
         If Done Then
             MsgBox("Stored")
@@ -59,7 +59,7 @@ Public Class MASTER_NOSIL
     Private Sub BTNDELETE_Click(sender As Object, e As EventArgs) Handles BTNDELETE.Click
         If NosilID = 0 Then Exit Sub
         If MsgBox("Confirm To Delete " & NameTxt.Text & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            If Stock_Execute("Delete From Master_Nosil Where ID=@ID", "@ID", NosilID) Then
+            If Sql_Execute(SqlOnError.Show, "Delete From Master_Nosil Where ID=@P0", NosilID) Then
                 LoadList()
                 BTNNew_Click(sender, e)
             End If

@@ -397,7 +397,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
             For Each BatchPart As String In BatchText.Split(","c)
                 Dim BatchID As Integer = CInt(Val(BatchPart))
                 If BatchID = 0 Then Continue For
-                Dim BDT As DataTable = Stock_Table("Select Product,IsNull(BatchNo,'') As BatchNo,IsNull(Code,'') As Code,IsNull(Purchaserate,0) As Purchaserate,IsNull(SalesRate,0) As SalesRate,IsNull(Mrp,0) As Mrp,IsNull(BDescription,'') As BDescription,ExpiryDate From Master_BatchList Where ID=@ID", "@ID", BatchID)
+                Dim BDT As DataTable = Sql_Table("Select Product,IsNull(BatchNo,'') As BatchNo,IsNull(Code,'') As Code,IsNull(Purchaserate,0) As Purchaserate,IsNull(SalesRate,0) As SalesRate,IsNull(Mrp,0) As Mrp,IsNull(BDescription,'') As BDescription,ExpiryDate From Master_BatchList Where ID=@P0", BatchID)
                 If BDT.Rows.Count = 0 Then Continue For
                 Dim RN As Integer = 10001
                 For a As Integer = 0 To PGrid.Rows.Count - 1

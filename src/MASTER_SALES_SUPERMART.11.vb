@@ -18,8 +18,8 @@ Partial Public Class MASTER_SALES_SUPERMART
                     Exit Sub
                 End If
                 VIEWRowAdd("HOLD", HoldVNo, "")
-                SalesParam_Execute("Delete From Hold_Body Where VNo=@P0", HoldVNo)
-                SalesParam_Execute("Delete From Hold_Header Where VNo=@P0", HoldVNo)
+                Sql_Execute("Delete From Hold_Body Where VNo=@P0", HoldVNo)
+                Sql_Execute("Delete From Hold_Header Where VNo=@P0", HoldVNo)
                 LStatus.Text = ""
             Else
                 If PGrid.RowCount = 0 Then Exit Sub
@@ -332,9 +332,9 @@ skipstock:
         Dim Holds() As Label = {hold1, hold2, hold3, hold4, hold5, hold6, hold7, hold8, hold9, hold10, hold11}
         Dim Dt As DataTable
         If ALLOW_UNHOLD_TO_ALL_USER = 1 Then
-            Dt = SalesParam_Datatable("Select VNo From Hold_Header Order By ID")
+            Dt = Sql_Table("Select VNo From Hold_Header Order By ID")
         Else
-            Dt = SalesParam_Datatable("Select VNo From Hold_Header Where Username=@P0 Order By ID", Val(MAINFORM.Username.Tag))
+            Dt = Sql_Table("Select VNo From Hold_Header Where Username=@P0 Order By ID", Val(MAINFORM.Username.Tag))
         End If
         For i As Integer = 0 To Holds.Length - 1
             Holds(i).Text = (i + 1).ToString
@@ -654,7 +654,7 @@ NEXT_STEP:
 
 
     Private Sub Cashcustomer_Click(sender As Object, e As EventArgs)
-        TAccount.Tag = Val(SalesParam_Scalar("Select Min(ID) From Master_Account Where AccountType=1 And IsGroup=0"))
+        TAccount.Tag = Val(Sql_Scalar("Select Min(ID) From Master_Account Where AccountType=1 And IsGroup=0"))
         Accountinfor(Val(TAccount.Tag))
         Summations("")
     End Sub

@@ -373,7 +373,7 @@ skipstock:
 RetryInvoice:
         TInvoice.Text = General_Class.InvoiceID(Salestype.Text, TABLE & "_Header", Val(MAINFORM.Username.Tag), TInvoice.Tag, Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), "")
 InsertHeader:
-        CashTran = Cmd_Execute("INSERT INTO " & TABLE & "_Header(VNo, Account,Contra,Doctor,Patient,Pricelist,Date,BillTime,Quantity,FreeProductQty,TotalItems,Tax,Discount,Discount1,PointDiscount,PointsCustomer,NetAmount,Salesman,Systemname,Username,Status,CashAccount,CashReceipt,RoundedPaise,InvoiceValue,TowardsVNo,DiscountID,Gross,Netcharges,Company,Remarks1,Remarks4,CashRefund,Billingtime,Remarks6,Remarks2,Remarks3,Points,Pointsvalue,DeliveryBoy,Remarks5,CardDescription,CoupenQty,CoupenValue,BankReceipt,Voucher,BankAccount,VoucherAccount,TaxType)VALUES ('" & TInvoice.Text & "' ," & TAccount.Tag & " ," & Salestype.Tag & " ,NULL ,NULL ,'" & TPricelist.Text & "','" & DateTime1 & "' ,'" & BillTime & "' ,'" & Val(LQty.Text) & "','" & Val(LFreeQty.Text) & "','" & Val(Me.PGrid.RowCount) & "','" & Val(LTax.Text) & "','" & Val(LDiscount.Text) & "','" & Val(LDiscount_II.Text) & "'," & Val(SStock) & "," & Pointscustomer & ",'" & Val(LNetamount.Text) & "', " & Val(MAINFORM.Username.Tag) & ", '" & MAINFORM.Systemname.Caption & "','" & Val(MAINFORM.Username.Tag) & "',1," & CashAccount & ",'" & Cashreceipt & "','" & RoundedValue & "','" & Round & "',''," & DiscountID & ",'" & Val(Grossamount) & "','" & 0 & "' ,'" & Val(MAINFORM.CompanyName.Tag) & "','" & GPay & "','" & Transno & "', '" & Val(LRefund.Text) & "','" & DateTime1 & Format(Now, " hh:mm:ss ttt") & "','" & Val(pp) & "',N'" & LName.Text.Replace("'", "''") & "',N'" & SAddress1.Replace("'", "''") & "',N'" & LCurrentpoints.Text & "',N'" & LPointsvalue.Text & "'," & Deliveryboy & ",'" & DeliveryPackages & "','" & CoupenValue.AccessibleDescription & "','" & Val(CoupenQty.Text) & "','" & Val(CoupenValue.Text) & "','" & Val(LCard.Text) & "','" & Val(LVoucher.Text) & "'," & CreditCard & " ," & Voucher & ",'STATE TAX' )")
+        CashTran = Cmd_Execute("INSERT INTO " & TABLE & "_Header(VNo, Account,Contra,Doctor,Patient,Pricelist,Date,BillTime,Quantity,FreeProductQty,TotalItems,Tax,Discount,Discount1,PointDiscount,PointsCustomer,NetAmount,Salesman,Systemname,Username,Status,CashAccount,CashReceipt,RoundedPaise,InvoiceValue,TowardsVNo,DiscountID,Gross,Netcharges,Company,Remarks1,Remarks4,CashRefund,Billingtime,Remarks6,Remarks2,Remarks3,Points,Pointsvalue,DeliveryBoy,Remarks5,CardDescription,CoupenQty,CoupenValue,BankReceipt,Voucher,BankAccount,VoucherAccount,TaxType)VALUES ('" & TInvoice.Text & "' ," & TAccount.Tag & " ," & Salestype.Tag & " ,NULL ,NULL ,'" & TPricelist.Text & "','" & DateTime1 & "' ,'" & BillTime & "' ,'" & Val(LQty.Text) & "','" & Val(LFreeQty.Text) & "','" & Val(Me.PGrid.RowCount) & "','" & Val(LTax.Text) & "','" & Val(LDiscount.Text) & "','" & Val(LDiscount_II.Text) & "'," & Val(LPointsDiscount.Text) & "," & Pointscustomer & ",'" & Val(LNetamount.Text) & "', " & Val(MAINFORM.Username.Tag) & ", '" & MAINFORM.Systemname.Caption & "','" & Val(MAINFORM.Username.Tag) & "',1," & CashAccount & ",'" & Cashreceipt & "','" & RoundedValue & "','" & Round & "',''," & DiscountID & ",'" & Val(Grossamount) & "','" & 0 & "' ,'" & Val(MAINFORM.CompanyName.Tag) & "','" & GPay & "','" & Transno & "', '" & Val(LRefund.Text) & "','" & DateTime1 & Format(Now, " hh:mm:ss ttt") & "','" & Val(pp) & "',N'" & LName.Text.Replace("'", "''") & "',N'" & SAddress1.Replace("'", "''") & "',N'" & LCurrentpoints.Text & "',N'" & LPointsvalue.Text & "'," & Deliveryboy & ",'" & DeliveryPackages & "','" & CoupenValue.AccessibleDescription & "','" & Val(CoupenQty.Text) & "','" & Val(CoupenValue.Text) & "','" & Val(LCard.Text) & "','" & Val(LVoucher.Text) & "'," & CreditCard & " ," & Voucher & ",'STATE TAX' )")
         If CashTran = False Then
             If k < 5 Then
                 k = k + 1
@@ -388,7 +388,7 @@ InsertHeader:
 CheckView:
         If MODE <> "VIEW" Then GoTo ResetMode
 UpdateHeader:
-        CashTran = Cmd_Execute("UPDATE " & TABLE & "_Header SET Date='" & DateTime1 & "' ,VoucherAccount=" & Voucher & ",BankAccount=" & CreditCard & ", BankReceipt='" & Val(LCard.Text) & "',Voucher='" & Val(LVoucher.Text) & "', Account=" & TAccount.Tag & ",Contra=1,Doctor=NULL,Patient=NULL,Pricelist='" & TPricelist.Text & "',Quantity='" & Val(LQty.Text) & "',FreeProductQty='" & Val(LFreeQty.Text) & "',TotalItems='" & Val(Me.PGrid.RowCount) & "',Tax='" & Val(LTax.Text) & "',Discount='" & Val(LDiscount.Text) & "',Discount1='" & Val(LDiscount_II.Text) & "',PointDiscount='" & Val(0) & "',PointsCustomer=" & Pointscustomer & ",NetAmount='" & Val(LNetamount.Text) & "',InvoiceValue='" & Round & "',RoundedPaise='" & RoundedValue & "',Salesman=NULL,Status=0,TowardsVNo='',DiscountID=" & DiscountID & ",Gross='" & Val(Grossamount) & "',Netcharges='" & Val(0) & "',CashAccount=" & CashAccount & ",Remarks1='" & GPay & "',Remarks4='" & Transno & "',CashReceipt='" & Cashreceipt & "',CashRefund='" & Val(LRefund.Text) & "',Remarks2=N'" & LName.Text.Replace("'", "''") & "',Remarks3=N'" & SAddress1.Replace("'", "''") & "',Points='" & Val(LCurrentpoints.Text) & "',Pointsvalue='" & Val(LPointsvalue.Text) & "',DeliveryBoy=" & Deliveryboy & ",Remarks5='" & DeliveryPackages & "',CardDescription='" & CoupenValue.AccessibleDescription & "',CoupenQty='" & Val(CoupenQty.Text) & "',CoupenValue='" & Val(CoupenValue.Text) & "' Where VNo='" & TInvoice.Text & "'")
+        CashTran = Cmd_Execute("UPDATE " & TABLE & "_Header SET Date='" & DateTime1 & "' ,VoucherAccount=" & Voucher & ",BankAccount=" & CreditCard & ", BankReceipt='" & Val(LCard.Text) & "',Voucher='" & Val(LVoucher.Text) & "', Account=" & TAccount.Tag & ",Contra=1,Doctor=NULL,Patient=NULL,Pricelist='" & TPricelist.Text & "',Quantity='" & Val(LQty.Text) & "',FreeProductQty='" & Val(LFreeQty.Text) & "',TotalItems='" & Val(Me.PGrid.RowCount) & "',Tax='" & Val(LTax.Text) & "',Discount='" & Val(LDiscount.Text) & "',Discount1='" & Val(LDiscount_II.Text) & "',PointDiscount='" & Val(LPointsDiscount.Text) & "',PointsCustomer=" & Pointscustomer & ",NetAmount='" & Val(LNetamount.Text) & "',InvoiceValue='" & Round & "',RoundedPaise='" & RoundedValue & "',Salesman=NULL,Status=0,TowardsVNo='',DiscountID=" & DiscountID & ",Gross='" & Val(Grossamount) & "',Netcharges='" & Val(0) & "',CashAccount=" & CashAccount & ",Remarks1='" & GPay & "',Remarks4='" & Transno & "',CashReceipt='" & Cashreceipt & "',CashRefund='" & Val(LRefund.Text) & "',Remarks2=N'" & LName.Text.Replace("'", "''") & "',Remarks3=N'" & SAddress1.Replace("'", "''") & "',Points='" & Val(LCurrentpoints.Text) & "',Pointsvalue='" & Val(LPointsvalue.Text) & "',DeliveryBoy=" & Deliveryboy & ",Remarks5='" & DeliveryPackages & "',CardDescription='" & CoupenValue.AccessibleDescription & "',CoupenQty='" & Val(CoupenQty.Text) & "',CoupenValue='" & Val(CoupenValue.Text) & "' Where VNo='" & TInvoice.Text & "'")
         CardCreatedby = General_Class.SingleInteger("Select Username from " & TABLE & "_Header Where VNo='" & TInvoice.Text & "'", 0)
 
         If CardCreatedby = "" Then CardCreatedby = "NULL"
@@ -1263,9 +1263,9 @@ End Try
         Dim Holds() As Label = {hold1, hold2, hold3, hold4, hold5, hold6, hold7, hold8, hold9, hold10, hold11}
         Dim Dt As DataTable
         If ALLOW_UNHOLD_TO_ALL_USER = 1 Then
-            Dt = SalesParam_Datatable("Select VNo From Hold_Header Order By ID")
+            Dt = Sql_Table("Select VNo From Hold_Header Order By ID")
         Else
-            Dt = SalesParam_Datatable("Select VNo From Hold_Header Where Username=@P0 Order By ID", Val(MAINFORM.Username.Tag))
+            Dt = Sql_Table("Select VNo From Hold_Header Where Username=@P0 Order By ID", Val(MAINFORM.Username.Tag))
         End If
         For i As Integer = 0 To Holds.Length - 1
             Holds(i).Text = (i + 1).ToString
@@ -1294,8 +1294,8 @@ End Try
                     Exit Sub
                 End If
                 VIEWRowAdd("HOLD", HoldVNo, "")
-                SalesParam_Execute("Delete From Hold_Body Where VNo=@P0", HoldVNo)
-                SalesParam_Execute("Delete From Hold_Header Where VNo=@P0", HoldVNo)
+                Sql_Execute("Delete From Hold_Body Where VNo=@P0", HoldVNo)
+                Sql_Execute("Delete From Hold_Header Where VNo=@P0", HoldVNo)
                 LStatus.Text = ""
             Else
                 If PGrid.RowCount = 0 Then Exit Sub
@@ -1562,7 +1562,7 @@ End Try
 
     ''' <summary>Puts the bill back on the cash customer (the first cash account, type 1).</summary>
     Private Sub Cashcustomer_Click(sender As Object, e As EventArgs)
-        TAccount.Tag = Val(SalesParam_Scalar("Select Min(ID) From Master_Account Where AccountType=1 And IsGroup=0"))
+        TAccount.Tag = Val(Sql_Scalar("Select Min(ID) From Master_Account Where AccountType=1 And IsGroup=0"))
         Accountinfor(Val(TAccount.Tag))
         Summations("")
     End Sub

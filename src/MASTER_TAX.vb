@@ -12,7 +12,7 @@ Public Class MASTER_TAX
     End Sub
 
     Sub LoadList()
-        DGV.DataSource = Stock_Table("Select ID,Name,IsNull(TaxRate,0) As TaxRate From Master_Account Where AccountType=50 Order By TaxRate,Name")
+        DGV.DataSource = Sql_Table("Select ID,Name,IsNull(TaxRate,0) As TaxRate From Master_Account Where AccountType=50 Order By TaxRate,Name")
         If DGV.Columns.Contains("ID") Then DGV.Columns("ID").Visible = False
     End Sub
 
@@ -34,14 +34,14 @@ Public Class MASTER_TAX
         Dim TaxName As String = NameTxt.Text.Trim.ToUpper
         If TaxName = "" Then MsgBox("Enter Tax Name") : NameTxt.Focus() : Exit Sub
         If Not IsNumeric(TaxRateTxt.Text) Then MsgBox("Enter Tax Rate") : TaxRateTxt.Focus() : Exit Sub
-        If Val(Stock_Scalar("Select Count(*) From Master_Account Where Name=@Name And ID<>@ID", "@Name", TaxName, "@ID", TaxID)) > 0 Then
+        If Val(Sql_Scalar("Select Count(*) From Master_Account Where Name=@P0 And ID<>@P1", TaxName, TaxID)) > 0 Then
             MsgBox("Already Exist,Change Name", MsgBoxStyle.Exclamation) : Exit Sub
         End If
         Dim Done As Boolean
         If TaxID = 0 Then
-            Done = Stock_Execute("Insert Into Master_Account(Root,Name,Child,Parent,IsGroup,ShortName,FullName,AccountType,TaxRate,Status) Values('DUTIES & TAXES',@Name,@Name,'DUTIES & TAXES',0,@Name,@Name,50,@Rate,1)", "@Name", TaxName, "@Rate", CDec(TaxRateTxt.Text))
+            Done = Sql_Execute(SqlOnError.Show, "Insert Into Master_Account(Root,Name,Child,Parent,IsGroup,ShortName,FullName,AccountType,TaxRate,Status) Values('DUTIES & TAXES',@P0,@P0,'DUTIES & TAXES',0,@P0,@P0,50,@P1,1)", TaxName, CDec(TaxRateTxt.Text))
         Else
-            Done = Stock_Execute("Update Master_Account Set Name=@Name,Child=@Name,ShortName=@Name,FullName=@Name,TaxRate=@Rate Where ID=@ID And AccountType=50", "@Name", TaxName, "@Rate", CDec(TaxRateTxt.Text), "@ID", TaxID)
+            Done = Sql_Execute(SqlOnError.Show, "Update Master_Account Set Name=@P0,Child=@P0,ShortName=@P0,FullName=@P0,TaxRate=@P1 Where ID=@P2 And AccountType=50", TaxName, CDec(TaxRateTxt.Text), TaxID)
         End If
         If Done Then
             MsgBox("Stored")
@@ -52,11 +52,11 @@ Public Class MASTER_TAX
 
     Private Sub BTNDELETE_Click(sender As Object, e As EventArgs) Handles BTNDELETE.Click
         If TaxID = 0 Then Exit Sub
-        If Val(Stock_Scalar("Select (Select Count(*) From Master_Product Where Tax=@ID)+(Select Count(*) From Master_BatchList Where PTax=@ID)", "@ID", TaxID)) > 0 Then
+        If Val(Sql_Scalar("Select (Select Count(*) From Master_Product Where Tax=@P0)+(Select Count(*) From Master_BatchList Where PTax=@P0)", TaxID)) > 0 Then
             MsgBox("This Tax Is In Use! Can't Delete It", MsgBoxStyle.Exclamation) : Exit Sub
         End If
         If MsgBox("Confirm To Delete " & NameTxt.Text & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            If Stock_Execute("Delete From Master_Account Where ID=@ID And AccountType=50", "@ID", TaxID) Then
+            If Sql_Execute(SqlOnError.Show, "Delete From Master_Account Where ID=@P0 And AccountType=50", TaxID) Then
                 LoadList()
                 BTNNew_Click(sender, e)
             End If

@@ -11,7 +11,7 @@ Public Class Main_Salaryincrement
 
     Sub Loaddata()
         DGV.Rows.Clear()
-        Dim Dt As DataTable = HotelTable("Select ID,Name,IsNull(Phone1,'') as Phone,IsNull(BasicSalary,0) as BasicSalary,IsNull((Select Sum(Amount) from Staffincrement_Body Where Account=M.ID And Date<=@p0),0) as Increments from Master_Account M Where AccountType=6 And IsNull(IsGroup,0)=0 Order By Name", TDate.DateTime.Date)
+        Dim Dt As DataTable = Sql_Table("Select ID,Name,IsNull(Phone1,'') as Phone,IsNull(BasicSalary,0) as BasicSalary,IsNull((Select Sum(Amount) from Staffincrement_Body Where Account=M.ID And Date<=@p0),0) as Increments from Master_Account M Where AccountType=6 And IsNull(IsGroup,0)=0 Order By Name", TDate.DateTime.Date)
         For Each R As DataRow In Dt.Rows
             Dim i As Integer = DGV.Rows.Add()
             DGV.Rows(i).Tag = Val(R("ID").ToString)
@@ -48,7 +48,7 @@ Public Class Main_Salaryincrement
         Dim Count As Integer = 0
         For Each Rw As DataGridViewRow In DGV.Rows
             If Val(Rw.Cells(Increment.Name).Value) = 0 Then Continue For
-            If HotelExecute("Insert Into Staffincrement_Body(Account,Amount,Date)Values(@p0,@p1,@p2)", Val(Rw.Tag), Val(Rw.Cells(Increment.Name).Value), TDate.DateTime.Date) Then Count += 1
+            If Sql_Execute("Insert Into Staffincrement_Body(Account,Amount,Date)Values(@p0,@p1,@p2)", Val(Rw.Tag), Val(Rw.Cells(Increment.Name).Value), TDate.DateTime.Date) Then Count += 1
         Next
         If Count = 0 Then
             MsgBox("No Increment Entered")

@@ -21,7 +21,7 @@ Public Class Master_Accountsentry
 
     Private Sub Master_Accountsentry_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         If SendVno <> "" Then
-            Dim Dt As DataTable = AccTable("Select Date From Cash_Header Where VNo=@P0", SendVno)
+            Dim Dt As DataTable = Sql_Table("Select Date From Cash_Header Where VNo=@P0", SendVno)
             If Dt.Rows.Count > 0 AndAlso Not IsDBNull(Dt.Rows(0)(0)) Then TDate.EditValue = CDate(Dt.Rows(0)(0)).Date
             LoadVouchers()
             EditVoucher(SendVno)
@@ -40,7 +40,7 @@ Public Class Master_Accountsentry
     Public Sub LoadVouchers()
         DGV.Rows.Clear()
         Dim TD, TC As Decimal
-        Dim Dt As DataTable = AccTable("Select b.VNo,b.Date,IsNull(b.Producttype,'') as VType,IsNull(b.Type,'') as Mode," &
+        Dim Dt As DataTable = Sql_Table("Select b.VNo,b.Date,IsNull(b.Producttype,'') as VType,IsNull(b.Type,'') as Mode," &
             "IsNull((Select Name From Master_Account Where ID=b.Account),'') as AName,IsNull((Select Name From Master_Account Where ID=b.Contra),'') as CName," &
             "IsNull(b.Debit,0) as Debit,IsNull(b.Credit,0) as Credit,IsNull(b.Comment1,'') as Remarks From Cash_Body b " &
             "Where b.VNo In (Select VNo From Cash_Header Where Convert(Date,Date)=@P0) Order By b.ID", Format(EntryDate, "yyyy-MM-dd"))
@@ -106,9 +106,9 @@ Public Class Master_Accountsentry
 
     ''' <summary>Opens a saved voucher in the dialog that fits its kind.</summary>
     Public Sub EditVoucher(ByVal V As String)
-        Dim Kind As String = CStr(If(AccScalar("Select Max(Producttype) From Cash_Body Where VNo=@P0", V), ""))
+        Dim Kind As String = CStr(If(Sql_Scalar("Select Max(Producttype) From Cash_Body Where VNo=@P0", V), ""))
         If Kind = "" Then
-            Kind = CStr(If(AccScalar("Select Max(AccountType) From Cash_Header Where VNo=@P0", V), "Receipt"))
+            Kind = CStr(If(Sql_Scalar("Select Max(AccountType) From Cash_Header Where VNo=@P0", V), "Receipt"))
         End If
         If Kind = "Journal" Or Kind = "Contra" Then
             JournalEntry(V, Kind)
@@ -128,11 +128,11 @@ Public Class Master_Accountsentry
         Dim D As IAccountEntryDialog = CType(F, IAccountEntryDialog)
         Try
             If V <> "" Then
-                Dim H As DataTable = AccTable("Select Type,Account,Contra,NetAmount,IsNull(Remarks,'') as Remarks,IsNull(ChequeNo,'') as ChequeNo,ChequeDate From Cash_Header Where VNo=@P0", V)
+                Dim H As DataTable = Sql_Table("Select Type,Account,Contra,NetAmount,IsNull(Remarks,'') as Remarks,IsNull(ChequeNo,'') as ChequeNo,ChequeDate From Cash_Header Where VNo=@P0", V)
                 If H.Rows.Count = 0 Then Exit Sub
                 Dim R As DataRow = H.Rows(0)
-                D.Prepare(Kind, V, CInt(Val(R("Contra").ToString)), CStr(If(AccScalar("Select Name From Master_Account Where ID=@P0", R("Contra")), "")), CStr(R("Type")),
-                          CStr(If(AccScalar("Select Name From Master_Account Where ID=@P0", R("Account")), "")), CDec(If(IsDBNull(R("NetAmount")), 0, R("NetAmount"))),
+                D.Prepare(Kind, V, CInt(Val(R("Contra").ToString)), CStr(If(Sql_Scalar("Select Name From Master_Account Where ID=@P0", R("Contra")), "")), CStr(R("Type")),
+                          CStr(If(Sql_Scalar("Select Name From Master_Account Where ID=@P0", R("Account")), "")), CDec(If(IsDBNull(R("NetAmount")), 0, R("NetAmount"))),
                           CStr(R("Remarks")), CStr(R("ChequeNo")), R("ChequeDate"))
             Else
                 D.Prepare(Kind, NextVNo(Kind), 0, "", "", "", 0, "", "", Nothing)
@@ -169,7 +169,7 @@ Public Class Master_Accountsentry
             SIC.AccessibleDescription = " And IsNull(IsGroup,0)=0 And IsNull(AccountType,0)<100"
             If SIC.ShowDialog = DialogResult.OK Then
                 Dim ID As Integer = CInt(Val(CStr(SIC.SEARCHTXT.Tag)))
-                Name = CStr(If(AccScalar("Select Name From Master_Account Where ID=@P0", ID), ""))
+                Name = CStr(If(Sql_Scalar("Select Name From Master_Account Where ID=@P0", ID), ""))
                 Return ID
             End If
         End Using
@@ -206,7 +206,7 @@ Public Class Master_Accountsentry
 
     ''' <summary>Prints a voucher: its lines, amounts and narration, to the default printer.</summary>
     Protected Sub PrintVoucher(ByVal V As String)
-        Dim Dt As DataTable = AccTable("Select IsNull((Select Name From Master_Account Where ID=b.Account),'') as AName,IsNull(b.Debit,0) as Debit,IsNull(b.Credit,0) as Credit," &
+        Dim Dt As DataTable = Sql_Table("Select IsNull((Select Name From Master_Account Where ID=b.Account),'') as AName,IsNull(b.Debit,0) as Debit,IsNull(b.Credit,0) as Credit," &
                                        "IsNull(b.Type,'') as Mode,IsNull(b.Producttype,'') as Kind,IsNull(b.Comment1,'') as Remarks,b.Date From Cash_Body b Where b.VNo=@P0", V)
         If Dt.Rows.Count = 0 Then Exit Sub
         Try

@@ -11,7 +11,7 @@ Public Class Master_Batch_Barcode
     End Sub
 
     Sub LoadList()
-        DGV.DataSource = Stock_Table("Select Barcode From Master_Batchlist_Barcode Where BatchID=@ID Order By Barcode", "@ID", CLng(Val(Batchtxt.Tag)))
+        DGV.DataSource = Sql_Table("Select Barcode From Master_Batchlist_Barcode Where BatchID=@P0 Order By Barcode", CLng(Val(Batchtxt.Tag)))
         Barcodetxt.Text = ""
         Barcodetxt.Focus()
     End Sub
@@ -28,17 +28,17 @@ Public Class Master_Batch_Barcode
     Private Sub BTNSave_Click(sender As Object, e As EventArgs) Handles BTNSave.Click
         Dim Code As String = Barcodetxt.Text.Trim
         If Code = "" Or Val(Batchtxt.Tag) = 0 Then Exit Sub
-        Dim Other As Object = Stock_Scalar("Select Top 1 (Select BatchNo From Master_BatchList Where ID=B.BatchID) From Master_Batchlist_Barcode B Where Barcode=@Code", "@Code", Code)
+        Dim Other As Object = Sql_Scalar("Select Top 1 (Select BatchNo From Master_BatchList Where ID=B.BatchID) From Master_Batchlist_Barcode B Where Barcode=@P0", Code)
         If Other IsNot Nothing Then MsgBox(Code & " Already Exist in " & Convert.ToString(Other)) : Exit Sub
-        If Val(Stock_Scalar("Select Count(*) From Master_BatchList Where (BatchNo=@Code Or Alternatebarcode=@Code) And ID<>@ID", "@Code", Code, "@ID", CLng(Val(Batchtxt.Tag)))) > 0 Then
+        If Val(Sql_Scalar("Select Count(*) From Master_BatchList Where (BatchNo=@P0 Or Alternatebarcode=@P0) And ID<>@P1", Code, CLng(Val(Batchtxt.Tag)))) > 0 Then
             MsgBox(Code & " Already Exist") : Exit Sub
         End If
-        If Stock_Execute("Insert Into Master_Batchlist_Barcode(Barcode,BatchID) Values(@Code,@ID)", "@Code", Code, "@ID", CLng(Val(Batchtxt.Tag))) Then LoadList()
+        If Sql_Execute(SqlOnError.Show, "Insert Into Master_Batchlist_Barcode(Barcode,BatchID) Values(@P0,@P1)", Code, CLng(Val(Batchtxt.Tag))) Then LoadList()
     End Sub
 
     Private Sub BTNDELETE_Click(sender As Object, e As EventArgs) Handles BTNDELETE.Click
         If Barcodetxt.Text.Trim = "" Then Exit Sub
-        If Stock_Execute("Delete From Master_Batchlist_Barcode Where Barcode=@Code And BatchID=@ID", "@Code", Barcodetxt.Text.Trim, "@ID", CLng(Val(Batchtxt.Tag))) Then LoadList()
+        If Sql_Execute(SqlOnError.Show, "Delete From Master_Batchlist_Barcode Where Barcode=@P0 And BatchID=@P1", Barcodetxt.Text.Trim, CLng(Val(Batchtxt.Tag))) Then LoadList()
     End Sub
 
     Private Sub BTNClose_Click(sender As Object, e As EventArgs) Handles BTNClose.Click

@@ -159,7 +159,7 @@ Partial Public Class Master_Physicalstock2
                 PGrid.CurrentRow.Cells("Product").Value = CGrid.Rows(0).Cells("Name").Value
                 PGrid.CurrentRow.Cells("Location").Value = General_Class.SingleString("Select Name From Master_Location Where ID=(Select Location From Master_Product Where ID='" & Replace(Convert.ToString(PGrid.CurrentRow.Cells("Product").Tag), "'", "''") & "')")
                 ' The save stores the location the row's Tag holds: the product's own location shown here.
-                PGrid.CurrentRow.Cells("Location").Tag = Val(Stock_Scalar("Select Location From Master_Product Where ID=@ID", "@ID", Val(PGrid.CurrentRow.Cells("Product").Tag)))
+                PGrid.CurrentRow.Cells("Location").Tag = Val(Sql_Scalar("Select Location From Master_Product Where ID=@P0", Val(PGrid.CurrentRow.Cells("Product").Tag)))
                 ' Single quotes are doubled to stay inside the SQL literal. Check_Error_Grid reads
                 ' the row Tag set here to decide whether a batch is required.
                 PGrid.CurrentRow.Tag = General_Class.SingleInteger("Select Batch From Master_Product Where ID='" & Replace(Convert.ToString(PGrid.CurrentRow.Cells("Product").Tag), "'", "''") & "'", False)
@@ -847,7 +847,7 @@ Partial Public Class Master_Physicalstock2
             For Each BatchPart As String In BatchText.Split(","c)
                 Dim BatchID As Integer = CInt(Val(BatchPart))
                 If BatchID = 0 Then Continue For
-                Dim BDT As DataTable = Stock_Table("Select Product,IsNull(BatchNo,'') As BatchNo,IsNull(Code,'') As Code,IsNull(Purchaserate,0) As Purchaserate,IsNull(SalesRate,0) As SalesRate,IsNull(Mrp,0) As Mrp,IsNull(BDescription,'') As BDescription,ExpiryDate From Master_BatchList Where ID=@ID", "@ID", BatchID)
+                Dim BDT As DataTable = Sql_Table("Select Product,IsNull(BatchNo,'') As BatchNo,IsNull(Code,'') As Code,IsNull(Purchaserate,0) As Purchaserate,IsNull(SalesRate,0) As SalesRate,IsNull(Mrp,0) As Mrp,IsNull(BDescription,'') As BDescription,ExpiryDate From Master_BatchList Where ID=@P0", BatchID)
                 If BDT.Rows.Count = 0 Then Continue For
                 Dim RN As Integer = 10001
                 For a As Integer = 0 To PGrid.Rows.Count - 1

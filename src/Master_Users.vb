@@ -15,7 +15,7 @@ Public Class Master_Users
     End Sub
 
     Private Sub LoadUsers()
-        DGV.DataSource = AdminTable("SELECT ID,Name,UserType,ISNULL(Systemname,'') AS Systemname,ISNULL(Userprefix,'') AS Userprefix FROM Master_User ORDER BY ID")
+        DGV.DataSource = Sql_Table("SELECT ID,Name,UserType,ISNULL(Systemname,'') AS Systemname,ISNULL(Userprefix,'') AS Userprefix FROM Master_User ORDER BY ID")
         If DGV.Columns.Contains("ID") Then DGV.Columns("ID").Visible = False
     End Sub
 
@@ -39,7 +39,7 @@ Public Class Master_Users
     Private Sub DGV_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DGV.CellClick
         If e.RowIndex < 0 Then Exit Sub
         Dim Id As Long = CLng(Val(Convert.ToString(DGV.Rows(e.RowIndex).Cells("ID").Value)))
-        Dim Dt As DataTable = AdminTable("SELECT ID,Name,Password,UserType,ISNULL(Systemname,'') AS Systemname,ISNULL(Userprefix,'') AS Userprefix FROM Master_User WHERE ID=@P0", Id)
+        Dim Dt As DataTable = Sql_Table("SELECT ID,Name,Password,UserType,ISNULL(Systemname,'') AS Systemname,ISNULL(Userprefix,'') AS Userprefix FROM Master_User WHERE ID=@P0", Id)
         If Dt.Rows.Count = 0 Then Exit Sub
         Dim R As DataRow = Dt.Rows(0)
         IDTxt.Text = Convert.ToString(R("ID"))
@@ -72,16 +72,16 @@ Public Class Master_Users
             CUserType.Focus()
             Exit Sub
         End If
-        If Val(Convert.ToString(AdminScalar("SELECT COUNT(*) FROM Master_User WHERE Name=@P0 AND ID<>@P1", Name, Id))) > 0 Then
+        If Val(Convert.ToString(Sql_Scalar("SELECT COUNT(*) FROM Master_User WHERE Name=@P0 AND ID<>@P1", Name, Id))) > 0 Then
             MsgBox("The user name already exists")
             TName.Focus()
             Exit Sub
         End If
         Dim Ok As Boolean
         If Id = 0 Then
-            Ok = AdminExecute("INSERT INTO Master_User (Name,Password,UserType,Systemname,Userprefix) VALUES (@P0,@P1,@P2,@P3,@P4)", Name, TPassword.Text, CUserType.Text, CSystemname.Text.Trim, TUserprefix.Text.Trim)
+            Ok = Sql_Execute("INSERT INTO Master_User (Name,Password,UserType,Systemname,Userprefix) VALUES (@P0,@P1,@P2,@P3,@P4)", Name, TPassword.Text, CUserType.Text, CSystemname.Text.Trim, TUserprefix.Text.Trim)
         Else
-            Ok = AdminExecute("UPDATE Master_User SET Name=@P0,Password=@P1,UserType=@P2,Systemname=@P3,Userprefix=@P4 WHERE ID=@P5", Name, TPassword.Text, CUserType.Text, CSystemname.Text.Trim, TUserprefix.Text.Trim, Id)
+            Ok = Sql_Execute("UPDATE Master_User SET Name=@P0,Password=@P1,UserType=@P2,Systemname=@P3,Userprefix=@P4 WHERE ID=@P5", Name, TPassword.Text, CUserType.Text, CSystemname.Text.Trim, TUserprefix.Text.Trim, Id)
         End If
         If Ok Then
             MsgBox("Stored Successfully")
@@ -101,7 +101,7 @@ Public Class Master_Users
             Exit Sub
         End If
         If MsgBox("Delete the user " & TName.Text & "?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
-        If AdminExecute("DELETE FROM Master_User WHERE ID=@P0", Id) Then
+        If Sql_Execute("DELETE FROM Master_User WHERE ID=@P0", Id) Then
             LoadUsers()
             ClearForm()
         End If

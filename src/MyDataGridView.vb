@@ -17,9 +17,35 @@ Public Class MyDataGridView
     ''' Enter on a cell not being edited: the next cell is taken.
     ''' </summary>
     Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+        If e.KeyData = EditorKey Then EditorKey = Keys.None : Return False
         If e.KeyData = Keys.Enter Then Return Me.ProcessTabKey(Keys.Tab)
         If e.KeyData = Keys.Delete AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then Return DeleteSelectedRows()
         Return MyBase.ProcessDataGridViewKey(e)
+    End Function
+
+    ''' <summary>
+    ''' A moving key (arrows, Home, End, Page Up/Down) that the editing control of the cell being edited kept: Mono
+    ''' keeps the focus on the grid while a cell is edited, hands each key to the editing control and then takes it
+    ''' as a grid key too. On .NET a moving key the editing control wants (EditingControlWantsInputKey) is its alone,
+    ''' and so it is here: the grid does not take it as well.
+    ''' </summary>
+    Private EditorKey As Keys = Keys.None
+
+    Protected Overrides Function ProcessKeyEventArgs(ByRef m As Message) As Boolean
+        EditorKey = Keys.None
+        Try
+            Return MyBase.ProcessKeyEventArgs(m)
+        Finally
+            EditorKey = Keys.None
+        End Try
+    End Function
+
+    Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
+        Dim Key As Keys = CType(m.WParam.ToInt32() And &HFFFF, Keys) Or ModifierKeys
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso m.Msg = &H100 AndAlso (Key And Keys.KeyCode) >= Keys.PageUp AndAlso (Key And Keys.KeyCode) <= Keys.Down AndAlso IsCurrentCellInEditMode AndAlso TypeOf EditingControl Is IDataGridViewEditingControl Then
+            If CType(EditingControl, IDataGridViewEditingControl).EditingControlWantsInputKey(Key, True) Then EditorKey = Key : Return False
+        End If
+        Return MyBase.ProcessKeyPreview(m)
     End Function
 
     ''' <summary>

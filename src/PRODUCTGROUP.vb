@@ -15,7 +15,7 @@ Public Class PRODUCTGROUP
     End Sub
 
     Sub LoadList()
-        Dim DT As DataTable = Stock_Table("Select ID,Name,IsNull(Parent,'') As Parent From Master_Product Where IsGroup=1 And Root=@Root Order By Name", "@Root", Root)
+        Dim DT As DataTable = Sql_Table("Select ID,Name,IsNull(Parent,'') As Parent From Master_Product Where IsGroup=1 And Root=@P0 Order By Name", Root)
         DGV.DataSource = DT
         If DGV.Columns.Contains("ID") Then DGV.Columns("ID").Visible = False
         ParentTxt.Properties.Items.Clear()
@@ -51,17 +51,17 @@ Public Class PRODUCTGROUP
         If GroupName = "" Then MsgBox("Enter Group Name") : NameTxt.Focus() : Exit Sub
         If Parent = "" Then Parent = Root
         If GroupName = Parent Then MsgBox("Name,Group Not Allowed To Equal!", MsgBoxStyle.Exclamation) : Exit Sub
-        If Val(Stock_Scalar("Select Count(*) From Master_Product Where Name=@Name And ID<>@ID", "@Name", GroupName, "@ID", GroupID)) > 0 Then
+        If Val(Sql_Scalar("Select Count(*) From Master_Product Where Name=@P0 And ID<>@P1", GroupName, GroupID)) > 0 Then
             MsgBox("Already Exist,Change Name", MsgBoxStyle.Exclamation) : Exit Sub
         End If
         Dim Done As Boolean
         If GroupID = 0 Then
-            Done = Stock_Execute("Insert Into Master_Product(Name,Root,Parent,Child,SubGroup,MainGroup,IsGroup) Values(@Name,@Root,@Parent,@Name,'','',1)", "@Name", GroupName, "@Root", Root, "@Parent", Parent)
+            Done = Sql_Execute(SqlOnError.Show, "Insert Into Master_Product(Name,Root,Parent,Child,SubGroup,MainGroup,IsGroup) Values(@P0,@P1,@P2,@P0,'','',1)", GroupName, Root, Parent)
         Else
-            Dim OldName As String = Convert.ToString(Stock_Scalar("Select Name From Master_Product Where ID=@ID", "@ID", GroupID))
-            Done = Stock_Execute("Update Master_Product Set Name=@Name,Child=@Name,Parent=@Parent Where ID=@ID And IsGroup=1", "@Name", GroupName, "@Parent", Parent, "@ID", GroupID)
+            Dim OldName As String = Convert.ToString(Sql_Scalar("Select Name From Master_Product Where ID=@P0", GroupID))
+            Done = Sql_Execute(SqlOnError.Show, "Update Master_Product Set Name=@P0,Child=@P0,Parent=@P1 Where ID=@P2 And IsGroup=1", GroupName, Parent, GroupID)
             If Done AndAlso OldName <> GroupName Then
-                Stock_Execute("Update Master_Product Set Parent=@Name Where Parent=@Old And Root=@Root", "@Name", GroupName, "@Old", OldName, "@Root", Root)
+                Sql_Execute(SqlOnError.Show, "Update Master_Product Set Parent=@P0 Where Parent=@P1 And Root=@P2", GroupName, OldName, Root)
             End If
         End If
         If Done Then
@@ -74,11 +74,11 @@ Public Class PRODUCTGROUP
 
     Private Sub BTNDELETE_Click(sender As Object, e As EventArgs) Handles BTNDELETE.Click
         If GroupID = 0 Then Exit Sub
-        If Val(Stock_Scalar("Select Count(*) From Master_Product Where Parent=@Name And Root=@Root", "@Name", NameTxt.Text.Trim, "@Root", Root)) > 0 Then
+        If Val(Sql_Scalar("Select Count(*) From Master_Product Where Parent=@P0 And Root=@P1", NameTxt.Text.Trim, Root)) > 0 Then
             MsgBox("This Group Is In Use! Can't Delete It", MsgBoxStyle.Exclamation) : Exit Sub
         End If
         If MsgBox("Confirm To Delete " & NameTxt.Text & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            If Stock_Execute("Delete From Master_Product Where ID=@ID And IsGroup=1", "@ID", GroupID) Then
+            If Sql_Execute(SqlOnError.Show, "Delete From Master_Product Where ID=@P0 And IsGroup=1", GroupID) Then
                 LoadList()
                 BTNNew_Click(sender, e)
             End If

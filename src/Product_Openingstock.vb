@@ -14,12 +14,12 @@ Public Class Product_Openingstock
 
     Public Sub LoadData()
         Changed.Clear()
-        Dim Dt As DataTable = Stock_Table("Select M.ID,M.Name As Product,M.Parent As Groupname," &
+        Dim Dt As DataTable = Sql_Table("Select M.ID,M.Name As Product,M.Parent As Groupname," &
             "Convert(Decimal(18,3),IsNull(M.Openingstock,0)) As Quantity," &
             "Convert(Decimal(18,2),IsNull(M.Purchaserate,IsNull((Select Purchaserate From Master_Pricelist Where ID=M.DefaultUnit),0))) As Rate," &
             "Convert(Decimal(18,2),0) As Value " &
-            "From Master_Product M Where IsNull(M.IsGroup,0)=0 And (@Find='' Or M.Name Like @Like) Order By M.Parent,M.Name",
-            "@Find", SearchTxt.Text.Trim, "@Like", "%" & SearchTxt.Text.Trim & "%")
+            "From Master_Product M Where IsNull(M.IsGroup,0)=0 And (@P0='' Or M.Name Like @P1) Order By M.Parent,M.Name",
+            SearchTxt.Text.Trim, "%" & SearchTxt.Text.Trim & "%")
         For Each R As DataRow In Dt.Rows
             R("Value") = Math.Round(CDec(R("Quantity")) * CDec(R("Rate")), 2)
         Next
@@ -62,7 +62,7 @@ Public Class Product_Openingstock
         For Each R As DataGridViewRow In DGV.Rows
             Dim ID As Long = CLng(Val(R.Cells("ID").Value))
             If Changed.Contains(ID) Then
-                If Stock_Execute("Update Master_Product Set Openingstock=@Qty,Purchaserate=@Rate Where ID=@ID", "@Qty", CDec(Val(R.Cells("Quantity").Value)), "@Rate", CDec(Val(R.Cells("Rate").Value)), "@ID", ID) Then Saved += 1
+                If Sql_Execute(SqlOnError.Show, "Update Master_Product Set Openingstock=@P0,Purchaserate=@P1 Where ID=@P2", CDec(Val(R.Cells("Quantity").Value)), CDec(Val(R.Cells("Rate").Value)), ID) Then Saved += 1
             End If
         Next
         MsgBox(Saved & " Products Stored")

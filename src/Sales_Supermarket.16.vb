@@ -16,7 +16,7 @@ Partial Public Class Sales_Supermarket
     ''' received against it (Cash_Body rows with TowardsVNo = the voucher).
     ''' </summary>
     Function StopVoucher(ByVal VNo As String) As Boolean
-        If Val(SalesParam_Scalar("Select Count(*) From Cash_Body Where TowardsVNo=@P0", VNo)) <> 0 Then
+        If Val(Sql_Scalar("Select Count(*) From Cash_Body Where TowardsVNo=@P0", VNo)) <> 0 Then
             MsgBox("This Bill Already Amount Received! Can't Delete It")
             Return True
         End If

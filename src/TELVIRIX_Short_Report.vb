@@ -13,7 +13,7 @@ Public Class TELVIRIX_Short_Report
             Dim dtp As DataTable
             ' Cleared so a reload from the history menu does not append to the old rows.
             DGV.Rows.Clear()
-            dtp = New DataTable : dtp = If(QueryValues Is Nothing, General_Class.Get_Datatable(Query), AccTable(Query, QueryValues))
+            dtp = New DataTable : dtp = If(QueryValues Is Nothing, General_Class.Get_Datatable(Query), Sql_Table(Query, QueryValues))
             Dim Str As String = ""
             Dim i As Int16 = 0
             Dim chDate As String = ""

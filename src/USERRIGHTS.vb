@@ -27,7 +27,7 @@ Public Class USERRIGHTS
     Private Sub LoadMenus()
         Filling = True
         DGV.Rows.Clear()
-        Dim Dt As DataTable = AdminTable("SELECT ID,REPORTID,HEADERTEXT,REPORTNAME FROM Menu_settings WHERE VISIBLITY='True' ORDER BY ID")
+        Dim Dt As DataTable = Sql_Table("SELECT ID,REPORTID,HEADERTEXT,REPORTNAME FROM Menu_settings WHERE VISIBLITY='True' ORDER BY ID")
         For Each R As DataRow In Dt.Rows
             Dim Name As String = Convert.ToString(R("HEADERTEXT"))
             Dim Parent As String = Convert.ToString(R("REPORTNAME"))
@@ -64,7 +64,7 @@ Public Class USERRIGHTS
     End Function
 
     Private Function UserTypeID() As Long
-        Return Val(Convert.ToString(AdminScalar("SELECT ID FROM Master_UserRights WHERE Name=@P0", CUserType.Text)))
+        Return Val(Convert.ToString(Sql_Scalar("SELECT ID FROM Master_UserRights WHERE Name=@P0", CUserType.Text)))
     End Function
 
     ''' <summary>
@@ -72,7 +72,7 @@ Public Class USERRIGHTS
     ''' </summary>
     Private Sub CUserType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CUserType.SelectedIndexChanged
         Dim Granted As New HashSet(Of String)
-        For Each R As DataRow In AdminTable("SELECT REPORTID FROM User_Rights WHERE USERTYPE=@P0 AND Company=@P1", UserTypeID(), CLng(Val(MAINFORM.CompanyName.Tag))).Rows
+        For Each R As DataRow In Sql_Table("SELECT REPORTID FROM User_Rights WHERE USERTYPE=@P0 AND Company=@P1", UserTypeID(), CLng(Val(MAINFORM.CompanyName.Tag))).Rows
             Granted.Add(Convert.ToString(R(0)))
         Next
         Filling = True

@@ -7,7 +7,7 @@ Public Class VOUCHERPREFIX
 
     Private Sub VOUCHERPREFIX_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DGV.Rows.Clear()
-        For Each R As DataRow In AdminTable("SELECT Subform,formname,ISNULL(Defaultprefix,'') AS Defaultprefix,ISNULL(Suffix,'') AS Suffix FROM Settings_VoucherPrefix ORDER BY Subform").Rows
+        For Each R As DataRow In Sql_Table("SELECT Subform,formname,ISNULL(Defaultprefix,'') AS Defaultprefix,ISNULL(Suffix,'') AS Suffix FROM Settings_VoucherPrefix ORDER BY Subform").Rows
             DGV.Rows.Add(Convert.ToString(R("Subform")), Convert.ToString(R("formname")), Convert.ToString(R("Defaultprefix")), Convert.ToString(R("Suffix")))
         Next
     End Sub

@@ -36,7 +36,7 @@ Public Class frmAccountproductfix
             If S.ShowDialog = DialogResult.OK Then
                 Target.Text = S.SEARCHTXT.Text
                 Dim Table As String = If(Kind = "PRODUCT", "Master_Product", "Master_Account")
-                Return Val(SalesParam_Scalar("Select ID From " & Table & " Where Name=@P0", S.SEARCHTXT.Text))
+                Return Val(Sql_Scalar("Select ID From " & Table & " Where Name=@P0", S.SEARCHTXT.Text))
             End If
         End Using
         Return 0
@@ -58,7 +58,7 @@ Public Class frmAccountproductfix
             Exit Sub
         End If
         If MsgBox("Set " & LAccount.Text & " / " & LProduct.Text & " on the bulk invoices of " & Format(TDate.Value, "dd/MM/yyyy") & "?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
-        If SalesParam_Execute("Update Sales_Body Set Account=@P0, Product=@P1 Where Date=@P2", AccountID, ProductID, TDate.Value.Date) Then
+        If Sql_Execute("Update Sales_Body Set Account=@P0, Product=@P1 Where Date=@P2", AccountID, ProductID, TDate.Value.Date) Then
             DialogResult = DialogResult.OK
         End If
     End Sub

@@ -24,7 +24,7 @@ Partial Public Class frmAccountsentry
         Try
             BillQuery = ""
             BillValue = 0
-            Dim Dt As DataTable = AccTable("Select Count(*),Sum(B) From (Select VNo,Sum(Balance) as B From Balancevoucher Where Account=@P0 Group By VNo Having Sum(Balance)<>0) T", Account)
+            Dim Dt As DataTable = Sql_Table("Select Count(*),Sum(B) From (Select VNo,Sum(Balance) as B From Balancevoucher Where Account=@P0 Group By VNo Having Sum(Balance)<>0) T", Account)
             BillCount.Text = Dt.Rows(0)(0).ToString
             lbillamount.Text = Format(If(IsDBNull(Dt.Rows(0)(1)), 0D, CDec(Dt.Rows(0)(1))), "0.00")
         Catch ex As Exception
@@ -95,7 +95,7 @@ Partial Public Class frmAccountsentry
             SIC.AccessibleDescription = " And IsNull(IsGroup,0)=0 And IsNull(AccountType,0)<100"
             If SIC.ShowDialog = DialogResult.OK AndAlso Val(SIC.SEARCHTXT.Tag) <> 0 Then
                 Account = CInt(Val(SIC.SEARCHTXT.Tag))
-                TAccount.Text = CStr(If(AccScalar("Select Name From Master_Account Where ID=@P0", Account), ""))
+                TAccount.Text = CStr(If(Sql_Scalar("Select Name From Master_Account Where ID=@P0", Account), ""))
                 ManualClear()
                 LoadCal()
             End If

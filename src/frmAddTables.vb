@@ -9,7 +9,7 @@ Public Class frmAddTables
     End Sub
 
     Private Sub frmAddTables_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        For Each R As DataRow In HotelTable("Select Distinct Parent from Master_Account Where Root='TABLE' And Parent Is Not Null").Rows
+        For Each R As DataRow In Sql_Table("Select Distinct Parent from Master_Account Where Root='TABLE' And Parent Is Not Null").Rows
             If Not Parenttxt.Properties.Items.Contains(R("Parent").ToString) Then Parenttxt.Properties.Items.Add(R("Parent").ToString)
         Next
         If Parenttxt.Text = "" Then Parenttxt.Text = "TABLE"

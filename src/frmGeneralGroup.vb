@@ -19,7 +19,7 @@ Public Class frmGeneralGroup
     Private Sub LoadNames()
         Names.Clear()
         Dim V As Integer = GroupValue()
-        For Each R As DataRow In AccTable("Select Name From Master_Group Where Value=@P0 And IsNull(Name,'')<>'' " &
+        For Each R As DataRow In Sql_Table("Select Name From Master_Group Where Value=@P0 And IsNull(Name,'')<>'' " &
                                           " Union Select Parent From Master_Account Where AccountType=@P0 And IsNull(IsGroup,0)=0 And IsNull(Parent,'')<>'' ", V).Rows
             If Not Names.Contains(R(0).ToString) Then Names.Add(R(0).ToString)
         Next
@@ -78,8 +78,8 @@ Public Class frmGeneralGroup
             F.Nametxt.Text = TSearch.Text.Trim
             If F.ShowDialog = DialogResult.OK AndAlso F.Nametxt.Text.Trim <> "" Then
                 Dim N As String = F.Nametxt.Text.Trim.ToUpper
-                If AccDecimal("Select Count(*) From Master_Group Where Name=@P0 And Value=@P1", N, GroupValue()) = 0 Then
-                    AccExecute("Insert Into Master_Group(Name,Category,Type,Value,Status) Values(@P0,@P1,@P2,@P3,1)", N, If(Root, ""), "GROUP", GroupValue())
+                If Sql_Decimal("Select Count(*) From Master_Group Where Name=@P0 And Value=@P1", N, GroupValue()) = 0 Then
+                    Sql_Execute("Insert Into Master_Group(Name,Category,Type,Value,Status) Values(@P0,@P1,@P2,@P3,1)", N, If(Root, ""), "GROUP", GroupValue())
                 End If
                 TSearch.Text = ""
                 LoadNames()

@@ -7,7 +7,7 @@ Partial Public Class frmHOTEL_KOT_Qty
     ''' </summary>
     Sub Load_KOT_Grid()
         DGV.Rows.Clear()
-        Dim Dt As DataTable = HotelTable("Select VNo,IsNull((Select Name from Master_Account Where ID=H.Doctor),'') as TableName,IsNull((Select Name from Master_Account Where ID=H.Salesman),'') as Waiter,IsNull(NetAmount,0) as NetAmount from Hold_Header H Where VNo Like @p0 Order By ID", "KH-%")
+        Dim Dt As DataTable = Sql_Table("Select VNo,IsNull((Select Name from Master_Account Where ID=H.Doctor),'') as TableName,IsNull((Select Name from Master_Account Where ID=H.Salesman),'') as Waiter,IsNull(NetAmount,0) as NetAmount from Hold_Header H Where VNo Like @p0 Order By ID", "KH-%")
         For Each R As DataRow In Dt.Rows
             Dim i As Integer = DGV.Rows.Add()
             DGV.Rows(i).Tag = R("VNo").ToString

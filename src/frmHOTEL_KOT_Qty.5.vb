@@ -7,7 +7,7 @@ Partial Public Class frmHOTEL_KOT_Qty
 
 
     Private Function Next_VNo(ByVal Table As String, ByVal Prefix As String) As String
-        Dim Last As Decimal = HotelDecimal("Select Max(Convert(Bigint,Replace(VNo,@p0,''))) from " & Table & "_Header Where VNo Like @p1", Prefix, Prefix & "%")
+        Dim Last As Decimal = Sql_Decimal("Select Max(Convert(Bigint,Replace(VNo,@p0,''))) from " & Table & "_Header Where VNo Like @p1", Prefix, Prefix & "%")
         Return Prefix & (Last + 1).ToString
     End Function
 
@@ -50,7 +50,7 @@ Partial Public Class frmHOTEL_KOT_Qty
 
     Private Sub Save_Lines(ByVal Table As String, ByVal VNo As String)
         For i As Integer = 0 To PGrid.Rows.Count - 1
-            HotelExecute("Insert Into " & Table & "_Body(VNo,Date,Product,Unit,Quantity,SalesRate,NetAmount,Tax,TaxRate,TaxAmount,Salesman,Account)Values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11)", VNo, CDate(TDate.Tag), Val(PGrid.Rows(i).Cells(Product.Name).Tag), Val(PGrid.Rows(i).Cells(Qty.Name).Tag), Val(PGrid.Rows(i).Cells(Qty.Name).Value), Val(PGrid.Rows(i).Cells(Rate.Name).Value), Val(PGrid.Rows(i).Cells(Amount.Name).Value), Val(PGrid.Rows(i).Cells(Tax.Name).Tag), Val(PGrid.Rows(i).Cells(Tax.Name).Value), Val(PGrid.Rows(i).Cells(Taxamount.Name).Value), Val(LSalesman.Tag), Val(TAccount.Tag))
+            Sql_Execute("Insert Into " & Table & "_Body(VNo,Date,Product,Unit,Quantity,SalesRate,NetAmount,Tax,TaxRate,TaxAmount,Salesman,Account)Values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11)", VNo, CDate(TDate.Tag), Val(PGrid.Rows(i).Cells(Product.Name).Tag), Val(PGrid.Rows(i).Cells(Qty.Name).Tag), Val(PGrid.Rows(i).Cells(Qty.Name).Value), Val(PGrid.Rows(i).Cells(Rate.Name).Value), Val(PGrid.Rows(i).Cells(Amount.Name).Value), Val(PGrid.Rows(i).Cells(Tax.Name).Tag), Val(PGrid.Rows(i).Cells(Tax.Name).Value), Val(PGrid.Rows(i).Cells(Taxamount.Name).Value), Val(LSalesman.Tag), Val(TAccount.Tag))
         Next
     End Sub
 
@@ -61,7 +61,7 @@ Partial Public Class frmHOTEL_KOT_Qty
     Sub Save_Hold()
         If Not Order_Ready() Then Exit Sub
         Dim HNo As String = Next_VNo("Hold", "KH-")
-        If HotelExecute("Insert Into Hold_Header(VNo,Date,Billingtime,Account,Doctor,Salesman,Patient,Term,Discount1,NetAmount,Remarks1,Username,Company)Values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,@p12)", HNo, CDate(TDate.Tag), Now, Val(TAccount.Tag), Val(LTable.Tag), Val(LSalesman.Tag), Val(LBookingNo.Tag), LTerm.Text, Val(LDiscount.Text), Val(LAmount.Text), LTable.Text, Val(MAINFORM.Username.Tag), Val(MAINFORM.CompanyName.Tag)) Then
+        If Sql_Execute("Insert Into Hold_Header(VNo,Date,Billingtime,Account,Doctor,Salesman,Patient,Term,Discount1,NetAmount,Remarks1,Username,Company)Values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,@p12)", HNo, CDate(TDate.Tag), Now, Val(TAccount.Tag), Val(LTable.Tag), Val(LSalesman.Tag), Val(LBookingNo.Tag), LTerm.Text, Val(LDiscount.Text), Val(LAmount.Text), LTable.Text, Val(MAINFORM.Username.Tag), Val(MAINFORM.CompanyName.Tag)) Then
             Save_Lines("Hold", HNo)
             General_Class.Set_PrintInfo("KOT", HNo, False, "", 0, "")
             New_KOT()
@@ -75,15 +75,15 @@ Partial Public Class frmHOTEL_KOT_Qty
     Sub Save_Bill()
         If Not Order_Ready() Then Exit Sub
         If Bill_VNo <> "" Then
-            HotelExecute("Delete from Sales_Body Where VNo=@p0", Bill_VNo)
-            HotelExecute("Delete from Sales_Header Where VNo=@p0", Bill_VNo)
+            Sql_Execute("Delete from Sales_Body Where VNo=@p0", Bill_VNo)
+            Sql_Execute("Delete from Sales_Header Where VNo=@p0", Bill_VNo)
             LVNo.Text = Bill_VNo
         Else
             LVNo.Text = Next_VNo("Sales", "KOT-")
         End If
         Dim Cash As Decimal = If(LTerm.Text = "CASH", Val(LAmount.Text), 0)
         Dim Card As Decimal = If(LTerm.Text = "CARD", Val(LAmount.Text), 0)
-        If HotelExecute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,Doctor,Salesman,Patient,Term,Discount1,NetAmount,CashReceipt,CardReceipt,Remarks1,Username,Company)Values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,@p12,@p13,@p14)", LVNo.Text, CDate(TDate.Tag), Now, Val(TAccount.Tag), Val(LTable.Tag), Val(LSalesman.Tag), Val(LBookingNo.Tag), LTerm.Text, Val(LDiscount.Text), Val(LAmount.Text), Cash, Card, LTable.Text, Val(MAINFORM.Username.Tag), Val(MAINFORM.CompanyName.Tag)) Then
+        If Sql_Execute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,Doctor,Salesman,Patient,Term,Discount1,NetAmount,CashReceipt,CardReceipt,Remarks1,Username,Company)Values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,@p12,@p13,@p14)", LVNo.Text, CDate(TDate.Tag), Now, Val(TAccount.Tag), Val(LTable.Tag), Val(LSalesman.Tag), Val(LBookingNo.Tag), LTerm.Text, Val(LDiscount.Text), Val(LAmount.Text), Cash, Card, LTable.Text, Val(MAINFORM.Username.Tag), Val(MAINFORM.CompanyName.Tag)) Then
             Save_Lines("Sales", LVNo.Text)
             If MsgBox("Press Yes To Print?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 General_Class.Set_PrintInfo("KOTBILL", LVNo.Text, False, "", 0, "")
@@ -121,8 +121,8 @@ Partial Public Class frmHOTEL_KOT_Qty
     Private Sub DeleteBTN_Click(sender As Object, e As EventArgs) Handles DeleteBTN.Click
         If Bill_VNo = "" Then Exit Sub
         If MsgBox("Delete Bill " & Bill_VNo & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            HotelExecute("Delete from Sales_Body Where VNo=@p0", Bill_VNo)
-            HotelExecute("Delete from Sales_Header Where VNo=@p0", Bill_VNo)
+            Sql_Execute("Delete from Sales_Body Where VNo=@p0", Bill_VNo)
+            Sql_Execute("Delete from Sales_Header Where VNo=@p0", Bill_VNo)
             New_KOT()
         End If
     End Sub
@@ -133,11 +133,11 @@ Partial Public Class frmHOTEL_KOT_Qty
         Dim HNo As String = "" & DGV.Rows(e.RowIndex).Tag
         If HNo = "" Then Exit Sub
         PGrid.Rows.Clear()
-        LBookingNo.Tag = HotelDecimal("Select IsNull(Patient,0) from Hold_Header Where VNo=@p0", HNo)
-        LBookingNo.Text = HotelString("Select VNo from HotelBooking_Body Where ID=@p0", Val(LBookingNo.Tag))
-        LTable.Tag = HotelDecimal("Select IsNull(Doctor,0) from Hold_Header Where VNo=@p0", HNo)
-        LTable.Text = HotelString("Select Name from Master_Account Where ID=@p0", Val(LTable.Tag))
-        TAccount.Tag = HotelDecimal("Select IsNull(Account,0) from Hold_Header Where VNo=@p0", HNo)
+        LBookingNo.Tag = Sql_Decimal("Select IsNull(Patient,0) from Hold_Header Where VNo=@p0", HNo)
+        LBookingNo.Text = Sql_String("Select VNo from HotelBooking_Body Where ID=@p0", Val(LBookingNo.Tag))
+        LTable.Tag = Sql_Decimal("Select IsNull(Doctor,0) from Hold_Header Where VNo=@p0", HNo)
+        LTable.Text = Sql_String("Select Name from Master_Account Where ID=@p0", Val(LTable.Tag))
+        TAccount.Tag = Sql_Decimal("Select IsNull(Account,0) from Hold_Header Where VNo=@p0", HNo)
         If Val(TAccount.Tag) <> 0 Then LoadAccountInfo()
         Load_Rows("hold", HNo)
     End Sub
@@ -145,14 +145,14 @@ Partial Public Class frmHOTEL_KOT_Qty
     ''' <summary>Table (F7): a table or room of the table master; a room brings in its checked-in booking.</summary>
     Private Sub LTable_KeyDown(sender As Object, e As KeyEventArgs) Handles LTable.KeyDown
         If e.KeyCode <> Keys.Enter Then Exit Sub
-        Dim Dt As DataTable = HotelTable("Select ID,Name,IsNull(Parent,'') as Parent from Master_Account Where Root='TABLE' And IsNull(IsGroup,0)=0 And (Name=@p0 Or ShortName=@p0)", LTable.Text.Trim)
+        Dim Dt As DataTable = Sql_Table("Select ID,Name,IsNull(Parent,'') as Parent from Master_Account Where Root='TABLE' And IsNull(IsGroup,0)=0 And (Name=@p0 Or ShortName=@p0)", LTable.Text.Trim)
         If Dt.Rows.Count = 0 Then
             Using k As New SEARCHDIALOG
                 k.Tag = "ACCOUNT"
                 k.TITLELabel.Text = "Table"
                 k.AccessibleDescription = " And Accounttype In (17)"
                 If k.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                    Dt = HotelTable("Select ID,Name,IsNull(Parent,'') as Parent from Master_Account Where Root='TABLE' And Name=@p0", k.SEARCHTXT.Text)
+                    Dt = Sql_Table("Select ID,Name,IsNull(Parent,'') as Parent from Master_Account Where Root='TABLE' And Name=@p0", k.SEARCHTXT.Text)
                 End If
             End Using
         End If
@@ -171,19 +171,19 @@ Partial Public Class frmHOTEL_KOT_Qty
 
     Private Sub LSalesman_KeyDown(sender As Object, e As KeyEventArgs) Handles LSalesman.KeyDown
         If e.KeyCode <> Keys.Enter Then Exit Sub
-        Dim W As Decimal = HotelDecimal("Select ID from Master_Account Where AccountType=6 And (Name=@p0 Or ShortName=@p0)", LSalesman.Text.Trim)
+        Dim W As Decimal = Sql_Decimal("Select ID from Master_Account Where AccountType=6 And (Name=@p0 Or ShortName=@p0)", LSalesman.Text.Trim)
         If W = 0 Then
             Using k As New SEARCHDIALOG
                 k.Tag = "ACCOUNT"
                 k.TITLELabel.Text = "Waiter"
                 k.AccessibleDescription = " AND accounttype IN (6)"
                 If k.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                    W = HotelDecimal("Select ID from Master_Account Where Name=@p0", k.SEARCHTXT.Text)
+                    W = Sql_Decimal("Select ID from Master_Account Where Name=@p0", k.SEARCHTXT.Text)
                 End If
             End Using
         End If
         LSalesman.Tag = W
-        LSalesman.Text = HotelString("Select Name from Master_Account Where ID=@p0", W)
+        LSalesman.Text = Sql_String("Select Name from Master_Account Where ID=@p0", W)
         TProduct.Focus()
     End Sub
 
@@ -193,7 +193,7 @@ Partial Public Class frmHOTEL_KOT_Qty
             k.TITLELabel.Text = "Customer"
             k.AccessibleDescription = " AND accounttype IN (3)"
             If k.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                TAccount.Tag = HotelDecimal("Select ID from Master_Account Where Name=@p0", k.SEARCHTXT.Text)
+                TAccount.Tag = Sql_Decimal("Select ID from Master_Account Where Name=@p0", k.SEARCHTXT.Text)
                 LoadAccountInfo()
             End If
         End Using
@@ -205,7 +205,7 @@ Partial Public Class frmHOTEL_KOT_Qty
             CGrid.Visible = False
             Exit Sub
         End If
-        Dim Dt As DataTable = HotelTable("Select Top 20 P.DefaultUnit as ID,P.ID as Product,P.Name as ProductName,(Select Convert(Decimal(15,2),Max(Salesrate)) from Master_Pricelist Where ID=P.DefaultUnit) as Rate from Master_Product P Where P.Root='KOTPRODUCT' And IsNull(P.IsGroup,0)=0 And (P.Name Like @p0 Or P.Barcode=@p1 Or P.Shortname=@p1) Order By P.Name", TProduct.Text.Trim & "%", TProduct.Text.Trim)
+        Dim Dt As DataTable = Sql_Table("Select Top 20 P.DefaultUnit as ID,P.ID as Product,P.Name as ProductName,(Select Convert(Decimal(15,2),Max(Salesrate)) from Master_Pricelist Where ID=P.DefaultUnit) as Rate from Master_Product P Where P.Root='KOTPRODUCT' And IsNull(P.IsGroup,0)=0 And (P.Name Like @p0 Or P.Barcode=@p1 Or P.Shortname=@p1) Order By P.Name", TProduct.Text.Trim & "%", TProduct.Text.Trim)
         CGrid.DataSource = Dt
         CGrid.Visible = Dt.Rows.Count > 0
         If CGrid.Visible Then CGrid.BringToFront()
@@ -257,17 +257,17 @@ Partial Public Class frmHOTEL_KOT_Qty
         Dim F As New frmSEARCH
         F.Query = "Select Top(50) ID,VNo,(Select Name from Master_Account Where ID=H.Doctor) as TableName,NetAmount from Sales_Header H Where VNo Like 'KOT-%' And VNo Like '%#values#%' Order By ID Desc"
         If F.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-            Dim VNo As String = HotelString("Select VNo from Sales_Header Where ID=@p0", Val(F.QuotaID))
+            Dim VNo As String = Sql_String("Select VNo from Sales_Header Where ID=@p0", Val(F.QuotaID))
             If VNo = "" Then VNo = F.Quota
             If VNo = "" Then Exit Sub
             PGrid.Rows.Clear()
             Mode = "Edit"
             Bill_VNo = VNo
             LVNo.Text = VNo
-            TAccount.Tag = HotelDecimal("Select IsNull(Account,0) from Sales_Header Where VNo=@p0", VNo)
+            TAccount.Tag = Sql_Decimal("Select IsNull(Account,0) from Sales_Header Where VNo=@p0", VNo)
             If Val(TAccount.Tag) <> 0 Then LoadAccountInfo()
-            LBookingNo.Tag = HotelDecimal("Select IsNull(Patient,0) from Sales_Header Where VNo=@p0", VNo)
-            LBookingNo.Text = HotelString("Select VNo from HotelBooking_Body Where ID=@p0", Val(LBookingNo.Tag))
+            LBookingNo.Tag = Sql_Decimal("Select IsNull(Patient,0) from Sales_Header Where VNo=@p0", VNo)
+            LBookingNo.Text = Sql_String("Select VNo from HotelBooking_Body Where ID=@p0", Val(LBookingNo.Tag))
             Load_Rows("Sales", VNo)
         End If
     End Sub

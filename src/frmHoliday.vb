@@ -11,7 +11,7 @@ Public Class frmHoliday
 
     Sub Loaddata()
         DGV.Rows.Clear()
-        For Each R As DataRow In HotelTable("Select ID,IsNull(Name,'') as Name,IsNull(Monthdays,0) as Monthdays,IsNull(Holidays,0) as Holidays,IsNull(Duties,0) as Duties from Staffholidays_master Order By Date Desc,ID Desc").Rows
+        For Each R As DataRow In Sql_Table("Select ID,IsNull(Name,'') as Name,IsNull(Monthdays,0) as Monthdays,IsNull(Holidays,0) as Holidays,IsNull(Duties,0) as Duties from Staffholidays_master Order By Date Desc,ID Desc").Rows
             Dim i As Integer = DGV.Rows.Add()
             DGV.Rows(i).Tag = Val(R("ID").ToString)
             DGV.Rows(i).Cells(MName.Name).Value = R("Name")
@@ -36,7 +36,7 @@ Public Class frmHoliday
         DGV.EndEdit()
         Dim Result As Boolean = True
         For Each Rw As DataGridViewRow In DGV.Rows
-            Result = Result And HotelExecute("Update Staffholidays_master Set Monthdays=@p1,Holidays=@p2,Duties=@p3 Where ID=@p0", Val(Rw.Tag), Val(Rw.Cells(MonthDays.Name).Value), Val(Rw.Cells(Holidays.Name).Value), Val(Rw.Cells(Duties.Name).Value))
+            Result = Result And Sql_Execute("Update Staffholidays_master Set Monthdays=@p1,Holidays=@p2,Duties=@p3 Where ID=@p0", Val(Rw.Tag), Val(Rw.Cells(MonthDays.Name).Value), Val(Rw.Cells(Holidays.Name).Value), Val(Rw.Cells(Duties.Name).Value))
         Next
         If Result Then
             MsgBox("Updated")

@@ -12,9 +12,9 @@ Public Class frmLedger
         Title.Text = RefName & " - " & Types
         Text = Title.Text
         If Types = "Points" Then
-            Entries = AccTable("Select Date,VNo,'Points' as Particular,IsNull(Debit,0) as Debit,IsNull(Credit,0) as Credit From S_PointsLedger Where AccountID=@P0 Order By Date,VNo", ID)
+            Entries = Sql_Table("Select Date,VNo,'Points' as Particular,IsNull(Debit,0) as Debit,IsNull(Credit,0) as Credit From S_PointsLedger Where AccountID=@P0 Order By Date,VNo", ID)
         Else
-            Entries = AccTable("Select Date,VNo,IsNull(Contra,'') as Particular,IsNull(Debit,0) as Debit,IsNull(Credit,0) as Credit From S_B_AccountLedger Where Account=@P0 Order By Date,VNo", ID)
+            Entries = Sql_Table("Select Date,VNo,IsNull(Contra,'') as Particular,IsNull(Debit,0) as Debit,IsNull(Credit,0) as Credit From S_B_AccountLedger Where Account=@P0 Order By Date,VNo", ID)
         End If
         ShowRows()
     End Sub

@@ -12,10 +12,10 @@ Partial Public Class frmLocationTransfer
         Try
             Clear()
             towardsvno = vno
-            Dim dt As DataTable = Stock_Table("Select B.Product,(Select Name From Master_Product Where ID=B.Product) As ProductName,B.BatchNo As BatchID," &
+            Dim dt As DataTable = Sql_Table("Select B.Product,(Select Name From Master_Product Where ID=B.Product) As ProductName,B.BatchNo As BatchID," &
                 "(Select BatchNo From Master_BatchList Where ID=B.BatchNo) As BatchNo,IsNull(B.Location,(Select Location From Master_Product Where ID=B.Product)) As Location," &
                 "B.Unit,(Select Name From Master_Unit Where ID=(Select Unit From Master_Pricelist Where ID=B.Unit)) As UnitName,IsNull(B.UnitQty,B.Quantity) As Quantity," &
-                "IsNull(B.Purchaserate,0) As Purchaserate From " & BodyTable & "_Body B Where B.VNo=@VNo Order By B.ID", "@VNo", vno)
+                "IsNull(B.Purchaserate,0) As Purchaserate From " & BodyTable & "_Body B Where B.VNo=@P0 Order By B.ID", vno)
             For i As Integer = 0 To dt.Rows.Count - 1
                 Dim r As Integer = Pgrid.Rows.Add()
                 Pgrid.Rows(r).Cells(MProduct.Name).Tag = dt.Rows(i)("Product")
@@ -23,18 +23,18 @@ Partial Public Class frmLocationTransfer
                 Pgrid.Rows(r).Cells(MBatchNo.Name).Tag = dt.Rows(i)("BatchID")
                 Pgrid.Rows(r).Cells(MBatchNo.Name).Value = If(IsDBNull(dt.Rows(i)("BatchID")), "BASE", dt.Rows(i)("BatchNo"))
                 Pgrid.Rows(r).Cells(MLocation.Name).Tag = dt.Rows(i)("Location")
-                Pgrid.Rows(r).Cells(MLocation.Name).Value = Convert.ToString(Stock_Scalar("Select Name From Master_Location Where ID=@ID", "@ID", Val(dt.Rows(i)("Location").ToString)))
-                Pgrid.Rows(r).Cells(Company.Name).Tag = Stock_Scalar("Select Company From Master_Location Where ID=@ID", "@ID", Val(dt.Rows(i)("Location").ToString))
-                Pgrid.Rows(r).Cells(Company.Name).Value = Convert.ToString(Stock_Scalar("Select Name From Master_Company Where ID=@ID", "@ID", Val(Convert.ToString(Pgrid.Rows(r).Cells(Company.Name).Tag))))
+                Pgrid.Rows(r).Cells(MLocation.Name).Value = Convert.ToString(Sql_Scalar("Select Name From Master_Location Where ID=@P0", Val(dt.Rows(i)("Location").ToString)))
+                Pgrid.Rows(r).Cells(Company.Name).Tag = Sql_Scalar("Select Company From Master_Location Where ID=@P0", Val(dt.Rows(i)("Location").ToString))
+                Pgrid.Rows(r).Cells(Company.Name).Value = Convert.ToString(Sql_Scalar("Select Name From Master_Company Where ID=@P0", Val(Convert.ToString(Pgrid.Rows(r).Cells(Company.Name).Tag))))
                 Pgrid.Rows(r).Cells(MUnit.Name).Tag = dt.Rows(i)("Unit")
                 Pgrid.Rows(r).Cells(MUnit.Name).Value = dt.Rows(i)("UnitName")
                 Dim Qty As Decimal = Math.Round(CDec(dt.Rows(i)("Quantity")), 2)
                 Pgrid.Rows(r).Cells(MQty.Name).Value = Qty
                 Dim Stock As Object
                 If IsDBNull(dt.Rows(i)("BatchID")) Then
-                    Stock = Stock_Scalar("Select IsNull(Sum(Receipt),0)-IsNull(Sum(Issued),0) From StockLedger Where Product=@P And Location=@L", "@P", dt.Rows(i)("Product"), "@L", dt.Rows(i)("Location"))
+                    Stock = Sql_Scalar("Select IsNull(Sum(Receipt),0)-IsNull(Sum(Issued),0) From StockLedger Where Product=@P0 And Location=@P1", dt.Rows(i)("Product"), dt.Rows(i)("Location"))
                 Else
-                    Stock = Stock_Scalar("Select IsNull(Sum(Receipt),0)-IsNull(Sum(Issued),0) From StockLedger Where BatchNo=@B And Location=@L", "@B", dt.Rows(i)("BatchID"), "@L", dt.Rows(i)("Location"))
+                    Stock = Sql_Scalar("Select IsNull(Sum(Receipt),0)-IsNull(Sum(Issued),0) From StockLedger Where BatchNo=@P0 And Location=@P1", dt.Rows(i)("BatchID"), dt.Rows(i)("Location"))
                 End If
                 Pgrid.Rows(r).Cells(MStock.Name).Value = Math.Round(CDec(Val(Convert.ToString(Stock))), 2)
                 Pgrid.Rows(r).Cells(Rate.Name).Value = Math.Round(CDec(dt.Rows(i)("Purchaserate")), 2)
@@ -82,9 +82,9 @@ Partial Public Class frmLocationTransfer
         Dim Row As DataGridViewRow = Pgrid.Rows(r)
         Dim Stock As Object
         If Val(Convert.ToString(Row.Cells(MBatchNo.Name).Tag)) = 0 Then
-            Stock = Stock_Scalar("Select IsNull(Sum(Receipt),0)-IsNull(Sum(Issued),0) From StockLedger Where Product=@P And Location=@L", "@P", Val(Convert.ToString(Row.Cells(MProduct.Name).Tag)), "@L", Val(Convert.ToString(Row.Cells(MLocation.Name).Tag)))
+            Stock = Sql_Scalar("Select IsNull(Sum(Receipt),0)-IsNull(Sum(Issued),0) From StockLedger Where Product=@P0 And Location=@P1", Val(Convert.ToString(Row.Cells(MProduct.Name).Tag)), Val(Convert.ToString(Row.Cells(MLocation.Name).Tag)))
         Else
-            Stock = Stock_Scalar("Select IsNull(Sum(Receipt),0)-IsNull(Sum(Issued),0) From StockLedger Where BatchNo=@B And Location=@L", "@B", Val(Convert.ToString(Row.Cells(MBatchNo.Name).Tag)), "@L", Val(Convert.ToString(Row.Cells(MLocation.Name).Tag)))
+            Stock = Sql_Scalar("Select IsNull(Sum(Receipt),0)-IsNull(Sum(Issued),0) From StockLedger Where BatchNo=@P0 And Location=@P1", Val(Convert.ToString(Row.Cells(MBatchNo.Name).Tag)), Val(Convert.ToString(Row.Cells(MLocation.Name).Tag)))
         End If
         Row.Cells(MStock.Name).Value = Math.Round(CDec(Val(Convert.ToString(Stock))), 2)
     End Sub

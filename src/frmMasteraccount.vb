@@ -33,7 +33,7 @@ Public Class frmMasteraccount
         Dim T As Integer = GroupType(TGroup.Text)
         If T <> 0 Then Qry &= " And AccountType=@P1"
         Qry &= " Order By Parent,Name"
-        For Each R As DataRow In AccTable(Qry, "%" & TSearch.Text.Trim & "%", T).Rows
+        For Each R As DataRow In Sql_Table(Qry, "%" & TSearch.Text.Trim & "%", T).Rows
             Dim i As Integer = DGV.Rows.Add()
             DGV.Rows(i).Cells(AccID.Name).Value = R("ID")
             DGV.Rows(i).Cells(AName.Name).Value = R("Name")
@@ -75,7 +75,7 @@ Public Class frmMasteraccount
         Using F As New frmAccount
             F.Tag = 0
             If ID <> 0 Then
-                Dim Dt As DataTable = AccTable("Select Name,IsNull(Shortname,'') as Shortname,IsNull(Parent,'') as Parent From Master_Account Where ID=@P0", ID)
+                Dim Dt As DataTable = Sql_Table("Select Name,IsNull(Shortname,'') as Shortname,IsNull(Parent,'') as Parent From Master_Account Where ID=@P0", ID)
                 If Dt.Rows.Count = 0 Then Exit Sub
                 F.Nametxt.Text = Dt.Rows(0)("Name").ToString
                 F.Shortnametxt.Text = Dt.Rows(0)("Shortname").ToString
@@ -86,10 +86,10 @@ Public Class frmMasteraccount
             Dim Res As DialogResult = F.ShowDialog()
             If Res = DialogResult.Abort Then
                 If ID = 0 Then Exit Sub
-                If AccDecimal("Select Count(*) From S_B_AccountLedger Where Account=@P0", ID) <> 0 Then
+                If Sql_Decimal("Select Count(*) From S_B_AccountLedger Where Account=@P0", ID) <> 0 Then
                     Status.Text = "Account has entries: not deleted"
                 ElseIf Cus_Msg_Box("Delete", "Delete " & F.Nametxt.Text & " ?", False, "", "YESNO") = "YES" Then
-                    AccExecute("Delete From Master_Account Where ID=@P0", ID)
+                    Sql_Execute("Delete From Master_Account Where ID=@P0", ID)
                 End If
             ElseIf Res = DialogResult.OK Then
                 Dim N As String = F.Nametxt.Text.Trim
@@ -98,16 +98,16 @@ Public Class frmMasteraccount
                     Status.Text = "Invalid Name"
                     Exit Sub
                 End If
-                If AccDecimal("Select Count(*) From Master_Account Where Name=@P0 And ID<>@P1", N, ID) <> 0 Then
+                If Sql_Decimal("Select Count(*) From Master_Account Where Name=@P0 And ID<>@P1", N, ID) <> 0 Then
                     Cus_Msg_Box("Account", "Account Name Already Exists", False, "", "OK")
                     Exit Sub
                 End If
                 Dim S As String = If(F.Shortnametxt.Text.Trim = "", N, F.Shortnametxt.Text.Trim)
                 If ID = 0 Then
-                    AccExecute("Insert Into Master_Account(Name,Child,Shortname,FullName,Parent,Root,Partytype,AccountType,IsGroup,Status,Company) Values(@P0,@P0,@P1,@P0,@P2,@P2,@P2,@P3,0,1,@P4)",
+                    Sql_Execute("Insert Into Master_Account(Name,Child,Shortname,FullName,Parent,Root,Partytype,AccountType,IsGroup,Status,Company) Values(@P0,@P0,@P1,@P0,@P2,@P2,@P2,@P3,0,1,@P4)",
                                N, S, G, GroupType(G), CInt(Val(MAINFORM.CompanyName.Tag)))
                 Else
-                    AccExecute("Update Master_Account Set Name=@P0,Child=@P0,Shortname=@P1,FullName=@P0,Parent=@P2,Root=@P2,Partytype=@P2,AccountType=@P3 Where ID=@P4",
+                    Sql_Execute("Update Master_Account Set Name=@P0,Child=@P0,Shortname=@P1,FullName=@P0,Parent=@P2,Root=@P2,Partytype=@P2,AccountType=@P3 Where ID=@P4",
                                N, S, G, GroupType(G), ID)
                 End If
             End If

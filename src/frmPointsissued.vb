@@ -33,7 +33,7 @@ Public Class frmPointsissued
     End Sub
 
     Sub LoadData()
-        Data = SalesParam_Datatable("Select M.ID,M.Name,IsNull(M.Phone1,'') as Phone," &
+        Data = Sql_Table("Select M.ID,M.Name,IsNull(M.Phone1,'') as Phone," &
             "IsNull((Select Sum(IsNull(Debit,0)) From S_PointsLedger Where AccountID=M.ID),0) as Issued," &
             "IsNull((Select Sum(IsNull(Credit,0)) From S_PointsLedger Where AccountID=M.ID),0) as Redeemed," &
             "IsNull((Select Sum(IsNull(Debit,0)-IsNull(Credit,0)) From S_PointsLedger Where AccountID=M.ID),0) as Balance " &

@@ -44,7 +44,7 @@ Partial Public Class frmReservationform
 
     ''' <summary>Shows the guest's account: name, full name, phone and place.</summary>
     Public Sub AccountInfo(ByVal AccountID As Integer)
-        Dim Dt As DataTable = HotelTable("Select IsNull(Name,'') as Name,IsNull(FullName,'') as FullName,IsNull(Phone1,'') as Phone1,IsNull(City,'') as City from Master_Account Where ID=@p0", AccountID)
+        Dim Dt As DataTable = Sql_Table("Select IsNull(Name,'') as Name,IsNull(FullName,'') as FullName,IsNull(Phone1,'') as Phone1,IsNull(City,'') as City from Master_Account Where ID=@p0", AccountID)
         If Dt.Rows.Count = 0 Then Exit Sub
         PName.Tag = AccountID
         PName.Text = Dt.Rows(0)("Name")
@@ -59,10 +59,10 @@ Partial Public Class frmReservationform
     ''' </summary>
     Public Sub GenerateVNO(ByVal Field As String)
         If Field.ToUpper = "G_VNO" Then
-            Dim Last As Decimal = HotelDecimal("Select Max(Convert(Bigint,G_VNo)) from HotelBooking_Body Where IsNumeric(G_VNo)=1")
+            Dim Last As Decimal = Sql_Decimal("Select Max(Convert(Bigint,G_VNo)) from HotelBooking_Body Where IsNumeric(G_VNo)=1")
             VNo.Text = (Last + 1).ToString
         Else
-            Dim Last As Decimal = HotelDecimal("Select Max(convert(Bigint,REPLACE(VNo,'B-',''))) from HotelBooking_Body Where VNo Like 'B-%'")
+            Dim Last As Decimal = Sql_Decimal("Select Max(convert(Bigint,REPLACE(VNo,'B-',''))) from HotelBooking_Body Where VNo Like 'B-%'")
             VNo.Text = "B-" & (Last + 1).ToString
         End If
     End Sub
@@ -89,7 +89,7 @@ Partial Public Class frmReservationform
         Dim Days As Integer = StayDays()
         Dim Stored As New DataTable
         If ID <> 0 Then
-            Stored = HotelTable("Select ID,RoomNo,IsNull(RoomQty,0) as RoomQty,IsNull(Rate,0) as Rate,IsNull(GRate,0) as GRate,IsNull(ExPer,0) as ExPer,IsNull(ExpRate,0) as ExpRate,IsNull(Discount,0) as Discount,(Select IsNull(P.MaxQty,0) from Master_Product P Where P.ID=(Select Type from Master_Room Where ID=B.RoomNo)) as MaxQty from HotelRoomBooking_Body B Where VNo=@p0 Order By ID", ID)
+            Stored = Sql_Table("Select ID,RoomNo,IsNull(RoomQty,0) as RoomQty,IsNull(Rate,0) as Rate,IsNull(GRate,0) as GRate,IsNull(ExPer,0) as ExPer,IsNull(ExpRate,0) as ExpRate,IsNull(Discount,0) as Discount,(Select IsNull(P.MaxQty,0) from Master_Product P Where P.ID=(Select Type from Master_Room Where ID=B.RoomNo)) as MaxQty from HotelRoomBooking_Body B Where VNo=@p0 Order By ID", ID)
         End If
         For k As Integer = 0 To RoomID_List.Count - 1
             Dim RoomID As Integer = Val(RoomID_List(k))
@@ -105,7 +105,7 @@ Partial Public Class frmReservationform
                 RGrid.Rows(i).Cells(ExpRate.Name).Value = Val(Found(0)("ExpRate"))
                 RGrid.Rows(i).Cells(Disc.Name).Value = Val(Found(0)("Discount"))
             Else
-                Dim Charge As DataTable = HotelTable("Select IsNull(P.MaxQty,0) as MaxQty,IsNull(P.MRP,0) as MRP,(Select Max(IsNull(Salesrate,0)) from Master_Pricelist Where ID=P.DefaultUnit) as Rate from Master_Room R Left Join Master_Product P On P.ID=R.Type Where R.ID=@p0", RoomID)
+                Dim Charge As DataTable = Sql_Table("Select IsNull(P.MaxQty,0) as MaxQty,IsNull(P.MRP,0) as MRP,(Select Max(IsNull(Salesrate,0)) from Master_Pricelist Where ID=P.DefaultUnit) as Rate from Master_Room R Left Join Master_Product P On P.ID=R.Type Where R.ID=@p0", RoomID)
                 RGrid.Rows(i).Tag = 0
                 If Roomqty_List.Count > k Then
                     RGrid.Rows(i).Cells(RoomQty.Name).Value = Val(Roomqty_List(k))
@@ -125,7 +125,7 @@ Partial Public Class frmReservationform
             If RoomNo_List.Count > k Then
                 RGrid.Rows(i).Cells(RoomNo.Name).Value = RoomNo_List(k)
             Else
-                RGrid.Rows(i).Cells(RoomNo.Name).Value = HotelString("Select RoomNo from Master_Room Where ID=@p0", RoomID)
+                RGrid.Rows(i).Cells(RoomNo.Name).Value = Sql_String("Select RoomNo from Master_Room Where ID=@p0", RoomID)
             End If
             RGrid.Rows(i).Cells(TDays.Name).Value = Days
             RGrid.Rows(i).Cells(RM_Delete_BTN.Name).Value = "Delete"
@@ -133,7 +133,7 @@ Partial Public Class frmReservationform
         Next
         If ID <> 0 Then
             EGrid.Rows.Clear()
-            Dim Exp As DataTable = HotelTable("Select IsNull(Particular,'') as Particular,IsNull(Amount,'0') as Amount,RoomNo,(Select RoomNo from Master_Room Where ID=E.RoomNo) as Room from HotelRoomExp_Body E Where VNo=@p0", ID)
+            Dim Exp As DataTable = Sql_Table("Select IsNull(Particular,'') as Particular,IsNull(Amount,'0') as Amount,RoomNo,(Select RoomNo from Master_Room Where ID=E.RoomNo) as Room from HotelRoomExp_Body E Where VNo=@p0", ID)
             For Each R As DataRow In Exp.Rows
                 Dim i As Integer = EGrid.Rows.Add()
                 EGrid.Rows(i).Cells(esno.Name).Value = i + 1
@@ -143,7 +143,7 @@ Partial Public Class frmReservationform
                 EGrid.Rows(i).Cells(eamount.Name).Value = Val(R("Amount").ToString)
             Next
             RTGrid.Rows.Clear()
-            Dim Rec As DataTable = HotelTable("Select IsNull(Particular,'') as Particular,IsNull(Amount,0) as Amount,RoomNo,Time,IsNull(SettlementType,'') as SettlementType,IsNull(PaymentMode,'') as PaymentMode,IsNull(CardType,'') as CardType,IsNull(BankName,'') as BankName,(Select RoomNo from Master_Room Where ID=E.RoomNo) as Room from HotelRoomReceipt_Body E Where VNo=@p0", ID)
+            Dim Rec As DataTable = Sql_Table("Select IsNull(Particular,'') as Particular,IsNull(Amount,0) as Amount,RoomNo,Time,IsNull(SettlementType,'') as SettlementType,IsNull(PaymentMode,'') as PaymentMode,IsNull(CardType,'') as CardType,IsNull(BankName,'') as BankName,(Select RoomNo from Master_Room Where ID=E.RoomNo) as Room from HotelRoomReceipt_Body E Where VNo=@p0", ID)
             For Each R As DataRow In Rec.Rows
                 Dim i As Integer = RTGrid.Rows.Add()
                 RTGrid.Rows(i).Cells(DataGridViewTextBoxColumn29.Name).Value = i + 1
@@ -160,7 +160,7 @@ Partial Public Class frmReservationform
             Next
             RDGV.Rows.Clear()
             LRestaurent.Text = 0
-            Dim Kot As DataTable = HotelTable("Select H.VNo,IsNull(H.Remarks1,'') as Room,(Select Name from Master_Product Where ID=B.Product) as Particular,IsNull(B.Quantity,0) as Qty,IsNull(B.NetAmount,0) as Amount from Sales_Header H Join Sales_Body B On B.VNo=H.VNo Where H.Patient=@p0 And H.VNo Like 'KOT-%' And H.Term='CREDIT' Order By H.ID", ID)
+            Dim Kot As DataTable = Sql_Table("Select H.VNo,IsNull(H.Remarks1,'') as Room,(Select Name from Master_Product Where ID=B.Product) as Particular,IsNull(B.Quantity,0) as Qty,IsNull(B.NetAmount,0) as Amount from Sales_Header H Join Sales_Body B On B.VNo=H.VNo Where H.Patient=@p0 And H.VNo Like 'KOT-%' And H.Term='CREDIT' Order By H.ID", ID)
             For Each R As DataRow In Kot.Rows
                 Dim i As Integer = RDGV.Rows.Add()
                 RDGV.Rows(i).Cells(RBillNo.Name).Value = R("VNo")
@@ -179,7 +179,7 @@ Partial Public Class frmReservationform
     Public Sub LoadHistory()
         If Val(PName.Tag) <> 0 Then
             HDGV.Rows.Clear()
-            Dim His As DataTable = HotelTable("Select IsNull(VNo,'') as VNo,IsNull(G_VNo,'') as G_VNo,CheckInTime,IsNull(Rooms,0) as Rooms,IsNull(Days,0) as Days,IsNull(NetAmount,0) as NetAmount from HotelBooking_Body Where AccountID=@p0 And ID<>@p1 Order By ID Desc", Val(PName.Tag), ID)
+            Dim His As DataTable = Sql_Table("Select IsNull(VNo,'') as VNo,IsNull(G_VNo,'') as G_VNo,CheckInTime,IsNull(Rooms,0) as Rooms,IsNull(Days,0) as Days,IsNull(NetAmount,0) as NetAmount from HotelBooking_Body Where AccountID=@p0 And ID<>@p1 Order By ID Desc", Val(PName.Tag), ID)
             For Each R As DataRow In His.Rows
                 Dim i As Integer = HDGV.Rows.Add()
                 HDGV.Rows(i).Cells(HBVNo.Name).Value = R("VNo")
@@ -202,13 +202,13 @@ Partial Public Class frmReservationform
             Kept.Add(Val(RGrid.Rows(Rw).Tag))
         Next
         For Each RowID In Removed_Row_IDs
-            HotelExecute("Delete from HotelRoomBooking_Body Where ID=@p0", Val(RowID))
+            Sql_Execute("Delete from HotelRoomBooking_Body Where ID=@p0", Val(RowID))
         Next
         Removed_Row_IDs.Clear()
         If Delete_Room = 1 Then
             For Each RowID In D_RoomID_List
                 If Not Kept.Contains(Val(RowID)) Then
-                    HotelExecute("Delete from HotelRoomBooking_Body Where ID=@p0 And VNo=@p1", Val(RowID), ID)
+                    Sql_Execute("Delete from HotelRoomBooking_Body Where ID=@p0 And VNo=@p1", Val(RowID), ID)
                 End If
             Next
         End If
@@ -216,12 +216,12 @@ Partial Public Class frmReservationform
 
     ''' <summary>Stores the expense and receipt lines of the booking as they stand in the grids.</summary>
     Public Sub SaveExpReceipt(ByVal VNoID As Integer)
-        HotelExecute("Delete from HotelRoomExp_Body Where VNo=@p0", VNoID)
+        Sql_Execute("Delete from HotelRoomExp_Body Where VNo=@p0", VNoID)
         For Rw As Integer = 0 To EGrid.Rows.Count - 1
             If EGrid.Rows(Rw).IsNewRow Then Continue For
-            HotelExecute("Insert Into HotelRoomExp_Body(VNo,Particular,Amount,RoomNo)Values(@p0,@p1,@p2,@p3)", VNoID, "" & EGrid.Rows(Rw).Cells(eparticular.Name).Value, Val(EGrid.Rows(Rw).Cells(eamount.Name).Value).ToString, Val(EGrid.Rows(Rw).Cells(ERoomNo.Name).Tag))
+            Sql_Execute("Insert Into HotelRoomExp_Body(VNo,Particular,Amount,RoomNo)Values(@p0,@p1,@p2,@p3)", VNoID, "" & EGrid.Rows(Rw).Cells(eparticular.Name).Value, Val(EGrid.Rows(Rw).Cells(eamount.Name).Value).ToString, Val(EGrid.Rows(Rw).Cells(ERoomNo.Name).Tag))
         Next
-        HotelExecute("Delete from HotelRoomReceipt_Body Where VNo=@p0", VNoID)
+        Sql_Execute("Delete from HotelRoomReceipt_Body Where VNo=@p0", VNoID)
         For Rw As Integer = 0 To RTGrid.Rows.Count - 1
             If RTGrid.Rows(Rw).IsNewRow Then Continue For
             Dim T As Object = Now
@@ -229,7 +229,7 @@ Partial Public Class frmReservationform
                 T = DateTime.ParseExact("" & RTGrid.Rows(Rw).Cells(DataGridViewTextBoxColumn30.Name).Value, "dd/MM/yyyy hh:mm tt", Globalization.CultureInfo.InvariantCulture)
             Catch ex As Exception
             End Try
-            HotelExecute("Insert Into HotelRoomReceipt_Body(VNo,RoomNo,Particular,Amount,Time,SettlementType,PaymentMode,CardType,BankName)Values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8)", VNoID, Val(RTGrid.Rows(Rw).Cells(RTRoomNo.Name).Tag), "" & RTGrid.Rows(Rw).Cells(RTParticular.Name).Value, Val(RTGrid.Rows(Rw).Cells(RTReceipt.Name).Value), T, "" & RTGrid.Rows(Rw).Cells(SettlementType.Name).Value, "" & RTGrid.Rows(Rw).Cells(PaymentMode.Name).Value, "" & RTGrid.Rows(Rw).Cells(CardType.Name).Value, "" & RTGrid.Rows(Rw).Cells(BankName.Name).Value)
+            Sql_Execute("Insert Into HotelRoomReceipt_Body(VNo,RoomNo,Particular,Amount,Time,SettlementType,PaymentMode,CardType,BankName)Values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8)", VNoID, Val(RTGrid.Rows(Rw).Cells(RTRoomNo.Name).Tag), "" & RTGrid.Rows(Rw).Cells(RTParticular.Name).Value, Val(RTGrid.Rows(Rw).Cells(RTReceipt.Name).Value), T, "" & RTGrid.Rows(Rw).Cells(SettlementType.Name).Value, "" & RTGrid.Rows(Rw).Cells(PaymentMode.Name).Value, "" & RTGrid.Rows(Rw).Cells(CardType.Name).Value, "" & RTGrid.Rows(Rw).Cells(BankName.Name).Value)
         Next
     End Sub
 
@@ -270,7 +270,7 @@ Partial Public Class frmReservationform
             k.TITLELabel.Text = "Account"
             k.AccessibleDescription = " AND accounttype IN (3)"
             If k.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                Dim AccID As Integer = Val(HotelScalar("Select ID from Master_Account Where Name=@p0", k.SEARCHTXT.Text))
+                Dim AccID As Integer = Val(Sql_Scalar("Select ID from Master_Account Where Name=@p0", k.SEARCHTXT.Text))
                 If AccID <> 0 Then
                     AccountInfo(AccID)
                     LoadHistory()
@@ -294,7 +294,7 @@ Partial Public Class frmReservationform
             k.TITLELabel.Text = "Booking Ref"
             k.AccessibleDescription = " and Accounttype in (3,4) And Isgroup=0"
             If k.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                LBookingReferrence.Tag = Val(HotelScalar("Select ID from Master_Account Where Name=@p0", k.SEARCHTXT.Text))
+                LBookingReferrence.Tag = Val(Sql_Scalar("Select ID from Master_Account Where Name=@p0", k.SEARCHTXT.Text))
                 LBookingReferrence.Text = k.SEARCHTXT.Text
             End If
         End Using

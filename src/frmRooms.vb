@@ -11,11 +11,11 @@ Public Class frmRooms
 
     Sub Loaddata()
         TypeTxt.Properties.Items.Clear()
-        For Each R As DataRow In HotelTable("Select Name from Master_Product Where Root='ROOM CHARGES' And IsNull(IsGroup,0)=0 Order By Name").Rows
+        For Each R As DataRow In Sql_Table("Select Name from Master_Product Where Root='ROOM CHARGES' And IsNull(IsGroup,0)=0 Order By Name").Rows
             TypeTxt.Properties.Items.Add(R("Name"))
         Next
         DGV.Rows.Clear()
-        For Each R As DataRow In HotelTable("Select ID,IsNull(RoomNo,'') as RoomNo,IsNull(FloorNo,'') as FloorNo,IsNull((Select Name from Master_Product Where ID=M.Type),'') as Charge,IsNull(RoomType,'ROOM') as RoomType,IsNull(Block,0) as Block,IsNull(CheckoutClean,0) as CheckoutClean from Master_Room M Order By FloorNo,RoomNo").Rows
+        For Each R As DataRow In Sql_Table("Select ID,IsNull(RoomNo,'') as RoomNo,IsNull(FloorNo,'') as FloorNo,IsNull((Select Name from Master_Product Where ID=M.Type),'') as Charge,IsNull(RoomType,'ROOM') as RoomType,IsNull(Block,0) as Block,IsNull(CheckoutClean,0) as CheckoutClean from Master_Room M Order By FloorNo,RoomNo").Rows
             Dim i As Integer = DGV.Rows.Add()
             DGV.Rows(i).Tag = Val(R("ID").ToString)
             DGV.Rows(i).Cells(RRoomNo.Name).Value = R("RoomNo")
@@ -57,23 +57,23 @@ Public Class frmRooms
             RoomNoTxt.Focus()
             Exit Sub
         End If
-        Dim ChargeID As Decimal = HotelDecimal("Select ID from Master_Product Where Root='ROOM CHARGES' And Name=@p0", TypeTxt.Text)
+        Dim ChargeID As Decimal = Sql_Decimal("Select ID from Master_Product Where Root='ROOM CHARGES' And Name=@p0", TypeTxt.Text)
         If ChargeID = 0 Then
             MsgBox("Room Charge Required")
             TypeTxt.Focus()
             Exit Sub
         End If
         Dim ID As Integer = Val(RoomNoTxt.Tag)
-        If HotelDecimal("Select Count(*) from Master_Room Where RoomNo=@p0 And ID<>@p1", RoomNoTxt.Text.Trim, ID) > 0 Then
+        If Sql_Decimal("Select Count(*) from Master_Room Where RoomNo=@p0 And ID<>@p1", RoomNoTxt.Text.Trim, ID) > 0 Then
             MsgBox("Room No Already Exists")
             Exit Sub
         End If
         Dim RoomType As String = If(RoomTypeTxt.Text.Trim = "", "ROOM", RoomTypeTxt.Text.Trim.ToUpper)
         Dim Done As Boolean
         If ID = 0 Then
-            Done = HotelExecute("Insert Into Master_Room(RoomNo,FloorNo,Type,RoomType,Block,Clean,CheckoutClean)Values(@p0,@p1,@p2,@p3,0,0,0)", RoomNoTxt.Text.Trim, FloorTxt.Text.Trim, ChargeID, RoomType)
+            Done = Sql_Execute("Insert Into Master_Room(RoomNo,FloorNo,Type,RoomType,Block,Clean,CheckoutClean)Values(@p0,@p1,@p2,@p3,0,0,0)", RoomNoTxt.Text.Trim, FloorTxt.Text.Trim, ChargeID, RoomType)
         Else
-            Done = HotelExecute("Update Master_Room Set RoomNo=@p1,FloorNo=@p2,Type=@p3,RoomType=@p4 Where ID=@p0", ID, RoomNoTxt.Text.Trim, FloorTxt.Text.Trim, ChargeID, RoomType)
+            Done = Sql_Execute("Update Master_Room Set RoomNo=@p1,FloorNo=@p2,Type=@p3,RoomType=@p4 Where ID=@p0", ID, RoomNoTxt.Text.Trim, FloorTxt.Text.Trim, ChargeID, RoomType)
         End If
         If Done Then
             Loaddata()
@@ -84,12 +84,12 @@ Public Class frmRooms
     Private Sub BTN_Delete_Click(sender As Object, e As EventArgs) Handles BTN_Delete.Click
         Dim ID As Integer = Val(RoomNoTxt.Tag)
         If ID = 0 Then Exit Sub
-        If HotelDecimal("Select Count(*) from HotelRoomBooking_Body Where RoomNo=@p0", ID) > 0 Then
+        If Sql_Decimal("Select Count(*) from HotelRoomBooking_Body Where RoomNo=@p0", ID) > 0 Then
             MsgBox("Room Has Bookings, Cannot Delete")
             Exit Sub
         End If
         If MsgBox("Delete Room " & RoomNoTxt.Text & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            If HotelExecute("Delete from Master_Room Where ID=@p0", ID) Then
+            If Sql_Execute("Delete from Master_Room Where ID=@p0", ID) Then
                 Loaddata()
                 NewRoom()
             End If

@@ -14,16 +14,16 @@ Public Class frmSENDSms
     Private Sub LoadTemplates()
         CTemplate.Properties.Items.Clear()
         CTemplate.Properties.Items.Add("")
-        For Each R As DataRow In AdminTable("SELECT DISTINCT Name FROM Settings_Smssettings WHERE ISNULL(Name,'')<>'' ORDER BY Name").Rows
+        For Each R As DataRow In Sql_Table("SELECT DISTINCT Name FROM Settings_Smssettings WHERE ISNULL(Name,'')<>'' ORDER BY Name").Rows
             CTemplate.Properties.Items.Add(Convert.ToString(R(0)))
         Next
     End Sub
 
     Private Sub LoadQueue()
         If CHK_PENDING.Checked Then
-            DGV.DataSource = AdminTable("SELECT Name,Form,Subform,Action,Receiver,Sender,Message,Status FROM Settings_Smsdetails WHERE ISNULL(Status,0)=0")
+            DGV.DataSource = Sql_Table("SELECT Name,Form,Subform,Action,Receiver,Sender,Message,Status FROM Settings_Smsdetails WHERE ISNULL(Status,0)=0")
         Else
-            DGV.DataSource = AdminTable("SELECT Name,Form,Subform,Action,Receiver,Sender,Message,Status FROM Settings_Smsdetails")
+            DGV.DataSource = Sql_Table("SELECT Name,Form,Subform,Action,Receiver,Sender,Message,Status FROM Settings_Smsdetails")
         End If
     End Sub
 
@@ -57,7 +57,7 @@ Public Class frmSENDSms
         Dim Sender1 As String = ""
         Dim Queued As String = Message
         If CTemplate.Text <> "" Then
-            Dim Dt As DataTable = AdminTable("SELECT TOP 1 ISNULL(Sender,'') AS Sender,ISNULL(url,'') AS url FROM Settings_Smssettings WHERE Name=@P0", CTemplate.Text)
+            Dim Dt As DataTable = Sql_Table("SELECT TOP 1 ISNULL(Sender,'') AS Sender,ISNULL(url,'') AS url FROM Settings_Smssettings WHERE Name=@P0", CTemplate.Text)
             If Dt.Rows.Count > 0 Then
                 Name = CTemplate.Text
                 Dim SenderQuery As String = Convert.ToString(Dt.Rows(0)("Sender")).Replace("আ", "'")
@@ -66,7 +66,7 @@ Public Class frmSENDSms
                 If Url <> "" Then Queued = Url.Replace("#message#", Message).Replace("#sender#", Sender1).Replace("#receiver#", Receiver)
             End If
         End If
-        If AdminExecute("INSERT INTO Settings_Smsdetails (Name,Form,Subform,Action,Message,Sender,Receiver,Status) VALUES (@P0,@P1,@P2,@P3,@P4,@P5,@P6,@P7)",
+        If Sql_Execute("INSERT INTO Settings_Smsdetails (Name,Form,Subform,Action,Message,Sender,Receiver,Status) VALUES (@P0,@P1,@P2,@P3,@P4,@P5,@P6,@P7)",
                         Name, "SMS", "SMS", "SEND", Queued, CDec(Val(Sender1)), Receiver, 0) Then
             MsgBox("Message queued")
             TMessage.Text = ""

@@ -23,7 +23,7 @@ Public Class frmSET_GUI_BILL
             For Each s In {"DAYCASH", "HOLD", "HOTELCHECKOUT", "Internaltransfer", "Miscellaneous", "SALARYPRINT", "KOTSALES", "ORDERFORM", "LABEL4INCH", "LABEL5INCH", "LABEL8INCH"}
                 If Not CBillFor.Properties.Items.Contains(s) Then CBillFor.Properties.Items.Add(s)
             Next
-            For Each r As DataRow In PrintSql.Table("SELECT DISTINCT BillFor FROM " & PageTable).Rows
+            For Each r As DataRow In Sql_Table(SqlOnError.Raise, "SELECT DISTINCT BillFor FROM " & PageTable).Rows
                 If Not CBillFor.Properties.Items.Contains(PrintSql.Str(r, "BillFor")) Then CBillFor.Properties.Items.Add(PrintSql.Str(r, "BillFor"))
             Next
         Catch ex As Exception
@@ -34,7 +34,7 @@ Public Class frmSET_GUI_BILL
     Public Sub LoadFormats()
         DGV.Columns.Clear()
         DGV.DataSource = Nothing
-        Dim dt = PrintSql.Table("SELECT ID, BillName, CAST(ISNULL(SetDefault,0) AS int) AS SetDefault, CAST(ISNULL(Status,1) AS int) AS Status, ISNULL(Copy,1) AS Copy, " &
+        Dim dt = Sql_Table(SqlOnError.Raise, "SELECT ID, BillName, CAST(ISNULL(SetDefault,0) AS int) AS SetDefault, CAST(ISNULL(Status,1) AS int) AS Status, ISNULL(Copy,1) AS Copy, " &
                                 "ISNULL(Printtype,'Print') AS Printtype FROM " & PageTable & " WHERE BillFor=@p0 ORDER BY ID", Convert.ToString(CBillFor.EditValue))
         DGV.Columns.Add(New DataGridViewTextBoxColumn With {.Name = "BID", .HeaderText = "ID", .ReadOnly = True, .Visible = False})
         DGV.Columns.Add(New DataGridViewTextBoxColumn With {.Name = "BNAME", .HeaderText = "Format"})
@@ -63,9 +63,9 @@ Public Class frmSET_GUI_BILL
     Public Function AddFormat() As Boolean
         Dim billFor = Convert.ToString(CBillFor.EditValue).Trim, name = TNewName.Text.Trim
         If billFor = "" OrElse name = "" Then Return False
-        If CInt(PrintSql.Scalar("SELECT COUNT(*) FROM " & PageTable & " WHERE BillFor=@p0 AND BillName=@p1", billFor, name)) > 0 Then Return False
-        Dim first = CInt(PrintSql.Scalar("SELECT COUNT(*) FROM " & PageTable & " WHERE BillFor=@p0", billFor)) = 0
-        PrintSql.Exec("INSERT INTO " & PageTable & " (BillFor, BillName, SetDefault, Status, Copy, Printtype) VALUES (@p0,@p1,@p2,1,1,'Print')", billFor, name, If(first, 1, 0))
+        If CInt(Sql_Scalar(SqlOnError.Raise, "SELECT COUNT(*) FROM " & PageTable & " WHERE BillFor=@p0 AND BillName=@p1", billFor, name)) > 0 Then Return False
+        Dim first = CInt(Sql_Scalar(SqlOnError.Raise, "SELECT COUNT(*) FROM " & PageTable & " WHERE BillFor=@p0", billFor)) = 0
+        Sql_Execute(SqlOnError.Raise, "INSERT INTO " & PageTable & " (BillFor, BillName, SetDefault, Status, Copy, Printtype) VALUES (@p0,@p1,@p2,1,1,'Print')", billFor, name, If(first, 1, 0))
         TNewName.Text = ""
         LoadFormats()
         Return True
@@ -83,7 +83,7 @@ Public Class frmSET_GUI_BILL
     Public Sub SaveFormats()
         DGV.EndEdit()
         For Each r As DataGridViewRow In DGV.Rows
-            PrintSql.Exec("UPDATE " & PageTable & " SET BillName=@p0, SetDefault=@p1, Status=@p2, Copy=@p3, Printtype=@p4 WHERE ID=@p5",
+            Sql_Execute(SqlOnError.Raise, "UPDATE " & PageTable & " SET BillName=@p0, SetDefault=@p1, Status=@p2, Copy=@p3, Printtype=@p4 WHERE ID=@p5",
                           Convert.ToString(r.Cells("BNAME").Value), If(CBool(If(r.Cells("BSETDEFAULT").Value, False)), 1, 0), If(CBool(If(r.Cells("BSTATUS").Value, False)), 1, 0),
                           CInt(Val(r.Cells("BCOPY").Value)), Convert.ToString(r.Cells("BPRINTTYPE").Value), CLng(Val(r.Cells("BID").Value)))
         Next

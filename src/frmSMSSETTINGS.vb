@@ -8,7 +8,7 @@ Public Class frmSMSSETTINGS
 
     Private Sub frmSMSSETTINGS_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DGV.Rows.Clear()
-        For Each R As DataRow In AdminTable("SELECT ISNULL(Name,'') AS Name,ISNULL(Form,'') AS Form,ISNULL(Subform,'') AS Subform,ISNULL(Action,'') AS Action,ISNULL(Message,'') AS Message,ISNULL(Sender,'') AS Sender,ISNULL(Receiver,'') AS Receiver,ISNULL(condition,'') AS condition,ISNULL(url,'') AS url,ISNULL(Status,0) AS Status FROM Settings_Smssettings").Rows
+        For Each R As DataRow In Sql_Table("SELECT ISNULL(Name,'') AS Name,ISNULL(Form,'') AS Form,ISNULL(Subform,'') AS Subform,ISNULL(Action,'') AS Action,ISNULL(Message,'') AS Message,ISNULL(Sender,'') AS Sender,ISNULL(Receiver,'') AS Receiver,ISNULL(condition,'') AS condition,ISNULL(url,'') AS url,ISNULL(Status,0) AS Status FROM Settings_Smssettings").Rows
             DGV.Rows.Add(R("Name"), R("Form"), R("Subform"), R("Action"), R("Message"), R("Sender"), R("Receiver"), R("condition"), R("url"), R("Status"))
         Next
     End Sub

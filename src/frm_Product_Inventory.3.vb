@@ -148,7 +148,7 @@ GVEND:
         If IDTxt.Text <> 0 Then
             If MsgBox(NameTxt.Text & " " & "Can I Delete IT?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 ' The DELETE fails on a product the entries name (the stock ledger); the check asks that first.
-                If Val(Stock_Scalar("Select Count(*) From StockLedger Where Product=@ID", "@ID", Val(IDTxt.Text))) = 0 Then Deleted = Cmd_Execute("DELETE FROM Master_Product WHERE ID='" & IDTxt.Text & "'")
+                If Val(Sql_Scalar("Select Count(*) From StockLedger Where Product=@P0", Val(IDTxt.Text))) = 0 Then Deleted = Cmd_Execute("DELETE FROM Master_Product WHERE ID='" & IDTxt.Text & "'")
             End If
         End If
         ' Answering No, or having no product loaded, also shows the "Could Not Deleted" message.

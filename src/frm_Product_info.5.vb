@@ -10,7 +10,7 @@ Partial Public Class frm_Product_info
         If IDTxt.Text <> 0 Then
             If MsgBox(NameTxt.Text + " Can I Delete IT?", MsgBoxStyle.YesNo) = vbYes Then
                 ' The DELETE fails on a product the entries name (the stock ledger); the check asks that first.
-                If Val(Stock_Scalar("Select Count(*) From StockLedger Where Product=@ID", "@ID", Val(IDTxt.Text))) = 0 Then Res = Cmd_Execute("DELETE FROM Master_Product WHERE ID='" & IDTxt.Text.Replace("'", "''") & "'")
+                If Val(Sql_Scalar("Select Count(*) From StockLedger Where Product=@P0", Val(IDTxt.Text))) = 0 Then Res = Cmd_Execute("DELETE FROM Master_Product WHERE ID='" & IDTxt.Text.Replace("'", "''") & "'")
             End If
         End If
         If Res = False Then

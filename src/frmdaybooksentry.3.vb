@@ -52,7 +52,7 @@ Partial Public Class frmdaybooksentry
             SIC.AccessibleDescription = " And IsNull(IsGroup,0)=0 And IsNull(AccountType,0)<100"
             If SIC.ShowDialog = DialogResult.OK AndAlso Val(SIC.SEARCHTXT.Tag) <> 0 Then
                 Account = CInt(Val(SIC.SEARCHTXT.Tag))
-                TAccount.Text = CStr(If(AccScalar("Select Name From Master_Account Where ID=@P0", Account), ""))
+                TAccount.Text = CStr(If(Sql_Scalar("Select Name From Master_Account Where ID=@P0", Account), ""))
                 LoadCal()
             End If
         End Using

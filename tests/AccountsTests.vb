@@ -8,8 +8,8 @@ Public Class AccountsTests
     Public Sub ACustomerIsCreatedFoundAndEdited()
         Dim F = AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER)
         Dim ID = AccNewParty(F, "ACC CUSTOMER ONE", "9000000001")
-        Assert.Equal(3D, AccDecimal("Select AccountType From Master_Account Where ID=@P0", ID))
-        Assert.Equal("SUNDRY DEBTORS", CStr(AccScalar("Select Root From Master_Account Where ID=@P0", ID)))
+        Assert.Equal(3D, Sql_Decimal("Select AccountType From Master_Account Where ID=@P0", ID))
+        Assert.Equal("SUNDRY DEBTORS", CStr(Sql_Scalar("Select Root From Master_Account Where ID=@P0", ID)))
         Assert.Contains(CType(AccPart(F, "DGV"), DataGridView).Rows.Cast(Of DataGridViewRow), Function(R) Val(R.Tag) = ID)
         ' Search finds it and its card opens filled; the changed city is saved.
         Dim Shown As String = ""
@@ -24,17 +24,17 @@ Public Class AccountsTests
                               End If
                           End Sub, Sub() AccClickOn(F.BTN_Searchproduct))
         Assert.Equal("ACC CUSTOMER ONE", Shown)
-        Assert.Equal("ACC CITY", CStr(AccScalar("Select City From Master_Account Where ID=@P0", ID)))
+        Assert.Equal("ACC CITY", CStr(Sql_Scalar("Select City From Master_Account Where ID=@P0", ID)))
         AccCloseAll()
     End Sub
 
     <Fact>
     Public Sub SuppliersAndStaffGetTheirOwnTypeAndAPosCustomerPhoneMustBeNew()
         Dim S = AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_SUPPLIER), "ACC SUPPLIER", "9000000002")
-        Assert.Equal(4D, AccDecimal("Select AccountType From Master_Account Where ID=@P0", S))
-        Assert.StartsWith("S", CStr(AccScalar("Select ShortName From Master_Account Where ID=@P0", S)))
+        Assert.Equal(4D, Sql_Decimal("Select AccountType From Master_Account Where ID=@P0", S))
+        Assert.StartsWith("S", CStr(Sql_Scalar("Select ShortName From Master_Account Where ID=@P0", S)))
         Dim T = AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_STAFF), "ACC STAFF", "9000000003")
-        Assert.Equal(6D, AccDecimal("Select AccountType From Master_Account Where ID=@P0", T))
+        Assert.Equal(6D, Sql_Decimal("Select AccountType From Master_Account Where ID=@P0", T))
         Dim P = AccOpen(Of frmMastercustomer)(Program.MainForm().AC_POINTOFCUSTOMER)
         AccNewParty(P, "ACC POS ONE", "9000000004")
         AccMessages.Clear()
@@ -47,7 +47,7 @@ Public Class AccountsTests
     Public Sub ANewGroupIsMadeInTheGroupPickerAndTheGroupAndBlockedViewsListTheirCustomers()
         Dim F = AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER)
         AccChooseGroup(F, "ACC WHOLESALE", True)
-        Assert.Equal(1D, AccDecimal("Select Count(*) From Master_Group Where Name='ACC WHOLESALE' And Value=3"))
+        Assert.Equal(1D, Sql_Decimal("Select Count(*) From Master_Group Where Name='ACC WHOLESALE' And Value=3"))
         Dim W = AccNewParty(F, "ACC WHOLESALE BUYER", "9000000006", "ACC WHOLESALE")
         Dim B = AccNewParty(F, "ACC BLOCKED BUYER", "9000000007", "", True)
         Dim Grid = CType(AccPart(F, "DGV"), DataGridView)
@@ -83,12 +83,12 @@ Public Class AccountsTests
     Public Sub AGeneralAccountTakesTheTypeOfItsGroupAndANameOnlyOnce()
         Dim F = AccOpen(Of frmMasteraccount)(Program.MainForm().AC_GENERALACCOUNT)
         AccNewGeneral(F, "ACC BANK", "BANK")
-        Assert.Equal(5D, AccDecimal("Select AccountType From Master_Account Where Name='ACC BANK'"))
+        Assert.Equal(5D, Sql_Decimal("Select AccountType From Master_Account Where Name='ACC BANK'"))
         Assert.Contains(F.DGV.Rows.Cast(Of DataGridViewRow), Function(R) CStr(R.Cells(F.AName.Name).Value) = "ACC BANK")
         AccMessages.Clear()
         AccNewGeneral(F, "ACC BANK", "EXPENSES")
         Assert.Contains("Account Name Already Exists", AccMessages)
-        Assert.Equal(1D, AccDecimal("Select Count(*) From Master_Account Where Name='ACC BANK'"))
+        Assert.Equal(1D, Sql_Decimal("Select Count(*) From Master_Account Where Name='ACC BANK'"))
         AccCloseAll()
     End Sub
 
@@ -104,7 +104,7 @@ Public Class AccountsTests
         F.DGV.EditingControl.Text = "750"
         F.BTNSave.PerformClick()
         Dim ID = AccountID("ACC CAPITAL")
-        Assert.Equal(750D, AccDecimal("Select Credit_OLD From Master_Account Where ID=@P0", ID))
+        Assert.Equal(750D, Sql_Decimal("Select Credit_OLD From Master_Account Where ID=@P0", ID))
         Assert.Equal(-750D, AccountBalance(ID))
         AccCloseAll()
     End Sub
@@ -112,13 +112,13 @@ Public Class AccountsTests
     <Fact>
     Public Sub AReceiptIsSavedAndAllocatedToTheCustomersBill()
         Dim C = AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER), "ACC BILLED CUSTOMER", "9000000005")
-        AccExecute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,Company) Values('ACCINV1',@P0,@P0,@P1,1000,0,1)", Date.Today, C)
+        Sql_Execute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,Company) Values('ACCINV1',@P0,@P0,@P1,1000,0,1)", Date.Today, C)
         Dim F = AccOpen(Of Master_Accountsentry)(Program.MainForm().AC_ACCOUNTSENTRY)
         F.TType.SelectedIndex = 0
         Dim VNo = AccEntry(F.BTNNew, "ACC BILLED CUSTOMER", "Cash", "CASH", "300", "ACCINV1", "200")
-        Assert.Equal(300D, AccDecimal("Select Debit From Cash_Header Where VNo=@P0", VNo))
-        Assert.Equal(300D, AccDecimal("Select Sum(Credit) From Cash_Body Where VNo=@P0 And Account=@P1", VNo, C))
-        Assert.Equal(800D, AccDecimal("Select Sum(Balance) From Balancevoucher Where VNo='ACCINV1'"))
+        Assert.Equal(300D, Sql_Decimal("Select Debit From Cash_Header Where VNo=@P0", VNo))
+        Assert.Equal(300D, Sql_Decimal("Select Sum(Credit) From Cash_Body Where VNo=@P0 And Account=@P1", VNo, C))
+        Assert.Equal(800D, Sql_Decimal("Select Sum(Balance) From Balancevoucher Where VNo='ACCINV1'"))
         Assert.Equal(700D, AccountBalance(C))
         Assert.Contains(F.DGV.Rows.Cast(Of DataGridViewRow), Function(R) CStr(R.Cells(F.VNo.Name).Value) = VNo)
         AccCloseAll()
@@ -144,8 +144,8 @@ Public Class AccountsTests
                                    End Sub)
         Assert.StartsWith("ACC EDITED CUSTOMER", Shown)
         Assert.EndsWith("/200.00", Shown)
-        Assert.Equal(260D, AccDecimal("Select Sum(Debit) From Cash_Header Where VNo=@P0", V))
-        Assert.Equal(1D, AccDecimal("Select Count(*) From Cash_Header Where VNo=@P0", V))
+        Assert.Equal(260D, Sql_Decimal("Select Sum(Debit) From Cash_Header Where VNo=@P0", V))
+        Assert.Equal(1D, Sql_Decimal("Select Count(*) From Cash_Header Where VNo=@P0", V))
         AccCloseAll()
     End Sub
 
@@ -162,7 +162,7 @@ Public Class AccountsTests
                               If TypeOf D Is frmAccountsentry Then CType(D, frmAccountsentry).Button1.PerformClick() Else AccReply(D)
                           End Sub, Sub() F.BTNEdit.PerformClick())
         Assert.Contains("Delete This Entry ?", AccMessages)
-        Assert.Equal(0D, AccDecimal("Select Count(*) From Cash_Header Where VNo=@P0", V))
+        Assert.Equal(0D, Sql_Decimal("Select Count(*) From Cash_Header Where VNo=@P0", V))
         Assert.Equal(0D, AccountBalance(C))
         Assert.DoesNotContain(F.DGV.Rows.Cast(Of DataGridViewRow), Function(R) CStr(R.Cells(F.VNo.Name).Value) = V)
         AccCloseAll()
@@ -172,11 +172,11 @@ Public Class AccountsTests
     Public Sub AnEntryWithoutAnAccountIsRefused()
         Dim F = AccOpen(Of Master_Accountsentry)(Program.MainForm().AC_ACCOUNTSENTRY)
         F.TType.SelectedIndex = 1
-        Dim Before = AccDecimal("Select Count(*) From Cash_Header")
+        Dim Before = Sql_Decimal("Select Count(*) From Cash_Header")
         AccMessages.Clear()
         AccEntry(F.BTNNew, "", "Cash", "CASH", "50", "", "")
         Assert.Contains("Invalid Account", AccMessages)
-        Assert.Equal(Before, AccDecimal("Select Count(*) From Cash_Header"))
+        Assert.Equal(Before, Sql_Decimal("Select Count(*) From Cash_Header"))
         AccCloseAll()
     End Sub
 
@@ -205,8 +205,8 @@ Public Class AccountsTests
         Assert.IsType(Of DAYBOOKENTRY)(F)
         F.TType.SelectedIndex = 1
         Dim VNo = AccEntry(F.BTNNew, "ACC POWER", "Cash", "CASH", "25", "", "")
-        Assert.Equal(25D, AccDecimal("Select Credit From Cash_Header Where VNo=@P0", VNo))
-        Assert.Equal(-25D, AccDecimal("Select Sum(IsNull(Credit,0)-IsNull(Debit,0)) From Dailybook Where VNo=@P0", VNo))
+        Assert.Equal(25D, Sql_Decimal("Select Credit From Cash_Header Where VNo=@P0", VNo))
+        Assert.Equal(-25D, Sql_Decimal("Select Sum(IsNull(Credit,0)-IsNull(Debit,0)) From Dailybook Where VNo=@P0", VNo))
         Assert.Equal(25D, AccountBalance(AccountID("ACC POWER")))
         AccCloseAll()
     End Sub
@@ -291,7 +291,7 @@ Public Module AccountsDrive
                               A.OK_Button.PerformClick()
                               If A.DialogResult = DialogResult.None Then A.DialogResult = DialogResult.Cancel
                           End Sub, Sub() AccClickOn(F.BTN_Newaccount))
-        Return CInt(AccDecimal("Select IsNull(Max(ID),0) From Master_Account Where Fullname=@P0", Name))
+        Return CInt(Sql_Decimal("Select IsNull(Max(ID),0) From Master_Account Where Fullname=@P0", Name))
     End Function
 
     ' The screen's group button: picks Group in frmGeneralGroup, making it first through its New button when Make is set.

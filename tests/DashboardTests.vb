@@ -67,7 +67,7 @@ Public Class DashboardTests
                               End If
                           End Sub, Sub() DashTap(H.TI_PDCPayment))
         Assert.Equal("DASHCHQ1", Cheque)
-        Assert.Equal("CLEARED", CStr(AccScalar("Select ChequeStatus From Cash_Header Where VNo=@P0", V)))
+        Assert.Equal("CLEARED", CStr(Sql_Scalar("Select ChequeStatus From Cash_Header Where VNo=@P0", V)))
         Assert.Equal(Before, DashFigure(DashHome().TI_PDCPayment))
     End Sub
 
@@ -75,7 +75,7 @@ Public Class DashboardTests
     Public Sub ASaleShowsInTheSalesTilesAndVerifyingItsUpiPaymentTakesItOffTheUpiTile()
         Dim H = DashHome()
         Dim Before = DashFigure(H.UPI_Verify), Sales = DashFigure(H.TI_Sales), Bank = DashFigure(H.TI_Bank)
-        AccExecute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,BankReceipt,Remarks1,Company) Values('DASHUPI1',@P0,@P0,37,400,100,90,'GPAY',1)", Date.Today)
+        Sql_Execute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,BankReceipt,Remarks1,Company) Values('DASHUPI1',@P0,@P0,37,400,100,90,'GPAY',1)", Date.Today)
         H = DashHome()
         Assert.Equal(Sales + 400, DashFigure(H.TI_Sales))
         Assert.Equal(Bank + 90, DashFigure(H.TI_Bank))
@@ -97,7 +97,7 @@ Public Class DashboardTests
     <Fact>
     Public Sub AcceptingAnInternalTransferTakesItOffTheTransferTile()
         Dim Before = DashFigure(DashHome().TI_Internaltransfer)
-        AccExecute("Insert Into Production_Header(VNo,Type,Date,NetAmount,Company) Values('DASHIT1','InternalTransfer',@P0,60,1)", Date.Today)
+        Sql_Execute("Insert Into Production_Header(VNo,Type,Date,NetAmount,Company) Values('DASHIT1','InternalTransfer',@P0,60,1)", Date.Today)
         Dim H = DashHome()
         Assert.Equal(Before + 1, DashFigure(H.TI_Internaltransfer))
         AccAnswering(Sub(D)
@@ -117,9 +117,9 @@ Public Class DashboardTests
     <Fact>
     Public Sub ReceivableListsTheCustomerAndOpensItsLedger()
         Dim C = AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER), "DASH CREDIT CUSTOMER", "9100000003")
-        Dim Name = CStr(AccScalar("Select Name From Master_Account Where ID=@P0", C))
+        Dim Name = CStr(Sql_Scalar("Select Name From Master_Account Where ID=@P0", C))
         Dim Before = DashFigure(DashHome().TI_Receivable)
-        AccExecute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,Company) Values('DASHINV1',@P0,@P0,@P1,500,0,1)", Date.Today, C)
+        Sql_Execute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,Company) Values('DASHINV1',@P0,@P0,@P1,500,0,1)", Date.Today, C)
         Dim H = DashHome()
         Assert.Equal(Before + 500, DashFigure(H.TI_Receivable))
         Dim Listed As String = "", Ledger As New List(Of String)
@@ -144,7 +144,7 @@ Public Class DashboardTests
     Public Sub ACustomerUnpaidForFifteenDaysShowsInTheAgeBalance()
         Dim C = AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER), "DASH OLD CUSTOMER", "9100000004")
         Dim Before = DashFigure(DashHome().TI_Agebalance)
-        AccExecute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,Company) Values('DASHOLD1',@P0,@P0,@P1,300,0,1)", Date.Today.AddDays(-20), C)
+        Sql_Execute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,Company) Values('DASHOLD1',@P0,@P0,@P1,300,0,1)", Date.Today.AddDays(-20), C)
         Dim H = DashHome()
         Assert.Equal(Before + 300, DashFigure(H.TI_Agebalance))
         Dim Listed As New List(Of String)
@@ -152,7 +152,7 @@ Public Class DashboardTests
                               Dim S = TryCast(D, TELVIRIX_Short_Report)
                               If S IsNot Nothing Then Listed.AddRange(S.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(W) CStr(W.Cells(S.CustomerName.Name).Value) & "/" & CStr(W.Cells(S.VNo.Name).Value))) : S.Close()
                           End Sub, Sub() DashTap(H.TI_Agebalance))
-        Assert.Contains(CStr(AccScalar("Select Name From Master_Account Where ID=@P0", C)) & "/20", Listed)
+        Assert.Contains(CStr(Sql_Scalar("Select Name From Master_Account Where ID=@P0", C)) & "/20", Listed)
     End Sub
 
     <Fact>

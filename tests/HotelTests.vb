@@ -31,7 +31,7 @@ Public Class HotelTests
 
         ' Book room 802 for the guest.
         Dim Shown = Hotel.BookRoom(Hotel.HostedScreen(Of frmRoomBOOK)(FrontOffice), "802", "HTL GUEST")
-        Dim Booking = CInt(HotelDecimal("Select Max(ID) from HotelBooking_Body Where AccountID=@p0 And Status='BOOKING'", Guest))
+        Dim Booking = CInt(Sql_Decimal("Select Max(ID) from HotelBooking_Body Where AccountID=@p0 And Status='BOOKING'", Guest))
         Assert.NotEqual(0, Booking)
 
         ' Check the guest in from the reserved rooms.
@@ -50,7 +50,7 @@ Public Class HotelTests
                               If TypeOf F Is frmReservationform Then CType(F, frmReservationform).BTNSave.PerformClick()
                               Hotel.HotelReply(F, Shown)
                           End Sub, Sub() Reserved.BTN_BookNoW.PerformClick())
-        Assert.Equal("CHECKIN", HotelString("Select Status from HotelBooking_Body Where ID=@p0", Booking))
+        Assert.Equal("CHECKIN", Sql_String("Select Status from HotelBooking_Body Where ID=@p0", Booking))
 
         ' A KOT to the room, billed on the room's account.
         Session.Click(Program.MainForm().RT_KOT)
@@ -59,7 +59,7 @@ Public Class HotelTests
         Assert.Equal(Booking, CInt(Val(Kot.LBookingNo.Tag)))
         Program.Answering(Sub(F) Hotel.HotelReply(F, Shown, "No"), Sub() Hotel.ClickOn(Kot.BTN_Save))
         Kot.Close()
-        Assert.Equal(60D, HotelDecimal("Select Sum(NetAmount) from Sales_Header Where Patient=@p0 And Term='CREDIT'", Booking))
+        Assert.Equal(60D, Sql_Decimal("Select Sum(NetAmount) from Sales_Header Where Patient=@p0 And Term='CREDIT'", Booking))
 
         ' Check out: the KOT is on the bill, the balance is paid in cash and the bill goes to the preview.
         FrontOffice.BTN_CheckIN.PerformClick()
@@ -84,7 +84,7 @@ Public Class HotelTests
         Assert.Equal(60D, CDec(Val(Restaurant)))
         Assert.Contains("Press Yes To Print?", Shown)
         Assert.True(Previewed, "checkout bill preview")
-        Assert.Equal("CHECKOUT", HotelString("Select Status from HotelBooking_Body Where ID=@p0", Booking))
+        Assert.Equal("CHECKOUT", Sql_String("Select Status from HotelBooking_Body Where ID=@p0", Booking))
 
         ' The room is free for booking again.
         FrontOffice.BTN_RoomBook.PerformClick()
@@ -102,10 +102,10 @@ Public Class HotelTests
         Hotel.HotelAccount("HTL BOY", 6)
         Session.Click(Program.MainForm().FO_FRONTOFFICE)
         Dim FrontOffice = Hotel.OpenedChild(Of frmFrontoffice)()
-        Dim Before = HotelDecimal("Select Count(*) from HotelBooking_Body")
+        Dim Before = Sql_Decimal("Select Count(*) from HotelBooking_Body")
         Dim Shown = Hotel.BookRoom(Hotel.HostedScreen(Of frmRoomBOOK)(FrontOffice), "803", "")
         Assert.Contains("Account Required", Shown)
-        Assert.Equal(Before, HotelDecimal("Select Count(*) from HotelBooking_Body"))
+        Assert.Equal(Before, Sql_Decimal("Select Count(*) from HotelBooking_Body"))
         Session.Logout()
     End Sub
 
@@ -150,9 +150,9 @@ Public Class HotelTests
         Dim Bill = Kot.LVNo.Text
         Program.Answering(Sub(F) Hotel.HotelReply(F, Shown, "No"), Sub() Hotel.ClickOn(Kot.BTN_Save))
         Assert.Contains("Press Yes To Print?", Shown)
-        Assert.Equal(90D, HotelDecimal("Select NetAmount from Sales_Header Where VNo=@p0", Bill))
-        Assert.Equal("HTL T1", HotelString("Select Remarks1 from Sales_Header Where VNo=@p0", Bill))
-        Assert.Equal(0D, HotelDecimal("Select Count(*) from Hold_Header Where Remarks1='HTL T1'"))
+        Assert.Equal(90D, Sql_Decimal("Select NetAmount from Sales_Header Where VNo=@p0", Bill))
+        Assert.Equal("HTL T1", Sql_String("Select Remarks1 from Sales_Header Where VNo=@p0", Bill))
+        Assert.Equal(0D, Sql_Decimal("Select Count(*) from Hold_Header Where Remarks1='HTL T1'"))
         Kot.Close()
         Session.Logout()
     End Sub
@@ -195,10 +195,10 @@ Public Module Hotel
 
     ' A guest (type 3) or staff (type 6) account, made once.
     Public Function HotelAccount(ByVal Name As String, ByVal Type As Integer) As Integer
-        If HotelDecimal("Select Count(*) from Master_Account Where Name=@p0", Name) = 0 Then
-            HotelExecute("Insert Into Master_Account(Name,FullName,Child,Root,Parent,IsGroup,AccountType,Phone1,City)Values(@p0,@p0,@p0,@p2,@p2,0,@p1,'9000000001','CHENNAI')", Name, Type, If(Type = 3, "SUNDRY DEBTORS", "STAFF"))
+        If Sql_Decimal("Select Count(*) from Master_Account Where Name=@p0", Name) = 0 Then
+            Sql_Execute("Insert Into Master_Account(Name,FullName,Child,Root,Parent,IsGroup,AccountType,Phone1,City)Values(@p0,@p0,@p0,@p2,@p2,0,@p1,'9000000001','CHENNAI')", Name, Type, If(Type = 3, "SUNDRY DEBTORS", "STAFF"))
         End If
-        Return CInt(HotelDecimal("Select ID from Master_Account Where Name=@p0", Name))
+        Return CInt(Sql_Decimal("Select ID from Master_Account Where Name=@p0", Name))
     End Function
 
     ' Answers a message box (recording its text) or an input box (the next reply); any other dialog still open
@@ -235,7 +235,7 @@ Public Module Hotel
     ' A room charge through Master_Room_Charges (New Product: its group, then the charge). Its hub Hotel_Rooms is
     ' opened as MAINFORM opens a page, since no ribbon item opens it (Rooms Master opens frmRooms).
     Public Sub AddRoomCharge(ByVal Name As String, ByVal Rate As Decimal, ByVal Persons As Integer)
-        If HotelDecimal("Select Count(*) from Master_Product Where Name=@p0", Name) > 0 Then Exit Sub
+        If Sql_Decimal("Select Count(*) from Master_Product Where Name=@p0", Name) > 0 Then Exit Sub
         Dim Hub As New Hotel_Rooms With {.MdiParent = Program.MainForm()}
         Hub.Show()
         Hub.BTN_RoomsCategory.PerformClick()
@@ -261,7 +261,7 @@ Public Module Hotel
     Public Function AddHotelRoom(ByVal RoomNo As String, ByVal Charge As String) As frmRooms
         Session.Click(Program.MainForm().FO_ROOMSMASTER)
         Dim Rooms = OpenedChild(Of frmRooms)()
-        If HotelDecimal("Select Count(*) from Master_Room Where RoomNo=@p0", RoomNo) = 0 Then
+        If Sql_Decimal("Select Count(*) from Master_Room Where RoomNo=@p0", RoomNo) = 0 Then
             Rooms.RoomNoTxt.Text = RoomNo
             Rooms.FloorTxt.Text = "1"
             Rooms.TypeTxt.Text = Charge
@@ -272,7 +272,7 @@ Public Module Hotel
     End Function
 
     Public Sub AddKotProduct(ByVal Name As String, ByVal Code As String, ByVal Rate As Decimal)
-        If HotelDecimal("Select Count(*) from Master_Product Where Name=@p0", Name) > 0 Then Exit Sub
+        If Sql_Decimal("Select Count(*) from Master_Product Where Name=@p0", Name) > 0 Then Exit Sub
         Session.Click(Program.MainForm().RT_KOT_PRODUCT)
         Dim Hub = OpenedChild(Of KOT_MASTER)()
         Hub.BTN_Product.PerformClick()
@@ -295,7 +295,7 @@ Public Module Hotel
     End Sub
 
     Public Sub AddKotTable(ByVal Name As String, ByVal Group As String)
-        If HotelDecimal("Select Count(*) from Master_Account Where Root='TABLE' And Name=@p0", Name) > 0 Then Exit Sub
+        If Sql_Decimal("Select Count(*) from Master_Account Where Root='TABLE' And Name=@p0", Name) > 0 Then Exit Sub
         Session.Click(Program.MainForm().RT_TABLE)
         Dim Tables = OpenedChild(Of frmMasterTable)()
         Program.Answering(Sub(F)

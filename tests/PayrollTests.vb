@@ -9,7 +9,7 @@ Public Class PayrollTests
     Public Sub AMonthsAttendanceIsMarkedWithItsHolidays()
         Session.Login("ADMIN", "admin")
         Dim Month = Payroll.MarkMonth()
-        Assert.Equal(4D, HotelDecimal("Select Duties from Staffholidays_master Where Name=@p0", Month))
+        Assert.Equal(4D, Sql_Decimal("Select Duties from Staffholidays_master Where Name=@p0", Month))
         Assert.Equal(8D, Payroll.Sessions("PAY ANU", Month))
         Assert.Equal(6D, Payroll.Sessions("PAY BALU", Month))
         Session.Logout()
@@ -29,7 +29,7 @@ Public Class PayrollTests
         Dim Shown As New List(Of String)
         Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Screen.BTNSave.PerformClick())
         Assert.Contains("1 Increment(s) Saved", Shown)
-        Assert.Equal(Before * 0.1D, HotelDecimal("Select Max(Amount) from Staffincrement_Body Where Account=@p0", Staff))
+        Assert.Equal(Before * 0.1D, Sql_Decimal("Select Max(Amount) from Staffincrement_Body Where Account=@p0", Staff))
         Screen.Close()
         Session.Logout()
     End Sub
@@ -60,8 +60,8 @@ Public Class PayrollTests
         Assert.Empty(Shown)
         Assert.Equal(12000D, Salaries("PAY ANU"))
         Assert.Equal(6750D, Salaries("PAY BALU"))
-        Dim Anu = CInt(HotelDecimal("Select ID from Master_Account Where Name='PAY ANU'"))
-        Assert.Equal(12000D, HotelDecimal("Select Sum(Credit) from Cash_Body Where VNo=@p0 And Type='Salary' And Account=@p1", Month, Anu))
+        Dim Anu = CInt(Sql_Decimal("Select ID from Master_Account Where Name='PAY ANU'"))
+        Assert.Equal(12000D, Sql_Decimal("Select Sum(Credit) from Cash_Body Where VNo=@p0 And Type='Salary' And Account=@p1", Month, Anu))
 
         ' The payment is listed; its slip goes to the preview.
         Dim Row = Screen.GV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Screen.SName.Name).Value) = "PAY ANU")
@@ -92,7 +92,7 @@ Public Class PayrollTests
                               Hotel.HotelReply(F, Shown)
                           End Sub, Sub() Hotel.ClickOn(Program.Controls(Screen).First(Function(C) C.Name = "BTNNEw")))
         Assert.Contains("Staff Required", Shown)
-        Assert.Equal(0D, HotelDecimal("Select Count(*) from Cash_Header Where VNo='Jan-2020-Salary'"))
+        Assert.Equal(0D, Sql_Decimal("Select Count(*) from Cash_Header Where VNo='Jan-2020-Salary'"))
         Screen.Close()
         Session.Logout()
     End Sub
@@ -103,17 +103,17 @@ Public Module Payroll
 
     ' A staff member (type 6) with a basic salary and the four job times the attendance needs, made once.
     Public Function PayStaff(ByVal Name As String, ByVal Basic As Decimal) As Integer
-        If HotelDecimal("Select Count(*) from Master_Account Where Name=@p0", Name) = 0 Then
-            HotelExecute("Insert Into Master_Account(Name,Child,Root,Parent,IsGroup,AccountType,Phone1,City,Basicsalary,Jobtime1,Jobtime2,Jobtime3,Jobtime4)Values(@p0,@p0,'STAFF','STAFF',0,6,'9000000002','CHENNAI',@p1,@p2,@p3,@p4,@p5)",
+        If Sql_Decimal("Select Count(*) from Master_Account Where Name=@p0", Name) = 0 Then
+            Sql_Execute("Insert Into Master_Account(Name,Child,Root,Parent,IsGroup,AccountType,Phone1,City,Basicsalary,Jobtime1,Jobtime2,Jobtime3,Jobtime4)Values(@p0,@p0,'STAFF','STAFF',0,6,'9000000002','CHENNAI',@p1,@p2,@p3,@p4,@p5)",
                          Name, Basic, New Date(2026, 1, 1, 9, 0, 0), New Date(2026, 1, 1, 13, 0, 0), New Date(2026, 1, 1, 14, 0, 0), New Date(2026, 1, 1, 18, 0, 0))
         End If
-        Return CInt(HotelDecimal("Select ID from Master_Account Where Name=@p0", Name))
+        Return CInt(Sql_Decimal("Select ID from Master_Account Where Name=@p0", Name))
     End Function
 
     ' The 'Salary Payment' account (type 10) the salary payment posts against, made once.
     Public Sub PaymentAccount()
-        If HotelDecimal("Select Count(*) from Master_Account Where AccountType=10 And Name='SALARY PAYMENT'") = 0 Then
-            HotelExecute("Insert Into Master_Account(Name,Child,Root,Parent,IsGroup,AccountType)Values('SALARY PAYMENT','SALARY PAYMENT','EXPENSES','EXPENSES',0,10)")
+        If Sql_Decimal("Select Count(*) from Master_Account Where AccountType=10 And Name='SALARY PAYMENT'") = 0 Then
+            Sql_Execute("Insert Into Master_Account(Name,Child,Root,Parent,IsGroup,AccountType)Values('SALARY PAYMENT','SALARY PAYMENT','EXPENSES','EXPENSES',0,10)")
         End If
     End Sub
 
@@ -123,7 +123,7 @@ Public Module Payroll
     End Sub
 
     Public Function Sessions(ByVal Staff As String, ByVal Month As String) As Decimal
-        Return HotelDecimal("Select Sum(IsNull(Morning,0)+IsNull(Evening,0)) from Staffattendance_Body Where Account=(Select ID from Master_Account Where Name=@p0) And Monthname=(Select ID from Staffholidays_master Where Name=@p1)", Staff, Month)
+        Return Sql_Decimal("Select Sum(IsNull(Morning,0)+IsNull(Evening,0)) from Staffattendance_Body Where Account=(Select ID from Master_Account Where Name=@p0) And Monthname=(Select ID from Staffholidays_master Where Name=@p1)", Staff, Month)
     End Function
 
     ' The attendance of this month's first four days for PAY ANU (12000) and PAY BALU (9000, absent on the

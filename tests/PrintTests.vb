@@ -48,7 +48,7 @@ Public Class PrintTests
                                                        C.btn_print.PerformClick()
                                                        VNo = C.vno.Text
                                                    End Sub))
-        Assert.Equal(1, CInt(PrintSql.Scalar("SELECT COUNT(*) FROM Daycash_clear WHERE VNo=@p0 AND comments='PRN COUNTED'", VNo)))
+        Assert.Equal(1, CInt(Sql_Scalar(SqlOnError.Raise, "SELECT COUNT(*) FROM Daycash_clear WHERE VNo=@p0 AND comments='PRN COUNTED'", VNo)))
         Assert.Equal("DAYCASH " & VNo, Docs.Single.DocumentName)
         Assert.Contains("VNo: " & VNo, Docs.Single.Printed)
         Assert.Contains(Docs.Single.Printed, Function(T) T.EndsWith(": PRN COUNTED"))
@@ -71,7 +71,7 @@ Public Class PrintTests
             Assert.Matches("PRN RICE +3\.00 +100\.00 +336\.00", Text)
             Assert.Contains("Net Amount: 336.00", Text)
         Finally
-            PrintSql.Exec("UPDATE CUI_Page_Settings SET SetDefault=0 WHERE BillFor='SALES_1'")
+            Sql_Execute(SqlOnError.Raise, "UPDATE CUI_Page_Settings SET SetDefault=0 WHERE BillFor='SALES_1'")
             PrintArea.CloseAll()
         End Try
     End Sub
@@ -96,8 +96,8 @@ Public Class PrintTests
             Dim Docs = PrintArea.Printing(Of BillPrintDocument)(Sub() General_Class.Set_PrintInfo("SALES_1", VNo, False, "", 0, ""))
             Assert.Equal({"PRN WIDE " & VNo}, Docs.Select(Function(D) D.DocumentName).ToArray)
         Finally
-            PrintSql.Exec("DELETE FROM GUI_Page_Settings WHERE BillFor='SALES_1' AND BillName='PRN WIDE'")
-            PrintSql.Exec("UPDATE GUI_Page_Settings SET SetDefault=1 WHERE BillFor='SALES_1' AND BillName='SALES_1'")
+            Sql_Execute(SqlOnError.Raise, "DELETE FROM GUI_Page_Settings WHERE BillFor='SALES_1' AND BillName='PRN WIDE'")
+            Sql_Execute(SqlOnError.Raise, "UPDATE GUI_Page_Settings SET SetDefault=1 WHERE BillFor='SALES_1' AND BillName='SALES_1'")
             PrintArea.CloseAll()
         End Try
     End Sub
@@ -120,7 +120,7 @@ Public Class PrintTests
             Assert.Equal(2, PrintArea.Printing(Of BillPrintDocument)(Sub() General_Class.Set_PrintInfo("DAYCASH", VNo, False, "", 0, "")).Count)
             ' A reprint prints one copy whatever the setting.
             Assert.Equal(1, PrintArea.Printing(Of BillPrintDocument)(Sub() General_Class.Set_PrintInfo("DAYCASH", VNo, True, "", 0, "")).Count)
-            PrintSql.Exec("UPDATE GUI_Page_Settings SET Copy=1, Printtype='PreviewOnDialog' WHERE BillFor='DAYCASH' AND BillName='DAYCASH'")
+            Sql_Execute(SqlOnError.Raise, "UPDATE GUI_Page_Settings SET Copy=1, Printtype='PreviewOnDialog' WHERE BillFor='DAYCASH' AND BillName='DAYCASH'")
             Dim Previews As New List(Of String)
             Program.Answering(Sub(D)
                                   Previews.Add(D.Text)
@@ -128,7 +128,7 @@ Public Class PrintTests
                               End Sub, Sub() General_Class.Set_PrintInfo("DAYCASH", VNo, False, "", 0, ""))
             Assert.Equal({"DAYCASH " & VNo}, Previews.ToArray)
         Finally
-            PrintSql.Exec("UPDATE GUI_Page_Settings SET Copy=1, Printtype='Print' WHERE BillFor='DAYCASH' AND BillName='DAYCASH'")
+            Sql_Execute(SqlOnError.Raise, "UPDATE GUI_Page_Settings SET Copy=1, Printtype='Print' WHERE BillFor='DAYCASH' AND BillName='DAYCASH'")
         End Try
     End Sub
 
@@ -137,7 +137,7 @@ Public Class PrintTests
     Public Sub ALineAddedInDesignTextBillIsPrintedOnTheNextBill()
         PrintArea.Ready()
         Dim VNo = PrintArea.SaveSale("PRN BUYER", "", 1D, 100D)
-        Dim Page = CLng(PrintSql.Scalar("SELECT ID FROM CUI_Page_Settings WHERE BillFor='SALES_1' AND BillName='SALES_1'"))
+        Dim Page = CLng(Sql_Scalar(SqlOnError.Raise, "SELECT ID FROM CUI_Page_Settings WHERE BillFor='SALES_1' AND BillName='SALES_1'"))
         Try
             Session.Click(Program.MainForm().MENU_Design_Text_BILL)
             Dim F = LanvaTec.My.MyProject.Forms.CUI_Voucher
@@ -150,7 +150,7 @@ Public Class PrintTests
             Assert.Contains("PRN THANK YOU", Preview.Text)
             Assert.Contains("PRN THANK YOU", General_Class.Set_Print_CUIReportInfo("SALES_1", VNo, True))
         Finally
-            PrintSql.Exec("DELETE FROM Bill_Layout WHERE PageType='CUI' AND PageID=@p0", Page)
+            Sql_Execute(SqlOnError.Raise, "DELETE FROM Bill_Layout WHERE PageType='CUI' AND PageID=@p0", Page)
             PrintArea.CloseAll()
         End Try
     End Sub
@@ -261,29 +261,29 @@ Public Module PrintArea
 
     ' The account (customer or supplier) of that name, made with the GSTIN given when it is new.
     Public Function Party(ByVal Name As String, ByVal Gstin As String) As Long
-        If CLng(PrintSql.Scalar("SELECT COUNT(*) FROM Master_Account WHERE Name=@p0", Name)) = 0 Then
-            PrintSql.Exec("INSERT INTO Master_Account (Name, FullName, RegisterNo, Address1, City, Pin, AccountType, Partytype) VALUES (@p0,@p0,@p1,'1 Main St','Chennai','600001',1,'CUSTOMER')", Name, Gstin)
+        If CLng(Sql_Scalar(SqlOnError.Raise, "SELECT COUNT(*) FROM Master_Account WHERE Name=@p0", Name)) = 0 Then
+            Sql_Execute(SqlOnError.Raise, "INSERT INTO Master_Account (Name, FullName, RegisterNo, Address1, City, Pin, AccountType, Partytype) VALUES (@p0,@p0,@p1,'1 Main St','Chennai','600001',1,'CUSTOMER')", Name, Gstin)
         End If
-        Return CLng(PrintSql.Scalar("SELECT MAX(ID) FROM Master_Account WHERE Name=@p0", Name))
+        Return CLng(Sql_Scalar(SqlOnError.Raise, "SELECT MAX(ID) FROM Master_Account WHERE Name=@p0", Name))
     End Function
 
     Public Function TaxAccount() As Long
-        If CLng(PrintSql.Scalar("SELECT COUNT(*) FROM Master_Account WHERE Name='PRN GST 12%'")) = 0 Then PrintSql.Exec("INSERT INTO Master_Account (Name, TaxRate, AccountType) VALUES ('PRN GST 12%', 12, 5)")
-        Return CLng(PrintSql.Scalar("SELECT MAX(ID) FROM Master_Account WHERE Name='PRN GST 12%'"))
+        If CLng(Sql_Scalar(SqlOnError.Raise, "SELECT COUNT(*) FROM Master_Account WHERE Name='PRN GST 12%'")) = 0 Then Sql_Execute(SqlOnError.Raise, "INSERT INTO Master_Account (Name, TaxRate, AccountType) VALUES ('PRN GST 12%', 12, 5)")
+        Return CLng(Sql_Scalar(SqlOnError.Raise, "SELECT MAX(ID) FROM Master_Account WHERE Name='PRN GST 12%'"))
     End Function
 
     Public Function Product(ByVal Name As String, ByVal Hsn As String, ByVal Rate As Decimal) As Long
-        If CLng(PrintSql.Scalar("SELECT COUNT(*) FROM Master_Product WHERE Name=@p0", Name)) = 0 Then PrintSql.Exec("INSERT INTO Master_Product (Name, Package, SalesRate, Barcode) VALUES (@p0,@p1,@p2,'')", Name, Hsn, Rate)
-        Return CLng(PrintSql.Scalar("SELECT MAX(ID) FROM Master_Product WHERE Name=@p0", Name))
+        If CLng(Sql_Scalar(SqlOnError.Raise, "SELECT COUNT(*) FROM Master_Product WHERE Name=@p0", Name)) = 0 Then Sql_Execute(SqlOnError.Raise, "INSERT INTO Master_Product (Name, Package, SalesRate, Barcode) VALUES (@p0,@p1,@p2,'')", Name, Hsn, Rate)
+        Return CLng(Sql_Scalar(SqlOnError.Raise, "SELECT MAX(ID) FROM Master_Product WHERE Name=@p0", Name))
     End Function
 
     ' A sales bill of one line at 12% GST, header and body as the sales save writes them; its number is returned.
     Public Function SaveSale(ByVal PartyName As String, ByVal Gstin As String, ByVal Qty As Decimal, ByVal Rate As Decimal, Optional ByVal ProductName As String = "PRN RICE", Optional ByVal Prefix As String = "PRNS") As String
         Dim VNo = NewVNo(Prefix)
         Dim Taxable = Qty * Rate, Tax = Math.Round(Taxable * 0.12D, 2)
-        PrintSql.Exec("INSERT INTO Sales_Header (VNo, Date, Billingtime, Account, Company, Quantity, TotalItems, Gross, Taxable, Tax, Discount, NetAmount, RoundedPaise, Netcharges, InvoiceValue, CashReceipt, UserName, Distance, TransMode, SVehicle) " &
+        Sql_Execute(SqlOnError.Raise, "INSERT INTO Sales_Header (VNo, Date, Billingtime, Account, Company, Quantity, TotalItems, Gross, Taxable, Tax, Discount, NetAmount, RoundedPaise, Netcharges, InvoiceValue, CashReceipt, UserName, Distance, TransMode, SVehicle) " &
                       "VALUES (@p0,@p1,@p2,@p3,1,@p4,1,@p5,@p5,@p6,0,@p7,0,0,@p7,@p7,1,120,'1','TN01AB1234')", VNo, Today, Now, Party(PartyName, Gstin), Qty, Taxable, Tax, Taxable + Tax)
-        PrintSql.Exec("INSERT INTO Sales_Body (VNo, Product, Quantity, SalesRate, Gross, DiscountAmount, Taxable, TaxRate, TaxAmount, NetAmount, Tax, Company) VALUES (@p0,@p1,@p2,@p3,@p4,0,@p4,12,@p5,@p6,@p7,1)",
+        Sql_Execute(SqlOnError.Raise, "INSERT INTO Sales_Body (VNo, Product, Quantity, SalesRate, Gross, DiscountAmount, Taxable, TaxRate, TaxAmount, NetAmount, Tax, Company) VALUES (@p0,@p1,@p2,@p3,@p4,0,@p4,12,@p5,@p6,@p7,1)",
                       VNo, Product(ProductName, "1006", Rate), Qty, Rate, Taxable, Tax, Taxable + Tax, TaxAccount())
         Return VNo
     End Function
@@ -292,9 +292,9 @@ Public Module PrintArea
     Public Function SavePurchase(ByVal Qty As Decimal, ByVal Rate As Decimal, Optional ByVal PartyName As String = "PRN SUPPLIER", Optional ByVal Gstin As String = "") As String
         Dim VNo = NewVNo("PRNP")
         Dim Taxable = Qty * Rate, Tax = Math.Round(Taxable * 0.12D, 2)
-        PrintSql.Exec("INSERT INTO Purchase_Header (VNo, Date, Account, Company, Quantity, Gross, Tax, NetAmount, InvoiceValue) VALUES (@p0,@p1,@p2,1,@p3,@p4,@p5,@p6,@p6)",
+        Sql_Execute(SqlOnError.Raise, "INSERT INTO Purchase_Header (VNo, Date, Account, Company, Quantity, Gross, Tax, NetAmount, InvoiceValue) VALUES (@p0,@p1,@p2,1,@p3,@p4,@p5,@p6,@p6)",
                       VNo, Today, Party(PartyName, Gstin), Qty, Taxable, Tax, Taxable + Tax)
-        PrintSql.Exec("INSERT INTO Purchase_Body (VNo, Product, Quantity, Purchaserate, TaxAmount, NetAmount, Tax, Company, MRPRate, SalesRate) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,1,@p3,@p3)",
+        Sql_Execute(SqlOnError.Raise, "INSERT INTO Purchase_Body (VNo, Product, Quantity, Purchaserate, TaxAmount, NetAmount, Tax, Company, MRPRate, SalesRate) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,1,@p3,@p3)",
                       VNo, Product("PRN RICE", "1006", Rate), Qty, Rate, Tax, Taxable + Tax, TaxAccount())
         Return VNo
     End Function

@@ -371,6 +371,57 @@ Public Class PurchaseTests
         End Try
     End Sub
 
+    ' The product's short name typed into the grid's Product cell, Down into the lookup list and Enter there: the
+    ' product is taken and its batch picked in the batch list (one dialog, no new batch asked for); the bill saves
+    ' and no window is left open or disabled.
+    <Fact>
+    Public Sub ProductPickedFromTheLookupListWithDownAndEnterGetsItsBatchAndIsSaved()
+        Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE)
+        Try
+            Dim G = PurGrid(M), L = CType(PurCtl(M, "CGrid"), DataGridView)
+            Dim BatchID = SingleInteger("Select ID From Master_BatchList Where BatchNo='PURB0'", False)
+            PurPickSupplier(M)
+            G.Focus()
+            G.CurrentCell = G.Rows(0).Cells("Product")
+            G.BeginEdit(True)
+            G.EditingControl.Text = PurBarcode
+            Application.DoEvents()
+            Dim Dialogs As New List(Of String)
+            Program.Answering(Sub(D)
+                                  Dialogs.Add(D.GetType().Name & " " & D.AccessibleDescription)
+                                  If TypeOf D Is LanvaTec.MASTER_BATCH AndAlso D.AccessibleDescription = "SELECT" Then
+                                      ' The batch list: the batch's row is chosen and Enter pressed on it.
+                                      Dim B = CType(D, LanvaTec.MASTER_BATCH)
+                                      B.DGV.Focus()
+                                      B.DGV.CurrentCell = B.DGV.Rows.Cast(Of DataGridViewRow).First(Function(R) CInt(R.Tag) = BatchID).Cells("BatchNo")
+                                      PurKey(Keys.Enter)
+                                      If B.Visible Then B.Close() ' not taken: closed, so the checks below fail rather than hang
+                                  Else
+                                      PurAnswer(D)
+                                  End If
+                              End Sub, Sub()
+                                           PurKey(Keys.Down)
+                                           Assert.True(L.Focused AndAlso L.RowCount = 1, "Down did not go into the lookup list")
+                                           PurKey(Keys.Enter)
+                                       End Sub)
+            Assert.Equal({"MASTER_BATCH SELECT"}, Dialogs)
+            Assert.Equal(PurProduct, CStr(G.Rows(0).Cells("Product").Value))
+            Assert.Equal("PURB0", CStr(G.Rows(0).Cells("BatchNO").Value))
+            Assert.Equal(BatchID, CInt(Val(G.Rows(0).Cells("BatchNO").Tag)))
+            PurEditCell(G, "Quantity", "2")
+            Dim Stock = SingleDecimal("Select IsNull(Sum(Receipt)-Sum(Issued),0) From StockLedger Where BatchNo=" & BatchID)
+            Dim Shown = PurSave(M, "BTNSave")
+            Dim VNo = SingleString("Select VNo From Purchase_Header Where RefVNo='" & PurRefVNo & "'")
+            Assert.True(VNo <> "", String.Join(" // ", Shown))
+            Assert.Equal(2D, SingleDecimal("Select Quantity From Purchase_Body Where VNo='" & VNo & "' And BatchNo=" & BatchID))
+            Assert.Equal(Stock + 2D, SingleDecimal("Select IsNull(Sum(Receipt)-Sum(Issued),0) From StockLedger Where BatchNo=" & BatchID))
+        Finally
+            PurClose(M)
+        End Try
+        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(F) F.Modal)
+        Assert.True(Program.MainForm().Enabled)
+    End Sub
+
     ' Saves a bill of one kind (ribbon item) for the supplier (or the account the screen starts with) with two units
     ' of a new batch: returns its number and batch ID, having checked its header, line and the batch's stock
     ' (Stock: what the bill moves).
@@ -437,7 +488,7 @@ Public Module PurchaseScreen
         End If
         If SingleInteger("Select Count(*) From Master_Product Where Name='" & PurProduct & "'", False) = 0 Then
             Cmd_Execute("INSERT INTO Master_Product (Name, Shortname, Barcode, Batch, IsGroup, Status, Parent, Root, Purchaserate, SalesRate, Mrp) VALUES ('" & PurProduct & "','" & PurBarcode & "','" & PurBarcode & "',1,0,0,'PUR GROUP','PUR GROUP',10,15,16)")
-            Cmd_Execute("INSERT INTO Master_BatchList (BatchNo, Product, Purchaserate, SalesRate, Mrp) VALUES ('PURB0', (Select ID From Master_Product Where Name='" & PurProduct & "'), 9, 14, 16)")
+            Cmd_Execute("INSERT INTO Master_BatchList (BatchNo, Product, Purchaserate, SalesRate, Mrp, Discount, FreeProductQty) VALUES ('PURB0', (Select ID From Master_Product Where Name='" & PurProduct & "'), 9, 14, 16, 0, 0)")
             Cmd_Execute("INSERT INTO Master_Unit (Name) VALUES ('PURNOS')")
             Cmd_Execute("INSERT INTO Master_Pricelist (ProductName, Unit, Qty, Purchaserate, SalesRate, MRPRate) VALUES ((Select ID From Master_Product Where Name='" & PurProduct & "'), (Select Max(ID) From Master_Unit Where Name='PURNOS'), 1, 10, 15, 16)")
             Cmd_Execute("UPDATE Master_Product SET DefaultUnit=(Select Max(ID) From Master_Pricelist Where ProductName=Master_Product.ID) Where Name='" & PurProduct & "'")
@@ -557,6 +608,20 @@ Public Module PurchaseScreen
                               End If
                           End Sub, Sub() Session.Click(Program.MainForm().Menu_GeneralOption))
         Assert.Equal(Value, SingleString("Select Value1 From General_Settings Where Description='SUPERPURCHASE'"))
+    End Sub
+
+    ' A key pressed on the control that has the focus, as the keyboard gives it: the key-down message goes through the
+    ' message loop, and the key-up follows to whatever has the focus once the key-down has been handled.
+    Public Sub PurKey(ByVal K As Keys)
+        Dim Flags = Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        Dim X = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim Msg = GetType(Control).Assembly.GetType("System.Windows.Forms.Msg")
+        Dim Post = X.GetMethod("PostMessage", Flags, Nothing, {GetType(IntPtr), Msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
+        Dim Focus = Function() X.GetMethod("GetFocus", Flags).Invoke(Nothing, Nothing)
+        Post.Invoke(Nothing, {Focus(), [Enum].ToObject(Msg, &H100), New IntPtr(CInt(K)), IntPtr.Zero})
+        Program.MainForm().BeginInvoke(Sub() Post.Invoke(Nothing, {Focus(), [Enum].ToObject(Msg, &H101), New IntPtr(CInt(K)), IntPtr.Zero}))
+        Application.DoEvents()
+        Application.DoEvents()
     End Sub
 
     ' A control of a screen by its name (several are Private on the screens).

@@ -446,11 +446,11 @@ End Class
 ' Drives the sales screens as a user does: products made the way the product screen's save writes them, cells typed into.
 Public Module Sales
     Public Function SalesExec(ByVal Sql As String, ParamArray Values() As Object) As Boolean
-        Return LanvaTec.Sales_ParamSql.SalesParam_Execute(Sql, Values)
+        Return LanvaTec.General_Class.Sql_Execute(Sql, Values)
     End Function
 
     Public Function SalesScalar(ByVal Sql As String, ParamArray Values() As Object) As Object
-        Return LanvaTec.Sales_ParamSql.SalesParam_Scalar(Sql, Values)
+        Return LanvaTec.General_Class.Sql_Scalar(Sql, Values)
     End Function
 
     ' A product with its BASE price list row and unit, as the product screen's save writes them.

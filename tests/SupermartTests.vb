@@ -332,6 +332,66 @@ Public Class SupermartTests
             Supermart.MartClose(F)
         End Try
     End Sub
+    ' Points redeemed: the points discount (frmPointsdiscount) comes off what is payable; the points ledger credits it and the customer owes that much less.
+    <Fact>
+    Public Sub SupermartPointsAreRedeemedOnABill()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            If Sales.SalesScalar("Select ID From Master_Account Where Name='MART MEMBER'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status,Phone1) Values('MART MEMBER','MART MEMBER','MART MEMBER',14,0,'POINTS CUSTOMER','POINTS CUSTOMER','MART MEMBER',1,'9800000001')")
+            If Sales.SalesScalar("Select ID From Master_Account Where Name='MART CREDIT CUSTOMER'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status,Address1,City) Values('MART CREDIT CUSTOMER','MART CREDIT CUSTOMER','MART CREDIT CUSTOMER',3,0,'SUNDRY DEBTORS','SUNDRY DEBTORS','MART CREDIT CUSTOMER',1,'MAIN ROAD','TOWN')")
+            Dim Member = CLng(Sales.SalesScalar("Select ID From Master_Account Where Name='MART MEMBER'"))
+            Dim Customer = CLng(Sales.SalesScalar("Select ID From Master_Account Where Name='MART CREDIT CUSTOMER'"))
+            For Each Pick In {"TAccount~MART CREDIT CUSTOMER", "LPointsCustomer~MART MEMBER"}
+                Program.Answering(Sub(D)
+                                      Dim S = TryCast(D, frmSearchdialog)
+                                      If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                      S.SEARCHTXT.Text = Pick.Split("~"c)(1)
+                                      Sales.ClickSales(S.BTN_OK)
+                                  End Sub, Sub() Sales.PressSales(F, Pick.Split("~"c)(0)))
+            Next
+            Supermart.MartScan(F, "MRT003")
+            F.TQuantity.Text = "5"
+            Program.Answering(Sub(D)
+                                  Dim P = TryCast(D, LanvaTec.frmPointsdiscount)
+                                  If P Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  P.TAmount.Text = "30"
+                                  Sales.ClickSales(P.BTNOk)
+                              End Sub, Sub() Sales.PressSales(F, "LPointsDiscount"))
+            Assert.Equal(70D, CDec(Val(Sales.SalesText(F, "LCInvoicevalue"))))
+            F.TCashreceipt.Text = "0"
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Dim VNo = Supermart.MartSave(F, 0)
+            Assert.Equal(30D, CDec(Sales.SalesScalar("Select Credit From S_PointsLedger Where VNo=@P0 And AccountID=@P1", VNo, Member)))
+            Assert.Equal(70D, CDec(Sales.SalesScalar("Select Debit From S_AccountLedger Where VNo=@P0 And AccountID=@P1", VNo, Customer)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+    ' The discount label (LDiscount) opens frmdiscount for the current line: amount, reason, Enter; the header keeps the discount and the bill is less by it.
+    <Fact>
+    Public Sub SupermartDiscountComesOffTheBill()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            Supermart.MartScan(F, "MRT003")
+            F.TQuantity.Text = "5"
+            Program.Answering(Sub(D)
+                                  Dim R = TryCast(D, LanvaTec.frmdiscount)
+                                  If R Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  R.Nametxt.Text = "10"
+                                  R.TDiscountReason.Text = "LESS"
+                                  Supermart.MartKey(R.TDiscountReason, Keys.Enter)
+                              End Sub, Sub() Sales.PressSales(F, "LDiscount"))
+            Assert.Equal(10D, CDec(Val(Sales.SalesText(F, "LDiscount"))))
+            Assert.Equal(90D, CDec(Val(Sales.SalesText(F, "LInvoicevalue"))))
+            Dim VNo = Supermart.MartSave(F, 90)
+            Assert.Equal(10D, CDec(Sales.SalesScalar("Select Discount From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(90D, CDec(Sales.SalesScalar("Select InvoiceValue From S_AccountLedger Where VNo=@P0", VNo)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
 End Class
 
 ' Drives the supermarket sales screen as a cashier does: scans into the barcode box, presses its keys and labels.

@@ -67,16 +67,16 @@ Public Class TaxTests
         Try
             TaxArea.Pick(F.DGV, Bill)
             Assert.Equal({Bill & ": Done"}, PrintArea.Messages(Sub() F.BTN_Generate.PerformClick()).ToArray)
-            Dim Irn = CStr(PrintSql.Scalar("SELECT IRNCode FROM Sales_Header WHERE VNo=@p0", Bill))
+            Dim Irn = CStr(Sql_Scalar(SqlOnError.Raise, "SELECT IRNCode FROM Sales_Header WHERE VNo=@p0", Bill))
             Assert.Matches("^[0-9a-f]{64}$", Irn)
-            Assert.NotEqual("", CStr(PrintSql.Scalar("SELECT AckNo FROM Sales_Header WHERE VNo=@p0", Bill)))
+            Assert.NotEqual("", CStr(Sql_Scalar(SqlOnError.Raise, "SELECT AckNo FROM Sales_Header WHERE VNo=@p0", Bill)))
             TaxArea.Pick(F.DGV, Bill)
             Assert.Equal({Bill & ": The bill " & Bill & " has an IRN already"}, PrintArea.Messages(Sub() F.BTN_Generate.PerformClick()).ToArray)
             TaxArea.Pick(F.DGV, Bill)
             Dim Shown = PrintArea.Messages(Sub() F.BTN_Cancel.PerformClick())
             Assert.Equal({"Cancel the IRN of the selected bill(s)?", Bill & ": Done"}, Shown.ToArray)
-            Assert.Equal("Yes", CStr(PrintSql.Scalar("SELECT EInvCancel FROM Sales_Header WHERE VNo=@p0", Bill)))
-            Assert.Equal(Irn, CStr(PrintSql.Scalar("SELECT IRNCode FROM Sales_Header WHERE VNo=@p0", Bill)))
+            Assert.Equal("Yes", CStr(Sql_Scalar(SqlOnError.Raise, "SELECT EInvCancel FROM Sales_Header WHERE VNo=@p0", Bill)))
+            Assert.Equal(Irn, CStr(Sql_Scalar(SqlOnError.Raise, "SELECT IRNCode FROM Sales_Header WHERE VNo=@p0", Bill)))
         Finally
             PrintArea.CloseAll()
         End Try
@@ -95,7 +95,7 @@ Public Class TaxTests
             PrintArea.Messages(Sub() F.BTN_Generate.PerformClick())
             TaxArea.Pick(F.DGV, Bill)
             Assert.Equal({Bill & ": Done"}, PrintArea.Messages(Sub() F.BTN_EWay.PerformClick()).ToArray)
-            Assert.Matches("^[0-9]{12}$", CStr(PrintSql.Scalar("SELECT Ewaybillno FROM Sales_Header WHERE VNo=@p0", Bill)))
+            Assert.Matches("^[0-9]{12}$", CStr(Sql_Scalar(SqlOnError.Raise, "SELECT Ewaybillno FROM Sales_Header WHERE VNo=@p0", Bill)))
         Finally
             PrintArea.CloseAll()
         End Try
@@ -147,7 +147,7 @@ Public Class TaxTests
         PrintArea.Ready()
         Dim Petrol = PrintArea.Product("TAX PETROL", "2710", 102D)
         Dim Nozzle = PrintArea.NewVNo("TAXN")
-        PrintSql.Exec("INSERT INTO Master_Nosil (Name, Product, OpeningReading) VALUES (@p0, @p1, 1000)", Nozzle, Petrol)
+        Sql_Execute(SqlOnError.Raise, "INSERT INTO Master_Nosil (Name, Product, OpeningReading) VALUES (@p0, @p1, 1000)", Nozzle, Petrol)
         PrintArea.SaveSale("TAX BUYER", "", 10D, 102D, "TAX PETROL", "TAXS")
         Dim F = PrintArea.OpenChild(Of Pumpreading_2)(Program.MainForm().SI_PUMB_CLOSING)
         Try
@@ -158,7 +158,7 @@ Public Class TaxTests
             TaxArea.Edit(F.DGV, Row, "Closing", "1012")
             TaxArea.Edit(F.DGV, Row, "Testing", "1")
             Assert.Contains("Saved", PrintArea.Messages(Sub() F.BTN_Save.PerformClick()))
-            Dim Saved = PrintSql.Table("SELECT SalesQty, Amount, BilledQty FROM Pump_Reading WHERE Nosil=(SELECT ID FROM Master_Nosil WHERE Name=@p0)", Nozzle).Rows(0)
+            Dim Saved = Sql_Table(SqlOnError.Raise, "SELECT SalesQty, Amount, BilledQty FROM Pump_Reading WHERE Nosil=(SELECT ID FROM Master_Nosil WHERE Name=@p0)", Nozzle).Rows(0)
             Assert.Equal({11D, 1122D, 10D}, {CDec(Saved("SalesQty")), CDec(Saved("Amount")), CDec(Saved("BilledQty"))})
         Finally
             PrintArea.CloseAll()
@@ -171,7 +171,7 @@ Public Module TaxArea
     ' The company's GSTIN names state 33; a buyer of the same state and one of state 29.
     Private Sub Company()
         PrintArea.Ready()
-        PrintSql.Exec("UPDATE Master_Company SET Register='33AAAAA0000A1Z5' WHERE ID=1 AND ISNULL(Register,'')=''")
+        Sql_Execute(SqlOnError.Raise, "UPDATE Master_Company SET Register='33AAAAA0000A1Z5' WHERE ID=1 AND ISNULL(Register,'')=''")
     End Sub
 
     ' The e-invoice API's address: the stand-in on this machine.

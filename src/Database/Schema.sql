@@ -1030,7 +1030,7 @@ SELECT (SELECT Name FROM Master_Benefit WHERE ID=P.BenefitName) AS Category, (SE
 FROM StockLedger S JOIN Master_Product P ON P.ID=S.Product
 GO
 CREATE VIEW S_AccountLedger AS
-SELECT VNo, Billingtime AS Date, Company, Account AS AccountID, (SELECT Name FROM Master_Account WHERE ID=SH.Account) AS Account, (SELECT Name FROM Master_Account WHERE ID=SH.Contra) AS Contra, ISNULL(InvoiceValue,0)-ISNULL(CashReceipt,0)-ISNULL(BankReceipt,0)-ISNULL(Voucher,0)+ISNULL(CashRefund,0) AS Debit, CAST(0 AS decimal(18,2)) AS Credit, InvoiceValue FROM Sales_Header SH
+SELECT VNo, Billingtime AS Date, Company, Account AS AccountID, (SELECT Name FROM Master_Account WHERE ID=SH.Account) AS Account, (SELECT Name FROM Master_Account WHERE ID=SH.Contra) AS Contra, ISNULL(InvoiceValue,0)-ISNULL(CashReceipt,0)-ISNULL(BankReceipt,0)-ISNULL(Voucher,0)-ISNULL(PointDiscount,0)+ISNULL(CashRefund,0) AS Debit, CAST(0 AS decimal(18,2)) AS Credit, InvoiceValue FROM Sales_Header SH
 UNION ALL SELECT VNo, Date, Company, Account, (SELECT Name FROM Master_Account WHERE ID=SH.Account), (SELECT Name FROM Master_Account WHERE ID=SH.Contra), 0, ISNULL(InvoiceValue,0)-ISNULL(CashReceipt,0)+ISNULL(CashRefund,0), InvoiceValue FROM SALESRETURN_Header SH
 UNION ALL SELECT VNo, Date, Company, Account, (SELECT Name FROM Master_Account WHERE ID=SH.Account), (SELECT Name FROM Master_Account WHERE ID=SH.Contra), 0, ISNULL(InvoiceValue,0)-ISNULL(CashReceipt,0)+ISNULL(CashRefund,0), InvoiceValue FROM Purchase_Header SH
 UNION ALL SELECT VNo, Date, Company, Account, (SELECT Name FROM Master_Account WHERE ID=SH.Account), (SELECT Name FROM Master_Account WHERE ID=SH.Contra), ISNULL(InvoiceValue,0)-ISNULL(CashReceipt,0)+ISNULL(CashRefund,0), 0, InvoiceValue FROM PURCHASERETURN_Header SH
@@ -1041,7 +1041,7 @@ CREATE VIEW S_PointsLedger AS
 SELECT VNo, Date, Company, PointsCustomer AS AccountID, ISNULL(Points,0) AS Debit, ISNULL(PointDiscount,0) AS Credit FROM Sales_Header WHERE ISNULL(PointsCustomer,0)<>0
 GO
 CREATE VIEW Balancevoucher AS
-SELECT VNo, Date, Account, 'CREDIT' AS Mode, InvoiceValue, CAST(0 AS decimal(18,2)) AS Paid, ISNULL(InvoiceValue,0)-ISNULL(CashReceipt,0)-ISNULL(BankReceipt,0)-ISNULL(Voucher,0)+ISNULL(CashRefund,0) AS Balance, 1 AS Symbol, DATEDIFF(day, Date, GETDATE()) AS OverDueDays FROM Sales_Header
+SELECT VNo, Date, Account, 'CREDIT' AS Mode, InvoiceValue, CAST(0 AS decimal(18,2)) AS Paid, ISNULL(InvoiceValue,0)-ISNULL(CashReceipt,0)-ISNULL(BankReceipt,0)-ISNULL(Voucher,0)-ISNULL(PointDiscount,0)+ISNULL(CashRefund,0) AS Balance, 1 AS Symbol, DATEDIFF(day, Date, GETDATE()) AS OverDueDays FROM Sales_Header
 UNION ALL SELECT VNo, Date, Account, 'DEBIT', InvoiceValue, 0, ISNULL(InvoiceValue,0)-ISNULL(CashReceipt,0)+ISNULL(CashRefund,0), -1, DATEDIFF(day, Date, GETDATE()) FROM Purchase_Header
 UNION ALL SELECT TowardsVNo, Date, Account, 'CREDIT', 0, ISNULL(Credit,0), -ISNULL(Credit,0), 1, 0 FROM Cash_Body WHERE ISNULL(TowardsVNo,'')<>'' AND ISNULL(Credit,0)<>0
 UNION ALL SELECT TowardsVNo, Date, Account, 'DEBIT', 0, ISNULL(Debit,0), -ISNULL(Debit,0), -1, 0 FROM Cash_Body WHERE ISNULL(TowardsVNo,'')<>'' AND ISNULL(Debit,0)<>0

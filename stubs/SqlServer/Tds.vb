@@ -233,7 +233,8 @@ Public Class TdsSession
                                       Thread.Sleep(100)
                                       Try
                                         Dim gone = _client.Client.Poll(0, SelectMode.SelectRead) AndAlso _client.Available = 0
-                                        If gone OrElse (_client.Available >= 8 AndAlso _client.Client.Receive(peek, 8, SocketFlags.Peek) = 8 AndAlso peek(0) = 6) Then
+                                        ' read after the poll: a watcher left over from the last statement must not take the next batch for a gone client
+                                        If (gone OrElse (_client.Available >= 8 AndAlso _client.Client.Receive(peek, 8, SocketFlags.Peek) = 8 AndAlso peek(0) = 6)) AndAlso Volatile.Read(running) Then
                                           Dim db = _session.Db
                                           If db IsNot Nothing AndAlso Not db.Closed Then SQLitePCL.raw.sqlite3_interrupt(db.Conn.Handle)
                                           TdsServer.Log($"[{_spid}] {If(gone, "client gone", "attention")}: statement interrupted")

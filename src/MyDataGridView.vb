@@ -5,6 +5,9 @@
 Public Class MyDataGridView
     Inherits System.Windows.Forms.DataGridView
 
+    ''' <summary>Under Mono, whose DataGridView differs from .NET's in the ways mended below.</summary>
+    Private Shared ReadOnly OnMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+
     ''' <summary>
     ''' Enter while a cell is being edited: the edit ends and the next cell is taken.
     ''' </summary>
@@ -19,7 +22,7 @@ Public Class MyDataGridView
     Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
         If e.KeyData = EditorKey Then EditorKey = Keys.None : Return False
         If e.KeyData = Keys.Enter Then Return Me.ProcessTabKey(Keys.Tab)
-        If e.KeyData = Keys.Delete AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then Return DeleteSelectedRows()
+        If e.KeyData = Keys.Delete AndAlso OnMono Then Return DeleteSelectedRows()
         Return MyBase.ProcessDataGridViewKey(e)
     End Function
 
@@ -42,7 +45,7 @@ Public Class MyDataGridView
 
     Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
         Dim Key As Keys = CType(m.WParam.ToInt32() And &HFFFF, Keys) Or ModifierKeys
-        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso m.Msg = &H100 AndAlso (Key And Keys.KeyCode) >= Keys.PageUp AndAlso (Key And Keys.KeyCode) <= Keys.Down AndAlso IsCurrentCellInEditMode AndAlso TypeOf EditingControl Is IDataGridViewEditingControl Then
+        If OnMono AndAlso m.Msg = &H100 AndAlso (Key And Keys.KeyCode) >= Keys.PageUp AndAlso (Key And Keys.KeyCode) <= Keys.Down AndAlso IsCurrentCellInEditMode AndAlso TypeOf EditingControl Is IDataGridViewEditingControl Then
             If CType(EditingControl, IDataGridViewEditingControl).EditingControlWantsInputKey(Key, True) Then EditorKey = Key : Return False
         End If
         Return MyBase.ProcessKeyPreview(m)
@@ -72,19 +75,8 @@ Public Class MyDataGridView
     ''' so the row being entered is lost. .NET leaves such a grid as it is, and so is it left here.
     ''' </summary>
     Protected Overrides Sub OnBindingContextChanged(ByVal e As EventArgs)
-        If DataSource Is Nothing AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then Exit Sub
+        If DataSource Is Nothing AndAlso OnMono Then Exit Sub
         MyBase.OnBindingContextChanged(e)
-    End Sub
-
-    ''' <summary>
-    ''' Text typed into the current cell: it is stored in the cell and CellEnter is raised again, so the
-    ''' lookup list a screen fills in CellEnter from the cell's value follows the typing.
-    ''' </summary>
-    Friend Sub LookupTyped()
-        If CurrentCell Is Nothing OrElse Not IsCurrentCellInEditMode Then Exit Sub
-        CommitNewRow()
-        CommitEdit(DataGridViewDataErrorContexts.Commit)
-        OnCellEnter(New DataGridViewCellEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex))
     End Sub
 
     Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
@@ -93,8 +85,18 @@ Public Class MyDataGridView
         AddHandler e.Control.TextChanged, AddressOf EditingTextChanged
     End Sub
 
+    ''' <summary>
+    ''' Text typed into the current cell. In a lookup column (NoEnterEditingControl) it is stored in the cell and
+    ''' CellEnter is raised again, so the lookup list a screen fills in CellEnter from the cell's value follows
+    ''' the typing.
+    ''' </summary>
     Private Sub EditingTextChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If IsCurrentCellInEditMode AndAlso EditingControl Is sender AndAlso Convert.ToString(CurrentCell.FormattedValue) <> CType(sender, Control).Text Then CommitNewRow()
+        If Not IsCurrentCellInEditMode OrElse EditingControl IsNot sender Then Exit Sub
+        Dim Typed As String = CType(sender, Control).Text
+        If Convert.ToString(CurrentCell.FormattedValue) <> Typed Then CommitNewRow()
+        If Not TypeOf sender Is NoEnterEditingControl OrElse Convert.ToString(CurrentCell.Value) = Typed Then Exit Sub
+        CommitEdit(DataGridViewDataErrorContexts.Commit)
+        OnCellEnter(New DataGridViewCellEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex))
     End Sub
 
     ''' <summary>
@@ -104,7 +106,7 @@ Public Class MyDataGridView
     ''' is done as .NET does it, the way Mono's EndEdit does it.
     ''' </summary>
     Private Sub CommitNewRow()
-        If Type.GetType("Mono.Runtime") Is Nothing OrElse CurrentCell Is Nothing OrElse Not AllowUserToAddRows OrElse CurrentCell.RowIndex <> NewRowIndex Then Exit Sub
+        If Not OnMono OrElse CurrentCell Is Nothing OrElse Not AllowUserToAddRows OrElse CurrentCell.RowIndex <> NewRowIndex Then Exit Sub
         Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
         Dim T = GetType(DataGridView)
         T.GetField("new_row_editing", Flags).SetValue(Me, False)

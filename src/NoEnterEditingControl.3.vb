@@ -52,11 +52,6 @@ Partial Public Class NoEnterEditingControl : Inherits TextBox : Implements IData
         valueIsChanged = True
         If dataGridViewControl IsNot Nothing Then dataGridViewControl.NotifyCurrentCellDirty(True)
         MyBase.OnTextChanged(e)
-        ' Text typed (not the cell's own value the grid puts in when the edit starts) refreshes the
-        ' screen's lookup list: see MyDataGridView.LookupTyped.
-        If TypeOf dataGridViewControl Is MyDataGridView AndAlso dataGridViewControl.CurrentCell IsNot Nothing AndAlso Convert.ToString(dataGridViewControl.CurrentCell.Value) <> Me.Text Then
-            CType(dataGridViewControl, MyDataGridView).LookupTyped()
-        End If
     End Sub
 
     ''' <summary>

@@ -133,7 +133,7 @@ skipstock:
             PGrid.Rows(I).Cells("Weightscale").Tag = SingleInteger("Select Weightscale From Master_Product Where ID='" & DT.Rows(0)("Product") & "'", False)
             PGrid.Rows(I).Cells("inclrate").Tag = SingleInteger("Select inclrate From Master_Product Where ID='" & DT.Rows(0)("Product") & "'", False)
             ' The line earns points when the product does, as a loaded bill's line (VIEWRowAdd) does.
-            PGrid.Rows(I).Cells("Package").Tag = SingleInteger("Select Points From Master_Product Where ID='" & DT.Rows(0)("Product") & "'", False)
+            PGrid.Rows(I).Cells("Package").Tag = CInt(Sql_Decimal("Select Points From Master_Product Where ID=@P0", DT.Rows(0)("Product")))
 
             '***********BASIC BATCH ASSIGN**************
             If PGrid.Rows(I).Tag = 0 Then

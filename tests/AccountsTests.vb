@@ -22,7 +22,7 @@ Public Class AccountsTests
                                   A.CityTxt.Text = "ACC CITY"
                                   A.OK_Button.PerformClick()
                               End If
-                          End Sub, Sub() AccClickOn(F.BTN_Searchproduct))
+                          End Sub, Sub() Session.ClickOn(F.BTN_Searchproduct))
         Assert.Equal("ACC CUSTOMER ONE", Shown)
         Assert.Equal("ACC CITY", CStr(Sql_Scalar("Select City From Master_Account Where ID=@P0", ID)))
         AccCloseAll()
@@ -274,11 +274,6 @@ Public Module AccountsDrive
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(C, {New KeyEventArgs(K)})
     End Sub
 
-    ' A mouse click on a control that has no PerformClick (labels).
-    Public Sub AccClickOn(ByVal C As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(C, {EventArgs.Empty})
-    End Sub
-
     ' New party through the screen's New button (frmAddCustomer); returns its ID (0 when not saved).
     Public Function AccNewParty(ByVal F As frmMastercustomer, ByVal Name As String, ByVal Phone As String, Optional ByVal Group As String = "", Optional ByVal Blocked As Boolean = False) As Integer
         AccAnswering(Sub(D)
@@ -290,7 +285,7 @@ Public Module AccountsDrive
                               If Blocked Then A.Status.IsOn = False
                               A.OK_Button.PerformClick()
                               If A.DialogResult = DialogResult.None Then A.DialogResult = DialogResult.Cancel
-                          End Sub, Sub() AccClickOn(F.BTN_Newaccount))
+                          End Sub, Sub() Session.ClickOn(F.BTN_Newaccount))
         Return CInt(Sql_Decimal("Select IsNull(Max(ID),0) From Master_Account Where Fullname=@P0", Name))
     End Function
 
@@ -339,7 +334,7 @@ Public Module AccountsDrive
                                       B.DG.EndEdit()
                                       B.SimpleButton1.PerformClick()
                                   Case TypeOf D Is IAccountEntryDialog
-                                      If Party <> "" Then AccClickOn(AccPart(D, "TAccount"))
+                                      If Party <> "" Then Session.ClickOn(AccPart(D, "TAccount"))
                                       AccPart(D, "TMode").Text = Mode
                                       AccPart(D, "TBankName").Text = Bank
                                       AccPart(D, "TAmount").Text = Amount
@@ -347,7 +342,7 @@ Public Module AccountsDrive
                                           AccPart(D, "TChequeno").Text = Cheque
                                           CType(AccPart(D, "TChequedate"), DevExpress.XtraEditors.DateEdit).EditValue = Date.Today.AddDays(3)
                                       End If
-                                      If Bill <> "" Then AccClickOn(AccPart(D, "lbill"))
+                                      If Bill <> "" Then Session.ClickOn(AccPart(D, "lbill"))
                                       VNo = AccPart(D, "LVNo").Text
                                       CType(AccPart(D, "Ok_btn"), Button).PerformClick()
                                       If D.DialogResult = DialogResult.None Then D.DialogResult = DialogResult.Cancel

@@ -49,7 +49,7 @@ Public Class AgencymartPurchaseTests
             PurFind(M, VNo)
             Assert.False(PurCtl(M, "BTNSave").Enabled)
             Assert.True(PurGrid(M).ReadOnly)
-            AgCtrlKey(M, Keys.E)
+            Sales.SalesCtrlKey(M, Keys.E)
             Assert.True(PurCtl(M, "BTNSave").Enabled)
             PurEditCell(PurGrid(M), "Quantity", "3")
             Dim Shown = PurSave(M, "BTNSave")
@@ -75,11 +75,11 @@ Public Class AgencymartPurchaseTests
                                       Dim Row = N.DGV.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells("Account").Value) = AgCharge)
                                       Row.Cells("Amount").Value = 5
                                       N.Sub_total()
-                                      PurClickControl(N.OK_Button)
+                                      Session.ClickOn(N.OK_Button)
                                   Else
                                       PurAnswer(D)
                                   End If
-                              End Sub, Sub() PurClickControl(PurCtl(M, "BTNNetcharges")))
+                              End Sub, Sub() Session.ClickOn(PurCtl(M, "BTNNetcharges")))
             Assert.Equal(5D, CDec(Val(PurCtl(M, "NetchargeLBL").Text)))
             Assert.Equal(15D, CDec(Val(PurCtl(M, "NetAmountLBL").Text)))
             Dim VNo = PurCtl(M, "TInvoice").Text
@@ -120,11 +120,11 @@ Public Class AgencymartPurchaseTests
                                           R.Cells("Amount").Value = If(CStr(R.Cells("VNo").Value) = Bill, 10, 0)
                                           If CStr(R.Cells("VNo").Value) = Bill Then A.PGrid.CurrentCell = R.Cells("VNo")
                                       Next
-                                      PurClickControl(A.OK_Button)
+                                      Session.ClickOn(A.OK_Button)
                                   Else
                                       PurAnswer(D)
                                   End If
-                              End Sub, Sub() PurClickControl(PurCtl(M, "BTNSave")))
+                              End Sub, Sub() Session.ClickOn(PurCtl(M, "BTNSave")))
             Assert.Contains(Bill, Listed)
             Assert.Equal(1, SingleInteger("Select Count(*) From PURCHASERETURN_Header Where VNo='" & VNo & "'", False))
             Assert.Equal(10D, SingleDecimal("Select Sum(Amount) From ReturnBillAdjustment_Body Where VNo='" & VNo & "' And TowardsVNo='" & Bill & "' And Mode='DEBIT' And Account=" & PurSupplierID))
@@ -154,7 +154,7 @@ Public Class AgencymartPurchaseTests
                                   Else
                                       PurAnswer(D)
                                   End If
-                              End Sub, Sub() PurClickControl(PurCtl(M, "RefVNO")))
+                              End Sub, Sub() Session.ClickOn(PurCtl(M, "RefVNO")))
             Assert.Equal(BillNo, PurCtl(M, "RefVNO").Text)
             Assert.Equal("01/12/2026", PurCtl(M, "RefDate").Text)
             Dim VNo = PurCtl(M, "TInvoice").Text
@@ -180,7 +180,7 @@ Public Class AgencymartPurchaseTests
             Assert.Equal(Printed + 1, LanvaTec.PrintSupport.Documents.Count)
             PurFind(M, VNo)
             Assert.True(PurCtl(M, "BTNReprint").Visible)
-            Program.Answering(AddressOf PurAnswer, Sub() PurClickControl(PurCtl(M, "BTNReprint")))
+            Program.Answering(AddressOf PurAnswer, Sub() Session.ClickOn(PurCtl(M, "BTNReprint")))
             Assert.Equal(Printed + 2, LanvaTec.PrintSupport.Documents.Count)
             Assert.All(LanvaTec.PrintSupport.LastFiles, Sub(File) Assert.True(IO.File.Exists(File)))
         Finally
@@ -202,7 +202,7 @@ Public Class AgencymartPurchaseTests
                                   If TypeOf D Is LanvaTec.BARCODE_PRINT Then
                                       Dim B = CType(D, LanvaTec.BARCODE_PRINT)
                                       B.CPreview.Checked = False
-                                      PurClickControl(B.BTN_OK)
+                                      Session.ClickOn(B.BTN_OK)
                                       Labels = B.Labels
                                   Else
                                       PurAnswer(D)
@@ -233,7 +233,7 @@ Public Class AgencymartPurchaseTests
                                       CType(D, LanvaTec.Multple_String_Box).TxtBOX.Text = PurBarcode
                                       CType(D, LanvaTec.Multple_String_Box).OK.PerformClick()
                                   Else
-                                      AgAnswerBatch(D, Batch)
+                                      PurSetBatch(Batch) : PurAnswer(D)
                                   End If
                               End Sub, Sub() PurEditCell(PurGrid(M), "Barcode", "#"))
             Assert.True(Asked, PurGrid(M).RowCount & "/" & CStr(PurGrid(M).Rows(0).Cells("Barcode").Value))
@@ -268,14 +268,14 @@ Public Class AgencymartPurchaseTests
                                   If TypeOf D Is LanvaTec.frmSearchdialog Then
                                       Dim S = CType(D, LanvaTec.frmSearchdialog)
                                       S.SEARCHTXT.Text = Order
-                                      PurClickControl(S.BTN_OK)
+                                      Session.ClickOn(S.BTN_OK)
                                   Else
                                       PurAnswer(D)
                                   End If
                               End Sub, Sub() CType(PurCtl(M, "BTN_Purchaseorder"), ToolStripMenuItem).PerformClick())
             Assert.Equal(Batch, CStr(PurGrid(M).Rows(0).Cells("BatchNO").Value))
             Assert.Equal(PurSupplier, PurCtl(M, "TAccount").Text)
-            AgCtrlKey(M, Keys.E)
+            Sales.SalesCtrlKey(M, Keys.E)
             Dim VNo = PurCtl(M, "TInvoice").Text
             Assert.NotEqual(Order, VNo)
             Dim Shown = PurSave(M, "BTNSave")
@@ -309,7 +309,7 @@ Public Class AgencymartPurchaseTests
                                       Companies.AddRange(S.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Name").Value)))
                                       S.DGV.CurrentCell = Row.Cells("Name")
                                       GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(S.DGV, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-                                      PurClickControl(S.BTN_OK)
+                                      Session.ClickOn(S.BTN_OK)
                                   Else
                                       PurAnswer(D)
                                   End If
@@ -345,7 +345,7 @@ Public Class AgencymartPurchaseTests
                                       Dim A = CType(D, LanvaTec.StockLocation_Adjustment)
                                       Shown = (A.LProductName.Text = PurProduct)
                                       PurEditCell(A.DGV, "Transfer", "2")
-                                      PurClickControl(A.BtnOK)
+                                      Session.ClickOn(A.BtnOK)
                                       If A.Visible Then A.Close()
                                   Else
                                       PurAnswer(D)
@@ -411,23 +411,6 @@ Public Module AgencymartPurchaseScreen
         Return VNo
     End Function
 
-    ' The batch dialog answered with a new batch of the given number (rates 10/15/16); other dialogs as PurAnswer.
-    Public Sub AgAnswerBatch(ByVal D As Form, ByVal BatchNo As String)
-        If TypeOf D Is LanvaTec.MASTER_BATCH Then
-            Dim B = CType(D, LanvaTec.MASTER_BATCH)
-            If B.DGV.RowCount = 0 Then B.DGV.Rows.Add()
-            Dim Row = B.DGV.Rows(0)
-            Row.Cells("BatchNo").Value = BatchNo
-            Row.Cells("BPurchaserate").Value = 10
-            Row.Cells("BSalesrate").Value = 15
-            Row.Cells("BMrp").Value = 16
-            B.BTN_CHANGE.PerformClick()
-            If B.DialogResult <> DialogResult.OK Then B.DialogResult = DialogResult.Cancel
-        Else
-            PurAnswer(D)
-        End If
-    End Sub
-
     ' Search: the bill list is shown and answered with the voucher number; the numbers it listed are returned.
     Public Function AgFind(ByVal M As Form, ByVal VNo As String) As List(Of String)
         Dim Listed As New List(Of String)
@@ -437,8 +420,8 @@ Public Module AgencymartPurchaseScreen
                                   If Not R.IsNewRow Then Listed.Add(CStr(R.Cells("VNo").Value))
                               Next
                               S.SEARCHTXT.Text = VNo
-                              PurClickControl(S.BTN_OK)
-                          End Sub, Sub() PurClickControl(PurCtl(M, "BTNSearch")))
+                              Session.ClickOn(S.BTN_OK)
+                          End Sub, Sub() Session.ClickOn(PurCtl(M, "BTNSearch")))
         Return Listed
     End Function
 
@@ -450,21 +433,6 @@ Public Module AgencymartPurchaseScreen
         G.NotifyCurrentCellDirty(True)
         G.EndEdit()
         Application.DoEvents()
-    End Sub
-
-    ' Ctrl+Key on the screen: Ctrl is held down in Mono's X11 keyboard state (what My.Computer.Keyboard.CtrlKeyDown
-    ' reads) while the form gets the key.
-    Public Sub AgCtrlKey(ByVal F As Form, ByVal Key As Keys)
-        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public
-        Dim Keyboard = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("Keyboard", Flags).GetValue(Nothing)
-        Dim State = CType(Keyboard.GetType().GetField("key_state_table", Flags).GetValue(Keyboard), Byte())
-        State(&H11) = &H80
-        Try
-            GetType(Control).GetMethod("OnKeyDown", Flags).Invoke(F, {New KeyEventArgs(Keys.Control Or Key)})
-            Application.DoEvents()
-        Finally
-            State(&H11) = 0
-        End Try
     End Sub
 
     ' Clears the lines and closes the screen (as PurchaseScreen.PurClose).

@@ -39,7 +39,7 @@ Public Class HotelTests
         Dim Reserved = Hotel.HostedScreen(Of frmRoomsBOOKING)(FrontOffice)
         Hotel.TickTile(Reserved.Floor, Booking.ToString)
         Program.Answering(Sub(F)
-                              If TypeOf F Is frmOneDatesearch Then Hotel.ClickOn(CType(F, frmOneDatesearch).OK_Button)
+                              If TypeOf F Is frmOneDatesearch Then Session.ClickOn(CType(F, frmOneDatesearch).OK_Button)
                               If TypeOf F Is frmCheckINRooms Then
                                   Dim C = CType(F, frmCheckINRooms)
                                   For Each R As DataGridViewRow In C.PGrid.Rows
@@ -57,7 +57,7 @@ Public Class HotelTests
         Dim Kot = Hotel.OpenedChild(Of frmHOTEL_KOT)()
         Hotel.TakeOrder(Kot, "802", "HTL BOY", "HT1", 3)
         Assert.Equal(Booking, CInt(Val(Kot.LBookingNo.Tag)))
-        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown, "No"), Sub() Hotel.ClickOn(Kot.BTN_Save))
+        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown, "No"), Sub() Session.ClickOn(Kot.BTN_Save))
         Kot.Close()
         Assert.Equal(60D, Sql_Decimal("Select Sum(NetAmount) from Sales_Header Where Patient=@p0 And Term='CREDIT'", Booking))
 
@@ -73,7 +73,7 @@ Public Class HotelTests
                               If R IsNot Nothing Then
                                   Restaurant = R.LRestaurent.Text
                                   Replies.Enqueue(R.LBalance.Text)
-                                  Hotel.ClickOn(R.BTN_AddReceipt)
+                                  Session.ClickOn(R.BTN_AddReceipt)
                                   R.BTNSave.PerformClick()
                               ElseIf Program.Controls(F).OfType(Of PagePreview).Any() Then
                                   Previewed = True
@@ -137,7 +137,7 @@ Public Class HotelTests
         Dim Shown As New List(Of String)
         Hotel.TakeOrder(Kot, "HTL T1", "HTL BOY", "HD1", 2)
         Assert.Equal(90D, CDec(Val(Kot.LAmount.Text)))
-        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Hotel.ClickOn(Kot.BTN_Hold))
+        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Session.ClickOn(Kot.BTN_Hold))
         Assert.Equal(0, Kot.PGrid.Rows.Count)
         Dim Held = Kot.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Kot.KTable.Name).Value) = "HTL T1")
 
@@ -148,7 +148,7 @@ Public Class HotelTests
         Assert.Equal(90D, CDec(Val(Kot.LAmount.Text)))
 
         Dim Bill = Kot.LVNo.Text
-        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown, "No"), Sub() Hotel.ClickOn(Kot.BTN_Save))
+        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown, "No"), Sub() Session.ClickOn(Kot.BTN_Save))
         Assert.Contains("Press Yes To Print?", Shown)
         Assert.Equal(90D, Sql_Decimal("Select NetAmount from Sales_Header Where VNo=@p0", Bill))
         Assert.Equal("HTL T1", Sql_String("Select Remarks1 from Sales_Header Where VNo=@p0", Bill))
@@ -179,10 +179,6 @@ Public Module Hotel
     Public Function Grid(ByVal Screen As Form) As DataGridView
         Return Program.Controls(Screen).OfType(Of DataGridView).First(Function(G) G.Name = "DGV")
     End Function
-
-    Public Sub ClickOn(ByVal C As Control)
-        RaiseOn(C, "OnClick", EventArgs.Empty)
-    End Sub
 
     Public Sub PressEnter(ByVal C As Control)
         RaiseOn(C, "OnKeyDown", New KeyEventArgs(Keys.Enter))

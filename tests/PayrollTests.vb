@@ -47,7 +47,7 @@ Public Class PayrollTests
         Program.Answering(Sub(F)
                               If TypeOf F Is frmSearchdialog Then
                                   CType(F, frmSearchdialog).SEARCHTXT.Text = Month
-                                  Hotel.ClickOn(CType(F, frmSearchdialog).BTN_OK)
+                                  Session.ClickOn(CType(F, frmSearchdialog).BTN_OK)
                               ElseIf TypeOf F Is frmSalarycredits Then
                                   Dim C = CType(F, frmSalarycredits)
                                   For Each R As DataGridViewRow In C.DGV.Rows
@@ -56,7 +56,7 @@ Public Class PayrollTests
                                   C.LADD.PerformClick()
                               End If
                               Hotel.HotelReply(F, Shown)
-                          End Sub, Sub() Hotel.ClickOn(Program.Controls(Screen).First(Function(C) C.Name = "BTNNEw")))
+                          End Sub, Sub() Session.ClickOn(Program.Controls(Screen).First(Function(C) C.Name = "BTNNEw")))
         Assert.Empty(Shown)
         Assert.Equal(12000D, Salaries("PAY ANU"))
         Assert.Equal(6750D, Salaries("PAY BALU"))
@@ -84,13 +84,13 @@ Public Class PayrollTests
         Program.Answering(Sub(F)
                               If TypeOf F Is frmSearchdialog Then
                                   CType(F, frmSearchdialog).SEARCHTXT.Text = "Jan-2020-Salary"
-                                  Hotel.ClickOn(CType(F, frmSearchdialog).BTN_OK)
+                                  Session.ClickOn(CType(F, frmSearchdialog).BTN_OK)
                               ElseIf TypeOf F Is frmSalarycredits Then
                                   CType(F, frmSalarycredits).LADD.PerformClick()
                                   If F.Visible Then F.Close()
                               End If
                               Hotel.HotelReply(F, Shown)
-                          End Sub, Sub() Hotel.ClickOn(Program.Controls(Screen).First(Function(C) C.Name = "BTNNEw")))
+                          End Sub, Sub() Session.ClickOn(Program.Controls(Screen).First(Function(C) C.Name = "BTNNEw")))
         Assert.Contains("Staff Required", Shown)
         Assert.Equal(0D, Sql_Decimal("Select Count(*) from Cash_Header Where VNo='Jan-2020-Salary'"))
         Screen.Close()

@@ -114,7 +114,7 @@ Public Class PrintTests
                     S.BILLFOR.SelectedIndex = S.BILLFOR.Items.IndexOf("DAYCASH")
                     Dim Row = S.DGrid.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells("BNAME").Value) = "DAYCASH")
                     Row.Cells("BCOPY").Value = "2"
-                    PrintArea.ClickOn(S.btnSAVE)
+                    Session.ClickOn(S.btnSAVE)
                 End Sub)
             Assert.Contains("Update Succeed", Shown)
             Assert.Equal(2, PrintArea.Printing(Of BillPrintDocument)(Sub() General_Class.Set_PrintInfo("DAYCASH", VNo, False, "", 0, "")).Count)
@@ -341,11 +341,6 @@ Public Module PrintArea
         If Failure IsNot Nothing Then Throw New Exception("In " & GetType(T).Name & ": " & Failure.Message, Failure)
         Return Shown
     End Function
-
-    ' Clicks a control that is no button (a label the screen uses as one), as a user's click does.
-    Public Sub ClickOn(ByVal C As Control)
-        C.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(C, {EventArgs.Empty})
-    End Sub
 
     ' Clicks the ribbon item and returns the MDI child of type T it opened.
     Public Function OpenChild(Of T As Form)(ByVal Item As BarItem) As T

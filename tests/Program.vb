@@ -56,6 +56,12 @@ Public Module Session
         Application.DoEvents()
     End Sub
 
+    ' A click on a control as the mouse gives it (labels the screens use as buttons have no PerformClick).
+    Public Sub ClickOn(ByVal C As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(C, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
     ' The text of a message box that Mono shows.
     Public Function MessageText(ByVal F As Form) As String
         Dim Field = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)

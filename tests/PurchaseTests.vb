@@ -46,7 +46,7 @@ Public Class PurchaseTests
             Program.Answering(Sub(D)
                                   Dialogs.Add(D.Text)
                                   D.Close()
-                              End Sub, Sub() PurClickControl(PurCtl(M, "BTNSave")))
+                              End Sub, Sub() Session.ClickOn(PurCtl(M, "BTNSave")))
             Assert.Equal({"SUPPLIER"}, Dialogs)
             Assert.Equal(Headers, SingleInteger("Select Count(*) From Purchase_Header", False))
             Assert.Equal(2, PurGrid(M).RowCount)
@@ -101,7 +101,7 @@ Public Class PurchaseTests
                 Program.Answering(Sub(D)
                                       Dialogs.Add(D.Text)
                                       D.Close()
-                                  End Sub, Sub() PurClickControl(PurCtl(M, "BTNSave")))
+                                  End Sub, Sub() Session.ClickOn(PurCtl(M, "BTNSave")))
                 Assert.Equal({"SUPPLIER"}, Dialogs)
                 Assert.Equal(Headers, SingleInteger("Select Count(*) From Purchase_Header", False))
             Finally
@@ -309,7 +309,7 @@ Public Class PurchaseTests
                                   N.DGV.EndEdit()
                                   PurEditCell(N.DGV, "Amount", "5")
                                   N.OK_Button.PerformClick()
-                              End Sub, Sub() PurClickControl(PurCtl(M, "NetchargeLBL")))
+                              End Sub, Sub() Session.ClickOn(PurCtl(M, "NetchargeLBL")))
             Assert.Equal(15D, CDec(Val(PurCtl(M, "NetAmountLBL").Text)))
             Dim Shown = PurSave(M, "BTNSave")
             Dim VNo = SingleString("Select VNo From Purchase_Header Where RefVNo='" & PurRefVNo & "'")
@@ -471,8 +471,8 @@ Public Module PurchaseScreen
         Program.Answering(Sub(D)
                               Dim S = CType(D, LanvaTec.frmSearchdialog)
                               S.SEARCHTXT.Text = VNo
-                              PurClickControl(S.BTN_OK)
-                          End Sub, Sub() PurClickControl(PurCtl(M, "BTNSearch")))
+                              Session.ClickOn(S.BTN_OK)
+                          End Sub, Sub() Session.ClickOn(PurCtl(M, "BTNSearch")))
     End Sub
 
     Public ReadOnly Property PurSupplierID As Integer
@@ -524,18 +524,18 @@ Public Module PurchaseScreen
         Program.Answering(Sub(D)
                               Dim S = CType(D, LanvaTec.frmSearchdialog)
                               S.SEARCHTXT.Text = PurSupplier
-                              PurClickControl(S.BTN_OK)
-                          End Sub, Sub() PurClickControl(PurCtl(M, "TAccount")))
+                              Session.ClickOn(S.BTN_OK)
+                          End Sub, Sub() Session.ClickOn(PurCtl(M, "TAccount")))
         Assert.Equal(PurSupplier, PurCtl(M, "TAccount").Text)
     End Sub
 
-    ' The product's barcode read into the grid: the batch dialog opens in NEW mode and a new batch is made with its
-    ' purchase rate 10, sales rate 15 and MRP 16.
     ' The batch number the batch dialog is answered with.
     Public Sub PurSetBatch(ByVal BatchNo As String)
         Batch = BatchNo
     End Sub
 
+    ' The product's barcode read into the grid: the batch dialog opens in NEW mode and a new batch is made with its
+    ' purchase rate 10, sales rate 15 and MRP 16.
     Public Sub PurScan(ByVal M As Form, ByVal BatchNo As String)
         Batch = BatchNo
         Dim Found As Boolean
@@ -560,7 +560,7 @@ Public Module PurchaseScreen
         Program.Answering(Sub(D)
                               If Session.MessageText(D) IsNot Nothing Then Shown.Add(Session.MessageText(D))
                               PurAnswer(D)
-                          End Sub, Sub() PurClickControl(PurCtl(M, Button)))
+                          End Sub, Sub() Session.ClickOn(PurCtl(M, Button)))
         Return Shown
     End Function
 
@@ -601,7 +601,7 @@ Public Module PurchaseScreen
                               If TypeOf D Is LanvaTec.Agency_GENERALOPTION Then
                                   Dim G = CType(D, LanvaTec.Agency_GENERALOPTION)
                                   G.TXT_SUPERPURCHASE.SelectedIndex = G.TXT_SUPERPURCHASE.Items.IndexOf(Value)
-                                  PurClickControl(G.BTN_SUPERPURCHASE)
+                                  Session.ClickOn(G.BTN_SUPERPURCHASE)
                                   G.Close()
                               Else
                                   PurAnswer(D)
@@ -639,10 +639,4 @@ Public Module PurchaseScreen
     Public Function PurGrid(ByVal M As Form) As DataGridView
         Return CType(PurCtl(M, "PGrid"), DataGridView)
     End Function
-
-    ' A click on a label or button of the screen, as the mouse gives it.
-    Public Sub PurClickControl(ByVal C As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(C, {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
 End Module

@@ -95,7 +95,7 @@ Public Class SalesTests
                               C.cdgv.CurrentCell.Value = 3
                               GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(C.cdgv, {New DataGridViewCellEventArgs(1, 7)})
                               Closing = C.cclosingcash.Text
-                              Sales.ClickSales(C.OK_Button)
+                              Session.ClickOn(C.OK_Button)
                               Day = C.vno.Text
                               C.Close()
                           End Sub, Sub() Session.Click(Program.MainForm().SI_DAY_CASH_CLEAR))
@@ -174,7 +174,7 @@ Public Class SalesTests
                                   Dim S = TryCast(D, frmSearchdialog)
                                   If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
                                   S.SEARCHTXT.Text = Held
-                                  Sales.ClickSales(S.BTN_OK)
+                                  Session.ClickOn(S.BTN_OK)
                               End Sub, Sub() Sales.SalesCtrlKey(F, Keys.K))
             Assert.Equal(CStr(Salt), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
             Assert.Equal(5D, CDec(F.PGrid.Rows(0).Cells("Quantity").Value))
@@ -341,7 +341,7 @@ Public Class SalesTests
                                           GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(N.DGV, {New DataGridViewCellEventArgs(R.Cells("Amount").ColumnIndex, R.Index)})
                                       End If
                                   Next
-                                  Sales.ClickSales(N.OK_Button)
+                                  Session.ClickOn(N.OK_Button)
                               End Sub, Sub() Sales.PressSales(F, "BTNNetcharges"))
             Assert.Equal(130D, CDec(Sales.SalesText(F, "LInvoicevalue")))
             Program.Answering(Sub(D)
@@ -516,7 +516,7 @@ Public Module Sales
 
     ' Clicks one of the screen's label buttons.
     Public Sub PressSales(ByVal F As Object, ByVal Name As String)
-        ClickSales(SalesControl(Of Control)(F, Name))
+        Session.ClickOn(SalesControl(Of Control)(F, Name))
     End Sub
 
     Public SalesShown As New List(Of String)
@@ -526,7 +526,7 @@ Public Module Sales
         Dim B = TryCast(D, LanvaTec.Message_Box)
         If B IsNot Nothing Then
             SalesShown.Add(B.Label1.Text)
-            ClickSales(If(B.Yes.Visible, B.Yes, B.OK))
+            Session.ClickOn(If(B.Yes.Visible, B.Yes, B.OK))
             Exit Sub
         End If
         If M Is Nothing Then D.Close() : Exit Sub
@@ -553,7 +553,7 @@ Public Module Sales
                               Dim S = TryCast(D, frmSearchdialog)
                               If S Is Nothing Then SalesReply(D) : Exit Sub
                               S.SEARCHTXT.Text = VNo
-                              ClickSales(S.BTN_OK)
+                              Session.ClickOn(S.BTN_OK)
                           End Sub, Sub() PressSales(F, "BTNSearch"))
             Assert.Equal(VNo, F.TInvoice.Text)
     End Sub
@@ -572,11 +572,6 @@ Public Module Sales
         Finally
             State(&H11) = 0
         End Try
-    End Sub
-
-    Public Sub ClickSales(ByVal C As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(C, {EventArgs.Empty})
-        Application.DoEvents()
     End Sub
 
     Public Sub CloseSales(ByVal F As MASTER_AGENCY_SALES)

@@ -188,7 +188,7 @@ Public Class SupermartTests
                                   Dim S = TryCast(D, frmSearchdialog)
                                   If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
                                   S.SEARCHTXT.Text = "MART MEMBER"
-                                  Sales.ClickSales(S.BTN_OK)
+                                  Session.ClickOn(S.BTN_OK)
                               End Sub, Sub() Sales.PressSales(F, "LPointsCustomer"))
             Assert.Equal(CStr(Member), CStr(Supermart.MartTag(F, "LPointsCustomer")))
             Supermart.MartScan(F, "MRT005")
@@ -262,7 +262,7 @@ Public Class SupermartTests
                                   Dim S = TryCast(D, frmSearchdialog)
                                   If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
                                   S.SEARCHTXT.Text = "MART CREDIT CUSTOMER"
-                                  Sales.ClickSales(S.BTN_OK)
+                                  Session.ClickOn(S.BTN_OK)
                               End Sub, Sub() Sales.PressSales(F, "TAccount"))
             Assert.Equal(CStr(Customer), CStr(Supermart.MartTag(F, "TAccount")))
             Supermart.MartScan(F, "MRT003")
@@ -292,7 +292,7 @@ Public Class SupermartTests
                                   If R Is Nothing Then Sales.SalesReply(D) : Exit Sub
                                   For Each Item In R.TDeliveryman.Properties.Items : Offered.Add(CStr(Item)) : Next
                                   R.TDeliveryman.Text = "MART RIDER~" & Rider
-                                  Sales.ClickSales(R.BTNOk)
+                                  Session.ClickOn(R.BTNOk)
                               End Sub, Sub() Sales.SalesCtrlKey(F, Keys.B))
             Assert.Contains("MART RIDER~" & Rider, Offered)
             Dim VNo = Supermart.MartSave(F, 20)
@@ -320,7 +320,7 @@ Public Class SupermartTests
                                   Dim S = TryCast(D, frmSearchdialog)
                                   If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
                                   S.SEARCHTXT.Text = Sold
-                                  Sales.ClickSales(S.BTN_OK)
+                                  Session.ClickOn(S.BTN_OK)
                               End Sub, Sub() Sales.PressSales(F, "LSalesbill"))
             Assert.Equal(CStr(Salt), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
             Assert.Equal(3D, CDec(F.PGrid.Rows(0).Cells("Quantity").Value))
@@ -347,7 +347,7 @@ Public Class SupermartTests
                                       Dim S = TryCast(D, frmSearchdialog)
                                       If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
                                       S.SEARCHTXT.Text = Pick.Split("~"c)(1)
-                                      Sales.ClickSales(S.BTN_OK)
+                                      Session.ClickOn(S.BTN_OK)
                                   End Sub, Sub() Sales.PressSales(F, Pick.Split("~"c)(0)))
             Next
             Supermart.MartScan(F, "MRT003")
@@ -356,7 +356,7 @@ Public Class SupermartTests
                                   Dim P = TryCast(D, LanvaTec.frmPointsdiscount)
                                   If P Is Nothing Then Sales.SalesReply(D) : Exit Sub
                                   P.TAmount.Text = "30"
-                                  Sales.ClickSales(P.BTNOk)
+                                  Session.ClickOn(P.BTNOk)
                               End Sub, Sub() Sales.PressSales(F, "LPointsDiscount"))
             Assert.Equal(70D, CDec(Val(Sales.SalesText(F, "LCInvoicevalue"))))
             F.TCashreceipt.Text = "0"
@@ -436,7 +436,7 @@ Public Module Supermart
                               Dim S = TryCast(D, frmSearchdialog)
                               If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
                               S.SEARCHTXT.Text = Name
-                              Sales.ClickSales(S.BTN_OK)
+                              Session.ClickOn(S.BTN_OK)
                           End Sub, Sub() MartKey(F.TBatchNo, Keys.F5))
     End Sub
 
@@ -454,7 +454,7 @@ Public Module Supermart
                               Dim S = TryCast(D, frmSearchdialog)
                               If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
                               S.SEARCHTXT.Text = VNo
-                              Sales.ClickSales(S.BTN_OK)
+                              Session.ClickOn(S.BTN_OK)
                           End Sub, Sub() Sales.PressSales(F, "BTNSearch"))
         Assert.Equal(VNo, F.TInvoice.Text)
     End Sub

@@ -35,7 +35,7 @@ Public Class AgencymartPurchaseTests
             Assert.Equal(Batch, CStr(PurGrid(M).Rows(0).Cells("BatchNO").Value))
             Assert.Equal(PurSupplier, PurCtl(M, "TAccount").Text)
         Finally
-            AgClose(M)
+            PurClose(M)
         End Try
     End Sub
 
@@ -58,7 +58,7 @@ Public Class AgencymartPurchaseTests
             Assert.Equal(3D, SingleDecimal("Select Sum(Receipt)-Sum(Issued) From StockLedger Where VNo='" & VNo & "' And Type='PURCHASE'"))
             Assert.Equal(30D, SingleDecimal("Select Sum(Credit)-Sum(Debit) From Report_Ledger Where AccountID=" & PurSupplierID & " And VNo='" & VNo & "'"))
         Finally
-            AgClose(M)
+            PurClose(M)
         End Try
     End Sub
 
@@ -90,7 +90,7 @@ Public Class AgencymartPurchaseTests
             Assert.Equal(5D, SingleDecimal("Select Sum(Amount) From Netcharges_Body Where VNo='" & VNo & "' And Account=" & ChargeID))
             Assert.Equal(15D, SingleDecimal("Select Sum(Credit)-Sum(Debit) From Report_Ledger Where AccountID=" & PurSupplierID & " And VNo='" & VNo & "'"))
         Finally
-            AgClose(M)
+            PurClose(M)
         End Try
     End Sub
 
@@ -104,7 +104,7 @@ Public Class AgencymartPurchaseTests
         Try
             Bill = AgSavePurchase(M, Batch)
         Finally
-            AgClose(M)
+            PurClose(M)
         End Try
         M = AgOpen("PURCHASERETURN", False)
         Try
@@ -130,7 +130,7 @@ Public Class AgencymartPurchaseTests
             Assert.Equal(10D, SingleDecimal("Select Sum(Amount) From ReturnBillAdjustment_Body Where VNo='" & VNo & "' And TowardsVNo='" & Bill & "' And Mode='DEBIT' And Account=" & PurSupplierID))
             Assert.Equal(0D, SingleDecimal("Select Sum(Balance) From Balancevoucher Where VNo='" & Bill & "'"))
         Finally
-            AgClose(M)
+            PurClose(M)
         End Try
     End Sub
 
@@ -162,7 +162,7 @@ Public Class AgencymartPurchaseTests
             Assert.Equal(BillNo, SingleString("Select RefVNo From Purchase_Header Where VNo='" & VNo & "'"))
             Assert.Equal(10D, SingleDecimal("Select ESTIMATEVALUE From Purchase_Header Where VNo='" & VNo & "'"))
         Finally
-            AgClose(M)
+            PurClose(M)
         End Try
     End Sub
 
@@ -184,7 +184,7 @@ Public Class AgencymartPurchaseTests
             Assert.Equal(Printed + 2, LanvaTec.PrintSupport.Documents.Count)
             Assert.All(LanvaTec.PrintSupport.LastFiles, Sub(File) Assert.True(IO.File.Exists(File)))
         Finally
-            AgClose(M)
+            PurClose(M)
         End Try
     End Sub
 
@@ -213,7 +213,7 @@ Public Class AgencymartPurchaseTests
             Assert.Equal(PurProduct, Labels(0)(0))
             Assert.Equal(Printed + 1, LanvaTec.PrintSupport.Documents.Count)
         Finally
-            AgClose(M)
+            PurClose(M)
         End Try
     End Sub
 
@@ -242,7 +242,7 @@ Public Class AgencymartPurchaseTests
             Assert.Equal(Batch, CStr(PurGrid(M).Rows(0).Cells("BatchNO").Value))
             Assert.Equal(10D, CDec(Val(PurCtl(M, "NetAmountLBL").Text)))
         Finally
-            AgClose(M)
+            PurClose(M)
         End Try
     End Sub
 
@@ -260,7 +260,7 @@ Public Class AgencymartPurchaseTests
             PurSave(M, "BTNSave")
             Assert.Equal(1, SingleInteger("Select Count(*) From PURCHASEORDER_Header Where VNo='" & Order & "'", False))
         Finally
-            AgClose(M)
+            PurClose(M)
         End Try
         M = AgOpen("PURCHASE", False)
         Try
@@ -284,7 +284,7 @@ Public Class AgencymartPurchaseTests
             Assert.Equal(1D, SingleDecimal("Select Sum(Receipt)-Sum(Issued) From StockLedger Where BatchNo=" & BatchID))
             Assert.Equal(0, SingleInteger("Select Count(*) From PURCHASEORDER_Header Where VNo='" & Order & "'", False))
         Finally
-            AgClose(M)
+            PurClose(M)
         End Try
     End Sub
 
@@ -323,7 +323,7 @@ Public Class AgencymartPurchaseTests
             Assert.Equal(1, SingleInteger("Select Count(*) From Purchase_Header Where VNo='" & VNo & "'", False))
             Assert.Equal(1, PurGrid(M).RowCount)
         Finally
-            AgClose(M)
+            PurClose(M)
         End Try
     End Sub
 
@@ -355,7 +355,7 @@ Public Class AgencymartPurchaseTests
             Assert.Equal(Before1 + 2D, SingleDecimal("Select IsNull(Sum(Quantity),0) From Location_Transfer Where Product=" & PurProductID & " And Location=" & First))
             Assert.Equal(Before2 - 2D, SingleDecimal("Select IsNull(Sum(Quantity),0) From Location_Transfer Where Product=" & PurProductID & " And Location=" & Second))
         Finally
-            AgClose(M)
+            PurClose(M)
         End Try
     End Sub
 End Class
@@ -384,7 +384,7 @@ Public Module AgencymartPurchaseScreen
             Dim Layout = "SM_" & PurCtl(M, "Salestype").Text
             If SingleInteger("Select Count(*) From GridAdjustment Where GridName='" & Layout & "' And Field='" & Shown & "'", False) = 0 Then
                 Cmd_Execute("INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('" & Layout & "','" & Shown & "',80,'" & Shown & "',1,0,'False')")
-                AgClose(M)
+                PurClose(M)
                 M = PurOpen(Items(Kind), False)
             End If
         End If
@@ -424,19 +424,4 @@ Public Module AgencymartPurchaseScreen
                           End Sub, Sub() Session.ClickOn(PurCtl(M, "BTNSearch")))
         Return Listed
     End Function
-
-    ' Types Value into the named cell of the first line (the new line on an empty grid) and ends the edit.
-    Public Sub AgTypeCell(ByVal G As DataGridView, ByVal Column As String, ByVal Value As String)
-        G.CurrentCell = G.Rows(0).Cells(Column)
-        G.BeginEdit(True)
-        G.EditingControl.Text = Value
-        G.NotifyCurrentCellDirty(True)
-        G.EndEdit()
-        Application.DoEvents()
-    End Sub
-
-    ' Clears the lines and closes the screen (as PurchaseScreen.PurClose).
-    Public Sub AgClose(ByVal M As Form)
-        PurClose(M)
-    End Sub
 End Module

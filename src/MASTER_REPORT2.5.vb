@@ -51,6 +51,7 @@ Partial Public Class MASTER_REPORT2
              .Replace("#textname7#", SqlText(textname7)) _
              .Replace("#textname8#", SqlText(textname8)) _
              .Replace("#textname9#", SqlText(textname9))
+        Str = Str.Replace("#company#", Val(MAINFORM.CompanyName.Tag).ToString)
         Dim billValue As String
         If Str.Contains("#BillToBill#") Then
             billValue = BilltoBill(textname2)
@@ -318,6 +319,8 @@ ToolStripMenuItem1.Click, Salesprint.Click, AccountEntry.Click, EditBatchToolStr
         Catch ex As Exception
         End Try
 
+        ' The title label shows the report item's caption, which LoadReport puts on Reportbutton.
+        Reportname.Caption = Reportbutton.Caption
         Reportbutton_Original = Reportbutton.Name
         Reportbutton_AccessibleDescription = Reportbutton.AccessibleDescription
         Reportbutton_DescriptionName = Reportbutton.AccessibleName

@@ -73,7 +73,9 @@ Partial Public Class MASTER_REPORT2
 #Region "Pivot column lists"
     ''' <summary>
     ''' The first column of the query's rows as a bracketed list for PIVOT ... IN ( ) and a
-    ''' select list: "[Shop],[Store]".
+    ''' select list: "[Shop],[Store]". No rows give the one blank column "[ ]" (PIVOT … IN () is no
+    ''' SQL): Product Location Info of a company with no location shows its products, their stock
+    ''' without a location under it.
     ''' </summary>
     Function Get_Columns_Square(ByVal Qry As String) As String
         Dim Str As String = ""
@@ -84,10 +86,11 @@ Partial Public Class MASTER_REPORT2
             If Str <> "" Then Str &= ","
             Str &= "[" & Row(0).ToString.Replace("]", "]]") & "]"
         Next
+        If Str = "" Then Str = "[ ]"
         Return Str
     End Function
     ''' <summary>
-    ''' The same columns added up: "IsNull([Shop],0)+IsNull([Store],0)".
+    ''' The same columns added up: "IsNull([Shop],0)+IsNull([Store],0)" ("IsNull([ ],0)" for no rows).
     ''' </summary>
     Function Get_Columns_Square_Total(ByVal Qry As String) As String
         Dim Str As String = ""
@@ -98,7 +101,7 @@ Partial Public Class MASTER_REPORT2
             If Str <> "" Then Str &= "+"
             Str &= "IsNull([" & Row(0).ToString.Replace("]", "]]") & "],0)"
         Next
-        If Str = "" Then Str = "0"
+        If Str = "" Then Str = "IsNull([ ],0)"
         Return Str
     End Function
 #End Region
@@ -185,7 +188,6 @@ Partial Public Class MASTER_REPORT2
     ''' also carry its own Select (quotes written as আ, turned back by LoadDialog).
     ''' </summary>
     Function Lookup_Query(ByVal Token As String) As String
-        Dim Company As String = Val(MAINFORM.CompanyName.Tag).ToString
         Select Case Token.Replace("#", "").ToUpper
             Case "CUSTOMER" : Return "Select Name from Master_Account Where IsNull(IsGroup,0)=0 And AccountType=3 And Name Like @Value Order By Name"
             Case "SUPPLIER" : Return "Select Name from Master_Account Where IsNull(IsGroup,0)=0 And AccountType=4 And Name Like @Value Order By Name"
@@ -200,7 +202,7 @@ Partial Public Class MASTER_REPORT2
             Case "PRODUCTGROUP" : Return "Select Name from Master_Product Where IsGroup=1 And Name Like @Value Union Select Distinct Parent from Master_Product Where IsNull(IsGroup,0)=0 And Parent Like @Value Order By 1"
             Case "BENEFIT", "CATEGORY" : Return "Select Name from Master_Benefit Where Name Like @Value Order By Name"
             Case "BRAND", "MANUFACTURER" : Return "Select Name from MASTER_manufacturer Where Name Like @Value Order By Name"
-            Case "LOCATION" : Return "Select Name from Master_Location Where Company=" & Company & " And Name Like @Value Order By Name"
+            Case "LOCATION" : Return "Select Name from Master_Location Where Company=@Company And Name Like @Value Order By Name"
             Case "COMPANY" : Return "Select Name from Master_Company Where Name Like @Value Order By Name"
             Case "USER", "USERNAME" : Return "Select Name from Master_User Where Name Like @Value Order By Name"
             Case "STOCKLEVEL" : Return "Select Name From (Select 'Minimum' as Name Union All Select 'Normal') T Where Name Like @Value"
@@ -223,6 +225,7 @@ Partial Public Class MASTER_REPORT2
                 Cn.Open()
                 Using Cmd As New SqlCommand(Qry, Cn)
                     If Qry.Contains("@Value") Then Cmd.Parameters.AddWithValue("@Value", Box.Text & "%")
+                    If Qry.Contains("@Company") Then Cmd.Parameters.AddWithValue("@Company", Val(MAINFORM.CompanyName.Tag))
                     Using Rd As SqlDataReader = Cmd.ExecuteReader()
                         While Rd.Read() AndAlso Names.Count < 200
                             If Not IsDBNull(Rd(0)) Then Names.Add(Rd(0).ToString)

@@ -5,11 +5,12 @@ Partial Public Class frmChart
     ''' <summary>
     ''' Adds up the values of the query's rows (column 0 a date, the others amounts) per period
     ''' of the chosen category (Condi: month, year or day) and shows one series per amount column.
+    ''' Chart_Period's @P0-@P2 are the chosen dates and the signed-in company.
     ''' </summary>
     Sub Draw_Chart(ByVal Title As String, ByVal Qry As String, ByVal Chart As ViewType)
         Try
             Sales_Type()
-            Dim DT As DataTable = Get_Datatable(Qry)
+            Dim DT As DataTable = Sql_Table(Qry, Tfromdate.Value.Date, Ttodate.Value.Date, CLng(Val(MAINFORM.CompanyName.Tag)))
             ChartControl1.Series.Clear()
             ChartControl1.Titles.Clear()
             If DT Is Nothing Then Exit Sub
@@ -44,7 +45,7 @@ Partial Public Class frmChart
     End Sub
 
     Private Function Chart_Period() As String
-        Return " Convert(Date,Date) Between '" & Format(Tfromdate.Value, "yyyy-MM-dd") & "' And '" & Format(Ttodate.Value, "yyyy-MM-dd") & "' And Company=" & Val(MAINFORM.CompanyName.Tag) & WhereCondi
+        Return " Convert(Date,Date) Between @P0 And @P1 And Company=@P2" & WhereCondi
     End Function
 
     Sub Sales_Chart()

@@ -297,6 +297,8 @@ Partial Class frmPurchaseinfo
 
             GrossLBL.Text = GrossValue
             TaxLBL.Text = TaxTotal
+            ' The value the rows' tax is charged on: gross less discount.
+            LTaxable.Text = Math.Round(GrossValue - discount, 2)
             QuantityLBL.Text = actqty
 
             FreeQuantityLBL.Text = freeunitttlqty
@@ -317,6 +319,7 @@ Partial Class frmPurchaseinfo
             ' default, so 1234.567 shows as 1235. A Roundoff outside 0 to 28 throws, and the
             ' two-decimal value stays.
             LInvoiceamount.Text = Decimal.Round(Net1, Roundoff)
+            LNetvalue.Text = LInvoiceamount.Text
 
         Catch ex As Exception
 

@@ -23,6 +23,9 @@ Public Class DashboardTests
     Public Sub ReceiptsAndPaymentsShowInTheirTilesAndDrillDowns()
         Dim H = DashHome()
         Dim Receipt = DashFigure(H.TI_Receipt), Payment = DashFigure(H.TI_Payment), Cash = DashFigure(H.TI_Cash), Expense = DashFigure(H.TI_Expense)
+        ' The dashboard account (CASH) tile: "Dr.75" or "Cr.75".
+        Dim Account = Function(T As DevExpress.XtraEditors.TileItem) CDec(Val(T.Elements(1).Text.Substring(3))) * If(T.Elements(1).Text.StartsWith("Cr"), -1, 1)
+        Dim CashAccount = Account(H.TI_Dash_Board_Account)
         AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER), "DASH RECEIPT CUSTOMER", "9100000001")
         AccNewGeneral(AccOpen(Of frmMasteraccount)(Program.MainForm().AC_GENERALACCOUNT), "DASH TEA", "EXPENSES")
         Dim E = AccOpen(Of Master_Accountsentry)(Program.MainForm().AC_ACCOUNTSENTRY)
@@ -35,6 +38,7 @@ Public Class DashboardTests
         Assert.Equal(Payment + 45, DashFigure(H.TI_Payment))
         Assert.Equal(Cash + 120 - 45, DashFigure(H.TI_Cash))
         Assert.Equal(Expense + 45, DashFigure(H.TI_Expense))
+        Assert.Equal(CashAccount + 120 - 45, Account(H.TI_Dash_Board_Account))
         Dim Listed As New List(Of String)
         AccAnswering(Sub(D)
                               Dim S = TryCast(D, TELVIRIX_Short_Report)
@@ -140,19 +144,44 @@ Public Class DashboardTests
         Assert.Contains("DASHINV1", Ledger)
     End Sub
 
+    ' A post-dated cheque from the customer counts only once cleared, in the tile as in its drill-down.
     <Fact>
     Public Sub ACustomerUnpaidForFifteenDaysShowsInTheAgeBalance()
         Dim C = AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER), "DASH OLD CUSTOMER", "9100000004")
+        AccNewGeneral(AccOpen(Of frmMasteraccount)(Program.MainForm().AC_GENERALACCOUNT), "DASH AGE BANK", "BANK")
         Dim Before = DashFigure(DashHome().TI_Agebalance)
         Sql_Execute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,Company) Values('DASHOLD1',@P0,@P0,@P1,300,0,1)", Date.Today.AddDays(-20), C)
+        Dim Name = CStr(Sql_Scalar("Select Name From Master_Account Where ID=@P0", C))
+        Dim E = AccOpen(Of Master_Accountsentry)(Program.MainForm().AC_ACCOUNTSENTRY)
+        E.TType.SelectedIndex = 0
+        AccEntry(E.BTNNew, Name, "Cheque", "DASH AGE BANK", "100", "", "", "DASHCHQ2")
         Dim H = DashHome()
         Assert.Equal(Before + 300, DashFigure(H.TI_Agebalance))
         Dim Listed As New List(Of String)
         AccAnswering(Sub(D)
                               Dim S = TryCast(D, TELVIRIX_Short_Report)
-                              If S IsNot Nothing Then Listed.AddRange(S.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(W) CStr(W.Cells(S.CustomerName.Name).Value) & "/" & CStr(W.Cells(S.VNo.Name).Value))) : S.Close()
+                              If S IsNot Nothing Then Listed.AddRange(S.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(W) CStr(W.Cells(S.CustomerName.Name).Value) & "/" & CStr(W.Cells(S.VNo.Name).Value) & "/" & CStr(W.Cells(S.Balance.Name).Value))) : S.Close()
                           End Sub, Sub() DashTap(H.TI_Agebalance))
-        Assert.Contains(CStr(Sql_Scalar("Select Name From Master_Account Where ID=@P0", C)) & "/20", Listed)
+        Assert.Contains(Name & "/20/300.Cr", Listed)
+    End Sub
+
+    ' Order Alert counts the company's pending sales orders by their order location, tile and drill-down alike.
+    <Fact>
+    Public Sub PendingOrdersAtTheCompanysLocationShowInTheOrderAlert()
+        StockSteps.StkLocation("DASH SHOP")
+        Dim Before = DashFigure(DashHome().TI_Order_Alert)
+        For Each V In {"DASHSO1", "DASHSO2"}
+            Sql_Execute("Insert Into Salesorder_Header(VNo,Date,Account,NetAmount,InvoiceValue,Company,OrderLocation) Values(@P0,@P1,37,50,50,1,(Select ID From Master_Location Where Name='DASH SHOP'))", V, Date.Today)
+        Next
+        Dim H = DashHome()
+        Assert.Equal(Before + 2, DashFigure(H.TI_Order_Alert))
+        Dim Listed As New List(Of String)
+        AccAnswering(Sub(D)
+                              Dim S = TryCast(D, TELVIRIX_Short_Report)
+                              If S IsNot Nothing Then Listed.AddRange(S.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(W) CStr(W.Cells(S.VNo.Name).Value))) : S.Close()
+                          End Sub, Sub() DashTap(H.TI_Order_Alert))
+        Assert.Contains("DASHSO1", Listed)
+        Assert.Contains("DASHSO2", Listed)
     End Sub
 
     <Fact>

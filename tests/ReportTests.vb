@@ -1,5 +1,6 @@
 Imports System.Data.SqlClient
 Imports DevExpress.XtraBars
+Imports LanvaTec.General_Class
 
 ' R01–R99 and J47: reports opened from their ribbon items (Report_ItemClick → LoadReport → MASTER_REPORT2),
 ' loaded with their Load Report button and checked against vouchers this file enters, in March/April 2031.
@@ -197,6 +198,99 @@ Public Class ReportTests
         End Try
     End Sub
 
+    ' R01, R08, R25, R98 on a cash sale entered on the sales screen (10 E SOAP at 10 and 2 E OIL at 50, 5% tax, bought at
+    ' 8 and 40, salesman picked): taxable 200, tax 10, invoice 210, profit 40; the title label names the report.
+    <Fact>
+    Public Sub AScreenSaleShowsInTheSalesProfitAndSalesmanReports()
+        ScreenData.EnsureScreenVouchers()
+        Using F As New ReportRun(Function(M) M.SI_SALES_BILL_SUMMARY, Date.Today, Date.Today)
+            Assert.Equal(Program.MainForm().SI_SALES_BILL_SUMMARY.Caption, F.Form.Reportname.Caption)
+            Dim R = F.Rows().Rows.Cast(Of DataRow).Single(Function(X) CStr(X("VNo")) = ScreenData.SaleVNo)
+            Assert.Equal({200D, 10D, 210D}, {CDec(R("Taxable")), CDec(R("Tax")), CDec(R("Invoice Value"))})
+        End Using
+        Using F As New ReportRun(Function(M) M.SI_SHORT_GROUPSUMMARY, Date.Today, Date.Today)
+            Assert.Equal(200D, F.Rows().Rows.Cast(Of DataRow).Where(Function(X) CStr(X("Groupname")).StartsWith("E ")).Sum(Function(X) CDec(X("Taxable"))))
+        End Using
+        Using F As New ReportRun(Function(M) M.SI_SALES_DAYPROFITSUMMARY, Date.Today, Date.Today)
+            Assert.Equal({200D, 40D}, {CDec(F.Rows().Rows(0)("Sales")), CDec(F.Rows().Rows(0)("Profit"))})
+        End Using
+        Using F As New ReportRun(Function(M) M.PL_SALESMAN_SUMMARY, Date.Today, Date.Today, ScreenData.Salesman)
+            Assert.Equal({1D, 210D}, {CDec(F.Rows().Rows(0)("Bills")), CDec(F.Rows().Rows(0)("Amount"))})
+        End Using
+    End Sub
+
+    ' R41, R43, R54 read the rates the product screen keeps in the product's price list; R48 lists the products with
+    ' no location for the company (the company's locations moved to another company while it runs).
+    <Fact>
+    Public Sub StockReportsTakeThePriceListRatesAndListProductsWithoutALocation()
+        ScreenData.EnsureScreenVouchers()
+        Using F As New ReportRun(Function(M) M.PR_STOCK_LEDGER, Date.Today, Date.Today, "E SOAP")
+            Dim R = F.Rows().Rows.Cast(Of DataRow).Single(Function(X) CStr(X("Type")) = "SALES")
+            Assert.Equal({10D, 8D}, {CDec(R("Issued")), CDec(R("Rate"))})
+        End Using
+        Using F As New ReportRun(Function(M) M.PR_STOCKVALUE_SALES, Date.Today, Date.Today, "", "E OIL")
+            Dim R = F.Rows().Rows(0)
+            Assert.Equal({50D, CDec(R("Stock")) * 50D}, {CDec(R("Sales Rate")), CDec(R("Value"))})
+        End Using
+        Using F As New ReportRun(Function(M) M.PR_PRICELIST_INFORMATION, Date.Today, Date.Today, "", "E SOAP")
+            Dim R = F.Rows().Rows(0)
+            Assert.Equal({"E SOAP", "8", "10"}, {CStr(R("Product")), CDec(R("Purchase Rate")).ToString("0"), CDec(R("Sales Rate")).ToString("0")})
+            Assert.NotEqual("", CStr(R("Pricelist")))
+        End Using
+        Sql_Execute("Update Master_Location Set Company=Company+1000")
+        Try
+            Using F As New ReportRun(Function(M) M.PR_PRODUCT_LOCATION_INFO, Date.Today, Date.Today, "", "E SOAP")
+                Assert.Equal(Sql_Decimal("Select Sum(Receipt-Issued) From StockLedger Where Product=(Select ID From Master_Product Where Name='E SOAP')"), CDec(F.Rows().Rows.Cast(Of DataRow).Single()("Total")))
+            End Using
+        Finally
+            Sql_Execute("Update Master_Location Set Company=Company-1000")
+        End Try
+    End Sub
+
+    ' R57 lists the production (raw material and product) but not a location transfer; R74 a cheque receipt with the
+    ' customer as account and the bank as bank; R94 the journal saved on Accounts Entry.
+    <Fact>
+    Public Sub ProductionChequeAndJournalBooksListTheirVouchers()
+        ScreenData.EnsureScreenVouchers()
+        Sql_Execute("Insert Into Production_Header(VNo,Type,Date,Company) Values('ELT1','LocationTransfer',@P0,1)", Date.Today)
+        Sql_Execute("Insert Into Production_Body(VNo,Product,Quantity,UnitQty,Company) Values('ELT1',(Select ID From Master_Product Where Name='E SOAP'),3,3,1)")
+        Using F As New ReportRun(Function(M) M.PR_PRODUCTION_STOCK_INFO, Date.Today, Date.Today)
+            Assert.Equal({"PRODUCED E OIL", "RAW MATERIAL E SOAP"}, F.Rows().Rows.Cast(Of DataRow).Select(Function(X) CStr(X("Type")) & " " & CStr(X("Product"))).OrderBy(Function(X) X))
+        End Using
+        Using F As New ReportRun(Function(M) M.AC_CHEQUE_BOOK, Date.Today.AddDays(-1), Date.Today.AddDays(7))
+            Dim R = F.Rows().Rows.Cast(Of DataRow).Single(Function(X) CStr(X("VNo")) = ScreenData.ChequeVNo)
+            Assert.Equal({ScreenData.Customer, "E BANK", "150"}, {CStr(R("Account")), CStr(R("Bank")), CDec(R("Amount")).ToString("0")})
+        End Using
+        Using F As New ReportRun(Function(M) M.AC_JOURNAL_BOOK, Date.Today, Date.Today)
+            Assert.Equal({"E OWNER 0 40", "E RENT 40 0"}, F.Rows().Rows.Cast(Of DataRow).Select(Function(X) CStr(X("Account")) & " " & CDec(X("Debit")).ToString("0") & " " & CDec(X("Credit")).ToString("0")).OrderBy(Function(X) X))
+        End Using
+    End Sub
+
+    ' R99: the duty of a day's attendance is half a duty a session, as the salary counts it.
+    <Fact>
+    Public Sub AttendanceInfoShowsTheDutiesOfTheMarkedDays()
+        Session.Login("ADMIN", "admin")
+        Payroll.MarkMonth()
+        Dim First = New Date(Now.Year, Now.Month, 1)
+        Using F As New ReportRun(Function(M) M.PL_ATTENDANCE_INFO, First, First.AddDays(3), "PAY BALU")
+            Assert.Equal({1D, 1D, 1D, 0D}, F.Rows().Rows.Cast(Of DataRow).Select(Function(X) CDec(X("Duty"))))
+        End Using
+    End Sub
+
+    ' J48: the default purchase screen's bill summary shows the taxable value (gross less discount) and the net value.
+    <Fact>
+    Public Sub ThePurchaseBillSummaryShowsTaxableAndNetValue()
+        Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE)
+        Try
+            PurPickSupplier(M)
+            PurScan(M, PurNewBatchNo())
+            PurEditCell(PurGrid(M), "Quantity", "4")
+            Assert.Equal({"40", "40"}, {CDec(Val(PurCtl(M, "LTaxable").Text)).ToString("0"), CDec(Val(PurCtl(M, "LNetvalue").Text)).ToString("0")})
+        Finally
+            PurClose(M)
+        End Try
+    End Sub
+
     ' A second click on an open report's item brings that window forward; the two ledgers open another window.
     <Fact>
     Public Sub ASecondClickReusesTheReportExceptForTheLedgers()
@@ -317,6 +411,49 @@ Public Class ReportRun
         Application.DoEvents()
     End Sub
 End Class
+
+' The vouchers of the issue entered on the screens, once per database: products E SOAP (8/10) and E OIL (40/50) at 5%
+' on the product master, a cash sale of 10 and 2 with a salesman, a cheque receipt of 150 from a customer into E BANK,
+' a journal of 40 (E RENT to E OWNER) and a production of 1 E OIL from 1 E SOAP.
+Public Module ScreenData
+    Public SaleVNo, ChequeVNo, Salesman, Customer As String
+
+    Public Sub EnsureScreenVouchers()
+        If SaleVNo <> "" Then Exit Sub
+        StockSteps.StkProduct("E SOAP", 8, 10)
+        StockSteps.StkProduct("E OIL", 40, 50)
+        Dim M = Program.MainForm()
+        Dim NameOf_ = Function(ID As Integer) CStr(Sql_Scalar("Select Name From Master_Account Where ID=@P0", ID))
+        Salesman = NameOf_(AccNewParty(AccOpen(Of LanvaTec.frmMastercustomer)(M.AC_STAFF), "E SALESMAN", "9200000001"))
+        Customer = NameOf_(AccNewParty(AccOpen(Of LanvaTec.frmMastercustomer)(M.AC_CUSTOMER), "E CUSTOMER", "9200000002"))
+        Dim G = AccOpen(Of LanvaTec.frmMasteraccount)(M.AC_GENERALACCOUNT)
+        AccNewGeneral(G, "E BANK", "BANK")
+        AccNewGeneral(G, "E RENT", "EXPENSES")
+        AccNewGeneral(G, "E OWNER", "CAPITAL ACCOUNT")
+        AccCloseAll()
+        Dim S = Sales.OpenSales(M.SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(S, 0, "Barcode", "ESOAP")
+            Sales.TypeCell(S, 0, "Quantity", "10")
+            Sales.TypeCell(S, 1, "Barcode", "EOIL")
+            Sales.TypeCell(S, 1, "Quantity", "2")
+            AccAnswering(Sub(D) AccPick(D, Salesman), Sub() Sales.PressSales(S, "LSalesman"))
+            SaleVNo = Sales.SaveBill(S, 210)
+        Finally
+            Sales.CloseSales(S)
+        End Try
+        Dim E = AccOpen(Of LanvaTec.Master_Accountsentry)(M.AC_ACCOUNTSENTRY)
+        E.TType.SelectedIndex = 0
+        ChequeVNo = AccEntry(E.BTNNew, Customer, "Cheque", "E BANK", "150", "", "", "ECHQ1")
+        E.TType.SelectedIndex = 2
+        Dim Names As New Queue(Of String)({"E RENT", "E OWNER"}), Inputs As New Queue(Of String)({"40", "E JOURNAL"})
+        AccAnswering(Sub(D)
+                         If TypeOf D Is LanvaTec.frmSearchdialog Then AccPick(D, Names.Dequeue()) Else AccReply(D, Inputs)
+                     End Sub, Sub() E.BTNNew.PerformClick())
+        AccCloseAll()
+        StockSteps.StkProduce("E SOAP", 1, "E OIL", 1, New List(Of String))
+    End Sub
+End Module
 
 ' The vouchers the reports are checked against, written as the program's saves write them (once per database).
 Public Module ReportData

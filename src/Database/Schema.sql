@@ -719,7 +719,7 @@ CREATE TABLE Master_Unit (
 GO
 CREATE TABLE Master_Location (
   ID bigint IDENTITY(1,1) NOT NULL PRIMARY KEY, Company bigint NULL, defaultLocation nvarchar(100) NULL, Location bigint NULL,
-  Name nvarchar(200) NULL, OrderLocation decimal(18,2) NULL
+  Name nvarchar(200) NULL
 )
 GO
 CREATE TABLE Cash_Body (
@@ -1035,7 +1035,13 @@ UNION ALL SELECT VNo, Date, Company, Account, (SELECT Name FROM Master_Account W
 UNION ALL SELECT VNo, Date, Company, Account, (SELECT Name FROM Master_Account WHERE ID=SH.Account), (SELECT Name FROM Master_Account WHERE ID=SH.Contra), 0, ISNULL(InvoiceValue,0)-ISNULL(CashReceipt,0)+ISNULL(CashRefund,0), InvoiceValue FROM Purchase_Header SH
 UNION ALL SELECT VNo, Date, Company, Account, (SELECT Name FROM Master_Account WHERE ID=SH.Account), (SELECT Name FROM Master_Account WHERE ID=SH.Contra), ISNULL(InvoiceValue,0)-ISNULL(CashReceipt,0)+ISNULL(CashRefund,0), 0, InvoiceValue FROM PURCHASERETURN_Header SH
 UNION ALL SELECT '', (SELECT MIN(Startdate) FROM Master_Company), (SELECT MIN(ID) FROM Master_Company), ID, Name, 'OPENING BALANCE', ISNULL(Debit_OLD,0), ISNULL(Credit_OLD,0), 0 FROM Master_Account WHERE ISNULL(Credit_OLD,0)<>0 OR ISNULL(Debit_OLD,0)<>0
-UNION ALL SELECT VNo, Date, Company, Account, (SELECT Name FROM Master_Account WHERE ID=CB.Account), (SELECT Name FROM Master_Account WHERE ID=CB.Contra), ISNULL(Debit,0), ISNULL(Credit,0), NetAmount FROM Cash_Body CB WHERE ISNULL(Account,0)<>0
+UNION ALL SELECT VNo, Date, Company, Account, (SELECT Name FROM Master_Account WHERE ID=CB.Account), (SELECT Name FROM Master_Account WHERE ID=CB.Contra), ISNULL(Debit,0), ISNULL(Credit,0), NetAmount FROM Cash_Body CB WHERE ISNULL(Account,0)<>0 AND VNo NOT IN (SELECT VNo FROM Cash_Header WHERE Type='Cheque' AND ISNULL(ChequeStatus,'')<>'CLEARED')
+UNION ALL SELECT VNo, Billingtime, Company, ISNULL(CashAccount,(SELECT MIN(ID) FROM Master_Account WHERE AccountType=1)), (SELECT Name FROM Master_Account WHERE ID=ISNULL(SH.CashAccount,(SELECT MIN(ID) FROM Master_Account WHERE AccountType=1))), (SELECT Name FROM Master_Account WHERE ID=SH.Account), ISNULL(CashReceipt,0)-ISNULL(CashRefund,0), 0, InvoiceValue FROM Sales_Header SH WHERE ISNULL(CashReceipt,0)-ISNULL(CashRefund,0)<>0
+UNION ALL SELECT VNo, Billingtime, Company, ISNULL(CardBank,(SELECT MIN(ID) FROM Master_Account WHERE AccountType IN (2,5) AND ISNULL(IsGroup,0)=0)), (SELECT Name FROM Master_Account WHERE ID=ISNULL(SH.CardBank,(SELECT MIN(ID) FROM Master_Account WHERE AccountType IN (2,5) AND ISNULL(IsGroup,0)=0))), (SELECT Name FROM Master_Account WHERE ID=SH.Account), ISNULL(BankReceipt,0), 0, InvoiceValue FROM Sales_Header SH WHERE ISNULL(BankReceipt,0)<>0
+UNION ALL SELECT VNo, Date, Company, ISNULL(CashAccount,(SELECT MIN(ID) FROM Master_Account WHERE AccountType=1)), (SELECT Name FROM Master_Account WHERE ID=ISNULL(SH.CashAccount,(SELECT MIN(ID) FROM Master_Account WHERE AccountType=1))), (SELECT Name FROM Master_Account WHERE ID=SH.Account), 0, ISNULL(CashReceipt,0)-ISNULL(CashRefund,0), InvoiceValue FROM SALESRETURN_Header SH WHERE ISNULL(CashReceipt,0)-ISNULL(CashRefund,0)<>0
+UNION ALL SELECT VNo, Date, Company, ISNULL(CashAccount,(SELECT MIN(ID) FROM Master_Account WHERE AccountType=1)), (SELECT Name FROM Master_Account WHERE ID=ISNULL(SH.CashAccount,(SELECT MIN(ID) FROM Master_Account WHERE AccountType=1))), (SELECT Name FROM Master_Account WHERE ID=SH.Account), 0, ISNULL(CashReceipt,0)-ISNULL(CashRefund,0), InvoiceValue FROM Purchase_Header SH WHERE ISNULL(CashReceipt,0)-ISNULL(CashRefund,0)<>0
+UNION ALL SELECT VNo, Date, Company, ISNULL(CashAccount,(SELECT MIN(ID) FROM Master_Account WHERE AccountType=1)), (SELECT Name FROM Master_Account WHERE ID=ISNULL(SH.CashAccount,(SELECT MIN(ID) FROM Master_Account WHERE AccountType=1))), (SELECT Name FROM Master_Account WHERE ID=SH.Account), ISNULL(CashReceipt,0)-ISNULL(CashRefund,0), 0, InvoiceValue FROM PURCHASERETURN_Header SH WHERE ISNULL(CashReceipt,0)-ISNULL(CashRefund,0)<>0
+UNION ALL SELECT VNo, Date, Company, Contra, (SELECT Name FROM Master_Account WHERE ID=CB.Contra), (SELECT Name FROM Master_Account WHERE ID=CB.Account), ISNULL(Credit,0), ISNULL(Debit,0), NetAmount FROM Cash_Body CB WHERE ISNULL(Contra,0)<>0 AND ISNULL(Account,0)<>0 AND ISNULL(Producttype,'') NOT IN ('Journal','Contra') AND VNo NOT IN (SELECT VNo FROM Cash_Header WHERE Type='Cheque' AND ISNULL(ChequeStatus,'')<>'CLEARED')
 GO
 CREATE VIEW S_PointsLedger AS
 SELECT VNo, Date, Company, PointsCustomer AS AccountID, ISNULL(Points,0) AS Debit, ISNULL(PointDiscount,0) AS Credit FROM Sales_Header WHERE ISNULL(PointsCustomer,0)<>0
@@ -1140,7 +1146,6 @@ UNION ALL SELECT VNo, Date, Company, Contra, ISNULL(Type,'')+' '+ISNULL((SELECT 
 GO
 CREATE VIEW Report_Ledger AS
 SELECT VNo, Date, Company, AccountID, Contra AS Particulars, ISNULL(Debit,0) AS Debit, ISNULL(Credit,0) AS Credit FROM S_AccountLedger
-UNION ALL SELECT VNo, Date, Company, Account, Particulars, Debit, Credit FROM Report_CashBook
 UNION ALL SELECT VNo, Date, Company, (SELECT MIN(ID) FROM Master_Account WHERE AccountType=101), 'SALES '+ISNULL((SELECT Name FROM Master_Account WHERE ID=SH.Account),''), 0, ISNULL(InvoiceValue,0) FROM Sales_Header SH
 UNION ALL SELECT VNo, Date, Company, (SELECT MIN(ID) FROM Master_Account WHERE AccountType=102), 'SALES RETURN '+ISNULL((SELECT Name FROM Master_Account WHERE ID=SH.Account),''), ISNULL(InvoiceValue,0), 0 FROM SALESRETURN_Header SH
 UNION ALL SELECT VNo, Date, Company, (SELECT MIN(ID) FROM Master_Account WHERE AccountType=201), 'PURCHASE '+ISNULL((SELECT Name FROM Master_Account WHERE ID=SH.Account),''), ISNULL(InvoiceValue,0), 0 FROM Purchase_Header SH

@@ -1029,6 +1029,8 @@ SELECT (SELECT Name FROM Master_Benefit WHERE ID=P.BenefitName) AS Category, (SE
  (SELECT ExpiryDate FROM Master_BatchList WHERE ID=S.BatchNo) AS Expiry, S.Receipt-S.Issued AS Stock, (S.Receipt-S.Issued)*ISNULL(P.Purchaserate,0) AS Value
 FROM StockLedger S JOIN Master_Product P ON P.ID=S.Product
 GO
+-- S_AccountLedger: both sides of each entry (the party's, then the cash/bank side of sales, returns, purchases and
+-- vouchers; journal lines pair already); a cheque voucher counts once CLEARED, as in S_B_AccountLedger.
 CREATE VIEW S_AccountLedger AS
 SELECT VNo, Billingtime AS Date, Company, Account AS AccountID, (SELECT Name FROM Master_Account WHERE ID=SH.Account) AS Account, (SELECT Name FROM Master_Account WHERE ID=SH.Contra) AS Contra, ISNULL(InvoiceValue,0)-ISNULL(CashReceipt,0)-ISNULL(BankReceipt,0)-ISNULL(Voucher,0)-ISNULL(PointDiscount,0)+ISNULL(CashRefund,0) AS Debit, CAST(0 AS decimal(18,2)) AS Credit, InvoiceValue FROM Sales_Header SH
 UNION ALL SELECT VNo, Date, Company, Account, (SELECT Name FROM Master_Account WHERE ID=SH.Account), (SELECT Name FROM Master_Account WHERE ID=SH.Contra), 0, ISNULL(InvoiceValue,0)-ISNULL(CashReceipt,0)+ISNULL(CashRefund,0), InvoiceValue FROM SALESRETURN_Header SH

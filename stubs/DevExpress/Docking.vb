@@ -326,6 +326,9 @@ Namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
                 AddHandler tab.Click, Sub() ActivateForm(f)
                 AddHandler f.TextChanged, AddressOf OnFormTextChanged
                 _strip.Items.Add(tab)
+                ' A document has no window menu: without a MainMenuStrip Mono puts a maximized child's caption buttons in
+                ' a menu bar over the parent, which moves the parent's client area and leaves the old status bar drawn.
+                If f.MainMenuStrip Is Nothing Then f.MainMenuStrip = New MenuStrip
                 If f.MdiParent IsNot Nothing AndAlso f.WindowState <> FormWindowState.Maximized Then
                     Try
                         f.WindowState = FormWindowState.Maximized

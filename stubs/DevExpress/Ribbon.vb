@@ -583,7 +583,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Private Sub Arrange()
             Dim x = 2
             For Each gv In _groups
-                If gv.Visible Then
+                If gv.Shown Then
                     gv.Location = New Point(x, 2)
                     x += gv.Width + 2
                 End If
@@ -654,6 +654,9 @@ Namespace DevExpress.XtraBars.Ribbon
             End Get
         End Property
 
+        ' Whether the group has something to show; Visible reads False while the page itself is hidden.
+        Friend Property Shown As Boolean
+
         Private Shared Function IsLarge(item As BarItem) As Boolean
             Dim st = item.RibbonStyle
             If st = RibbonItemStyles.All OrElse st = RibbonItemStyles.Default Then Return item.LargeGlyph IsNot Nothing
@@ -715,7 +718,8 @@ Namespace DevExpress.XtraBars.Ribbon
             Dim width = Math.Max(x + 2, capW)
             _caption.Bounds = New Rectangle(0, ItemsHeight, width, 18)
             Size = New Size(width, ItemsHeight + 18)
-            Visible = _group.Visible AndAlso any
+            Shown = _group.Visible AndAlso any
+            Visible = Shown
             ResumeLayout()
             Invalidate()
         End Sub

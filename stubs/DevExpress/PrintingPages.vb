@@ -118,10 +118,13 @@ Namespace DevExpress.XtraPrinting.Native
             End Select
         End Function
 
+        ' The bitmap is kept as long as the graphics drawn on it: else the finalizer frees it while the graphics measures.
+        Private Shared MeasureBitmap As Bitmap
+
         Private Shared Function MakeMeasure() As Graphics
-            Dim bmp As New Bitmap(1, 1)
-            bmp.SetResolution(100, 100)
-            Dim g = Graphics.FromImage(bmp)
+            MeasureBitmap = New Bitmap(1, 1)
+            MeasureBitmap.SetResolution(100, 100)
+            Dim g = Graphics.FromImage(MeasureBitmap)
             g.PageUnit = GraphicsUnit.Pixel
             Return g
         End Function

@@ -6,14 +6,9 @@ Imports System.IO
 ''' caller shows them), anything else ("print") to the printer chosen in the printer settings
 ''' (My.Settings.PRINTER1 to PRINTER5, PRINTERFORM). A printer that is not installed on this machine is
 ''' the file printer: the pages are rendered through System.Drawing.Printing and written as PNG images to
-''' the Prints folder beside the program (LastFiles names them).
+''' the Prints folder beside the program, named after the document.
 ''' </summary>
 Friend Module PrintSupport
-    Public LastFiles As New List(Of String)
-    Public LastPages As New List(Of Image)
-    ''' <summary>Every document sent to Output, in order (what was printed or previewed).</summary>
-    Public Documents As New List(Of PrintDocument)
-
     Function PrinterName(ByVal PrinterNo As Integer) As String
         Select Case PrinterNo
             Case 2 : Return Convert.ToString(My.Settings.PRINTER2)
@@ -58,7 +53,6 @@ Friend Module PrintSupport
             End Try
             pages = ctl.Pages
         End If
-        LastPages = pages
         Return pages
     End Function
 
@@ -94,14 +88,11 @@ Friend Module PrintSupport
             pages(i).Save(f, Imaging.ImageFormat.Png)
             files.Add(f)
         Next
-        LastFiles = files
         Return files
     End Function
 
     Sub Output(ByVal Doc As PrintDocument, ByVal PrintType As String, Optional ByVal PrinterNo As Integer = 1)
         Dim t As String = If(PrintType, "").Trim.ToLower
-        Documents.Add(Doc)
-        If Documents.Count > 50 Then Documents.RemoveAt(0)
         Select Case t
             Case "previewondialog"
                 ShowPreview(Doc.DocumentName, RenderPages(Doc), True)
@@ -113,7 +104,6 @@ Friend Module PrintSupport
                     Doc.PrinterSettings.PrinterName = name
                     Doc.PrintController = New StandardPrintController
                     Doc.Print()
-                    LastFiles = New List(Of String)
                 Else
                     PrintToFile(Doc)
                 End If

@@ -174,15 +174,13 @@ Public Class AgencymartPurchaseTests
             PurPickSupplier(M)
             PurScan(M, PurNewBatchNo())
             Dim VNo = PurCtl(M, "TInvoice").Text
-            Dim Printed = LanvaTec.PrintSupport.Documents.Count
-            Dim Shown = PurSave(M, "BTNPrint")
+            Dim Shown As List(Of String) = Nothing
+            Dim Printed = Program.Prints(Sub() Shown = PurSave(M, "BTNPrint"))
             Assert.True(1 = SingleInteger("Select Count(*) From Purchase_Header Where VNo='" & VNo & "'", False), String.Join(" // ", Shown))
-            Assert.Equal(Printed + 1, LanvaTec.PrintSupport.Documents.Count)
+            Assert.Single(Printed)
             PurFind(M, VNo)
             Assert.True(PurCtl(M, "BTNReprint").Visible)
-            Program.Answering(AddressOf PurAnswer, Sub() Session.ClickOn(PurCtl(M, "BTNReprint")))
-            Assert.Equal(Printed + 2, LanvaTec.PrintSupport.Documents.Count)
-            Assert.All(LanvaTec.PrintSupport.LastFiles, Sub(File) Assert.True(IO.File.Exists(File)))
+            Assert.Equal(Printed, Program.Prints(Sub() Program.Answering(AddressOf PurAnswer, Sub() Session.ClickOn(PurCtl(M, "BTNReprint")))))
         Finally
             PurClose(M)
         End Try
@@ -197,8 +195,7 @@ Public Class AgencymartPurchaseTests
             PurScan(M, PurNewBatchNo())
             PurEditCell(PurGrid(M), "Quantity", "2")
             Dim Labels As List(Of String()) = Nothing
-            Dim Printed = LanvaTec.PrintSupport.Documents.Count
-            Program.Answering(Sub(D)
+            Dim Printed = Program.Prints(Sub() Program.Answering(Sub(D)
                                   If TypeOf D Is LanvaTec.BARCODE_PRINT Then
                                       Dim B = CType(D, LanvaTec.BARCODE_PRINT)
                                       B.CPreview.Checked = False
@@ -207,11 +204,11 @@ Public Class AgencymartPurchaseTests
                                   Else
                                       PurAnswer(D)
                                   End If
-                              End Sub, Sub() CType(PurCtl(M, "BTNBarcodePrint"), ToolStripMenuItem).PerformClick())
+                              End Sub, Sub() CType(PurCtl(M, "BTNBarcodePrint"), ToolStripMenuItem).PerformClick()))
             Assert.NotNull(Labels)
             Assert.Equal(2, Labels.Count)
             Assert.Equal(PurProduct, Labels(0)(0))
-            Assert.Equal(Printed + 1, LanvaTec.PrintSupport.Documents.Count)
+            Assert.StartsWith("Barcode_", Printed.Single)
         Finally
             PurClose(M)
         End Try

@@ -4,22 +4,20 @@ Imports LanvaTec.Tests.Printing
 
 ' J11–J14 and every Print: bills printed through Set_PrintInfo by their graphic (GUI_Voucher) and text (CUI_Voucher)
 ' layouts, the format, bill-settings, designer and printer screens, barcode labels. No printer is installed here, so
-' printing goes to the file printer (PrintSupport), whose documents the tests read.
+' printing goes to the file printer (PrintSupport), whose pages the tests find in its Prints folder.
 Public Class PrintTests
     ' Every Print: the sales save hands the bill to Set_PrintInfo, which prints it by the default graphic format.
     <Fact>
     Public Sub ASavedSalesBillPrintsItsPartyLinesAndTotalsOnTheGraphicBill()
         PrintArea.Ready()
         Dim VNo = PrintArea.SaveSale("PRN BUYER", "", 2D, 100D)
-        Dim Doc = PrintArea.Printing(Of BillPrintDocument)(Sub() General_Class.Set_PrintInfo("SALES_1", VNo, False, "", 0, "")).Single
-        Assert.Equal("SALES_1 " & VNo, Doc.DocumentName)
+        Assert.Equal({"SALES_1_" & VNo}, Program.Prints(Sub() General_Class.Set_PrintInfo("SALES_1", VNo, False, "", 0, "")).ToArray)
+        Dim Doc = PrintArea.Bill("SALES_1", VNo)
         Assert.Contains("Party: PRN BUYER", Doc.Printed)
         Assert.Contains("PRN RICE", Doc.Printed)
         Assert.Contains("2.00", Doc.Printed)
         Assert.Contains("Tax: 24.00", Doc.Printed)
         Assert.Contains("Net Amount: 224.00", Doc.Printed)
-        Assert.NotEmpty(PrintSupport.LastFiles)
-        Assert.True(IO.File.Exists(PrintSupport.LastFiles(0)))
     End Sub
 
     ' The purchase save's print: the purchase layout prints the lines at the purchase rate.
@@ -27,8 +25,8 @@ Public Class PrintTests
     Public Sub APurchaseBillPrintsItsLinesAtThePurchaseRate()
         PrintArea.Ready()
         Dim VNo = PrintArea.SavePurchase(5D, 80D)
-        Dim Doc = PrintArea.Printing(Of BillPrintDocument)(Sub() General_Class.Set_PrintInfo("PURCHASE_6", VNo, False, "", 0, "")).Single
-        Assert.Equal("PURCHASE_6 " & VNo, Doc.DocumentName)
+        Assert.Equal({"PURCHASE_6_" & VNo}, Program.Prints(Sub() General_Class.Set_PrintInfo("PURCHASE_6", VNo, False, "", 0, "")).ToArray)
+        Dim Doc = PrintArea.Bill("PURCHASE_6", VNo)
         Assert.Contains("PRN RICE", Doc.Printed)
         Assert.Contains("80.00", Doc.Printed)
         Assert.Contains("Total Qty: 5.00", Doc.Printed)
@@ -40,7 +38,7 @@ Public Class PrintTests
     Public Sub DayCashPrintStoresTheDayAndPrintsItsSlip()
         PrintArea.Ready()
         Dim VNo As String = ""
-        Dim Docs = PrintArea.Printing(Of BillPrintDocument)(
+        Dim Docs = Program.Prints(
             Sub() PrintArea.WithDialog(Of DAYCASH)(Sub() Session.Click(Program.MainForm().SI_DAY_CASH_CLEAR),
                                                    Sub(C)
                                                        C.txtuser.SelectedItem = "CASHIER"
@@ -49,9 +47,9 @@ Public Class PrintTests
                                                        VNo = C.vno.Text
                                                    End Sub))
         Assert.Equal(1, CInt(Sql_Scalar(SqlOnError.Raise, "SELECT COUNT(*) FROM Daycash_clear WHERE VNo=@p0 AND comments='PRN COUNTED'", VNo)))
-        Assert.Equal("DAYCASH " & VNo, Docs.Single.DocumentName)
-        Assert.Contains("VNo: " & VNo, Docs.Single.Printed)
-        Assert.Contains(Docs.Single.Printed, Function(T) T.EndsWith(": PRN COUNTED"))
+        Assert.Equal({"DAYCASH_" & VNo}, Docs.ToArray)
+        Assert.Contains("VNo: " & VNo, PrintArea.Bill("DAYCASH", VNo).Printed)
+        Assert.Contains(PrintArea.Bill("DAYCASH", VNo).Printed, Function(T) T.EndsWith(": PRN COUNTED"))
     End Sub
 
     ' J12: choosing the text format as a default makes the next print of the bill a text bill too.
@@ -66,7 +64,9 @@ Public Class PrintTests
             Row.Cells("BSETDEFAULT").Value = True
             Assert.Contains("Saved", PrintArea.Messages(Sub() F.BTN_OK.PerformClick()))
             F.Close()
-            Dim Text = PrintArea.Printing(Of TextPrintDocument)(Sub() General_Class.Set_PrintInfo("SALES_1", VNo, False, "", 0, "")).Single.Text
+            Assert.Contains("SALES_1_" & VNo, Program.Prints(Sub() General_Class.Set_PrintInfo("SALES_1", VNo, False, "", 0, "")))
+            ' The file printer keeps a text bill's text beside its pages.
+            Dim Text = IO.File.ReadAllText(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "SALES_1_" & VNo & "_*.txt").Single)
             Assert.Contains("Party: PRN TEXT BUYER", Text)
             Assert.Matches("PRN RICE +3\.00 +100\.00 +336\.00", Text)
             Assert.Contains("Net Amount: 336.00", Text)
@@ -93,8 +93,7 @@ Public Class PrintTests
             Next
             Assert.Contains("Saved", PrintArea.Messages(Sub() F.BTN_OK.PerformClick()))
             F.Close()
-            Dim Docs = PrintArea.Printing(Of BillPrintDocument)(Sub() General_Class.Set_PrintInfo("SALES_1", VNo, False, "", 0, ""))
-            Assert.Equal({"PRN WIDE " & VNo}, Docs.Select(Function(D) D.DocumentName).ToArray)
+            Assert.Equal({"PRN_WIDE_" & VNo}, Program.Prints(Sub() General_Class.Set_PrintInfo("SALES_1", VNo, False, "", 0, "")).ToArray)
         Finally
             Sql_Execute(SqlOnError.Raise, "DELETE FROM GUI_Page_Settings WHERE BillFor='SALES_1' AND BillName='PRN WIDE'")
             Sql_Execute(SqlOnError.Raise, "UPDATE GUI_Page_Settings SET SetDefault=1 WHERE BillFor='SALES_1' AND BillName='SALES_1'")
@@ -117,9 +116,9 @@ Public Class PrintTests
                     Session.ClickOn(S.btnSAVE)
                 End Sub)
             Assert.Contains("Update Succeed", Shown)
-            Assert.Equal(2, PrintArea.Printing(Of BillPrintDocument)(Sub() General_Class.Set_PrintInfo("DAYCASH", VNo, False, "", 0, "")).Count)
+            Assert.Equal(2, Program.Prints(Sub() General_Class.Set_PrintInfo("DAYCASH", VNo, False, "", 0, "")).Count)
             ' A reprint prints one copy whatever the setting.
-            Assert.Equal(1, PrintArea.Printing(Of BillPrintDocument)(Sub() General_Class.Set_PrintInfo("DAYCASH", VNo, True, "", 0, "")).Count)
+            Assert.Equal(1, Program.Prints(Sub() General_Class.Set_PrintInfo("DAYCASH", VNo, True, "", 0, "")).Count)
             Sql_Execute(SqlOnError.Raise, "UPDATE GUI_Page_Settings SET Copy=1, Printtype='PreviewOnDialog' WHERE BillFor='DAYCASH' AND BillName='DAYCASH'")
             Dim Previews As New List(Of String)
             Program.Answering(Sub(D)
@@ -146,8 +145,13 @@ Public Class PrintTests
             F.LGrid.Rows.Add("FOOTER", "PRN THANK YOU", "", 0, 0, 48, 9, False, "C")
             Assert.Contains("Saved", PrintArea.Messages(Sub() F.BTN_Save.PerformClick()))
             F.TSampleVNo.Text = VNo
-            Dim Preview = PrintArea.Printing(Of TextPrintDocument)(Sub() Program.Answering(Sub(D) D.Close(), Sub() F.BTN_Preview.PerformClick())).Single
-            Assert.Contains("PRN THANK YOU", Preview.Text)
+            Dim Previews As New List(Of String)
+            Program.Answering(Sub(D)
+                                  Previews.Add(D.Text)
+                                  D.Close()
+                              End Sub, Sub() F.BTN_Preview.PerformClick())
+            Assert.Equal({"SALES_1 " & VNo}, Previews.ToArray)
+            Assert.Contains("PRN THANK YOU", F.ReportInfo)
             Assert.Contains("PRN THANK YOU", General_Class.Set_Print_CUIReportInfo("SALES_1", VNo, True))
         Finally
             Sql_Execute(SqlOnError.Raise, "DELETE FROM Bill_Layout WHERE PageType='CUI' AND PageID=@p0", Page)
@@ -191,9 +195,8 @@ Public Class PrintTests
             Assert.False(Report.Visible)
             Assert.Same(Report.DGV, Preview.Document.Grid)
             Assert.Equal(Report.SubTitle, Preview.Document.Title)
-            Assert.NotEmpty(PrintSupport.LastPages)
-            Dim Printed = PrintArea.Printing(Of GridPrintDocument)(Sub() Preview.BTN_Print.PerformClick())
-            Assert.Equal({Report.SubTitle}, Printed.Select(Function(D) D.DocumentName).ToArray)
+            Assert.NotEmpty(Preview.PreviewCtl.Controls)
+            Assert.Equal({Report.SubTitle.Replace(" ", "_")}, Program.Prints(Sub() Preview.BTN_Print.PerformClick()).ToArray)
         Finally
             PrintArea.CloseAll()
         End Try
@@ -212,18 +215,19 @@ Public Class PrintTests
             Row.Cells(G.Columns.Cast(Of DataGridViewColumn).First(Function(C) C.Name.ToUpper.Contains("BATCH")).Index).Value = "PRNB0001"
             Row.Cells(G.Columns.Cast(Of DataGridViewColumn).First(Function(C) C.Name.ToUpper.Contains("QTY") OrElse C.Name.ToUpper.Contains("QUANTITY")).Index).Value = "3"
             Dim Labels As New List(Of String())
-            Dim Shown = PrintArea.WithDialog(Of BARCODE_PRINT)(Sub() F.BTNBarcodePrint.PerformClick(),
+            Dim Shown As List(Of String) = Nothing
+            Dim Printed = Program.Prints(Sub() Shown = PrintArea.WithDialog(Of BARCODE_PRINT)(Sub() F.BTNBarcodePrint.PerformClick(),
                 Sub(B)
                     B.LGrid.Rows(0).Cells("LPrint").Value = False
                     B.BTN_OK.PerformClick()
                     B.LGrid.Rows(0).Cells("LPrint").Value = True
                     B.BTN_OK.PerformClick()
                     Labels.AddRange(B.Labels)
-                End Sub)
+                End Sub))
             Assert.Contains("No label to print", Shown)
             Assert.Equal(3, Labels.Count)
             Assert.All(Labels, Sub(L) Assert.Equal({"PRN RICE", "PRNB0001"}, L.Take(2).ToArray))
-            Assert.NotEmpty(PrintSupport.LastFiles)
+            Assert.StartsWith("Barcode_", Printed.Single)
         Finally
             F.PGrid.Rows.Clear()
             PrintArea.CloseAll()
@@ -299,13 +303,14 @@ Public Module PrintArea
         Return VNo
     End Function
 
-    ' The documents of type T that Action printed or previewed.
-    Public Function Printing(Of T As Drawing.Printing.PrintDocument)(ByVal Action As Action) As List(Of T)
-        Dim Marker As New Drawing.Printing.PrintDocument
-        PrintSupport.Documents.Add(Marker)
-        Action()
-        Dim All = PrintSupport.Documents
-        Return All.Skip(All.IndexOf(Marker) + 1).OfType(Of T).ToList
+    ' The graphic bill VNo drawn as a print of BillFor's default format draws it (GUI_Voucher's layout and data).
+    Public Function Bill(ByVal BillFor As String, ByVal VNo As String) As BillPrintDocument
+        Dim L = BillLayout.Load("GUI", CLng(Sql_Scalar(SqlOnError.Raise, "SELECT ID FROM GUI_Page_Settings WHERE SetDefault=1 AND BillFor=@p0", BillFor)))
+        Dim H As DataTable = Nothing, B As DataTable = Nothing
+        L.Fetch(VNo, H, B)
+        Dim Doc As New BillPrintDocument(L, H, B, VNo)
+        Doc.RenderPages()
+        Return Doc
     End Function
 
     ' The messages shown while Action ran, each answered Yes (or OK).

@@ -42,6 +42,16 @@ Public Module Program
     Public Function Controls(ByVal Parent As Control) As IEnumerable(Of Control)
         Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(Controls(C)))
     End Function
+
+    ' The documents printed while Action ran, one per print in order, as the program's file printer (no printer is
+    ' installed here) names their PNG pages in its Prints folder: the document's name with "_" for spaces, the time
+    ' (yyyyMMdd_HHmmss_fff) and the page (_p1.png).
+    Public Function Prints(ByVal Action As Action) As List(Of String)
+        Dim Before As New HashSet(Of String)(IO.Directory.GetFiles(LanvaTec.PrintSupport.PrintsFolder(), "*.png"))
+        Action()
+        Return IO.Directory.GetFiles(LanvaTec.PrintSupport.PrintsFolder(), "*_p1.png").Where(Function(F) Not Before.Contains(F)).OrderBy(Function(F) F.Substring(F.Length - 26)) _
+            .Select(Function(F) IO.Path.GetFileName(F).Substring(0, IO.Path.GetFileName(F).Length - 27)).ToList
+    End Function
 End Module
 
 ' The session jobs as a user runs them: a company made by New Company, login and logout from the application menu.

@@ -153,14 +153,11 @@ Public Class PurchaseTests
         Try
             PurPickSupplier(M)
             PurScan(M, PurNewBatchNo())
-            Dim Printed = LanvaTec.PrintSupport.Documents.Count
-            Dim Shown = PurSave(M, "BTNPrint")
+            Dim Shown As List(Of String) = Nothing
+            Dim Printed = Program.Prints(Sub() Shown = PurSave(M, "BTNPrint"))
             Dim VNo = SingleString("Select VNo From Purchase_Header Where RefVNo='" & PurRefVNo & "'")
             Assert.True(VNo <> "", String.Join(" // ", Shown))
-            Assert.Equal(Printed + 1, LanvaTec.PrintSupport.Documents.Count)
-            Assert.IsType(Of LanvaTec.BillPrintDocument)(LanvaTec.PrintSupport.Documents.Last())
-            Assert.NotEmpty(LanvaTec.PrintSupport.LastFiles)
-            Assert.All(LanvaTec.PrintSupport.LastFiles, Sub(File) Assert.True(IO.File.Exists(File)))
+            Assert.Equal({"PURCHASE_6_" & VNo}, Printed.ToArray)
         Finally
             PurClose(M)
         End Try

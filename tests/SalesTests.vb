@@ -148,10 +148,9 @@ Public Class SalesTests
             Sales.TypeCell(F, 0, "Barcode", "SAL003")
             Sales.SalesControl(Of Control)(F, "TCashreceipt").Text = "20"
             Dim VNo = F.TInvoice.Text
-            Dim Before = LanvaTec.PrintSupport.Documents.Count
-            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNPrint"))
+            Dim Printed = Program.Prints(Sub() Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNPrint")))
             Assert.Equal(20D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
-            Assert.True(LanvaTec.PrintSupport.Documents.Count > Before)
+            Assert.Contains(Printed, Function(P) P.EndsWith("_" & VNo))
         Finally
             Sales.CloseSales(F)
         End Try
@@ -372,9 +371,8 @@ Public Class SalesTests
             Sales.TypeCell(F, 0, "Barcode", "SAL003")
             Dim VNo = Sales.SaveBill(F, 20)
             Sales.SearchBill(F, VNo)
-            Dim Before = LanvaTec.PrintSupport.Documents.LastOrDefault()
-            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNReprint"))
-            Assert.NotSame(Before, LanvaTec.PrintSupport.Documents.LastOrDefault())
+            Dim Printed = Program.Prints(Sub() Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNReprint")))
+            Assert.Contains(Printed, Function(P) P.EndsWith("_" & VNo))
             Assert.Equal(VNo, F.TInvoice.Text)
         Finally
             Sales.CloseSales(F)

@@ -62,4 +62,15 @@ Public Class SessionTests
         Assert.Contains(Session.CompanyDatabase, Listed)
         Assert.Contains("Initial Catalog=" & Session.CompanyDatabase, LanvaTec.My.MySettings.Default.ConnectionString)
     End Sub
+
+    ' The settings saved (New Company, the exit) and read at the next start: the connection set is kept, and those never
+    ' set keep their defaults (the addresses of the e-invoice API and the update, the scale's port).
+    <Fact>
+    Public Sub SettingsSavedAndReadAtTheNextStartKeepTheDefaultsOfThoseNeverSet()
+        Session.EnsureCompany()
+        LanvaTec.My.MySettings.Default.Save()
+        Dim NextStart As New LanvaTec.My.MySettings
+        Assert.Equal(LanvaTec.My.MySettings.Default.ConnectionString, NextStart.ConnectionString)
+        Assert.Equal({"http://127.0.0.1:5050", "http://127.0.0.1:18080/exe/LanvaTec_New.exe", """"""}, {NextStart.EInvoiceApiBase, NextStart.UpdateDownloadUrl, NextStart.PortName})
+    End Sub
 End Class

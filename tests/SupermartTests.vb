@@ -107,15 +107,14 @@ Public Class SupermartTests
         Try
             Sales.SalesProduct("MART SALT", "MRT003", 20)
             Supermart.MartScan(F, "MRT003")
-            Dim Before = LanvaTec.PrintSupport.Documents.Count
-            Dim VNo = Supermart.MartSave(F, 20, "BTNPrint")
+            Dim VNo As String = Nothing
+            Dim Printed = Program.Prints(Sub() VNo = Supermart.MartSave(F, 20, "BTNPrint"))
             Assert.Equal(20D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
-            Assert.True(LanvaTec.PrintSupport.Documents.Count > Before)
+            Assert.Contains(Printed, Function(P) P.EndsWith("_" & VNo))
             ' The bill found again is printed again with Re-print.
             Supermart.MartSearch(F, VNo)
-            Before = LanvaTec.PrintSupport.Documents.Count
-            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNReprint"))
-            Assert.True(LanvaTec.PrintSupport.Documents.Count > Before)
+            Printed = Program.Prints(Sub() Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNReprint")))
+            Assert.Contains(Printed, Function(P) P.EndsWith("_" & VNo))
         Finally
             Supermart.MartClose(F)
         End Try

@@ -62,7 +62,6 @@ Public Class TaxTests
     <Fact>
     Public Sub EInvoiceIsGeneratedOnceStoredOnTheBillAndCancelled()
         Dim Bill = TaxArea.LocalSale(2D)
-        TaxArea.EInvoiceApi()
         Dim F = PrintArea.OpenChild(Of E_invoice_Generate)(Program.MainForm().SI_TAX_E_INVOICE)
         Try
             TaxArea.Pick(F.DGV, Bill)
@@ -86,7 +85,6 @@ Public Class TaxTests
     <Fact>
     Public Sub EWayBillNeedsTheIrnAndIsStoredOnTheBill()
         Dim Bill = TaxArea.OtherStateSale(1D)
-        TaxArea.EInvoiceApi()
         Dim F = PrintArea.OpenChild(Of E_invoice_Generate)(Program.MainForm().SI_TAX_E_INVOICE)
         Try
             TaxArea.Pick(F.DGV, Bill)
@@ -172,11 +170,6 @@ Public Module TaxArea
     Private Sub Company()
         PrintArea.Ready()
         Sql_Execute(SqlOnError.Raise, "UPDATE Master_Company SET Register='33AAAAA0000A1Z5' WHERE ID=1 AND ISNULL(Register,'')=''")
-    End Sub
-
-    ' The e-invoice API's address: the stand-in on this machine.
-    Public Sub EInvoiceApi()
-        LanvaTec.My.MySettings.Default.EInvoiceApiBase = "http://127.0.0.1:5050"
     End Sub
 
     Public Function LocalSale(ByVal Qty As Decimal) As String

@@ -513,12 +513,20 @@ Namespace My
             End Get
         End Property
 
-        ' Mono's settings provider saves a setting never read in this run as empty: read each one first.
+        ' Mono's settings provider writes every value it is handed, one still at its default as empty. As .NET
+        ' does, it is handed only the settings set or read from the saved file: the others keep their defaults.
         Public Overrides Sub Save()
+            Dim Unset As New Global.System.Collections.Generic.List(Of Global.System.Configuration.SettingsPropertyValue)
             For Each p As Global.System.Configuration.SettingsProperty In Me.Properties
                 Dim current = Me(p.Name)
+                If Me.PropertyValues(p.Name).UsingDefaultValue Then Unset.Add(Me.PropertyValues(p.Name))
             Next
-            MyBase.Save()
+            For Each v In Unset : Me.PropertyValues.Remove(v.Name) : Next
+            Try
+                MyBase.Save()
+            Finally
+                For Each v In Unset : Me.PropertyValues.Add(v) : Next
+            End Try
         End Sub
     End Class
 End Namespace

@@ -48,8 +48,9 @@ Public Class PrintTests
                                                    End Sub))
         Assert.Equal(1, CInt(Sql_Scalar(SqlOnError.Raise, "SELECT COUNT(*) FROM Daycash_clear WHERE VNo=@p0 AND comments='PRN COUNTED'", VNo)))
         Assert.Equal({"DAYCASH_" & VNo}, Docs.ToArray)
-        Assert.Contains("VNo: " & VNo, PrintArea.Bill("DAYCASH", VNo).Printed)
-        Assert.Contains(PrintArea.Bill("DAYCASH", VNo).Printed, Function(T) T.EndsWith(": PRN COUNTED"))
+        Dim Slip = PrintArea.Bill("DAYCASH", VNo).Printed
+        Assert.Contains("VNo: " & VNo, Slip)
+        Assert.Contains(Slip, Function(T) T.EndsWith(": PRN COUNTED"))
     End Sub
 
     ' J12: choosing the text format as a default makes the next print of the bill a text bill too.

@@ -106,6 +106,8 @@ Public Class BillLayout
         Select Case k
             Case "SALES", "SALESRETURN", "SALESORDER", "SALESPERFORMA", "SALESPERFORMARETURN", "HOLD", "KOTSALES"
                 headerTable = If(k = "KOTSALES", "SALES", k) & "_Header" : bodyTable = If(k = "KOTSALES", "SALES", k) & "_Body"
+            Case "KOT", "KOTBILL"
+                headerTable = If(k = "KOT", "HOLD", "SALES") & "_Header" : bodyTable = If(k = "KOT", "HOLD", "SALES") & "_Body"
             Case "PURCHASE", "PURCHASERETURN", "PURCHASEORDER", "PURCHASEPERFORMA", "PURCHASEPERFORMARETURN", "OPENINGSTOCK", "OPENINGSTOCKPERFORMA", "DAMAGED", "PHYSICALSTOCK", "INDENTENTRY"
                 headerTable = k & "_Header" : bodyTable = k & "_Body" : rateColumn = "Purchaserate"
             Case "INTERNALTRANSFER"
@@ -119,6 +121,8 @@ Public Class BillLayout
             BodyQuery = "SELECT ISNULL(MP.Name,'') AS ProductName, ISNULL(B.Quantity,0) AS Quantity, ISNULL(B." & rateColumn & ",0) AS Rate, " &
                 "ISNULL(B.TaxAmount,0) AS TaxAmount, ISNULL(B.NetAmount,0) AS NetAmount FROM " & bodyTable & " B LEFT JOIN Master_Product MP ON MP.ID=B.Product WHERE B.VNo=@VNo ORDER BY B.ID"
             Dim title = If(BillName = "", BillFor, BillName)
+            ' The KOT screen stores its bill total in NetAmount.
+            Dim total = If(k.StartsWith("KOT"), "NetAmount", "InvoiceValue")
             If cui Then
                 AddItem("HEADER", "", "CompanyName", 0, 0, 48, "C", True)
                 AddItem("HEADER", "GSTIN: ", "CompanyGSTIN", 0, 0, 48, "C")
@@ -132,7 +136,7 @@ Public Class BillLayout
                 AddItem("BODY", "Amount", "NetAmount", 0, 0, 11, "R")
                 AddItem("FOOTER", "Total Qty: ", "SUM(Quantity)", 0, 0, 48, "R")
                 AddItem("FOOTER", "Tax: ", "SUM(TaxAmount)", 0, 0, 48, "R")
-                AddItem("FOOTER", "Net Amount: ", "InvoiceValue", 0, 0, 48, "R", True)
+                AddItem("FOOTER", "Net Amount: ", total, 0, 0, 48, "R", True)
             Else
                 AddItem("HEADER", "", "CompanyName", 0, 0, 727, "C", True, 14)
                 AddItem("HEADER", "GSTIN: ", "CompanyGSTIN", 0, 25, 727, "C")
@@ -149,7 +153,7 @@ Public Class BillLayout
                 AddItem("BODY", "Amount", "NetAmount", 0, 0, 110, "R")
                 AddItem("FOOTER", "Total Qty: ", "SUM(Quantity)", 0, 10, 727, "R")
                 AddItem("FOOTER", "Tax: ", "SUM(TaxAmount)", 0, 28, 727, "R")
-                AddItem("FOOTER", "Net Amount: ", "InvoiceValue", 0, 46, 727, "R", True, 11)
+                AddItem("FOOTER", "Net Amount: ", total, 0, 46, 727, "R", True, 11)
             End If
         Else
             ' Bills kept in one table: every column of the record, caption and value.
@@ -159,7 +163,7 @@ Public Class BillLayout
                     BodyQuery = "SELECT Particular, Qty, Rate, Tax, TaxAmount, Amount FROM HotelMiscellaneous_body WHERE VNo=@VNo"
                 Case "SALARYPRINT" : HeaderQuery = "SELECT CB.*, ISNULL(MA.Name,'') AS AccountName FROM Cash_Body CB LEFT JOIN Master_Account MA ON MA.ID=CB.Account WHERE CONVERT(nvarchar(50),CB.ID)=@VNo OR CB.VNo=@VNo"
                 Case "HOTELCHECKOUT" : HeaderQuery = "SELECT * FROM HotelBooking_Body WHERE CONVERT(nvarchar(50),ID)=@VNo OR VNo=@VNo"
-                    BodyQuery = "SELECT RoomNo, Days, Rate, GST, Amount FROM HotelRoomBooking_Body WHERE VNo=@VNo OR VNo=(SELECT MAX(VNo) FROM HotelBooking_Body WHERE CONVERT(nvarchar(50),ID)=@VNo)"
+                    BodyQuery = "SELECT (SELECT RoomNo FROM Master_Room WHERE ID=B.RoomNo) AS RoomNo, Days, Rate, GST, Amount FROM HotelRoomBooking_Body B WHERE CONVERT(nvarchar(50),VNo)=@VNo OR VNo=(SELECT MAX(ID) FROM HotelBooking_Body WHERE VNo=@VNo)"
                 Case Else : HeaderQuery = ""
             End Select
             AddItem("HEADER", If(BillName = "", BillFor, BillName), "", 0, 0, If(cui, 48, 727), "C", True, If(cui, 9, 12))

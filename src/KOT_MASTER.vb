@@ -38,7 +38,32 @@ Public Class KOT_MASTER
 
         End Try
     End Sub
+    ''' <summary>The waiters are the staff accounts, listed as Account > Staff lists them.</summary>
     Public Sub Waiter()
+        Try
+            Dim _Form As New frmMastercustomer
+            _Form.Accounttype = 6
+            _Form.Root = "STAFF"
+            _Form.MPName.Text = "STAFF"
+            _Form.BTN_Newaccount.Text = "New Staff"
+            _Form.Name = "MASTER_KOTWAITERS"
+            _Form.TopLevel = False
+            _Form.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+            Dim IsExist As Integer = 0
+            For c = 0 To CPanel.Controls.Count - 1
+                CPanel.Controls(c).Hide()
+                If CPanel.Controls(c).Name = "MASTER_KOTWAITERS" Then
+                    CPanel.Controls(c).Show()
+                    IsExist = 1
+                End If
+            Next
+            If IsExist = 0 Then
+                CPanel.Controls.Add(_Form)
+                _Form.Show()
+            End If
+        Catch ex As Exception
+
+        End Try
     End Sub
     Public Sub Tables()
         Try

@@ -19,7 +19,7 @@ Public Class Main_Salaryincrement
             DGV.Rows(i).Cells(Phone.Name).Value = R("Phone")
             DGV.Rows(i).Cells(BasicSalary.Name).Value = Val(R("BasicSalary").ToString)
             DGV.Rows(i).Cells(Increments.Name).Value = Val(R("Increments").ToString)
-            DGV.Rows(i).Cells(Increment.Name).Value = 0
+            DGV.Rows(i).Cells(Increment.Name).Value = "0"
             DGV.Rows(i).Cells(NewSalary.Name).Value = Val(R("BasicSalary").ToString) + Val(R("Increments").ToString)
         Next
     End Sub

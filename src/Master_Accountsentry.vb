@@ -204,13 +204,13 @@ Public Class Master_Accountsentry
         LoadVouchers()
     End Sub
 
-    ''' <summary>Prints a voucher: its lines, amounts and narration, to the default printer.</summary>
+    ''' <summary>Prints a voucher: its lines, amounts and narration, through the program's print path (PrintSupport).</summary>
     Protected Sub PrintVoucher(ByVal V As String)
         Dim Dt As DataTable = Sql_Table("Select IsNull((Select Name From Master_Account Where ID=b.Account),'') as AName,IsNull(b.Debit,0) as Debit,IsNull(b.Credit,0) as Credit," &
                                        "IsNull(b.Type,'') as Mode,IsNull(b.Producttype,'') as Kind,IsNull(b.Comment1,'') as Remarks,b.Date From Cash_Body b Where b.VNo=@P0", V)
         If Dt.Rows.Count = 0 Then Exit Sub
         Try
-            Using PD As New Printing.PrintDocument
+            Using PD As New PagedPrintDocument With {.DocumentName = Dt.Rows(0)("Kind").ToString & " " & V}
                 AddHandler PD.PrintPage, Sub(s As Object, pe As Printing.PrintPageEventArgs)
                                              Dim F As New Font("Tahoma", 10)
                                              Dim Y As Single = 40
@@ -224,7 +224,7 @@ Public Class Master_Accountsentry
                                              Next
                                              pe.Graphics.DrawString(Dt.Rows(0)("Remarks").ToString, F, Brushes.Black, 40, Y + 10)
                                          End Sub
-                PD.Print()
+                PrintSupport.Output(PD, "print")
             End Using
         Catch ex As Exception
             Status.Text = ex.Message

@@ -76,8 +76,7 @@ Partial Public Class frmAccountsentry
         LoadCal()
     End Sub
 
-    Private Sub Entry_KeyDown(sender As Object, e As KeyEventArgs) Handles TAmount.KeyDown, TBankName.KeyDown, TCardType.KeyDown, TChequedate.KeyDown,
-            TChequeno.KeyDown, TMode.KeyDown, TRemarks.KeyDown, TUPIService.KeyDown
+    Private Sub Entry_KeyDown(sender As Object, e As KeyEventArgs) Handles TAmount.KeyDown, TBankName.KeyDown, TCardType.KeyDown, TChequedate.KeyDown, TChequeno.KeyDown, TMode.KeyDown, TRemarks.KeyDown, TUPIService.KeyDown
         If e.KeyCode = Keys.Enter Then
             If sender Is TRemarks Then
                 Ok_btn.Focus()
@@ -121,6 +120,17 @@ Partial Public Class frmAccountsentry
             End If
         End Using
     End Sub
+    ''' <summary>Damaged Items: how many damaged-goods returns the party has and their total.</summary>
+    Private Sub LabelControl10_Click(sender As Object, e As EventArgs) Handles LabelControl10.Click
+        If Account = 0 Then
+            Status.Text = "Invalid Account"
+            Return
+        End If
+        Dim Dt As DataTable = Sql_Table("Select Count(*),Sum(IsNull(InvoiceValue,0)) From DAMAGED_Header Where Account=@P0", Account)
+        LDamagedbills.Text = Dt.Rows(0)(0).ToString
+        LDamagedamount.Text = Format(If(IsDBNull(Dt.Rows(0)(1)), 0D, CDec(Dt.Rows(0)(1))), "0.00")
+    End Sub
+
     Public Sub Prepare(ByVal Kind As String, ByVal VNo As String, ByVal Party As Integer, ByVal PartyName As String, ByVal Mode As String,
                        ByVal Bank_Name As String, ByVal Amount As Decimal, ByVal Remarks As String, ByVal Cheque_No As String, ByVal ChequeDate As Object) Implements IAccountEntryDialog.Prepare
         Type = Kind

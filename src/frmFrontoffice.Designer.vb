@@ -34,6 +34,7 @@ Partial Class frmFrontoffice
         Me.BTN_RoomSummary = New System.Windows.Forms.Button()
         Me.BTN_TypeSummary = New System.Windows.Forms.Button()
         Me.BTN_Miscellaneous = New System.Windows.Forms.Button()
+        Me.BTN_RoomCharges = New System.Windows.Forms.Button()
         Me.CPanel = New System.Windows.Forms.Panel()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
@@ -42,6 +43,7 @@ Partial Class frmFrontoffice
         '
         Me.Panel1.AutoScroll = True
         Me.Panel1.BackColor = System.Drawing.Color.Transparent
+        Me.Panel1.Controls.Add(Me.BTN_RoomCharges)
         Me.Panel1.Controls.Add(Me.BTN_Miscellaneous)
         Me.Panel1.Controls.Add(Me.BTN_TypeSummary)
         Me.Panel1.Controls.Add(Me.BTN_RoomSummary)
@@ -224,6 +226,21 @@ Partial Class frmFrontoffice
         Me.BTN_Miscellaneous.Text = "Miscellaneous"
         Me.BTN_Miscellaneous.UseVisualStyleBackColor = False
         '
+        'BTN_RoomCharges
+        '
+        Me.BTN_RoomCharges.BackColor = System.Drawing.Color.Transparent
+        Me.BTN_RoomCharges.Dock = System.Windows.Forms.DockStyle.Top
+        Me.BTN_RoomCharges.FlatAppearance.BorderSize = 0
+        Me.BTN_RoomCharges.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BTN_RoomCharges.Font = New System.Drawing.Font("Arial Rounded MT Bold", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BTN_RoomCharges.ForeColor = System.Drawing.Color.White
+        Me.BTN_RoomCharges.Location = New System.Drawing.Point(0, 550)
+        Me.BTN_RoomCharges.Name = "BTN_RoomCharges"
+        Me.BTN_RoomCharges.Size = New System.Drawing.Size(110, 50)
+        Me.BTN_RoomCharges.TabIndex = 11
+        Me.BTN_RoomCharges.Text = "Room Charges"
+        Me.BTN_RoomCharges.UseVisualStyleBackColor = False
+        '
         'CPanel
         '
         Me.CPanel.BackColor = System.Drawing.Color.White
@@ -263,4 +280,5 @@ Partial Class frmFrontoffice
     Friend WithEvents BTN_RoomSummary As System.Windows.Forms.Button
     Friend WithEvents BTN_TypeSummary As System.Windows.Forms.Button
     Friend WithEvents BTN_Miscellaneous As System.Windows.Forms.Button
+    Friend WithEvents BTN_RoomCharges As System.Windows.Forms.Button
 End Class

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Front office: the room screens (booking, reserved rooms, check-in, checkout, cleaning,
-''' blocking, advance booking, statistics, miscellaneous bills) shown one at a time in CPanel,
-''' the way Hotel_Rooms and KOT_MASTER host theirs. Each screen is created once and shown again
+''' blocking, advance booking, statistics, miscellaneous bills, room charges) shown one at a time
+''' in CPanel, the way Hotel_Rooms and KOT_MASTER host theirs. Each screen is created once and shown again
 ''' when its button is pressed again.
 ''' </summary>
 Public Class frmFrontoffice
@@ -34,7 +34,7 @@ Public Class frmFrontoffice
         End Try
     End Sub
 
-    Private Sub BTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_RoomBook.Click, BTN_Reserved.Click, BTN_CheckIN.Click, BTN_Checkout.Click, BTN_Clean.Click, BTN_Block.Click, BTN_Advance.Click, BTN_Statistics.Click, BTN_RoomSummary.Click, BTN_TypeSummary.Click, BTN_Miscellaneous.Click
+    Private Sub BTN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_RoomBook.Click, BTN_Reserved.Click, BTN_CheckIN.Click, BTN_Checkout.Click, BTN_Clean.Click, BTN_Block.Click, BTN_Advance.Click, BTN_Statistics.Click, BTN_RoomSummary.Click, BTN_TypeSummary.Click, BTN_Miscellaneous.Click, BTN_RoomCharges.Click
         Select Case sender.Name
             Case BTN_RoomBook.Name : ShowScreen("FO_RoomBook", Function() New frmRoomBOOK)
             Case BTN_Reserved.Name : ShowScreen("FO_Reserved", Function() New frmRoomsBOOKING)
@@ -47,6 +47,7 @@ Public Class frmFrontoffice
             Case BTN_RoomSummary.Name : ShowScreen("FO_RoomSummary", Function() New frmBOOKING_ROOM_Statistical)
             Case BTN_TypeSummary.Name : ShowScreen("FO_TypeSummary", Function() New frmBOOKING_Type_Statistical)
             Case BTN_Miscellaneous.Name : ShowScreen("FO_Miscellaneous", Function() New frmMiscellaneous)
+            Case BTN_RoomCharges.Name : ShowScreen("FO_RoomCharges", Function() New Master_Room_Charges)
         End Select
     End Sub
 

@@ -174,6 +174,11 @@ Partial Public Class frmHOTEL_KOT
         If e.RowIndex < 0 Then Exit Sub
         Dim HNo As String = "" & DGV.Rows(e.RowIndex).Tag
         If HNo = "" Then Exit Sub
+        ' The order on screen (a new one or one recalled, whose hold is gone) is held again first.
+        If PGrid.Rows.Count > 0 And Bill_VNo = "" Then
+            Save_Hold()
+            If PGrid.Rows.Count > 0 Then Exit Sub
+        End If
         PGrid.Rows.Clear()
         LBookingNo.Tag = Sql_Decimal("Select IsNull(Patient,0) from Hold_Header Where VNo=@p0", HNo)
         LBookingNo.Text = Sql_String("Select VNo from HotelBooking_Body Where ID=@p0", Val(LBookingNo.Tag))

@@ -86,6 +86,8 @@ Partial Public Class frmReservationform
     ''' </summary>
     Public Sub LoadAmount(ByVal SenderInfo As String)
         RGrid.Rows.Clear()
+        ' A new stay checks out when the screen that opened it says (Save_Header reads PActualoutDate).
+        If ID = 0 Then PActualoutDate.Tag = PCheckoutDate.Tag : PActualoutDate.Text = PCheckoutDate.Text
         Dim Days As Integer = StayDays()
         Dim Stored As New DataTable
         If ID <> 0 Then
@@ -94,7 +96,7 @@ Partial Public Class frmReservationform
         For k As Integer = 0 To RoomID_List.Count - 1
             Dim RoomID As Integer = Val(RoomID_List(k))
             Dim i As Integer = RGrid.Rows.Add()
-            Dim Found() As DataRow = If(Stored.Columns.Contains("RoomNo"), Stored.Select("RoomNo=" & RoomID), New DataRow() {})
+            Dim Found() As DataRow = Stored.Rows.Cast(Of DataRow).Where(Function(R) Val(R("RoomNo").ToString) = RoomID).ToArray
             If Found.Length > 0 Then
                 RGrid.Rows(i).Tag = Val(Found(0)("ID"))
                 RGrid.Rows(i).Cells(RoomQty.Name).Value = Val(Found(0)("RoomQty"))

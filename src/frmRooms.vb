@@ -15,7 +15,7 @@ Public Class frmRooms
             TypeTxt.Properties.Items.Add(R("Name"))
         Next
         DGV.Rows.Clear()
-        For Each R As DataRow In Sql_Table("Select ID,IsNull(RoomNo,'') as RoomNo,IsNull(FloorNo,'') as FloorNo,IsNull((Select Name from Master_Product Where ID=M.Type),'') as Charge,IsNull(RoomType,'ROOM') as RoomType,IsNull(Block,0) as Block,IsNull(CheckoutClean,0) as CheckoutClean from Master_Room M Order By FloorNo,RoomNo").Rows
+        For Each R As DataRow In Sql_Table("Select ID,IsNull(RoomNo,'') as RoomNo,IsNull(FloorNo,'') as FloorNo,IsNull((Select Name from Master_Product Where ID=M.Type),'') as Charge,IsNull(RoomType,'ROOM') as RoomType,Case When (Select Count(*) from HotelRoomBlock_Body Where RoomNo=M.ID And Status='Blocked' And FinishTime>GetDate())>0 Then 1 Else IsNull(Block,0) End as Block,IsNull(CheckoutClean,0) as CheckoutClean from Master_Room M Order By FloorNo,RoomNo").Rows
             Dim i As Integer = DGV.Rows.Add()
             DGV.Rows(i).Tag = Val(R("ID").ToString)
             DGV.Rows(i).Cells(RRoomNo.Name).Value = R("RoomNo")

@@ -80,7 +80,6 @@ Public Class frmSalarycredits
     Private Sub TDate_Click(sender As Object, e As EventArgs) Handles TDate.Click
     End Sub
     Private Sub LADD_Click(sender As Object, e As EventArgs) Handles LADD.Click
-        If DGV.Rows.Count = 0 Then MsgBox("Staff Required") : Exit Sub
         Dim AccID As Integer = General_Class.SingleInteger("select ID from Master_Account Where AccountType =10 And Name Like '%Salary Payment%'", False)
         If AccID = 0 Then
             General_Class.Cus_Msg_Box("Account Missing", "Please Create 'Salary Payment' Account", False, "", "OK")

@@ -33,8 +33,7 @@ Partial Public Class frmdaybooksentry
         LoadCal()
     End Sub
 
-    Private Sub Entry_KeyDown(sender As Object, e As KeyEventArgs) Handles TAmount.KeyDown, TBankName.KeyDown, TCardType.KeyDown, TChequedate.KeyDown,
-            TChequeno.KeyDown, TMode.KeyDown, TRemarks.KeyDown, TUPIService.KeyDown
+    Private Sub Entry_KeyDown(sender As Object, e As KeyEventArgs) Handles TAmount.KeyDown, TBankName.KeyDown, TCardType.KeyDown, TChequedate.KeyDown, TChequeno.KeyDown, TMode.KeyDown, TRemarks.KeyDown, TUPIService.KeyDown
         If e.KeyCode = Keys.Enter Then
             If sender Is TRemarks Then
                 Ok_btn.Focus()

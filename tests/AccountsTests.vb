@@ -168,6 +168,20 @@ Public Class AccountsTests
         AccCloseAll()
     End Sub
 
+    ' Print of a listed voucher goes through the program's print path: no printer here, so its page is a PNG in Prints.
+    <Fact>
+    Public Sub AListedVoucherPrintsItsPage()
+        AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER), "ACC PRINTED CUSTOMER", "9000000010")
+        Dim F = AccOpen(Of Master_Accountsentry)(Program.MainForm().AC_ACCOUNTSENTRY)
+        F.TType.SelectedIndex = 0
+        Dim V = AccEntry(F.BTNNew, "ACC PRINTED CUSTOMER", "Cash", "CASH", "120", "", "")
+        F.DGV.CurrentCell = F.DGV.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(F.VNo.Name).Value) = V).Cells(F.VNo.Name)
+        F.BTNPrint.PerformClick()
+        Assert.Equal("", F.Status.Text)
+        Assert.NotEmpty(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "Receipt_" & V & "_*.png"))
+        AccCloseAll()
+    End Sub
+
     <Fact>
     Public Sub AnEntryWithoutAnAccountIsRefused()
         Dim F = AccOpen(Of Master_Accountsentry)(Program.MainForm().AC_ACCOUNTSENTRY)

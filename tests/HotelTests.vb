@@ -1,18 +1,30 @@
 Imports System.Windows.Forms
 Imports LanvaTec
 
-' J33, J69, J72, J32/J73: rooms and their charges, a guest's stay (book, check in, KOT on the room, check out
-' with the bill), the booking refusal, and a restaurant table order held, recalled and billed.
+' J33, J69, J72, J32/J73: rooms and their charges, a blocked room, a guest's stay (book, check in, KOT on the room,
+' check out with the bill), the booking refusal, a walk-in checked in now, table orders held, recalled and billed
+' with their prints, and the KOT master's waiters.
 Public Class HotelTests
 
     <Fact>
-    Public Sub RoomsMasterAddsARoomChargeAndARoom()
+    Public Sub RoomsMasterAddsRoomsAndShowsOneBlockedUntilALaterDay()
         Session.Login("ADMIN", "admin")
         Hotel.AddRoomCharge("HTL STANDARD", 1500, 2)
+        Hotel.AddHotelRoom("807", "HTL STANDARD")
+        Session.Click(Program.MainForm().FO_FRONTOFFICE)
+        Dim FrontOffice = Hotel.OpenedChild(Of frmFrontoffice)()
+        FrontOffice.BTN_Block.PerformClick()
+        Dim Shown As New List(Of String), RoomNo As New Queue(Of String)({"807"})
+        Program.Answering(Sub(F)
+                              Dim D = TryCast(F, frmOneDatesearch)
+                              If D IsNot Nothing Then D.MCalender.Value = Now.AddDays(2) : D.OK_Button.PerformClick()
+                              Hotel.HotelReply(F, Shown, "Yes", RoomNo)
+                          End Sub, Sub() Hotel.HostedScreen(Of frmRoomBLOCK)(FrontOffice).BTN_Addroom.PerformClick())
         Dim Rooms = Hotel.AddHotelRoom("801", "HTL STANDARD")
-        Dim Row = Rooms.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Rooms.RRoomNo.Name).Value) = "801")
-        Assert.Equal("HTL STANDARD", Row.Cells(Rooms.RCharge.Name).Value)
-        Assert.Equal("FREE", Row.Cells(Rooms.RStatus.Name).Value)
+        Dim Row = Function(No As String) Rooms.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Rooms.RRoomNo.Name).Value) = No)
+        Assert.Equal("HTL STANDARD", Row("801").Cells(Rooms.RCharge.Name).Value)
+        Assert.Equal("FREE", Row("801").Cells(Rooms.RStatus.Name).Value)
+        Assert.Equal("BLOCKED", Row("807").Cells(Rooms.RStatus.Name).Value)
         Session.Logout()
     End Sub
 
@@ -85,6 +97,7 @@ Public Class HotelTests
         Assert.Contains("Press Yes To Print?", Shown)
         Assert.True(Previewed, "checkout bill preview")
         Assert.Equal("CHECKOUT", Sql_String("Select Status from HotelBooking_Body Where ID=@p0", Booking))
+        Assert.Equal("802", Hotel.Printed("HOTELCHECKOUT", Booking.ToString).First)
 
         ' The room is free for booking again.
         FrontOffice.BTN_RoomBook.PerformClick()
@@ -110,50 +123,87 @@ Public Class HotelTests
     End Sub
 
     <Fact>
-    Public Sub RoomSummaryShowsABookedRoomTakenOnItsDay()
+    Public Sub RoomSummaryShowsABookedRoomAndAWalkInTakenOnTheirDay()
         Session.Login("ADMIN", "admin")
         Hotel.AddRoomCharge("HTL TWIN", 1200, 2)
         Hotel.AddHotelRoom("804", "HTL TWIN")
+        Hotel.AddHotelRoom("805", "HTL TWIN")
         Hotel.HotelAccount("HTL GUEST", 3)
         Hotel.HotelAccount("HTL BOY", 6)
         Session.Click(Program.MainForm().FO_FRONTOFFICE)
-        Hotel.BookRoom(Hotel.HostedScreen(Of frmRoomBOOK)(Hotel.OpenedChild(Of frmFrontoffice)()), "804", "HTL GUEST")
+        Dim Book = Hotel.HostedScreen(Of frmRoomBOOK)(Hotel.OpenedChild(Of frmFrontoffice)())
+        Hotel.BookRoom(Book, "804", "HTL GUEST")
+        Hotel.BookRoom(Book, "805", "HTL GUEST", True)
         Session.Click(Program.MainForm().FO_ROOMSUMMARY)
         Dim Grid = Program.Controls(Hotel.OpenedChild(Of frmBOOKING_ROOM_Statistical)()).OfType(Of DataGridView).First()
-        Dim Row = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(0).Value) = "804")
-        Assert.Equal(0, CInt(Row.Cells(Now.Day).Value))
-        Assert.Equal(1, CInt(Row.Cells(If(Now.Day > 2, 1, Date.DaysInMonth(Now.Year, Now.Month))).Value))
+        For Each Room In {"804", "805"}
+            Dim Row = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(0).Value) = Room)
+            Assert.Equal(0, CInt(Row.Cells(Now.Day).Value))
+            Assert.Equal(1, CInt(Row.Cells(If(Now.Day > 2, 1, Date.DaysInMonth(Now.Year, Now.Month))).Value))
+        Next
         Session.Logout()
     End Sub
 
     <Fact>
-    Public Sub ATableOrderIsHeldRecalledAndBilled()
+    Public Sub TwoTableOrdersAreHeldRecalledInTurnAndBilledWithTheirPrints()
         Session.Login("ADMIN", "admin")
         Hotel.AddKotProduct("HTL DOSA", "HD1", 45)
+        Hotel.AddKotProduct("HTL VADA", "HV1", 30)
         Hotel.AddKotTable("HTL T1", "TABLE")
+        Hotel.AddKotTable("HTL T2", "TABLE")
         Hotel.HotelAccount("HTL BOY", 6)
         Session.Click(Program.MainForm().RT_KOT)
         Dim Kot = Hotel.OpenedChild(Of frmHOTEL_KOT)()
         Dim Shown As New List(Of String)
         Hotel.TakeOrder(Kot, "HTL T1", "HTL BOY", "HD1", 2)
-        Assert.Equal(90D, CDec(Val(Kot.LAmount.Text)))
+        Hotel.TakeOrder(Kot, "", "", "HV1", 1)
+        Assert.Equal(120D, CDec(Val(Kot.LAmount.Text)))
         Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Session.ClickOn(Kot.BTN_Hold))
         Assert.Equal(0, Kot.PGrid.Rows.Count)
-        Dim Held = Kot.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Kot.KTable.Name).Value) = "HTL T1")
+        ' The KOT print lists both lines and the total.
+        Dim Held = Function(Table As String) Kot.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Kot.KTable.Name).Value) = Table)
+        Dim Hold = CStr(Held("HTL T1").Tag)
+        Dim Kitchen = Hotel.Printed("KOT", Hold)
+        Assert.Equal({"HTL DOSA", "HTL VADA"}, Kitchen.Take(2))
+        Assert.Contains("Net Amount: 120.00", Kitchen)
+        Assert.NotEmpty(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "KOT_" & Hold & "_*.png"))
+        Hotel.TakeOrder(Kot, "HTL T2", "HTL BOY", "HD1", 1)
+        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Session.ClickOn(Kot.BTN_Hold))
 
-        Kot.DGV.CurrentCell = Held.Cells(0)
-        Hotel.RaiseOn(Kot.DGV, "OnCellClick", New DataGridViewCellEventArgs(0, Held.Index))
-        Assert.Equal(1, Kot.PGrid.Rows.Count)
-        Assert.Equal("HTL T1", Kot.LTable.Text)
-        Assert.Equal(90D, CDec(Val(Kot.LAmount.Text)))
+        ' T1 recalled, then T2 clicked: T1 is held again and T2 is on the screen.
+        Dim Recall = Sub(Table As String)
+                         Kot.DGV.CurrentCell = Held(Table).Cells(0)
+                         Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Hotel.RaiseOn(Kot.DGV, "OnCellClick", New DataGridViewCellEventArgs(0, Held(Table).Index)))
+                     End Sub
+        Recall("HTL T1")
+        Assert.Equal(2, Kot.PGrid.Rows.Count)
+        Recall("HTL T2")
+        Assert.Equal("HTL T2", Kot.LTable.Text)
+        Assert.Equal(120D, Sql_Decimal("Select NetAmount from Hold_Header Where Remarks1='HTL T1'"))
 
+        ' T2 billed; its bill print lists its line and total.
         Dim Bill = Kot.LVNo.Text
-        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown, "No"), Sub() Session.ClickOn(Kot.BTN_Save))
+        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown, "Yes"), Sub() Session.ClickOn(Kot.BTN_Save))
         Assert.Contains("Press Yes To Print?", Shown)
-        Assert.Equal(90D, Sql_Decimal("Select NetAmount from Sales_Header Where VNo=@p0", Bill))
-        Assert.Equal("HTL T1", Sql_String("Select Remarks1 from Sales_Header Where VNo=@p0", Bill))
-        Assert.Equal(0D, Sql_Decimal("Select Count(*) from Hold_Header Where Remarks1='HTL T1'"))
+        Assert.Equal(45D, Sql_Decimal("Select NetAmount from Sales_Header Where VNo=@p0", Bill))
+        Assert.Contains("Net Amount: 45.00", Hotel.Printed("KOTBILL", Bill))
+        Assert.NotEmpty(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "KOTBILL_" & Bill & "_*.png"))
+        Assert.Equal(0D, Sql_Decimal("Select Count(*) from Hold_Header Where Remarks1='HTL T2'"))
         Kot.Close()
+        Session.Logout()
+    End Sub
+
+    <Fact>
+    Public Sub TheKotMastersWaitersAreTheStaffAccounts()
+        Session.Login("ADMIN", "admin")
+        Session.Click(Program.MainForm().RT_KOT_PRODUCT)
+        Dim Hub = Hotel.OpenedChild(Of KOT_MASTER)()
+        Hub.BTN_Waiter.PerformClick()
+        Dim Staff = Hotel.HostedScreen(Of frmMastercustomer)(Hub)
+        Dim Waiter = AccNewParty(Staff, "HTL WAITER", "9000000031")
+        Assert.Equal(6D, Sql_Decimal("Select AccountType from Master_Account Where ID=@p0", Waiter))
+        Assert.Contains(Hotel.Grid(Staff).Rows.Cast(Of DataGridViewRow), Function(R) Val(R.Tag) = Waiter)
+        Hub.Close()
         Session.Logout()
     End Sub
 End Class
@@ -228,13 +278,13 @@ Public Module Hotel
         Formats.Close()
     End Sub
 
-    ' A room charge through Master_Room_Charges (New Product: its group, then the charge). Its hub Hotel_Rooms is
-    ' opened as MAINFORM opens a page, since no ribbon item opens it (Rooms Master opens frmRooms).
+    ' A room charge through Master_Room_Charges (New Product: its group, then the charge), from the front
+    ' office's Room Charges button.
     Public Sub AddRoomCharge(ByVal Name As String, ByVal Rate As Decimal, ByVal Persons As Integer)
         If Sql_Decimal("Select Count(*) from Master_Product Where Name=@p0", Name) > 0 Then Exit Sub
-        Dim Hub As New Hotel_Rooms With {.MdiParent = Program.MainForm()}
-        Hub.Show()
-        Hub.BTN_RoomsCategory.PerformClick()
+        Session.Click(Program.MainForm().FO_FRONTOFFICE)
+        Dim Hub = OpenedChild(Of frmFrontoffice)()
+        Hub.BTN_RoomCharges.PerformClick()
         Dim Charges = HostedScreen(Of Master_Room_Charges)(Hub)
         Program.Answering(Sub(F)
                               If TypeOf F Is PRODUCTGROUP Then
@@ -253,6 +303,15 @@ Public Module Hotel
         Assert.Contains(Grid(Charges).Rows.Cast(Of DataGridViewRow), Function(R) CStr(R.Cells(Charges.Product.Name).Value) = Name)
         Hub.Close()
     End Sub
+
+    ' What the default graphic format of BillFor prints for the voucher: the first column of each line (its body
+    ' query), then the footer's captions with their values.
+    Public Function Printed(ByVal BillFor As String, ByVal VNo As String) As List(Of String)
+        Dim H As DataTable = Nothing, B As DataTable = Nothing
+        Dim L = BillLayout.Load("GUI", CLng(Sql_Decimal("Select Max(ID) from GUI_Page_Settings Where BillFor=@p0 And SetDefault=1", BillFor)))
+        L.Fetch(VNo, H, B)
+        Return B.Rows.Cast(Of DataRow).Select(Function(R) CStr(R(0))).Concat(L.Items.Where(Function(I) I.Section = "FOOTER").Select(Function(I) I.Caption & BillLayout.FieldText(I.Field, H, B))).ToList
+    End Function
 
     Public Function AddHotelRoom(ByVal RoomNo As String, ByVal Charge As String) As frmRooms
         Session.Click(Program.MainForm().FO_ROOMSMASTER)
@@ -306,9 +365,9 @@ Public Module Hotel
         Tables.Close()
     End Sub
 
-    ' Ticks the room on the booking screen, presses Book Now and fills the booking: service man, the guest
+    ' Ticks the room on the booking screen, presses Book Now (or Check In Now) and fills the booking: service man, the guest
     ' (none when Guest is empty), booking type and two adults; Save. The messages shown are returned.
-    Public Function BookRoom(ByVal Screen As frmRoomBOOK, ByVal RoomNo As String, ByVal Guest As String) As List(Of String)
+    Public Function BookRoom(ByVal Screen As frmRoomBOOK, ByVal RoomNo As String, ByVal Guest As String, Optional ByVal CheckInNow As Boolean = False) As List(Of String)
         Dim Shown As New List(Of String)
         Screen.BTNSearch.PerformClick()
         TickTile(Screen, RoomNo)
@@ -328,17 +387,20 @@ Public Module Hotel
                                   S.BTN_OK.PerformClick()
                               End If
                               HotelReply(F, Shown)
-                          End Sub, Sub() Screen.BTN_BookNoW.PerformClick())
+                          End Sub, Sub() Call If(CheckInNow, Screen.Button1, Screen.BTN_BookNoW).PerformClick())
         Return Shown
     End Function
 
-    ' Takes an order on the KOT screen: table (or room), waiter, and one product by its code with a quantity.
+    ' Takes an order on the KOT screen: table (or room) and waiter unless Table is empty, and one product by its code
+    ' with a quantity.
     Public Sub TakeOrder(ByVal Kot As frmHOTEL_KOT, ByVal Table As String, ByVal Waiter As String, ByVal Code As String, ByVal Qty As Integer)
         Dim Shown As New List(Of String)
         Program.Answering(Sub(F) HotelReply(F, Shown),
                           Sub()
-                              Kot.LTable.Focus() : Kot.LTable.Text = Table : PressEnter(Kot.LTable)
-                              Kot.LSalesman.Text = Waiter : PressEnter(Kot.LSalesman)
+                              If Table <> "" Then
+                                  Kot.LTable.Focus() : Kot.LTable.Text = Table : PressEnter(Kot.LTable)
+                                  Kot.LSalesman.Text = Waiter : PressEnter(Kot.LSalesman)
+                              End If
                               Kot.TProduct.Focus() : Kot.TProduct.Text = Code : Application.DoEvents()
                               PressEnter(Kot.TProduct)
                               Kot.TQty.Text = Qty.ToString : PressEnter(Kot.TQty)

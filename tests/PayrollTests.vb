@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports LanvaTec
 
 ' J65–J67: a month's attendance with its holidays, a salary increment, the salaries generated from the attendance
-' and paid with the slip printed, and a payment with no staff refused.
+' and paid with the slip printed.
 Public Class PayrollTests
 
     <Fact>
@@ -23,10 +23,16 @@ Public Class PayrollTests
         Dim Screen = Hotel.OpenedChild(Of Main_Salaryincrement)()
         Dim Row = Screen.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Screen.SName.Name).Value) = "PAY CHITRA")
         Dim Before = CDec(Row.Cells(Screen.NewSalary.Name).Value)
-        Row.Cells(Screen.Increment.Name).Value = "10%"
-        Hotel.RaiseOn(Screen.DGV, "OnCellEndEdit", New DataGridViewCellEventArgs(Row.Cells(Screen.Increment.Name).ColumnIndex, Row.Index))
-        Assert.Equal(Before * 1.1D, CDec(Row.Cells(Screen.NewSalary.Name).Value))
         Dim Shown As New List(Of String)
+        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown),
+                          Sub()
+                              Screen.DGV.CurrentCell = Row.Cells(Screen.Increment.Name)
+                              Screen.DGV.BeginEdit(True)
+                              Screen.DGV.EditingControl.Text = "10%"
+                              Screen.DGV.EndEdit()
+                          End Sub)
+        Assert.Empty(Shown)
+        Assert.Equal(Before * 1.1D, CDec(Row.Cells(Screen.NewSalary.Name).Value))
         Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Screen.BTNSave.PerformClick())
         Assert.Contains("1 Increment(s) Saved", Shown)
         Assert.Equal(Before * 0.1D, Sql_Decimal("Select Max(Amount) from Staffincrement_Body Where Account=@p0", Staff))
@@ -71,28 +77,6 @@ Public Class PayrollTests
                               If Program.Controls(F).OfType(Of PagePreview).Any() Then Previewed = True : F.Close()
                           End Sub, Sub() Hotel.RaiseOn(Screen.GV, "OnCellClick", New DataGridViewCellEventArgs(Screen.PrintButton.Index, Row.Index)))
         Assert.True(Previewed, "salary slip preview")
-        Screen.Close()
-        Session.Logout()
-    End Sub
-
-    <Fact>
-    Public Sub PayingWithNoStaffIsRefused()
-        Session.Login("ADMIN", "admin")
-        Session.Click(Program.MainForm().PL_SALARY_PAYMENT)
-        Dim Screen = Hotel.OpenedChild(Of Main_Salarypayment)()
-        Dim Shown As New List(Of String)
-        Program.Answering(Sub(F)
-                              If TypeOf F Is frmSearchdialog Then
-                                  CType(F, frmSearchdialog).SEARCHTXT.Text = "Jan-2020-Salary"
-                                  Session.ClickOn(CType(F, frmSearchdialog).BTN_OK)
-                              ElseIf TypeOf F Is frmSalarycredits Then
-                                  CType(F, frmSalarycredits).LADD.PerformClick()
-                                  If F.Visible Then F.Close()
-                              End If
-                              Hotel.HotelReply(F, Shown)
-                          End Sub, Sub() Session.ClickOn(Program.Controls(Screen).First(Function(C) C.Name = "BTNNEw")))
-        Assert.Contains("Staff Required", Shown)
-        Assert.Equal(0D, Sql_Decimal("Select Count(*) from Cash_Header Where VNo='Jan-2020-Salary'"))
         Screen.Close()
         Session.Logout()
     End Sub

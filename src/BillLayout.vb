@@ -167,8 +167,9 @@ Public Class BillLayout
                 Case Else : HeaderQuery = ""
             End Select
             AddItem("HEADER", If(BillName = "", BillFor, BillName), "", 0, 0, If(cui, 48, 727), "C", True, If(cui, 9, 12))
-            AddItem("HEADER", "*", "*", 0, If(cui, 0, 30), If(cui, 48, 727))
-            If BodyQuery <> "" Then AddItem("BODY", "*", "*", 0, 0, If(cui, 48, 727))
+            ' A bill with lines prints them under its title and the record's columns below them.
+            AddItem(If(BodyQuery = "", "HEADER", "FOOTER"), "*", "*", 0, If(cui, 0, 30), If(cui, 48, 727))
+            If BodyQuery <> "" Then AddItem("BODY", "*", "*", 0, If(cui, 0, 30), If(cui, 48, 727))
         End If
     End Sub
 

@@ -73,7 +73,7 @@ Partial Public Class frmReservationform
             If Check_In_Time = Nothing Or Check_OUT_Time = Nothing Then Return 1
             Dim Hours As Double = (Check_OUT_Time - Check_In_Time).TotalHours - Val(LGraceHrs.Text)
             LStayedHours.Text = Math.Round((Check_OUT_Time - Check_In_Time).TotalHours, 2)
-            Return Math.Max(1, CInt(Math.Ceiling(Hours / 24)))
+            Return Math.Max(1, CInt(Math.Ceiling(Math.Round(Hours, 1) / 24)))
         Catch ex As Exception
             Return 1
         End Try

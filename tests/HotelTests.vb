@@ -63,6 +63,7 @@ Public Class HotelTests
                               Hotel.HotelReply(F, Shown)
                           End Sub, Sub() Reserved.BTN_BookNoW.PerformClick())
         Assert.Equal("CHECKIN", Sql_String("Select Status from HotelBooking_Body Where ID=@p0", Booking))
+        Assert.Equal(1D, Sql_Decimal("Select Days from HotelRoomBooking_Body Where VNo=@p0", Booking))
 
         ' A KOT to the room, billed on the room's account.
         Session.Click(Program.MainForm().RT_KOT)

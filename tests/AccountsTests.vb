@@ -176,9 +176,8 @@ Public Class AccountsTests
         F.TType.SelectedIndex = 0
         Dim V = AccEntry(F.BTNNew, "ACC PRINTED CUSTOMER", "Cash", "CASH", "120", "", "")
         F.DGV.CurrentCell = F.DGV.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(F.VNo.Name).Value) = V).Cells(F.VNo.Name)
-        F.BTNPrint.PerformClick()
+        Assert.Equal({"Receipt_" & V}, Program.Prints(Sub() F.BTNPrint.PerformClick()))
         Assert.Equal("", F.Status.Text)
-        Assert.NotEmpty(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "Receipt_" & V & "_*.png"))
         AccCloseAll()
     End Sub
 

@@ -159,15 +159,15 @@ Public Class HotelTests
         Hotel.TakeOrder(Kot, "HTL T1", "HTL BOY", "HD1", 2)
         Hotel.TakeOrder(Kot, "", "", "HV1", 1)
         Assert.Equal(120D, CDec(Val(Kot.LAmount.Text)))
-        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Session.ClickOn(Kot.BTN_Hold))
+        Dim Pages = Program.Prints(Sub() Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Session.ClickOn(Kot.BTN_Hold)))
         Assert.Equal(0, Kot.PGrid.Rows.Count)
         ' The KOT print lists both lines and the total.
         Dim Held = Function(Table As String) Kot.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Kot.KTable.Name).Value) = Table)
         Dim Hold = CStr(Held("HTL T1").Tag)
+        Assert.Equal({"KOT_" & Hold}, Pages)
         Dim Kitchen = Hotel.Printed("KOT", Hold)
         Assert.Equal({"HTL DOSA", "HTL VADA"}, Kitchen.Take(2))
         Assert.Contains("Net Amount: 120.00", Kitchen)
-        Assert.NotEmpty(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "KOT_" & Hold & "_*.png"))
         Hotel.TakeOrder(Kot, "HTL T2", "HTL BOY", "HD1", 1)
         Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Session.ClickOn(Kot.BTN_Hold))
 
@@ -184,11 +184,10 @@ Public Class HotelTests
 
         ' T2 billed; its bill print lists its line and total.
         Dim Bill = Kot.LVNo.Text
-        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown, "Yes"), Sub() Session.ClickOn(Kot.BTN_Save))
+        Assert.Equal({"KOTBILL_" & Bill}, Program.Prints(Sub() Program.Answering(Sub(F) Hotel.HotelReply(F, Shown, "Yes"), Sub() Session.ClickOn(Kot.BTN_Save))))
         Assert.Contains("Press Yes To Print?", Shown)
         Assert.Equal(45D, Sql_Decimal("Select NetAmount from Sales_Header Where VNo=@p0", Bill))
         Assert.Contains("Net Amount: 45.00", Hotel.Printed("KOTBILL", Bill))
-        Assert.NotEmpty(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "KOTBILL_" & Bill & "_*.png"))
         Assert.Equal(0D, Sql_Decimal("Select Count(*) from Hold_Header Where Remarks1='HTL T2'"))
         Kot.Close()
         Session.Logout()

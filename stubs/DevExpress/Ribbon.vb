@@ -580,12 +580,6 @@ Namespace DevExpress.XtraBars.Ribbon
             Arrange()
         End Sub
 
-        ' A group's Visible reads False while the page is hidden, so the page is arranged again when it shows.
-        Protected Overrides Sub OnVisibleChanged(e As EventArgs)
-            MyBase.OnVisibleChanged(e)
-            If Visible Then Arrange()
-        End Sub
-
         Private Sub Arrange()
             Dim x = 2
             For Each gv In _groups

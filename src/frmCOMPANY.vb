@@ -6,7 +6,8 @@ Imports System.Text.RegularExpressions
 ''' The company master. BTN_COMPANY's caption, set by the caller, chooses the job:
 ''' "NEW COMPANY" creates the company's database on the server, applies the schema and seed
 ''' scripts shipped beside the program (Database\Schema.sql, Database\Seed.sql) and points the
-''' connection at it; "SAVE COMPANY" edits the Master_Company row whose ID is in IDTxt.
+''' connection at it, or, given the name of the database the program is connected to, adds the
+''' company to it; "SAVE COMPANY" edits the Master_Company row whose ID is in IDTxt.
 ''' </summary>
 Public Class frmCOMPANY
 
@@ -125,6 +126,9 @@ Public Class frmCOMPANY
                 Using Cmd As New SqlCommand("Select Count(*) from sys.databases Where name=@Name", Con)
                     Cmd.Parameters.Add("@Name", SqlDbType.NVarChar, 128).Value = DBName
                     If Convert.ToInt32(Cmd.ExecuteScalar()) > 0 Then
+                        ' The database the program is connected to (the one picked in Connection)
+                        ' takes the company as one more of its companies.
+                        If String.Equals(DBName, New SqlConnectionStringBuilder(My.Settings.ConnectionString).InitialCatalog, StringComparison.OrdinalIgnoreCase) Then Return AddCompany()
                         MsgBox("Already Exist,Change Name")
                         TDatabase.Focus()
                         Return False
@@ -157,6 +161,46 @@ Public Class frmCOMPANY
         My.Settings.ConnectionString = Connection.ConnectionFor(DBName)
         My.Settings.Save()
         General_Class.ConClosed()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Adds the company to the database the program is connected to: a Master_Company row with the
+    ''' name, prefix and year typed here, and the user rights the first company's user types hold, so
+    ''' its ribbon shows at login. Login finds a company by its name, so a name the database holds is
+    ''' refused.
+    ''' </summary>
+    Private Function AddCompany() As Boolean
+        Try
+            Using Con As New SqlConnection(My.Settings.ConnectionString)
+                Con.Open()
+                Using Cmd As New SqlCommand("Select Count(*) from Master_Company Where Name=@Name", Con)
+                    Cmd.Parameters.Add("@Name", SqlDbType.NVarChar, 200).Value = TName.Text.Trim
+                    If Convert.ToInt32(Cmd.ExecuteScalar()) > 0 Then
+                        MsgBox("Already Exist,Change Name")
+                        TName.Focus()
+                        Return False
+                    End If
+                End Using
+                Using Cmd As New SqlCommand("Insert Into Master_Company (Name,Prefix,Register,Startdate,Enddate,IsGroup) Values (@Name,@Prefix,@Register,@Startdate,@Enddate,0)", Con)
+                    AddCompanyValues(Cmd)
+                    Cmd.ExecuteNonQuery()
+                End Using
+                ' REPORT_ID, which the ribbon reads, is added to User_Rights at the first login.
+                Dim WithReportID As Boolean
+                Using Cmd As New SqlCommand("Select Count(*) from INFORMATION_SCHEMA.COLUMNS Where TABLE_NAME='User_Rights' And COLUMN_NAME='REPORT_ID'", Con)
+                    WithReportID = Convert.ToInt32(Cmd.ExecuteScalar()) > 0
+                End Using
+                Using Cmd As New SqlCommand(If(WithReportID,
+                        "Insert Into User_Rights (USERTYPE,REPORTID,REPORT_ID,Company) Select USERTYPE,REPORTID,REPORT_ID,(Select Max(ID) from Master_Company) from User_Rights Where Company=(Select Min(ID) from Master_Company)",
+                        "Insert Into User_Rights (USERTYPE,REPORTID,Company) Select USERTYPE,REPORTID,(Select Max(ID) from Master_Company) from User_Rights Where Company=(Select Min(ID) from Master_Company)"), Con)
+                    Cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Return False
+        End Try
         Return True
     End Function
 

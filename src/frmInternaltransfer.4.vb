@@ -28,10 +28,12 @@ Partial Public Class frmInternaltransfer
     Public Sub Calcul()
         Try
             A_Qty.Text = 0
+            LNetvalue.Text = 0
 
             For i As Integer = 0 To Pgrid.Rows.Count - 1
 
                 A_Qty.Text = Val(A_Qty.Text) + Val(Pgrid.Rows(i).Cells(MQty.Name).Value)
+                LNetvalue.Text = Val(LNetvalue.Text) + Val(Pgrid.Rows(i).Cells(Netvalue.Name).Value)
 
             Next
         Catch ex As Exception
@@ -65,6 +67,9 @@ Partial Public Class frmInternaltransfer
             End If
             action = "update"
         End If
+        ' The receiving company (the chosen location's), whose dashboard accepts the transfer, and
+        ' the transfer's value, as the location transfer saves them.
+        If Save = True Then Save = Sql_Execute("UPDATE PRODUCTION_Header SET Company=IsNull((Select Company from Master_Location Where ID=@P0),@P1),NetAmount=@P2,InvoiceValue=@P2 Where VNo=@P3", Val(SLocation.Tag), Val(MAINFORM.CompanyName.Tag), Val(LNetvalue.Text), TInvoice.Text)
         If Save = True Then
             For i As Integer = 0 To Pgrid.RowCount - 1
 
@@ -123,6 +128,10 @@ Partial Public Class frmInternaltransfer
             If Val(SLocation.Tag) = 0 Then
                 lstatus.Text = " Select Location"
 
+                Return False
+            End If
+            If Pgrid.RowCount = 0 Then
+                lstatus.Text = " No Rows Found"
                 Return False
             End If
             For i As Integer = 0 To Pgrid.RowCount - 1
@@ -198,6 +207,7 @@ Partial Public Class frmInternaltransfer
         DateValue = Format(Now.Date, "yyyy-MM-dd")
 
         A_Qty.Text = "0.00"
+        LNetvalue.Text = "0.00"
 
         ID_V = 0
 

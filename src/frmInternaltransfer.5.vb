@@ -1,6 +1,6 @@
 ' Handlers of this transfer screen's buttons and menu items that nothing joined: import of a purchase
-' bill or a sales order as transfer lines, re-print, line value on edit, re-load of stock and change
-' of a line's location (as the production screen changes one).
+' bill or a sales order as transfer lines, status line cleared, re-print, line value on edit, re-load
+' of stock and change of a line's location (as the production screen changes one).
 Partial Public Class frmInternaltransfer
     Inherits DevExpress.XtraEditors.XtraForm
 
@@ -61,6 +61,11 @@ Partial Public Class frmInternaltransfer
             F.Tag = "INVOICE"
             If F.ShowDialog() = Windows.Forms.DialogResult.OK Then ImportBill("SALESORDER", F.SEARCHTXT.Text)
         End Using
+    End Sub
+
+    ' The status line gathers the codes a scan did not find and the save's refusals; a click clears it.
+    Private Sub lstatus_Click(sender As Object, e As EventArgs) Handles lstatus.Click
+        lstatus.Text = ""
     End Sub
 
     Private Sub BTNReprint_Click(sender As Object, e As EventArgs) Handles BTNReprint.Click

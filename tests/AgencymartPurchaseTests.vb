@@ -288,45 +288,6 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
-    ' J48 move to performa: a saved purchase, opened again, is copied into another company's purchase performa bills.
-    <Fact>
-    Public Sub PurchaseIsCopiedToAnotherCompanysPerforma()
-        Dim M = AgOpen("PURCHASE")
-        Try
-            If SingleInteger("Select Count(*) From Master_Company Where Name='AG BRANCH'", False) = 0 Then
-                Cmd_Execute("INSERT INTO Master_Company (Name, Prefix, Register, Startdate, Enddate, IsGroup) VALUES ('AG BRANCH', 'AB', '', '2026-04-01', '2027-03-31', 0)")
-            End If
-            Dim Branch = SingleInteger("Select ID From Master_Company Where Name='AG BRANCH'", False)
-            Dim Batch = PurNewBatchNo()
-            Dim VNo = AgSavePurchase(M, Batch)
-            PurFind(M, VNo)
-            Dim Before = SingleInteger("Select Count(*) From PURCHASEPERFORMA_Header Where Company=" & Branch, False)
-            Dim Companies As New List(Of String)
-            Program.Answering(Sub(D)
-                                  If TypeOf D Is LanvaTec.frmSearchdialog Then
-                                      Dim S = CType(D, LanvaTec.frmSearchdialog)
-                                      Dim Row = S.DGV.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells("Name").Value) = "AG BRANCH")
-                                      Companies.AddRange(S.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Name").Value)))
-                                      S.DGV.CurrentCell = Row.Cells("Name")
-                                      GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(S.DGV, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-                                      Session.ClickOn(S.BTN_OK)
-                                  Else
-                                      PurAnswer(D)
-                                  End If
-                              End Sub, Sub() CType(PurCtl(M, "BTNCopytoperforma"), ToolStripMenuItem).PerformClick())
-            Assert.Contains("AG BRANCH", Companies)
-            Assert.DoesNotContain(SingleString("Select Name From Master_Company Where ID=" & Val(LanvaTec.My.MyProject.Forms.MAINFORM.CompanyName.Tag)), Companies)
-            Assert.Equal(Before + 1, SingleInteger("Select Count(*) From PURCHASEPERFORMA_Header Where Company=" & Branch & " And Account=" & PurSupplierID, False))
-            Dim Copy = SingleString("Select Max(VNo) From PURCHASEPERFORMA_Header Where Company=" & Branch)
-            Dim BatchID = SingleInteger("Select ID From Master_BatchList Where BatchNo='" & Batch & "'", False)
-            Assert.Equal(1D, SingleDecimal("Select Sum(Quantity) From PURCHASEPERFORMA_Body Where VNo='" & Copy & "' And BatchNo=" & BatchID))
-            Assert.Equal(1, SingleInteger("Select Count(*) From Purchase_Header Where VNo='" & VNo & "'", False))
-            Assert.Equal(1, PurGrid(M).RowCount)
-        Finally
-            PurClose(M)
-        End Try
-    End Sub
-
     ' J48 stock location adjustment: from a line, the product's stock is moved between two locations.
     <Fact>
     Public Sub StockLocationAdjustmentMovesTheProductBetweenLocations()

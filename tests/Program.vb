@@ -93,8 +93,9 @@ Public Module Session
         Created = True
     End Sub
 
-    ' Login from the application menu; a trial-version question is answered Yes. The messages shown are returned.
-    Public Function Login(ByVal User As String, ByVal Password As String) As List(Of String)
+    ' Login from the application menu to the company listed at Company (0: the first); a trial-version question is
+    ' answered Yes. The messages shown are returned.
+    Public Function Login(ByVal User As String, ByVal Password As String, Optional ByVal Company As Integer = 0) As List(Of String)
         EnsureCompany()
         Dim F = Program.MainForm()
         If F.Menu_Logout.Visibility = DevExpress.XtraBars.BarItemVisibility.Always Then Logout()
@@ -102,7 +103,7 @@ Public Module Session
         Program.Answering(Sub(D)
                               If TypeOf D Is LanvaTec.Logon Then
                                   Dim L = CType(D, LanvaTec.Logon)
-                                  L.CCompany.SelectedIndex = 0
+                                  L.CCompany.SelectedIndex = Company
                                   L.CUser.Text = User
                                   L.TPassword.Text = Password
                                   L.BTN_OK.PerformClick()

@@ -44,8 +44,15 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
         CommodityCode.Text = retVal
     End Sub
 
+    ''' <summary>
+    ''' The values SaveHeader's statements take, each as the text it stands for; "Null", the screen's mark for no
+    ''' account, batch, tax or free product, as NULL.
+    ''' </summary>
+    Private Shared Function SqlArgs(ByVal ParamArray Values() As Object) As Object()
+        Return Values.Select(Function(V) If(Convert.ToString(V) = "Null", Nothing, CObj(Convert.ToString(V)))).ToArray()
+    End Function
+
     Public Function SaveHeader() As Boolean
-        Dim saveparameter As String = ""
         Dim Created As Integer
         Dim Billtime As String
         Dim CashAcc As String
@@ -87,10 +94,8 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
             Salesflag = General_Class.SingleInteger("select isnull(Duedays,0)  from Master_Account  Where ID='" & TAccount.Tag & "'", False)
         End If
         If General_Class.SingleInteger("Select Count(*) From " & TABLE & "_Header Where VNO='" & TInvoice.Text & "'", False) = 0 Then
-            Dim Qstring As String
-            Qstring = "INSERT INTO " & TABLE & "_Header(VNo, Account,Contra,Pricelist,Date,BillTime,Quantity,FreeProductQty,TotalItems,Tax,Discount,Discount1,NetAmount,Systemname,Username,Status,CashAccount,CashReceipt,RoundedPaise,InvoiceValue,TowardsVNo,DiscountID,Gross,Netcharges,Company,ESTIMATEVALUE,RefVNo,Salesman,Message,Remarks6,RefDate,Remarks5)" &
-             "VALUES ('" & TInvoice.Text & "' ," & TAccount.Tag & " ," & Salestype.Tag & ",'STANDARD','" & TDATE & "' ,'" & Billtime & "' ,'" & QuantityLBL.Text & "','" & FreeQuantityLBL.Text & "','" & PGrid.RowCount - 1 & "','" & TaxLBL.Text & "','" & DiscountLBL.Text & "','" & Val(LDiscount_II.Text) & "','" & NetAmountLBL.Text & "','" & MAINFORM.SERVERNAME.Caption.Split("\")(0) & "','" & Val(BTN_Local_UserID.Tag) & "',1," & CashAcc & ",'" & CashAmt & "','" & Roundedoff & "','" & Roundoff1 & "',''," & DiscID & ",'" & Val(GrossLBL.Text) & "','" & Val(NetchargeLBL.Text) & "','" & Val(BTN_Local_CompanyID.Tag) & "','" & Val(EstNetamountLBL.Text) & "','" & RefVNO.Text.Replace("'", "''") & "',Null,N'" & TMessage.Text.Replace("'", "''") & "','" & Val(Salesflag) & "','" & RefDate.Text.Replace("'", "''") & "',N'" & CommodityCode.Text.Replace("'", "''") & "')"
-            dtable = General_Class.Cmd_Execute(Qstring)
+            dtable = Sql_Execute("INSERT INTO " & TABLE & "_Header(VNo, Account,Contra,Pricelist,Date,BillTime,Quantity,FreeProductQty,TotalItems,Tax,Discount,Discount1,NetAmount,Systemname,Username,Status,CashAccount,CashReceipt,RoundedPaise,InvoiceValue,TowardsVNo,DiscountID,Gross,Netcharges,Company,ESTIMATEVALUE,RefVNo,Salesman,Message,Remarks6,RefDate,Remarks5) VALUES (@P0,@P1,@P2,'STANDARD',@P3,@P4,@P5,@P6,@P7,@P8,@P9,@P10,@P11,@P12,@P13,1,@P14,@P15,@P16,@P17,'',@P18,@P19,@P20,@P21,@P22,@P23,Null,@P24,@P25,@P26,@P27)",
+                SqlArgs(TInvoice.Text, TAccount.Tag, Salestype.Tag, TDATE, Billtime, QuantityLBL.Text, FreeQuantityLBL.Text, PGrid.RowCount - 1, TaxLBL.Text, DiscountLBL.Text, Val(LDiscount_II.Text), NetAmountLBL.Text, MAINFORM.SERVERNAME.Caption.Split("\")(0), Val(BTN_Local_UserID.Tag), CashAcc, CashAmt, Roundedoff, Roundoff1, DiscID, Val(GrossLBL.Text), Val(NetchargeLBL.Text), Val(BTN_Local_CompanyID.Tag), Val(EstNetamountLBL.Text), RefVNO.Text, TMessage.Text, Val(Salesflag), RefDate.Text, CommodityCode.Text))
             If dtable = False Then
                 MsgBox(TInvoice.Text + " storing failed, please check the error")
                 Return False
@@ -101,7 +106,8 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
             If MAINFORM.GENERAL_OPTIONS_1("EDITCOMPANYUSER") = 1 Then
                 strlockUserId = ",Username='" & Val(BTN_Local_UserID.Tag) & "',Company='" & Val(BTN_Local_CompanyID.Tag) & "'"
             End If
-            dtable = General_Class.Cmd_Execute("UPDATE " & TABLE & "_Header SET Account=" & TAccount.Tag & ",Contra=" & Salestype.Tag & ",Pricelist='STANDARD',Date='" & TDATE & "',BillTime='" & Billtime & "',Quantity='" & QuantityLBL.Text & "',FreeProductQty='" & FreeQuantityLBL.Text & "',TotalItems='" & PGrid.RowCount - 1 & "',Tax='" & TaxLBL.Text & "',Discount='" & DiscountLBL.Text & "',Discount1='" & Val(LDiscount_II.Text) & "',NetAmount='" & NetAmountLBL.Text & "',Systemname='" & MAINFORM.SERVERNAME.Caption.Split("\")(0) & "',Status=0,TowardsVNo='',DiscountID=" & DiscID & ",Gross='" & Val(GrossLBL.Text) & "',Netcharges='" & Val(NetchargeLBL.Text) & "',InvoiceValue='" & Roundoff1 & "',RoundedPaise='" & Roundedoff & "',CashAccount=" & CashAcc & ",CashReceipt='" & CashAmt & "',ESTIMATEVALUE='" & Val(EstNetamountLBL.Text) & "',Message=N'" & TMessage.Text.Replace("'", "''") & "',RefVNO='" & RefVNO.Text.Replace("'", "''") & "',RefDate=N'" & RefDate.Text.Replace("'", "''") & "',Remarks5=N'" & CommodityCode.Text.Replace("'", "''") & "'  Where VNo='" & TInvoice.Text & "'")
+            dtable = Sql_Execute("UPDATE " & TABLE & "_Header SET Account=@P0,Contra=@P1,Pricelist='STANDARD',Date=@P2,BillTime=@P3,Quantity=@P4,FreeProductQty=@P5,TotalItems=@P6,Tax=@P7,Discount=@P8,Discount1=@P9,NetAmount=@P10,Systemname=@P11,Status=0,TowardsVNo='',DiscountID=@P12,Gross=@P13,Netcharges=@P14,InvoiceValue=@P15,RoundedPaise=@P16,CashAccount=@P17,CashReceipt=@P18,ESTIMATEVALUE=@P19,Message=@P20,RefVNO=@P21,RefDate=@P22,Remarks5=@P23 Where VNo=@P24",
+                SqlArgs(TAccount.Tag, Salestype.Tag, TDATE, Billtime, QuantityLBL.Text, FreeQuantityLBL.Text, PGrid.RowCount - 1, TaxLBL.Text, DiscountLBL.Text, Val(LDiscount_II.Text), NetAmountLBL.Text, MAINFORM.SERVERNAME.Caption.Split("\")(0), DiscID, Val(GrossLBL.Text), Val(NetchargeLBL.Text), Roundoff1, Roundedoff, CashAcc, CashAmt, Val(EstNetamountLBL.Text), TMessage.Text, RefVNO.Text, RefDate.Text, CommodityCode.Text, TInvoice.Text))
             If dtable = True Then
                 General_Class.Cmd_Execute("Delete from " & TABLE & "_body where vno='" & TInvoice.Text & "'")
             End If
@@ -110,23 +116,22 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
         If dtable = True Then
             For i = 0 To PGrid.RowCount - 2
                 AssignInfo(i)
-                Dim fields, Fieldvalues As String
                 Dim datas As String = ""
-                fields = " OrderNo,MaterialNo,DeliveryNo,"
-                Fieldvalues = " '','','',"
+                ' OrderNo, MaterialNo, DeliveryNo: a purchase line's order, receipt or delivery number goes to its column.
+                Dim OrderNos() As String = {"", "", ""}
                 If Not (PGrid.Rows(i).Cells("OrderDeliveryVNo").Value Is Nothing) Then datas = PGrid.Rows(i).Cells("OrderDeliveryVNo").Value.ToString.ToLower
 
                 If Salestype.Text.ToString.ToLower.Split("_")(0) = "purchase" Then
 
 
                     If datas.Contains("so") = True Then
-                        Fieldvalues = " '" + datas + "','','',"
+                        OrderNos(0) = datas
 
                     ElseIf datas.Contains("mr") = True Then
-                        Fieldvalues = " '','" + datas + "','',"
+                        OrderNos(1) = datas
 
                     ElseIf datas.Contains("dn") = True Then
-                        Fieldvalues = " '','','" & datas & "',"
+                        OrderNos(2) = datas
 
                     End If
 
@@ -159,8 +164,9 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
 
                 End Try
 
-                saveparameter = "INSERT INTO " & TABLE & "_Body (VNo,Product,Package,BatchNo,SalesRate,MRPRate,Purchaserate,UnitPurchaserate,Gross,Quantity,Pricelist,UnitQty,Unit,FreeProduct,FreeProductQty,DiscountRate,DiscountAmount,Tax,TaxAmount,NetAmount," & fields & " Variance,Weightscale,Weight,Inclrate,Company,Username,Systemname,Remarks2,othercostrate1,othercostrate2,othercostamount1,othercostamount2,deductionrate1,deductionamount1,Cessrate,Cessamount,SPInclrate,DiffGain,OldSPInclRate,OldStockbal,MRPMargin,SalesMargin) VALUES ('" & TInvoice.Text & "','" & PGrid.Rows(i).Cells("Product").Tag & "','" & PGrid.Rows(i).Cells("Package").Value & "'," & PGrid.Rows(i).Cells("BatchNO").Tag & ",'" & PGrid.Rows(i).Cells("Salesrate").Value & "','" & PGrid.Rows(i).Cells("MRPRate").Value & "' ,'" & PGrid.Rows(i).Cells("Purchaserate").Value & "','" & Val(iPurRateGri) & "','" & PGrid.Rows(i).Cells("Gross").Value & "','" & PGrid.Rows(i).Cells("Quantity").Value & "','" & PGrid.Rows(i).Cells("Pricelist").Value & "','" & PGrid.Rows(i).Cells("UnitQty").Value & "','" & PGrid.Rows(i).Cells("Unit").Tag & "'," & PGrid.Rows(i).Cells("FreeProduct").Tag & ",'" & Val(PGrid.Rows(i).Cells("FreeProductQty").Value) & "','" & Val(PGrid.Rows(i).Cells("DiscountRate").Value) & "','" & Val(PGrid.Rows(i).Cells("DiscountAmount").Value) & "'," & PGrid.Rows(i).Cells("Tax").Tag & ",'" & PGrid.Rows(i).Cells("TaxAmount").Value & "','" & PGrid.Rows(i).Cells("NetAmount").Value & "'," & Fieldvalues & " '" & Val(PGrid.Rows(i).Cells("Variance").Value) & "','" & PGrid.Rows(i).Cells("WeightScale").Value & "','" & Val(PGrid.Rows(i).Cells("Weight").Value) & "','" & Val(PGrid.Rows(i).Cells("inclrate").Value) & "','" & val(BTN_Local_CompanyID.Tag) & "','" & val(BTN_Local_UserID.Tag) & "','" & MAINFORM.Systemname.Caption & "','" & Val(PGrid.Rows(i).Cells("splinclrate").Value) & "','" & Val(PGrid.Rows(i).Cells("othercostrate1").Value) & "','" & Val(PGrid.Rows(i).Cells("othercostrate2").Value) & "','" & Val(PGrid.Rows(i).Cells("othercostamount1").Value) & "','" & Val(PGrid.Rows(i).Cells("othercostamount2").Value) & "','" & Val(PGrid.Rows(i).Cells("deductionrate1").Value) & "','" & Val(PGrid.Rows(i).Cells("deductionamount1").Value) & "','" & Val(PGrid.Rows(i).Cells(Cess.Name).Value) & "','" & Val(PGrid.Rows(i).Cells(CessAmount.Name).Value) & "','" & Val(PGrid.Rows(i).Cells("splinclrate").Value) & "','0','0','0','0','0')"
-                If General_Class.Cmd_Execute(saveparameter) = False Then
+                If Not Sql_Execute("INSERT INTO " & TABLE & "_Body (VNo,Product,Package,BatchNo,SalesRate,MRPRate,Purchaserate,UnitPurchaserate,Gross,Quantity,Pricelist,UnitQty,Unit,FreeProduct,FreeProductQty,DiscountRate,DiscountAmount,Tax,TaxAmount,NetAmount,OrderNo,MaterialNo,DeliveryNo,Variance,Weightscale,Weight,Inclrate,Company,Username,Systemname,Remarks2,othercostrate1,othercostrate2,othercostamount1,othercostamount2,deductionrate1,deductionamount1,Cessrate,Cessamount,SPInclrate,DiffGain,OldSPInclRate,OldStockbal,MRPMargin,SalesMargin) VALUES (@P0,@P1,@P2,@P3,@P4,@P5,@P6,@P7,@P8,@P9,@P10,@P11,@P12,@P13,@P14,@P15,@P16,@P17,@P18,@P19,@P20,@P21,@P22,@P23,@P24,@P25,@P26,@P27,@P28,@P29,@P30,@P31,@P32,@P33,@P34,@P35,@P36,@P37,@P38,@P39,'0','0','0','0','0')",
+                    SqlArgs(TInvoice.Text, PGrid.Rows(i).Cells("Product").Tag, PGrid.Rows(i).Cells("Package").Value, PGrid.Rows(i).Cells("BatchNO").Tag, PGrid.Rows(i).Cells("Salesrate").Value, PGrid.Rows(i).Cells("MRPRate").Value, PGrid.Rows(i).Cells("Purchaserate").Value, Val(iPurRateGri), PGrid.Rows(i).Cells("Gross").Value, PGrid.Rows(i).Cells("Quantity").Value, PGrid.Rows(i).Cells("Pricelist").Value, PGrid.Rows(i).Cells("UnitQty").Value, PGrid.Rows(i).Cells("Unit").Tag, PGrid.Rows(i).Cells("FreeProduct").Tag, Val(PGrid.Rows(i).Cells("FreeProductQty").Value), Val(PGrid.Rows(i).Cells("DiscountRate").Value), Val(PGrid.Rows(i).Cells("DiscountAmount").Value), PGrid.Rows(i).Cells("Tax").Tag, PGrid.Rows(i).Cells("TaxAmount").Value, PGrid.Rows(i).Cells("NetAmount").Value, OrderNos(0), OrderNos(1), OrderNos(2),
+                    Val(PGrid.Rows(i).Cells("Variance").Value), PGrid.Rows(i).Cells("WeightScale").Value, Val(PGrid.Rows(i).Cells("Weight").Value), Val(PGrid.Rows(i).Cells("inclrate").Value), Val(BTN_Local_CompanyID.Tag), Val(BTN_Local_UserID.Tag), MAINFORM.Systemname.Caption, Val(PGrid.Rows(i).Cells("splinclrate").Value), Val(PGrid.Rows(i).Cells("othercostrate1").Value), Val(PGrid.Rows(i).Cells("othercostrate2").Value), Val(PGrid.Rows(i).Cells("othercostamount1").Value), Val(PGrid.Rows(i).Cells("othercostamount2").Value), Val(PGrid.Rows(i).Cells("deductionrate1").Value), Val(PGrid.Rows(i).Cells("deductionamount1").Value), Val(PGrid.Rows(i).Cells(Cess.Name).Value), Val(PGrid.Rows(i).Cells(CessAmount.Name).Value), Val(PGrid.Rows(i).Cells("splinclrate").Value))) Then
                     dtable = General_Class.Cmd_Execute("Delete from " & TABLE & "_header where vno='" & TInvoice.Text & "'")
                     MsgBox(TInvoice.Text + " failed,Please Check the Error In Row No." + (i + 1).ToString)
                     Return False

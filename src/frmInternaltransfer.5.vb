@@ -104,7 +104,7 @@ Partial Public Class frmInternaltransfer
         If Pgrid.CurrentRow Is Nothing OrElse Pgrid.CurrentRow.IsNewRow Then Exit Sub
         Using F As New frmSearchdialog
             F.Tag = "Location"
-            F.AccessibleName = "'" & Replace(Convert.ToString(Pgrid.CurrentRow.Cells(MProduct.Name).Tag), "'", "''") & "' And Company='" & Val(MAINFORM.CompanyName.Tag) & "'"
+            F.AccessibleName = Convert.ToString(Pgrid.CurrentRow.Cells(MProduct.Name).Tag)
             If F.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Pgrid.CurrentRow.Cells(MLocation.Name).Tag = F.SEARCHTXT.Tag
                 Pgrid.CurrentRow.Cells(MLocation.Name).Value = F.SEARCHTXT.Text

@@ -22,7 +22,7 @@ Partial Public Class frmLocationTransfer
 
     Sub Gen_Query()
         Try
-            TInvoice.Text = "LT-" & SingleInteger("Select max(Convert(Decimal(15,0),replace(Vno,'LT-',''))) from Production_Header" & " " & " Where VNo Like 'LT-%'", False) + 1
+            TInvoice.Text = "LT-" & (Val(Convert.ToString(Sql_Scalar("Select max(Convert(Decimal(15,0),replace(Vno,'LT-',''))) from Production_Header Where VNo Like 'LT-%'"))) + 1)
         Catch ex As Exception
 
         End Try

@@ -950,3 +950,663 @@ Partial Public Class Master_Purchase_SUPERMART
     End Sub
 
 End Class
+
+' The lines grid's and lookup list's handlers and the form's close check this screen lacks, taken from
+' frmPurchaseinfo (the screen it was copied from, the same grid columns), with the checks, rate pairs and
+' batch, barcode and product searches they call, those searches as MASTER_PURCHASE_GST_NEW has them.
+Partial Public Class Master_Purchase_SUPERMART
+    Inherits System.Windows.Forms.Form
+
+    Private Sub PGrid_CellBeginEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles PGrid.CellBeginEdit
+        Dim J As String = PGrid.Columns(e.ColumnIndex).Name
+        If J = BENEFIT.Name Or J = Product.Name Or J = FreeProduct.Name Or J = Unit.Name Or J = TAX.Name Then CGrid.Visible = True
+        If J = Quantity.Name And Not CGrid.Rows.Count = 0 Then CGrid.Visible = True
+        Clear_Un_Releted_GridValue(e.RowIndex, e.ColumnIndex, "B")
+    End Sub
+
+    Private Sub PGrid_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PGrid.CellEndEdit
+        C_E_i_t = 1
+        Dim Err_b As Boolean = False
+        HeaderIn = False
+        Grid_Search_By = "Body"
+        Clear_Un_Releted_GridValue(e.RowIndex, e.ColumnIndex, "E")
+        Select Case PGrid.Columns(e.ColumnIndex).Name
+            Case "BENEFIT"
+                PGrid.CurrentRow.Cells("BENEFIT").Tag = CGrid.CurrentRow.Cells("ID").Value
+                PGrid.CurrentRow.Cells("BENEFIT").Value = CGrid.CurrentRow.Cells("Name").Value
+            Case "Barcode"
+                If BARCODESEARCH(PGrid.CurrentRow.Cells("Barcode").Value, "Grid") = True Then
+                    SendKeys.Send("{Left}")
+                Else
+                    SendKeys.Send("{Left}")
+                End If
+            Case "Product"
+                If CGrid.RowCount = 0 Then
+                    Grid_Row_Clear(PGrid.CurrentRow.Index)
+                    PGrid.CurrentRow.Cells("Product").Value = ""
+                    PGrid.CurrentRow.Cells("Product").Tag = ""
+                    SendKeys.Send("{Left}")
+                    Exit Sub
+                End If
+                PGrid.CurrentRow.Cells("Product").Tag = CGrid.Rows(0).Cells("ID").Value
+                PGrid.CurrentRow.Cells("Product").Value = CGrid.Rows(0).Cells("Name").Value
+                PGrid.CurrentRow.Cells("Location").Value = General_Class.SingleString("Select Name From Master_Location Where ID=(Select Location From Master_Product Where ID='" & Replace(Convert.ToString(PGrid.CurrentRow.Cells("Product").Tag), "'", "''") & "')")
+                PGrid.CurrentRow.Tag = General_Class.SingleInteger("Select Batch From Master_Product Where ID='" & Replace(Convert.ToString(PGrid.CurrentRow.Cells("Product").Tag), "'", "''") & "'", False)
+                PGrid.CurrentRow.Cells("Weightscale").Tag = General_Class.SingleInteger("Select Weightscale From Master_Product Where ID='" & Replace(Convert.ToString(PGrid.CurrentRow.Cells("Product").Tag), "'", "''") & "'", False)
+                If PGrid.CurrentRow.Tag = 1 Then
+                    If CBool(My.Settings.Purchase_KeyDN) = False Then
+                        If BATCHSEARCH("NEW", CInt(Val(PGrid.CurrentRow.Cells("Product").Tag)), "Grid") = False Then
+                            PGrid.CurrentRow.Cells("BatchNO").Value = ""
+                            PGrid.CurrentRow.Cells("BatchNO").Tag = ""
+                            Check_Error_Grid(PGrid.CurrentRow.Index)
+                            Grid_Row_Clear(PGrid.CurrentRow.Index)
+                            SendKeys.Send("{Left}")
+                            Exit Sub
+                        End If
+                    End If
+                End If
+                If PGrid.CurrentRow.Tag = 0 Then
+                    PGrid.CurrentRow.Cells("BatchNO").Value = "BASE"
+                    PGrid.CurrentRow.Cells("BatchNO").Tag = 0
+                    Grid_Row_Clear(PGrid.CurrentRow.Index)
+                    Grid_Row_Product_Only(PGrid.CurrentRow.Index, "Grid", PGrid.CurrentRow.Cells("Product").Tag)
+                End If
+            Case "FreeProduct"
+                If CGrid.RowCount = 0 Then
+                    PGrid.CurrentRow.Cells("FreeProduct").Value = ""
+                    PGrid.CurrentRow.Cells("FreeProduct").Tag = ""
+                    Exit Sub
+                End If
+                PGrid.CurrentRow.Cells("FreeProduct").Tag = CGrid.Rows(0).Cells("ID").Value
+                PGrid.CurrentRow.Cells("FreeProduct").Value = CGrid.Rows(0).Cells("Name").Value
+                Exit Sub
+            Case "Unit"
+                If CGrid.RowCount = 0 Then
+                    Exit Sub
+                End If
+                PGrid.CurrentRow.Cells("Unit").Tag = CGrid.Rows(0).Cells(0).Value
+                PGrid.CurrentRow.Cells("Unit").Value = CGrid.Rows(0).Cells(1).Value
+                PGrid.CurrentRow.Cells("UnitQty").Tag = CGrid.Rows(0).Cells(2).Value
+                If PGrid.CurrentRow.Tag = 0 Then
+                    PGrid.CurrentRow.Cells("DiscountRate").Value = CGrid.Rows(0).Cells(3).Value
+                    PGrid.CurrentRow.Cells("Purchaserate").Value = CGrid.Rows(0).Cells("PurchaseRate").Value
+                    PGrid.CurrentRow.Cells("Salesrate").Value = CGrid.Rows(0).Cells("Salesrate").Value
+                    PGrid.CurrentRow.Cells("MRPRate").Value = CGrid.Rows(0).Cells(5).Value
+                    PGrid.CurrentRow.Cells("FreeProduct").Tag = CGrid.Rows(0).Cells("FP").Value
+                    PGrid.CurrentRow.Cells("FreeProduct").Value = General_Class.SingleString("Select Name From Master_Product Where ID='" & Replace(Convert.ToString(CGrid.Rows(0).Cells("fp").Value), "'", "''") & "'")
+                    PGrid.CurrentRow.Cells("FreeProductQty").Tag = Val(CGrid.Rows(0).Cells("FPQty").Value)
+                End If
+
+            Case "Weightscale"
+                If Val(MAINFORM.GENERAL_OPTIONS_1("WEIGHTSCALE")) = 1 Then
+                    PGrid.CurrentRow.Cells("Weight").Value = General_Class.Get_Expression(PGrid.CurrentRow.Cells("Weightscale").Value)
+                End If
+            Case "TAX"
+                If CGrid.RowCount = 0 Then
+                    Exit Sub
+                End If
+                PGrid.CurrentRow.Cells("TAX").Tag = CGrid.Rows(0).Cells(0).Value
+                PGrid.CurrentRow.Cells("TAX").Value = CGrid.Rows(0).Cells(1).Value
+                PGrid.CurrentRow.Cells("TAXAmount").Tag = CGrid.Rows(0).Cells(2).Value
+            Case "Inclrate"
+                PGrid.CurrentRow.Cells("Inclrate").ToolTipText = Val(PGrid.CurrentRow.Cells("Inclrate").Value)
+            Case TotalWeight.Name
+                Try
+                    PGrid.CurrentRow.Cells(Weight.Name).Value = Val(PGrid.CurrentRow.Cells(TotalWeight.Name).Value) / PGrid.CurrentRow.Cells(Quantity.Name).Value
+                Catch ex As Exception
+                End Try
+
+        End Select
+        Grid_Row_Batch_Less(PGrid.Columns(e.ColumnIndex).Name)
+        RowSummations(PGrid.CurrentRow.Index, PGrid.Columns(e.ColumnIndex).Name)
+        Summations("")
+        Check_Error_Grid(PGrid.CurrentCell.RowIndex)
+    End Sub
+
+    Private Sub PGrid_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PGrid.KeyDown
+        HeaderIn = False
+        Grid_Search_By = "Body"
+        TAB_Enter_By = True
+        If e.KeyCode = Keys.Delete Then
+            Try
+                Summations("")
+            Catch ex As Exception
+            End Try
+        ElseIf e.KeyCode = Keys.Enter Then
+            If C_E_i_t = 1 Then
+                SendKeys.Send("{Left}")
+                C_E_i_t = 0
+            End If
+        End If
+        If e.KeyCode = Keys.Enter Then
+            Try
+                If PGrid.Columns(PGrid.CurrentCell.ColumnIndex).Name.ToLower = "barcode" Or PGrid.Columns(PGrid.CurrentCell.ColumnIndex).Name.ToLower = "product" Then
+                    If PGrid.CurrentCell.Value = "" Then
+                        SendKeys.Send("{Left}")
+                    End If
+                End If
+            Catch ex As Exception
+
+            End Try
+        End If
+    End Sub
+
+    Private Sub PGrid_RowsRemoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles PGrid.RowsRemoved
+        HeaderIn = False
+        Grid_Search_By = "Body"
+        Summations("")
+        For i = 0 To PGrid.Rows.Count - 1
+            PGrid.Rows(i).HeaderCell.Value = (i + 1).ToString
+        Next
+    End Sub
+
+    Private Sub PGrid_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles PGrid.RowsAdded
+        HeaderIn = False
+        If DataView = True Then
+            For i = 0 To PGrid.Rows.Count - 1
+                PGrid.Rows(i).HeaderCell.Value = (i + 1).ToString
+            Next
+        Else
+            PGrid.Rows(e.RowIndex).HeaderCell.Value = (e.RowIndex + 1).ToString
+            If PGrid.Rows.Count > 1 Then PGrid.Rows(PGrid.NewRowIndex).HeaderCell.Value = (PGrid.NewRowIndex + 1).ToString
+        End If
+    End Sub
+
+    Private Sub CGrid_RowsAdded(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles CGrid.RowsAdded
+        For i = 0 To CGrid.Rows.Count - 1
+            CGrid.Rows(i).HeaderCell.Value = (i + 1).ToString
+        Next
+    End Sub
+
+    Private Sub Master_Sales_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If PGrid.RowCount = 1 Then
+            FRMCLOSED = True
+            Exit Sub
+        End If
+        e.Cancel = True
+        MsgBox("Please data not cleared in " & Text, MsgBoxStyle.OkOnly)
+        PGrid.Focus()
+    End Sub
+
+    Private Sub CGrid_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CGrid.KeyDown
+        If e.KeyCode = Keys.Enter Then
+
+            C_E_i_t = 0
+            If Grid_Search_By = "Body" Then
+                TAB_Enter_By = True
+
+                If CGrid Is Nothing = False Then
+                    If CGrid.RowCount = 0 Then Exit Sub
+                    If PGridSearch = "BENEFIT" Then
+                        PGrid.CurrentRow.Cells("BENEFIT").Tag = CGrid.CurrentRow.Cells("ID").Value
+                        PGrid.CurrentRow.Cells("BENEFIT").Value = CGrid.CurrentRow.Cells("Name").Value
+                        PGrid.Focus()
+                    ElseIf PGridSearch = "Product" Then
+                        PGrid.CurrentRow.Cells("Product").Tag = CGrid.CurrentRow.Cells("ID").Value
+                        PGrid.CurrentRow.Cells("Product").Value = CGrid.CurrentRow.Cells("Name").Value
+                        Dim ValuePID As Integer = 0
+                        Try
+                            ValuePID = Val(PGrid.CurrentRow.Cells("Product").Tag)
+                        Catch ex As Exception
+
+                        End Try
+                        PGrid.CurrentRow.Cells("Location").Value = SingleString("Select Name From Master_Location Where ID=(Select Location From Master_Product Where ID='" & PGrid.CurrentRow.Cells("Product").Tag & "')")
+                        PGrid.Focus()
+
+                        If BATCHSEARCH("SELECT", Val(PGrid.CurrentRow.Cells("Product").Tag), "Grid") = False Then
+                            PGrid.CurrentRow.Tag = SingleInteger("Select Batch From Master_Product Where ID='" & Val(PGrid.CurrentRow.Cells("Product").Tag) & "'", False)
+                            Grid_Row_Clear(PGrid.CurrentRow.Index)
+                            Grid_Row_Product_Only(PGrid.CurrentRow.Index, "Grid", ValuePID)
+                            Check_Error_Grid(PGrid.CurrentRow.Index)
+                        End If
+
+                    ElseIf PGridSearch = "FreeProduct" Then
+                        PGrid.CurrentRow.Cells("FreeProduct").Tag = CGrid.CurrentRow.Cells("ID").Value
+                        PGrid.CurrentRow.Cells("FreeProduct").Value = CGrid.CurrentRow.Cells("Name").Value
+                        PGrid.Focus()
+                    ElseIf PGridSearch = "BatchNO" Then
+                        PGrid.CurrentRow.Cells("BatchNO").Value = CGrid.CurrentRow.Cells(0).Value
+                        PGrid.Focus()
+                    ElseIf PGridSearch = "Unit" Then
+                        PGrid.CurrentRow.Cells("Unit").Tag = CGrid.CurrentRow.Cells(0).Value
+                        PGrid.CurrentRow.Cells("Unit").Value = CGrid.CurrentRow.Cells(1).Value
+                        PGrid.CurrentRow.Cells("UnitQty").Tag = CGrid.CurrentRow.Cells(2).Value
+                        If PGrid.CurrentRow.Tag = 0 Then
+                            PGrid.CurrentRow.Cells("DiscountRate").Value = CGrid.CurrentRow.Cells(3).Value
+                            PGrid.CurrentRow.Cells("Purchaserate").Value = CGrid.CurrentRow.Cells("PurchaseRate").Value
+                            PGrid.CurrentRow.Cells("Salesrate").Value = CGrid.CurrentRow.Cells("Salesrate").Value
+                            PGrid.CurrentRow.Cells("MRPRate").Value = CGrid.CurrentRow.Cells(5).Value
+                            PGrid.CurrentRow.Cells("FreeProduct").Tag = CGrid.CurrentRow.Cells("FP").Value
+                            PGrid.CurrentRow.Cells("FreeProduct").Value = SingleString("Select Name From Master_Product Where ID='" & CGrid.CurrentRow.Cells("fp").Value & "'")
+                            PGrid.CurrentRow.Cells("FreeProductQty").Tag = Val(CGrid.CurrentRow.Cells("FPQty").Value)
+                        End If
+                        PGrid.Focus()
+                    ElseIf PGridSearch = "TAX" Then
+                        PGrid.CurrentRow.Cells("TAX").Tag = CGrid.CurrentRow.Cells(0).Value
+                        PGrid.CurrentRow.Cells("TAX").Value = CGrid.CurrentRow.Cells(1).Value
+                        PGrid.CurrentRow.Cells("TAXAmount").Tag = CGrid.CurrentRow.Cells(2).Value
+                        PGrid.Focus()
+                    End If
+                End If
+            End If
+        End If
+    End Sub
+
+    Sub Check_Error_Grid(ByVal RowIndex As Integer)
+        Dim Qty_b As Boolean = False
+        Dim ERR_Str As String = ""
+        If Val(PGrid.Rows(RowIndex).Cells("Quantity").Value) = 0 Then
+            If MAINFORM.GENERAL_OPTIONS_1("PURCHASEZEROQTY") = 1 Then
+                If Val(PGrid.Rows(RowIndex).Cells("FreeProductQty").Value) = 0 Then
+                    PGrid.Rows(RowIndex).Cells("Quantity").ErrorText = "Invalid Quantity"
+                    ERR_Str = "Qty;"
+                    Qty_b = True
+                Else
+                    PGrid.Rows(RowIndex).Cells("Quantity").ErrorText = ""
+                End If
+            Else
+                PGrid.Rows(RowIndex).Cells("Quantity").ErrorText = "Invalid Quantity"
+                ERR_Str = "Qty;"
+                Qty_b = True
+            End If
+
+        Else
+            PGrid.Rows(RowIndex).Cells("Quantity").ErrorText = ""
+        End If
+        If Val(PGrid.Rows(RowIndex).Cells("Product").Tag) = 0 Or PGrid.Rows(RowIndex).Cells("Product").Value = "" Then
+            PGrid.Rows(RowIndex).Cells("Product").ErrorText = "Invalid Product"
+            ERR_Str = ERR_Str & "Product;"
+            Qty_b = True
+        Else
+            PGrid.Rows(RowIndex).Cells("Product").ErrorText = ""
+        End If
+        If Val(PGrid.Rows(RowIndex).Tag) = 1 Then
+            If Convert.ToString(PGrid.Rows(RowIndex).Cells("BatchNO").Value) = "" Or Val(PGrid.Rows(RowIndex).Cells("BatchNO").Tag) = 0 Then
+                PGrid.Rows(RowIndex).Cells("BatchNO").ErrorText = "Invalid BatchNO"
+                ERR_Str = ERR_Str & "BatchNO;"
+                Qty_b = True
+            Else
+                PGrid.Rows(RowIndex).Cells("BatchNO").ErrorText = ""
+            End If
+        Else
+            PGrid.Rows(RowIndex).Cells("BatchNO").Value = "BASE"
+            PGrid.Rows(RowIndex).Cells("BatchNO").ErrorText = ""
+        End If
+        If Val(PGrid.Rows(RowIndex).Cells("Weightscale").Tag) = 1 Then
+            If Val(PGrid.Rows(RowIndex).Cells("weight").Value) <= 0 Then
+                PGrid.Rows(RowIndex).Cells("weight").ErrorText = "Invalid Unit"
+                ERR_Str = ERR_Str & "weight;"
+                Qty_b = True
+            Else
+                PGrid.Rows(RowIndex).Cells("weight").ErrorText = ""
+            End If
+        Else
+            PGrid.Rows(RowIndex).Cells("weight").ErrorText = ""
+        End If
+        If Val(PGrid.Rows(RowIndex).Cells("Unit").Tag) = 0 Or PGrid.Rows(RowIndex).Cells("Unit").Value = "" Then
+            PGrid.Rows(RowIndex).Cells("Unit").ErrorText = "Invalid Unit"
+            ERR_Str = ERR_Str & "Unit;"
+            Qty_b = True
+        Else
+            PGrid.Rows(RowIndex).Cells("Unit").ErrorText = ""
+        End If
+        Try
+            If Val(PGrid.Rows(RowIndex).Cells("Tax").Tag) = 0 Or PGrid.Rows(RowIndex).Cells("Tax").Value = 0 Then
+                PGrid.Rows(RowIndex).Cells("Tax").ErrorText = "Invalid Tax"
+                ERR_Str = ERR_Str & "Tax;"
+                Qty_b = True
+            Else
+                PGrid.Rows(RowIndex).Cells("Tax").ErrorText = ""
+            End If
+        Catch ex As Exception
+
+        End Try
+
+        Try
+            If PGrid.Rows(RowIndex).DefaultCellStyle.ForeColor = Color.Red Then
+
+                PGrid.Rows(RowIndex).Cells(Variance.Name).ErrorText = "Stop Sales In " & RowIndex + 1 & " Line;"
+                ERR_Str = ERR_Str & "Stop Sales In " & RowIndex + 1 & " Line;"
+                Qty_b = True
+            Else
+                PGrid.Rows(RowIndex).Cells(Variance.Name).ErrorText = ""
+            End If
+        Catch ex As Exception
+
+        End Try
+
+        If Qty_b = True Then
+            PGrid.Rows(RowIndex).ErrorText = "Error: " & ERR_Str
+        Else
+            PGrid.Rows(RowIndex).ErrorText = ""
+        End If
+        If Qty_b = True Then
+            PGrid.Rows(RowIndex).ErrorText = "Error: " & ERR_Str
+        Else
+            PGrid.Rows(RowIndex).ErrorText = ""
+        End If
+
+    End Sub
+
+    Sub Clear_Un_Releted_GridValue(ByVal I As Integer, ByVal J As Integer, ByVal Tag As String)
+        If Tag = "B" Then
+            If Val(PGrid.Columns(J).DataPropertyName) = 1 Then
+                PGrid.Rows(I).Cells(J).ToolTipText = PGrid.Rows(I).Cells(J).Value
+            End If
+        ElseIf Tag = "E" Then
+            If Val(PGrid.Columns(J).DataPropertyName) = 1 Then
+                If Val(PGrid.Rows(I).Cells(J).Value) = 0 Then
+                    If Val(PGrid.Rows(I).Cells(J).ToolTipText) = 0 Then
+                        PGrid.Rows(I).Cells(J).Value = 0
+                    Else
+                        PGrid.Rows(I).Cells(J).Value = PGrid.Rows(I).Cells(J).ToolTipText
+                    End If
+                End If
+            End If
+        End If
+    End Sub
+
+    Sub Grid_Row_Batch_Less(ByVal ColumnName As String)
+        Try
+            Dim Rate, Amount, Multiplier, Weight, DisAmount, DisRate, TaxAmount, TaxPerc As Decimal
+            Rate = PGrid.CurrentRow.Cells("Purchaserate").Value
+            Multiplier = PGrid.CurrentRow.Cells("UnitQty").Value
+            Amount = (Rate * Multiplier)
+            Weight = 1
+
+            If Val(PGrid.CurrentRow.Cells("Weightscale").Tag) = 1 Then
+                Weight = Val(PGrid.CurrentRow.Cells("weight").Value)
+            End If
+            If Weight <= 0 Then
+                Weight = 1
+            End If
+            If ColumnName = "DiscountRate" Then
+                DisRate = Val(PGrid.CurrentRow.Cells("DiscountRate").Value)
+                PGrid.CurrentRow.Cells("DiscountRate").Value = DisRate
+                DisAmount = (Rate * (DisRate / 100) * (Multiplier * Weight))
+                PGrid.CurrentRow.Cells("DiscountAmount").Value = DisAmount
+            ElseIf ColumnName = "DiscountAmount" Then
+
+                DisAmount = Val(PGrid.CurrentRow.Cells("DiscountAmount").Value)
+                PGrid.CurrentRow.Cells("DiscountAmount").Value = DisAmount
+                DisRate = (DisAmount * 100) / (Rate * (Multiplier * Weight))
+                PGrid.CurrentRow.Cells("DiscountRate").Value = DisRate
+
+            ElseIf ColumnName = CessRate.Name Then
+
+                DisRate = Val(PGrid.CurrentRow.Cells("CessRate").Value)
+                PGrid.CurrentRow.Cells("CessRate").Value = DisRate
+                DisAmount = (Rate * (DisRate / 100) * (Multiplier * Weight))
+                PGrid.CurrentRow.Cells("CessAmount").Value = DisAmount
+
+            ElseIf ColumnName = Cessamount.Name Then
+                DisAmount = Val(PGrid.CurrentRow.Cells("CessAmount").Value)
+                PGrid.CurrentRow.Cells("CessAmount").Value = DisAmount
+                DisRate = (DisAmount * 100) / (Rate * (Multiplier * Weight))
+                PGrid.CurrentRow.Cells(CessRate.Name).Value = DisRate
+
+            ElseIf ColumnName = "Unit" Then
+                PGrid.CurrentRow.Cells("UnitQty").Value = PGrid.CurrentRow.Cells("Quantity").Value * PGrid.CurrentRow.Cells("UnitQty").Tag
+
+            ElseIf ColumnName = "TAX" Then
+                PGrid.CurrentRow.Cells("TAXAmount").Value = (Val(PGrid.CurrentRow.Cells("TAXAmount").Tag) / 100) * (PGrid.CurrentRow.Cells("Purchaserate").Value - Val(PGrid.CurrentRow.Cells("DiscountRate").Value))
+
+            ElseIf ColumnName = "deductionrate1" Then
+                TaxPerc = Val(PGrid.CurrentRow.Cells("deductionrate1").Value)
+                PGrid.CurrentRow.Cells("deductionrate1").Value = TaxPerc
+                TaxAmount = ShortCalculation(PGrid.CurrentRow.Index) * (TaxPerc / 100)
+                PGrid.CurrentRow.Cells("deductionamount1").Value = TaxAmount
+
+            ElseIf ColumnName = "deductionamount1" Then
+                TaxAmount = Val(PGrid.CurrentRow.Cells("deductionamount1").Value)
+                PGrid.CurrentRow.Cells("deductionamount1").Value = TaxAmount
+                Dim TaxableAmount As Decimal = ShortCalculation(PGrid.CurrentRow.Index)
+                TaxPerc = (TaxAmount * 100) / TaxableAmount
+                PGrid.CurrentRow.Cells("deductionrate1").Value = TaxPerc
+
+            ElseIf ColumnName = "othercostrate1" Then
+                TaxPerc = Val(PGrid.CurrentRow.Cells("othercostrate1").Value)
+                PGrid.CurrentRow.Cells("othercostrate1").Value = TaxPerc
+                TaxAmount = Amount * (TaxPerc / 100)
+                PGrid.CurrentRow.Cells("othercostamount1").Value = TaxAmount
+            ElseIf ColumnName = "othercostamount1" Then
+                TaxAmount = Val(PGrid.CurrentRow.Cells("othercostamount1").Value)
+                PGrid.CurrentRow.Cells("othercostamount1").Value = TaxAmount
+                TaxPerc = (TaxAmount * 100) / Amount
+                PGrid.CurrentRow.Cells("othercostrate1").Value = TaxPerc
+
+            ElseIf ColumnName = "othercostrate2" Then
+                TaxPerc = Val(PGrid.CurrentRow.Cells("othercostrate2").Value)
+                PGrid.CurrentRow.Cells("othercostrate2").Value = TaxPerc
+                TaxAmount = Amount * (TaxPerc / 100)
+                PGrid.CurrentRow.Cells("othercostamount2").Value = TaxAmount
+            ElseIf ColumnName = "othercostamount2" Then
+                TaxAmount = Val(PGrid.CurrentRow.Cells("othercostamount2").Value)
+                PGrid.CurrentRow.Cells("othercostamount2").Value = TaxAmount
+                TaxPerc = (TaxAmount * 100) / Amount
+                PGrid.CurrentRow.Cells("othercostrate2").Value = TaxPerc
+
+            End If
+
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Function BARCODESEARCH(ByVal BARCODEVALUE As String, ByVal Indexfrom As String) As Boolean
+        If BARCODEVALUE = "" Then Exit Function
+        Dim SqlValue As String = Replace(BARCODEVALUE, "'", "''")
+        Dim prodid, bid As Integer
+
+        Select Case CStr(MAINFORM.GENERAL_OPTIONS_1("BARCODESEARCH"))
+            Case "BARCODE", "SHORTNAME"
+                prodid = SingleInteger("SELECT ID FROM MASTER_PRODUCT WHERE " & MAINFORM.GENERAL_OPTIONS_1("BARCODESEARCH") & "='" & SqlValue & "'", False)
+                If SingleInteger("Select Batch From Master_Product Where ID='" & prodid & "'", False) = 1 Then
+                    Dim IDBTH As Integer = SingleInteger("Select Count(*) From Master_BatchList Where Product='" & prodid & "'", False)
+                    If IDBTH = 0 Then
+                        MsgBox("No Batch Found")
+                        Exit Function
+                    Else
+                        BARCODESEARCH = BATCHSEARCH("NEW", prodid, Indexfrom)
+                    End If
+                Else
+                    If Val(prodid) = 0 Then
+                        BARCODESEARCH = False
+                    Else
+                        Grid_Row_Product_Only(0, Indexfrom, prodid)
+                        BARCODESEARCH = True
+                    End If
+                End If
+            Case "BATCH/PRODUCT"
+                If BARCODEVALUE = "." Then SEARCHBATCH_INFO("TBatchNo") : Exit Function
+                bid = SingleInteger("SELECT ID FROM MASTER_BATCHLIST WHERE (BATCHNO='" & SqlValue & "' or alternatebarcode='" & SqlValue & "') or Id in (select BatchID  from Master_Batchlist_Barcode where Barcode ='" & SqlValue & "') ", False)
+                If Not (bid = 0) Then
+                    Dim BatchCount As Integer = SingleInteger("Select Count(*) From Master_BatchList Where ID='" & bid & "' or Id in (select BatchID  from Master_Batchlist_Barcode where Barcode ='" & SqlValue & "') ", False)
+                    If BatchCount = 0 Then
+                        BARCODESEARCH = BATCHIDSEARCH("NEW", bid, Indexfrom)
+                    Else
+                        If MAINFORM.GENERAL_OPTIONS_1("ALTERNATEBARCODE") = 1 Then
+                            bid = SingleInteger("SELECT Product FROM MASTER_BATCHLIST WHERE (BATCHNO='" & SqlValue & "' or alternatebarcode='" & SqlValue & "') or Id in (select BatchID  from Master_Batchlist_Barcode where Barcode ='" & SqlValue & "')", False)
+                            BARCODESEARCH = ALTERNATEBARCODE_PRODUCTSEARCH(bid, BARCODEVALUE, Indexfrom)
+                        Else
+                            BARCODESEARCH = BATCHIDSEARCH("SELECT", bid, Indexfrom)
+                        End If
+                    End If
+                Else
+                    If bid = 0 Then
+                        bid = SingleInteger("SELECT ID FROM MASTER_PRODUCT WHERE BARCODE='" & SqlValue & "' AND BATCH=0", False)
+                        If bid = 0 Then
+                            If PRODUCTSEARCH(BARCODEVALUE, Indexfrom) = False Then
+                                BARCODESEARCH = False
+                            Else
+                                BARCODESEARCH = True
+                            End If
+                        Else
+                            Grid_Row_Product_Only(0, Indexfrom, bid)
+                            BARCODESEARCH = True
+                        End If
+                    End If
+                End If
+            Case Else
+                BARCODESEARCH = False
+        End Select
+    End Function
+
+    Function SEARCHBATCH_INFO(ByVal Str_Name As String) As Integer ' Batch search Id and Value
+        Dim intd As Integer
+        Dim str As String
+        Try
+            SEARCHBATCH_INFO = 0
+            str = ""
+            If Str_Name = "TBatchNo" Then
+                Dim dlgres As Windows.Forms.DialogResult
+                Using VN As New frmSearchdialog
+                    VN.Tag = "BATCHINFO"
+                    dlgres = VN.ShowDialog
+                    str = VN.SEARCHTXT.Text
+                    intd = VN.SEARCHTXT.Tag
+                End Using
+                If dlgres = Windows.Forms.DialogResult.OK Then
+                    Try
+                        Grid_Row_BatchAdd_Only(intd, "Grid", 0)
+                        PGrid.CurrentRow.Cells(Barcode.Name).Value = str
+                        PGrid.Focus()
+                    Catch ex As Exception
+                    End Try
+
+                End If
+            End If
+
+        Catch ex As Exception
+        End Try
+    End Function
+
+    Function BATCHIDSEARCH(ByVal AccessDesc As String, ByVal BatchID As Integer, ByVal Indexfrom As String) As Boolean
+        Try
+            If SingleInteger("Select Count(*) From Master_BatchList Where ID='" & BatchID & "'", False) = 0 Then Return False
+            If MAINFORM.GENERAL_OPTIONS_1("EXPIRYPRODUCT") = "NOT ALLOW" Then
+                If SingleInteger("Select Count(*) From Master_BatchList Where ID='" & BatchID & "' and ExpiryDate<'" & Format(Now, "yyyy-MM-dd") & "'", False) = 1 Then
+                    MsgBox("Expiry stock not allowed")
+                    Return False
+                End If
+            End If
+            If NEGATIVESTOCK("Master_BatchList", BatchID) = False Then Return False
+            Grid_Row_BatchAdd_Only(BatchID, Indexfrom, 0)
+            If Indexfrom = "Grid" Then PGrid.Focus()
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+
+    End Function
+
+    Function BATCHSEARCH(ByVal AccessDesc As String, ByVal ProductID As Integer, ByVal Indexfrom As String) As Boolean
+        If SingleInteger("Select count(*) From Master_Product Where Batch=1 and ID='" & ProductID & "'", False) = 0 Then Return False
+        Dim BatchDialog As New MASTER_BATCH
+        BatchDialog.CompanyID = Val(BTN_Local_CompanyID.Tag)
+        BatchDialog.UserID = Val(BTN_Local_UserID.Tag)
+        BatchDialog.VNo = TInvoice.Text
+        BatchDialog.GridName = "MASTERBATCH_PURCHASE"
+        BatchDialog.AccessibleDescription = AccessDesc
+        BatchDialog.Tag = ProductID
+        BatchDialog.AccessibleName = SingleString("Select Name From Master_Product Where ID='" & ProductID & "'")
+        Try
+            If BatchDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                If SingleInteger("Select Count(*) From Master_BatchList Where ID='" & BatchDialog.BATCHTXT.Tag & "'", False) = 0 Then Return False
+                If MAINFORM.GENERAL_OPTIONS_1("EXPIRYPRODUCT") = "NOT ALLOW" Then
+                    If SingleInteger("Select Count(*) From Master_BatchList Where ID='" & BatchDialog.BATCHTXT.Tag & "' and ExpiryDate<'" & Format(DateValue, "yyyy-MM-dd") & "'", False) = 1 Then
+                        MsgBox("Expiry stock not allowed")
+                        Return False
+                    End If
+                End If
+                If TABLE = "PURCHASERETURN" Then
+                    If NEGATIVESTOCK("Master_BatchList", BatchDialog.BATCHTXT.Tag) = False Then Return False
+                End If
+                If BatchDialog.BATCHTXT.AccessibleName Is Nothing Then BatchDialog.BATCHTXT.AccessibleName = ""
+                If BatchDialog.BATCHTXT.AccessibleName.Contains(",") = True Then
+                    Grid_Row_BatchAdd_Only(BatchDialog.BATCHTXT.AccessibleName, Indexfrom, 0)
+                Else
+                    Grid_Row_BatchAdd_Only(BatchDialog.BATCHTXT.Tag, Indexfrom, 0)
+                End If
+                If Indexfrom = "Grid" Then PGrid.Focus()
+                Return True
+            End If
+            Return False
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    Function PRODUCTSEARCH(ByVal BARCODE As String, ByVal INDEXFROM As String) As Boolean
+        Dim FRM As New frmSearchdialog
+        FRM.Tag = "PRODUCT" : FRM.AccessibleDescription = "STOPENTER"
+        FRM.Text = "PRODUCT NAME"
+        If FRM.ShowDialog = Windows.Forms.DialogResult.OK Then
+            If FRM.SEARCHTXT.Text.Replace(" ", "") = "" Then Exit Function
+            FRM.SEARCHTXT.Text = FRM.SEARCHTXT.Text.Replace("#", "")
+            If SingleInteger("Select ID From Master_Product Where Name='" & FRM.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 Then
+
+                Dim C As String = EDIT_PRODUCT(0, FRM.SEARCHTXT.Text)
+                If C = "" Then Exit Function Else FRM.SEARCHTXT.Text = C
+                FRM.SEARCHTXT.Tag = SingleInteger("Select Id from Master_product where name='" & FRM.SEARCHTXT.Text.Replace("'", "''") & "'", False)
+                If Not Val(FRM.SEARCHTXT.Tag) = 0 Then GoTo AFTERNEW Else GoTo ENDSEARCH
+            End If
+AFTERNEW:
+            Dim PID As Integer = FRM.SEARCHTXT.Tag
+            Dim OBJ As New MASTER_BATCH
+            OBJ.CompanyID = Val(BTN_Local_CompanyID.Tag)
+            OBJ.UserID = Val(BTN_Local_UserID.Tag)
+            OBJ.VNo = TInvoice.Text
+            OBJ.GridName = "MASTERBATCH_PURCHASE"
+            OBJ.AccessibleDescription = "NEW" : OBJ.Tag = PID : OBJ.AccessibleName = FRM.SEARCHTXT.Text
+            OBJ.AccessibleDefaultActionDescription = BARCODE
+            If SingleInteger("Select Batch From Master_Product Where ID='" & PID & "'", False) = 1 Then
+                If OBJ.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    Dim Qty As Decimal = 0
+                    Try
+                        Qty = Val(OBJ.DGV.Rows(0).Cells("BQty").Value)
+                    Catch ex As Exception
+                    End Try
+                    Grid_Row_BatchAdd_Only(OBJ.BATCHTXT.AccessibleName, INDEXFROM, Qty)
+                Else
+                    Exit Function
+                End If
+            Else
+                Grid_Row_Product_Only(PGrid.CurrentRow.Index, INDEXFROM, PID)
+            End If
+        Else
+            Exit Function
+        End If
+ENDSEARCH:
+        Return True
+    End Function
+
+    Function ALTERNATEBARCODE_PRODUCTSEARCH(ByVal SearchPID As String, ByVal Barcode As String, ByVal INDEXFROM As String) As Boolean
+
+        Dim NAME As String = SingleString("Select Name from master_product where id='" & SearchPID.Replace("'", "''") & "'")
+        Dim OBJ As New MASTER_BATCH
+        OBJ.CompanyID = Val(BTN_Local_CompanyID.Tag)
+        OBJ.UserID = Val(BTN_Local_UserID.Tag)
+        OBJ.VNo = TInvoice.Text
+        OBJ.GridName = "MASTERBATCH_PURCHASE"
+        OBJ.AccessibleDescription = "NEW" : OBJ.Tag = SearchPID : OBJ.AccessibleName = NAME
+        OBJ.AccessibleDefaultActionDescription = Barcode
+        OBJ.DUPLICATEBATCH = True
+        OBJ.BARCODESTRING = Barcode
+        If SingleInteger("Select Batch From Master_Product Where ID='" & SearchPID.Replace("'", "''") & "'", False) = 1 Then
+
+            If OBJ.ShowDialog = Windows.Forms.DialogResult.OK Then
+                Dim Qty As Decimal = 0
+                Try
+                    Qty = Val(OBJ.DGV.Rows(0).Cells("BQty").Value)
+                Catch ex As Exception
+                End Try
+                Grid_Row_BatchAdd_Only(OBJ.BATCHTXT.Tag, INDEXFROM, Qty)
+            Else
+                Exit Function
+            End If
+        End If
+        Return True
+    End Function
+End Class

@@ -583,7 +583,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Private Sub Arrange()
             Dim x = 2
             For Each gv In _groups
-                If gv.Visible Then
+                If gv.Shown Then
                     gv.Location = New Point(x, 2)
                     x += gv.Width + 2
                 End If
@@ -612,6 +612,8 @@ Namespace DevExpress.XtraBars.Ribbon
         Private ReadOnly _entries As New List(Of Tuple(Of Button, ItemView, Boolean))
         Private ReadOnly _caption As New Label
         Friend Event LayoutChangedByItems As EventHandler
+        ' Whether the group takes a place on its page; Visible reads False while the ribbon body is hidden.
+        Friend Shown As Boolean
 
         Friend Sub New(group As RibbonPageGroup, ribbon As RibbonControl)
             _group = group
@@ -715,7 +717,8 @@ Namespace DevExpress.XtraBars.Ribbon
             Dim width = Math.Max(x + 2, capW)
             _caption.Bounds = New Rectangle(0, ItemsHeight, width, 18)
             Size = New Size(width, ItemsHeight + 18)
-            Visible = _group.Visible AndAlso any
+            Shown = _group.Visible AndAlso any
+            Visible = Shown
             ResumeLayout()
             Invalidate()
         End Sub

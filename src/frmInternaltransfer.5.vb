@@ -1,6 +1,6 @@
 ' Handlers of this transfer screen's buttons and menu items that nothing joined: import of a purchase
-' bill or a sales order as transfer lines, re-print, line value on edit, re-load of stock and change
-' of a line's location (as the production screen changes one).
+' bill or a sales order as transfer lines, status line cleared, re-print, line value on edit, re-load
+' of stock and change of a line's location (as the production screen changes one).
 Partial Public Class frmInternaltransfer
     Inherits DevExpress.XtraEditors.XtraForm
 
@@ -63,6 +63,11 @@ Partial Public Class frmInternaltransfer
         End Using
     End Sub
 
+    ' The status line gathers the codes a scan did not find and the save's refusals; a click clears it.
+    Private Sub lstatus_Click(sender As Object, e As EventArgs) Handles lstatus.Click
+        lstatus.Text = ""
+    End Sub
+
     Private Sub BTNReprint_Click(sender As Object, e As EventArgs) Handles BTNReprint.Click
         If ID_V = 0 Then Exit Sub
         Set_PrintInfo("Internaltransfer", TInvoice.Text, False, "", 0, "")
@@ -99,7 +104,7 @@ Partial Public Class frmInternaltransfer
         If Pgrid.CurrentRow Is Nothing OrElse Pgrid.CurrentRow.IsNewRow Then Exit Sub
         Using F As New frmSearchdialog
             F.Tag = "Location"
-            F.AccessibleName = "'" & Replace(Convert.ToString(Pgrid.CurrentRow.Cells(MProduct.Name).Tag), "'", "''") & "' And Company='" & Val(MAINFORM.CompanyName.Tag) & "'"
+            F.AccessibleName = Convert.ToString(Pgrid.CurrentRow.Cells(MProduct.Name).Tag)
             If F.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Pgrid.CurrentRow.Cells(MLocation.Name).Tag = F.SEARCHTXT.Tag
                 Pgrid.CurrentRow.Cells(MLocation.Name).Value = F.SEARCHTXT.Text

@@ -7,7 +7,7 @@ Partial Public Class MASTER_SALES_SUPERMART
     Public NEGATIVE_STOCK As String = ""
     Public LOCATION_WISE_STOCK_MAINTAIN As Integer = 0
 
-    Private Sub HOLDCLICK_Click(sender As Object, e As EventArgs)
+    Private Sub HOLDCLICK_Click(sender As Object, e As EventArgs) Handles hold1.Click, hold2.Click, hold3.Click, hold4.Click, hold5.Click, hold6.Click, hold7.Click, hold8.Click, hold9.Click, hold10.Click, hold11.Click
         Dim HoldVNo As String = CStr(sender.Tag & "")
         Dim TBL As String = TABLE
         Dim INVO As String = TInvoice.Text
@@ -90,12 +90,12 @@ Partial Public Class MASTER_SALES_SUPERMART
             Locatinwisebalqty = 0
             StkLocation = ""
             ProductType = ""
-            If LOCATION_WISE_STOCK_MAINTAIN = 1 Then StkLocation = " Location='" & 0 & "' And "
+            If LOCATION_WISE_STOCK_MAINTAIN = 1 Then StkLocation = " Location='0' And "
             ' Sales orders and returns that meet this condition always read stock at the form
             ' location and never jump to skipstock. ProductType stays empty here, so the service
             ' override below does not apply.
             If (LWS = 1 Or NS = "NOT ALLOW") And (TABLE = "SALESORDER" Or TABLE = "SALESRETURN") Then
-                StkLocation = " Location='" & 0 & "' And "
+                StkLocation = " Location='0' And "
             Else
                 If LOCATION_WISE_STOCK_MAINTAIN = 1 Then
                     If StkLocation <> "" Then
@@ -173,15 +173,15 @@ skipstock:
                 PGrid.Rows(I).Cells("Code").Tag = DT.Rows(0)("Code")
                 If LocationId <> 0 Then
                     PGrid.Rows(I).Cells(LOCATION.Name).Tag = Val(LocationId)
-                    PGrid.Rows(I).Cells(LOCATION.Name).Value = SingleString("Select Name from Master_Location Where ID='" & Val(PGrid.Rows(I).Cells(LOCATION.Name).Tag) & "'")
+                    PGrid.Rows(I).Cells(LOCATION.Name).Value = Sql_String("Select Name from Master_Location Where ID=@P0", Val(PGrid.Rows(I).Cells(LOCATION.Name).Tag))
                 ElseIf 0 <> 0 Then
                     PGrid.Rows(I).Cells(LOCATION.Name).Tag = 0
-                    PGrid.Rows(I).Cells(LOCATION.Name).Value = SingleString("Select Name from Master_Location Where ID='" & Val(PGrid.Rows(I).Cells(LOCATION.Name).Tag) & "'")
+                    PGrid.Rows(I).Cells(LOCATION.Name).Value = Sql_String("Select Name from Master_Location Where ID=@P0", Val(PGrid.Rows(I).Cells(LOCATION.Name).Tag))
                 End If
                 Try
                     If Val(PGrid.Rows(I).Cells(LOCATION.Name).Tag) = 0 Then
-                        PGrid.Rows(I).Cells(LOCATION.Name).Tag = SingleInteger("Select Location from Master_Product Where ID='" & DT.Rows(0)("Product") & "'", False)
-                        PGrid.Rows(I).Cells(LOCATION.Name).Value = SingleString("Select Name from Master_Location Where ID='" & Val(PGrid.Rows(I).Cells(LOCATION.Name).Tag) & "'")
+                        PGrid.Rows(I).Cells(LOCATION.Name).Tag = CInt(Sql_Decimal("Select Location from Master_Product Where ID=@P0", DT.Rows(0)("Product")))
+                        PGrid.Rows(I).Cells(LOCATION.Name).Value = Sql_String("Select Name from Master_Location Where ID=@P0", Val(PGrid.Rows(I).Cells(LOCATION.Name).Tag))
                     End If
                 Catch ex As Exception
                 End Try
@@ -481,7 +481,7 @@ NEXT_STEP:
     End Sub
 
 
-    Private Sub TDate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TDate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TDate.Click
         If MAINFORM.Usertype.Caption <> "ADMIN" Then
             ' Non-admin users cannot change the date when this option is set.
             If MAINFORM.GENERAL_OPTIONS_1.Item("SET_DISABLE_USERDATE_CHANGE_ONLY_CASHIER") = 1 Then Exit Sub
@@ -498,7 +498,7 @@ NEXT_STEP:
     End Sub
 
 
-    Private Sub TCashreceipt_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub TCashreceipt_TextChanged(sender As System.Object, e As System.EventArgs) Handles TCashreceipt.TextChanged
         ' The amount still due after card, voucher and points (LCInvoicevalue) less the cash
         ' received: what is left is the balance, what is over is the refund.
         Dim BALAMOUNT As Decimal = Val(LCInvoicevalue.Text) - Val(TCashreceipt.Text)
@@ -581,7 +581,7 @@ NEXT_STEP:
     End Function
 
 
-    Private Sub LVoucher_Click(sender As Object, e As EventArgs)
+    Private Sub LVoucher_Click(sender As Object, e As EventArgs) Handles LVoucher.Click, Label11.Click
         Dim DISCOUNT As New frmdiscount
         DISCOUNT.TDiscountReason.Text = "Enter Voucher Amount"
         DISCOUNT.Nametxt.Text = Val(LVoucher.Text)
@@ -593,7 +593,7 @@ NEXT_STEP:
     End Sub
 
 
-    Private Sub LCard_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub LCard_Click(sender As System.Object, e As System.EventArgs) Handles LCard.Click, Label48.Click
 
         If TABLE.ToLower = "sales" Then
             Try
@@ -653,7 +653,7 @@ NEXT_STEP:
     End Sub
 
 
-    Private Sub Cashcustomer_Click(sender As Object, e As EventArgs)
+    Private Sub Cashcustomer_Click(sender As Object, e As EventArgs) Handles BTN_Cashcustomer.Click, Label14.Click
         TAccount.Tag = Val(Sql_Scalar("Select Min(ID) From Master_Account Where AccountType=1 And IsGroup=0"))
         Accountinfor(Val(TAccount.Tag))
         Summations("")
@@ -717,7 +717,7 @@ NEXT_STEP:
     End Sub
 
 
-    Private Sub BTNDeliveryboy_CLick(sender As Object, e As EventArgs)
+    Private Sub BTNDeliveryboy_CLick(sender As Object, e As EventArgs) Handles LDeliveryBoy.Click, Label24.Click
         Using FORM As New frmDeliverydetails
             If LDeliveryBoy.Text <> "" And Val(LDeliveryBoy.Tag) <> 0 Then FORM.TDeliverymans = LDeliveryBoy.Text & "~" & Val(LDeliveryBoy.Tag)
             If FORM.ShowDialog = DialogResult.OK Then
@@ -1179,7 +1179,7 @@ NEXT_STEP:
         Try
             TAccount.Text = SingleString("Select Name From Master_Account Where ID='" & TAccount.Tag & "'")
             LAddress.Text = SingleString("Select Address1 from Master_Account Where ID='" & TAccount.Tag & "'")
-            LAddress.Text += " " & SingleString("Select Phone1+' '+City from Master_Account Where ID='" & TAccount.Tag & "'")
+            LAddress.Text += " " & Sql_String("Select Phone1+' '+City from Master_Account Where ID=@P0", Val(TAccount.Tag))
             Dim account_Type As Integer = SingleString("Select accounttype from Master_Account Where ID='" & TAccount.Tag & "'")
             Customer_accountType = account_Type
             If account_Type <> 1 Then
@@ -1223,4 +1223,82 @@ NEXT_STEP:
 
     End Sub
 
+    ' The screen's labels and boxes, joined as on MASTER_SALES_SUPERMART_NEW: each label does what its key does.
+    Private Sub LDiscount_II_Click1(sender As Object, e As EventArgs) Handles LDiscount_II.Click, Label4.Click
+        LDiscount_II_Click(sender, e, "")
+    End Sub
+
+    Private Sub LLastBill_Click(sender As Object, e As EventArgs) Handles LLastBill.Click
+        Lastbill()
+    End Sub
+
+    ' The price list (Ctrl+H) and the coupon quantity (Ctrl+M).
+    Private Sub TPricelist_Click(sender As Object, e As EventArgs) Handles TPricelist.Click, Label1.Click
+        PRICELIST_CHANGE()
+    End Sub
+
+    Private Sub Label34_Click(sender As Object, e As EventArgs) Handles Label34.Click
+        Coupen_Sales_Load()
+    End Sub
+
+    ' Fill (the grid's context menu): the columns fill the grid's width, or keep their own widths again.
+    Private Sub BTNFill_Click(sender As Object, e As EventArgs) Handles BTNFill.Click
+        PGrid.AutoSizeColumnsMode = If(PGrid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None, DataGridViewAutoSizeColumnsMode.Fill)
+    End Sub
+
+    ' Keys in the lookup list: Enter takes the highlighted batch into the bill, Escape closes the list.
+    Private Sub CGrid_KeyDown(sender As Object, e As KeyEventArgs) Handles CGrid.KeyDown
+        If e.KeyCode = Keys.Enter AndAlso CGrid.CurrentRow IsNot Nothing Then SUPER_SALES_GRID(CGrid.CurrentRow.Index)
+        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then CGrid.Visible = False : TBatchNo.Focus() : e.Handled = True
+    End Sub
+
+    ' With SUPER_SALES_GRID_FOR_SEARCH, what is typed in the barcode box lists the batches it names in the lookup list.
+    Private Sub TBatchNo_TextChanged(sender As Object, e As EventArgs) Handles TBatchNo.TextChanged
+        If Val(MAINFORM.GENERAL_OPTIONS_1("SUPER_SALES_GRID_FOR_SEARCH")) <> 1 Then Exit Sub
+        If TBatchNo.Text.Trim = "" Then CGrid.Visible = False : Exit Sub
+        CGrid.DataSource = Sql_Table("Select Top(50) B.ID,B.BatchNo,P.Name as Product,Convert(Decimal(15,2),B.MRP) as MRP,Convert(Decimal(15,2),B.SalesRate) as SRate,Convert(Decimal(15,2),B.Quantity) as Stock From Master_BatchList B Join Master_Product P On P.ID=B.Product Where IsNull(B.Stopsales,0)=0 And (B.BatchNo Like @P0 Or P.Name Like @P0) Order By P.Name", "%" & TBatchNo.Text & "%")
+        CGrid.Visible = CGrid.RowCount > 0
+    End Sub
+
+    ' A line of the bill entered closes the lookup list; each line shows its number; a line removed changes the totals.
+    Private Sub PGrid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles PGrid.CellEnter
+        CGrid.Visible = False
+    End Sub
+
+    Private Sub PGrid_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles PGrid.RowsAdded
+        For I As Integer = e.RowIndex To PGrid.Rows.Count - 1 : PGrid.Rows(I).HeaderCell.Value = (I + 1).ToString : Next
+    End Sub
+
+    Private Sub PGrid_RowsRemoved(sender As Object, e As DataGridViewRowsRemovedEventArgs) Handles PGrid.RowsRemoved
+        Summations("")
+    End Sub
+
+    Private Sub Data_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TBatchNo.GotFocus, TQuantity.GotFocus, TCashreceipt.GotFocus
+        sender.BackColor = Color.NavajoWhite
+        sender.ForeColor = Color.Blue
+    End Sub
+
+    ' Only the batch and cash receipt boxes keep their text when focus leaves.
+    Private Sub Data_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TBatchNo.LostFocus, TQuantity.LostFocus, TCashreceipt.LostFocus
+        sender.BackColor = Color.Azure
+        sender.ForeColor = Color.Black
+        If sender.Name <> "TBatchNo" And sender.Name <> "TCashreceipt" Then sender.Text = ""
+    End Sub
+
+    ' Quantity and cash boxes take numbers only: digits, one decimal point and control keys.
+    Private Sub Number_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TQuantity.KeyPress, TCashreceipt.KeyPress
+        If Char.IsControl(e.KeyChar) Or Char.IsDigit(e.KeyChar) Then Exit Sub
+        If e.KeyChar = "." AndAlso Not CStr(sender.Text & "").Contains(".") Then Exit Sub
+        e.Handled = True
+    End Sub
+
+    Private Sub Hold_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles hold1.MouseHover, hold2.MouseHover, hold3.MouseHover, hold4.MouseHover, hold5.MouseHover, hold6.MouseHover, hold7.MouseHover, hold8.MouseHover, hold9.MouseHover, hold10.MouseHover, hold11.MouseHover
+        CType(sender, Control).ForeColor = Color.Brown
+        CType(sender, Control).Font = New Font(CType(sender, Control).Font, FontStyle.Bold)
+    End Sub
+
+    Private Sub Hold_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles hold1.MouseLeave, hold2.MouseLeave, hold3.MouseLeave, hold4.MouseLeave, hold5.MouseLeave, hold6.MouseLeave, hold7.MouseLeave, hold8.MouseLeave, hold9.MouseLeave, hold10.MouseLeave, hold11.MouseLeave
+        CType(sender, Control).ForeColor = Color.Black
+        CType(sender, Control).Font = New Font(CType(sender, Control).Font, FontStyle.Regular)
+    End Sub
 End Class

@@ -1,3 +1,4 @@
+Imports DevExpress.XtraBars
 Partial Public Class MASTER_SALES_SUPERMART_NEW
     Dim Sales_Product_Edit_Set_Default_Qty As Integer = 0
     Dim COMBINED_STOCK_ALL_LOCATION_WISE_IN_SALES_SEARCH As Integer = 0
@@ -142,15 +143,15 @@ skipstock:
                 PGrid.Rows(I).Cells("Code").Tag = DT.Rows(0)("Code")
                 If LocationId <> 0 Then
                     PGrid.Rows(I).Cells(Locations.Name).Tag = Val(LocationId)
-                    PGrid.Rows(I).Cells(Locations.Name).Value = SingleString("Select Name from Master_Location Where ID='" & Val(PGrid.Rows(I).Cells(Locations.Name).Tag) & "'")
+                    PGrid.Rows(I).Cells(Locations.Name).Value = Sql_String("Select Name from Master_Location Where ID=@P0", Val(PGrid.Rows(I).Cells(Locations.Name).Tag))
                 ElseIf Val(LLocation.Tag) <> 0 Then
                     PGrid.Rows(I).Cells(Locations.Name).Tag = Val(LLocation.Tag)
-                    PGrid.Rows(I).Cells(Locations.Name).Value = SingleString("Select Name from Master_Location Where ID='" & Val(PGrid.Rows(I).Cells(Locations.Name).Tag) & "'")
+                    PGrid.Rows(I).Cells(Locations.Name).Value = Sql_String("Select Name from Master_Location Where ID=@P0", Val(PGrid.Rows(I).Cells(Locations.Name).Tag))
                 End If
                 Try
                     If Val(PGrid.Rows(I).Cells(Locations.Name).Tag) = 0 Then
-                        PGrid.Rows(I).Cells(Locations.Name).Tag = SingleInteger("Select Location from Master_Product Where ID='" & DT.Rows(0)("Product") & "'", False)
-                        PGrid.Rows(I).Cells(Locations.Name).Value = SingleString("Select Name from Master_Location Where ID='" & Val(PGrid.Rows(I).Cells(Locations.Name).Tag) & "'")
+                        PGrid.Rows(I).Cells(Locations.Name).Tag = CInt(Sql_Decimal("Select Location from Master_Product Where ID=@P0", DT.Rows(0)("Product")))
+                        PGrid.Rows(I).Cells(Locations.Name).Value = Sql_String("Select Name from Master_Location Where ID=@P0", Val(PGrid.Rows(I).Cells(Locations.Name).Tag))
                     End If
                 Catch ex As Exception
                 End Try
@@ -368,12 +369,19 @@ skipstock:
         Dim CardCreatedby As String = ""
         Dim k As Integer = 0
         If MODE <> "NEW" Then GoTo CheckView
-        TInvoice.Text = General_Class.InvoiceID(Salestype.Text, TABLE & "_Header", Val(MAINFORM.Username.Tag), TInvoice.Tag, Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), "")
+        ' A number typed in with the menu's Insert (TInvoice.AccessibleDescription) is saved as it is, and refused
+        ' when it is taken, as on the default sales screen.
+        If TInvoice.AccessibleDescription <> "Insert" Then TInvoice.Text = General_Class.InvoiceID(Salestype.Text, TABLE & "_Header", Val(MAINFORM.Username.Tag), TInvoice.Tag, Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), "")
         If General_Class.SingleInteger("Select Count(*) From " & TABLE & "_Header Where VNO='" & TInvoice.Text & "' ", 0) = 0 Then GoTo InsertHeader
+        If TInvoice.AccessibleDescription = "Insert" Then
+            MsgBox("Cannot Insert V.No " & TInvoice.Text & ",V.No Already Exist!")
+            TInvoice.AccessibleDescription = ""
+            Return False
+        End If
 RetryInvoice:
         TInvoice.Text = General_Class.InvoiceID(Salestype.Text, TABLE & "_Header", Val(MAINFORM.Username.Tag), TInvoice.Tag, Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), "")
 InsertHeader:
-        CashTran = Cmd_Execute("INSERT INTO " & TABLE & "_Header(VNo, Account,Contra,Doctor,Patient,Pricelist,Date,BillTime,Quantity,FreeProductQty,TotalItems,Tax,Discount,Discount1,PointDiscount,PointsCustomer,NetAmount,Salesman,Systemname,Username,Status,CashAccount,CashReceipt,RoundedPaise,InvoiceValue,TowardsVNo,DiscountID,Gross,Netcharges,Company,Remarks1,Remarks4,CashRefund,Billingtime,Remarks6,Remarks2,Remarks3,Points,Pointsvalue,DeliveryBoy,Remarks5,CardDescription,CoupenQty,CoupenValue,BankReceipt,Voucher,BankAccount,VoucherAccount,TaxType)VALUES ('" & TInvoice.Text & "' ," & TAccount.Tag & " ," & Salestype.Tag & " ,NULL ,NULL ,'" & TPricelist.Text & "','" & DateTime1 & "' ,'" & BillTime & "' ,'" & Val(LQty.Text) & "','" & Val(LFreeQty.Text) & "','" & Val(Me.PGrid.RowCount) & "','" & Val(LTax.Text) & "','" & Val(LDiscount.Text) & "','" & Val(LDiscount_II.Text) & "'," & Val(LPointsDiscount.Text) & "," & Pointscustomer & ",'" & Val(LNetamount.Text) & "', " & Val(MAINFORM.Username.Tag) & ", '" & MAINFORM.Systemname.Caption & "','" & Val(MAINFORM.Username.Tag) & "',1," & CashAccount & ",'" & Cashreceipt & "','" & RoundedValue & "','" & Round & "',''," & DiscountID & ",'" & Val(Grossamount) & "','" & 0 & "' ,'" & Val(MAINFORM.CompanyName.Tag) & "','" & GPay & "','" & Transno & "', '" & Val(LRefund.Text) & "','" & DateTime1 & Format(Now, " hh:mm:ss ttt") & "','" & Val(pp) & "',N'" & LName.Text.Replace("'", "''") & "',N'" & SAddress1.Replace("'", "''") & "',N'" & LCurrentpoints.Text & "',N'" & LPointsvalue.Text & "'," & Deliveryboy & ",'" & DeliveryPackages & "','" & CoupenValue.AccessibleDescription & "','" & Val(CoupenQty.Text) & "','" & Val(CoupenValue.Text) & "','" & Val(LCard.Text) & "','" & Val(LVoucher.Text) & "'," & CreditCard & " ," & Voucher & ",'STATE TAX' )")
+        CashTran = Cmd_Execute("INSERT INTO " & TABLE & "_Header(VNo, Account,Contra,Doctor,Patient,Pricelist,Date,BillTime,Quantity,FreeProductQty,TotalItems,Tax,Discount,Discount1,PointDiscount,PointsCustomer,NetAmount,Salesman,Systemname,Username,Status,CashAccount,CashReceipt,RoundedPaise,InvoiceValue,TowardsVNo,DiscountID,Gross,Netcharges,Company,Remarks1,Remarks4,CashRefund,Billingtime,Remarks6,Remarks2,Remarks3,Points,Pointsvalue,DeliveryBoy,Remarks5,CardDescription,CoupenQty,CoupenValue,BankReceipt,Voucher,BankAccount,VoucherAccount,TaxType)VALUES ('" & TInvoice.Text & "' ," & TAccount.Tag & " ," & Salestype.Tag & " ,NULL ,NULL ,'" & TPricelist.Text & "','" & DateTime1 & "' ,'" & BillTime & "' ,'" & Val(LQty.Text) & "','" & Val(LFreeQty.Text) & "','" & Val(Me.PGrid.RowCount) & "','" & Val(LTax.Text) & "','" & Val(LDiscount.Text) & "','" & Val(LDiscount_II.Text) & "'," & Val(SStock) & "," & Pointscustomer & ",'" & Val(LNetamount.Text) & "', " & Val(MAINFORM.Username.Tag) & ", '" & MAINFORM.Systemname.Caption & "','" & Val(MAINFORM.Username.Tag) & "',1," & CashAccount & ",'" & Cashreceipt & "','" & RoundedValue & "','" & Round & "',''," & DiscountID & ",'" & Val(Grossamount) & "','" & 0 & "' ,'" & Val(MAINFORM.CompanyName.Tag) & "','" & GPay & "','" & Transno & "', '" & Val(LRefund.Text) & "','" & DateTime1 & Format(Now, " hh:mm:ss ttt") & "','" & Val(pp) & "',N'" & LName.Text.Replace("'", "''") & "',N'" & SAddress1.Replace("'", "''") & "',N'" & LCurrentpoints.Text & "',N'" & LPointsvalue.Text & "'," & Deliveryboy & ",'" & DeliveryPackages & "','" & CoupenValue.AccessibleDescription & "','" & Val(CoupenQty.Text) & "','" & Val(CoupenValue.Text) & "','" & Val(LCard.Text) & "','" & Val(LVoucher.Text) & "'," & CreditCard & " ," & Voucher & ",'STATE TAX' )")
         If CashTran = False Then
             If k < 5 Then
                 k = k + 1
@@ -388,7 +396,7 @@ InsertHeader:
 CheckView:
         If MODE <> "VIEW" Then GoTo ResetMode
 UpdateHeader:
-        CashTran = Cmd_Execute("UPDATE " & TABLE & "_Header SET Date='" & DateTime1 & "' ,VoucherAccount=" & Voucher & ",BankAccount=" & CreditCard & ", BankReceipt='" & Val(LCard.Text) & "',Voucher='" & Val(LVoucher.Text) & "', Account=" & TAccount.Tag & ",Contra=1,Doctor=NULL,Patient=NULL,Pricelist='" & TPricelist.Text & "',Quantity='" & Val(LQty.Text) & "',FreeProductQty='" & Val(LFreeQty.Text) & "',TotalItems='" & Val(Me.PGrid.RowCount) & "',Tax='" & Val(LTax.Text) & "',Discount='" & Val(LDiscount.Text) & "',Discount1='" & Val(LDiscount_II.Text) & "',PointDiscount='" & Val(LPointsDiscount.Text) & "',PointsCustomer=" & Pointscustomer & ",NetAmount='" & Val(LNetamount.Text) & "',InvoiceValue='" & Round & "',RoundedPaise='" & RoundedValue & "',Salesman=NULL,Status=0,TowardsVNo='',DiscountID=" & DiscountID & ",Gross='" & Val(Grossamount) & "',Netcharges='" & Val(0) & "',CashAccount=" & CashAccount & ",Remarks1='" & GPay & "',Remarks4='" & Transno & "',CashReceipt='" & Cashreceipt & "',CashRefund='" & Val(LRefund.Text) & "',Remarks2=N'" & LName.Text.Replace("'", "''") & "',Remarks3=N'" & SAddress1.Replace("'", "''") & "',Points='" & Val(LCurrentpoints.Text) & "',Pointsvalue='" & Val(LPointsvalue.Text) & "',DeliveryBoy=" & Deliveryboy & ",Remarks5='" & DeliveryPackages & "',CardDescription='" & CoupenValue.AccessibleDescription & "',CoupenQty='" & Val(CoupenQty.Text) & "',CoupenValue='" & Val(CoupenValue.Text) & "' Where VNo='" & TInvoice.Text & "'")
+        CashTran = Cmd_Execute("UPDATE " & TABLE & "_Header SET Date='" & DateTime1 & "' ,VoucherAccount=" & Voucher & ",BankAccount=" & CreditCard & ", BankReceipt='" & Val(LCard.Text) & "',Voucher='" & Val(LVoucher.Text) & "', Account=" & TAccount.Tag & ",Contra=1,Doctor=NULL,Patient=NULL,Pricelist='" & TPricelist.Text & "',Quantity='" & Val(LQty.Text) & "',FreeProductQty='" & Val(LFreeQty.Text) & "',TotalItems='" & Val(Me.PGrid.RowCount) & "',Tax='" & Val(LTax.Text) & "',Discount='" & Val(LDiscount.Text) & "',Discount1='" & Val(LDiscount_II.Text) & "',PointDiscount='" & Val(0) & "',PointsCustomer=" & Pointscustomer & ",NetAmount='" & Val(LNetamount.Text) & "',InvoiceValue='" & Round & "',RoundedPaise='" & RoundedValue & "',Salesman=NULL,Status=0,TowardsVNo='',DiscountID=" & DiscountID & ",Gross='" & Val(Grossamount) & "',Netcharges='" & Val(0) & "',CashAccount=" & CashAccount & ",Remarks1='" & GPay & "',Remarks4='" & Transno & "',CashReceipt='" & Cashreceipt & "',CashRefund='" & Val(LRefund.Text) & "',Remarks2=N'" & LName.Text.Replace("'", "''") & "',Remarks3=N'" & SAddress1.Replace("'", "''") & "',Points='" & Val(LCurrentpoints.Text) & "',Pointsvalue='" & Val(LPointsvalue.Text) & "',DeliveryBoy=" & Deliveryboy & ",Remarks5='" & DeliveryPackages & "',CardDescription='" & CoupenValue.AccessibleDescription & "',CoupenQty='" & Val(CoupenQty.Text) & "',CoupenValue='" & Val(CoupenValue.Text) & "' Where VNo='" & TInvoice.Text & "'")
         CardCreatedby = General_Class.SingleInteger("Select Username from " & TABLE & "_Header Where VNo='" & TInvoice.Text & "'", 0)
 
         If CardCreatedby = "" Then CardCreatedby = "NULL"
@@ -409,7 +417,7 @@ SaveBody:
                 If IsDBNull(PGrid.Rows(i).Cells("WeightScale").Value) = True Then PGrid.Rows(i).Cells("WeightScale").Value = ""
                 If IsDBNull(PGrid.Rows(i).Cells("inclrate").Value) = True Then PGrid.Rows(i).Cells("inclrate").Value = 0
 
-                s = "INSERT INTO " & TABLE & "_Body (VNo,Product,Package,BatchNo,SalesRate,MRPRate,Purchaserate,Gross,Quantity,Pricelist,UnitQty,Unit,FreeProduct,FreeProductQty,Salesman,DiscountRate,DiscountAmount,Tax,TaxAmount,NetAmount,Variance,Weightscale,Weight,Inclrate,Company,Systemname,Username,Remarks1,SPInclrate,Remarks2,Remarks6,TaxRate,Taxable,SP_Rate,NSP_Rate,Profit,Cess,CessAmount) VALUES ('" & TInvoice.Text & "','" & PGrid.Rows(i).Cells("Product").Tag & "','" & PGrid.Rows(i).Cells("Package").Value & "'," & PGrid.Rows(i).Cells("BatchNO").Tag & ",'" & PGrid.Rows(i).Cells("Salesrate").Value & "','" & PGrid.Rows(i).Cells("MRPRate").Value & "' ,'" & PGrid.Rows(i).Cells("Purchaserate").Value & "','" & Val(PGrid.Rows(i).Cells("Gross").Value) & "','" & Val(PGrid.Rows(i).Cells("Quantity").Value) & "','" & PGrid.Rows(i).Cells("Pricelist").Value & "','" & PGrid.Rows(i).Cells("UnitQty").Value & "','" & PGrid.Rows(i).Cells("Unit").Tag & "'," & PGrid.Rows(i).Cells("FreeProduct").Tag & ",'" & Val(PGrid.Rows(i).Cells("FreeProductQty").Value) & "'," & PGrid.Rows(i).Cells("Salesman").Tag & ",'" & Val(PGrid.Rows(i).Cells("DiscountRate").Value) & "','" & Val(PGrid.Rows(i).Cells("DiscountAmount").Value) & "'," & PGrid.Rows(i).Cells("Tax").Tag & ",'" & Val(PGrid.Rows(i).Cells("TaxAmount").Value) & "','" & Val(PGrid.Rows(i).Cells("NetAmount").Value) & "','" & Val(PGrid.Rows(i).Cells("Variance").Value) & "','" & PGrid.Rows(i).Cells("WeightScale").Value & "','" & Val(PGrid.Rows(i).Cells("Weight").Value) & "','" & Val(PGrid.Rows(i).Cells("inclrate").Value) & "','" & Val(MAINFORM.CompanyName.Tag) & "','" & Val((DirectCast(MAINFORM.Systemname, DevExpress.XtraBars.BarItem)).Caption) & "'," & CardCreatedby & ",'" & Val(PGrid.Rows(i).Cells("Remarks1").Value) & "','" & Val(PGrid.Rows(i).Cells(SPLInclrate.Name).Value) & "',N'" & PGrid.Rows(i).Cells(DeliveryItem.Name).Value & "',N'" & PGrid.Rows(i).Cells(OwnDescription.Name).Value & "',N'" & Val(PGrid.Rows(i).Cells(TAXAmount.Name).Tag) & "',N'" & Val(PGrid.Rows(i).Cells(Gross.Name).Tag) & "','" & Math.Round(Val(PGrid.Rows(i).Cells(SP_Rate.Name).Tag), 2) & "','" & Math.Round(Val(PGrid.Rows(i).Cells(SP_Rate.Name).Value), 2) & "','" & Math.Round(Val(PGrid.Rows(i).Cells(NetAmount.Name).Value) - Val(PGrid.Rows(i).Cells(SP_Rate.Name).Value), 2) & "'," & PGrid.Rows(i).Cells(Cess.Name).Tag & ",'" & Val(PGrid.Rows(i).Cells(Cessamount.Name).Value) & "')"
+                s = "INSERT INTO " & TABLE & "_Body (VNo,Product,Package,BatchNo,SalesRate,MRPRate,Purchaserate,Gross,Quantity,Pricelist,UnitQty,Unit,FreeProduct,FreeProductQty,Salesman,DiscountRate,DiscountAmount,Tax,TaxAmount,NetAmount,Variance,Weightscale,Weight,Inclrate,Company,Systemname,Username,Remarks1,SPInclrate,Remarks2,Remarks6,TaxRate,Taxable,SP_Rate,NSP_Rate,Profit,Cess,CessAmount) VALUES ('" & TInvoice.Text & "','" & PGrid.Rows(i).Cells("Product").Tag & "','" & PGrid.Rows(i).Cells("Package").Value & "'," & PGrid.Rows(i).Cells("BatchNO").Tag & ",'" & PGrid.Rows(i).Cells("Salesrate").Value & "','" & PGrid.Rows(i).Cells("MRPRate").Value & "' ,'" & PGrid.Rows(i).Cells("Purchaserate").Value & "','" & Val(PGrid.Rows(i).Cells("Gross").Value) & "','" & Val(PGrid.Rows(i).Cells("Quantity").Value) & "','" & PGrid.Rows(i).Cells("Pricelist").Value & "','" & PGrid.Rows(i).Cells("UnitQty").Value & "','" & PGrid.Rows(i).Cells("Unit").Tag & "'," & PGrid.Rows(i).Cells("FreeProduct").Tag & ",'" & Val(PGrid.Rows(i).Cells("FreeProductQty").Value) & "'," & PGrid.Rows(i).Cells("Salesman").Tag & ",'" & Val(PGrid.Rows(i).Cells("DiscountRate").Value) & "','" & Val(PGrid.Rows(i).Cells("DiscountAmount").Value) & "'," & PGrid.Rows(i).Cells("Tax").Tag & ",'" & Val(PGrid.Rows(i).Cells("TaxAmount").Value) & "','" & Val(PGrid.Rows(i).Cells("NetAmount").Value) & "','" & Val(PGrid.Rows(i).Cells("Variance").Value) & "','" & PGrid.Rows(i).Cells("WeightScale").Value & "','" & Val(PGrid.Rows(i).Cells("Weight").Value) & "','" & Val(PGrid.Rows(i).Cells("inclrate").Value) & "','" & Val(MAINFORM.CompanyName.Tag) & "','" & Val((DirectCast(MAINFORM.Systemname, BarItem)).Caption) & "'," & CardCreatedby & ",'" & Val(PGrid.Rows(i).Cells("Remarks1").Value) & "','" & Val(PGrid.Rows(i).Cells(SPLInclrate.Name).Value) & "',N'" & PGrid.Rows(i).Cells(DeliveryItem.Name).Value & "',N'" & PGrid.Rows(i).Cells(OwnDescription.Name).Value & "',N'" & Val(PGrid.Rows(i).Cells(TAXAmount.Name).Tag) & "',N'" & Val(PGrid.Rows(i).Cells(Gross.Name).Tag) & "','" & Math.Round(Val(PGrid.Rows(i).Cells(SP_Rate.Name).Tag), 2) & "','" & Math.Round(Val(PGrid.Rows(i).Cells(SP_Rate.Name).Value), 2) & "','" & Math.Round(Val(PGrid.Rows(i).Cells(NetAmount.Name).Value) - Val(PGrid.Rows(i).Cells(SP_Rate.Name).Value), 2) & "'," & PGrid.Rows(i).Cells(Cess.Name).Tag & ",'" & Val(PGrid.Rows(i).Cells(Cessamount.Name).Value) & "')"
 
                 If Cmd_Execute(s) = False Then
                     CashTran = Cmd_Execute("Delete from " & TABLE & "_header where vno='" & TInvoice.Text & "'")
@@ -421,6 +429,11 @@ SaveBody:
 
             Next
             If CashTran = True Then
+                ' The columns the copied header statement leaves out: the points discount, the salesman picked on the
+                ' bill and the value before tax (the lines' Taxable); then the shipping details.
+                Sql_Execute("Update " & TABLE & "_Header Set PointDiscount=@P0,Salesman=@P1,Taxable=@P2 Where VNo=@P3", Val(LPointsDiscount.Text), If(Val(LSalesman.Tag) = 0, Nothing, CObj(Val(LSalesman.Tag))), Math.Round(PGrid.Rows.Cast(Of DataGridViewRow).Sum(Function(R) CDec(Val(R.Cells(Gross.Name).Tag))), 2), TInvoice.Text)
+                StoreShipping(TInvoice.Text)
+                TInvoice.AccessibleDescription = ""
                 LLastInvoice.Text = TInvoice.Text
 
                 Label53.Text = Format(Now, "hh:mmtt")
@@ -829,7 +842,7 @@ End Try
                 Catch ex As Exception
                 End Try
                 PGrid.Rows(RowCount).Cells("Benefit").Value = SingleString("SELECT NAME FROM Master_Benefit WHERE ID IN ( SELECT BenefitName FROM Master_Product WHERE ID='" & DT.Rows(RowCount)("Product") & "')")
-                PGrid.Rows(RowCount).Cells(Locations.Name).Value = SingleString("SELECT NAME FROM Master_Location WHERE ID IN ( SELECT Location FROM Master_Product WHERE ID='" & DT.Rows(RowCount)("Product") & "')")
+                PGrid.Rows(RowCount).Cells(Locations.Name).Value = Sql_String("SELECT NAME FROM Master_Location WHERE ID IN ( SELECT Location FROM Master_Product WHERE ID=@P0)", DT.Rows(RowCount)("Product"))
                 PGrid.Rows(RowCount).Cells("Product").Value = SingleString("Select Name From Master_Product  Where ID='" & DT.Rows(RowCount)("Product") & "'")
                 If PGrid.Rows(RowCount).Tag = 0 Then
                     PGrid.Rows(RowCount).Cells("BALANCEQTY").Value = SingleDouble("Select Quantity From Master_Product Where ID='" & DT.Rows(RowCount)("Product") & "'")
@@ -920,6 +933,12 @@ End Try
         Catch ex As Exception
         Finally
         End Try
+        ' A found bill keeps its points customer, points discount and salesman, so saving it again keeps them.
+        Dim H As DataTable = Sql_Table("Select IsNull(PointsCustomer,0),IsNull(PointDiscount,0),IsNull(Salesman,0),IsNull((Select Name From Master_Account Where ID=SH.Salesman),'') From " & TableName & "_Header SH Where VNo=@P0", VNo)
+        If Me.AccessibleName = "VIEW" And H.Rows.Count <> 0 Then
+            LPointsCustomer.Tag = Val(H.Rows(0)(0)) : LPointsDiscount.Text = Val(H.Rows(0)(1))
+            If Val(H.Rows(0)(2)) <> 0 Then LSalesman.Tag = Val(H.Rows(0)(2)) : LSalesman.Text = H.Rows(0)(3)
+        End If
         Summations("View")
         ''---------------------------------------condition view dealer account information       
         Try
@@ -1631,4 +1650,39 @@ End Try
         e.Handled = True
     End Sub
 
+    ''' <summary>Fill (the grid's context menu): the columns fill the grid's width, or keep their own widths again.</summary>
+    Private Sub BTNFill_Click(sender As Object, e As EventArgs) Handles BTNFill.Click
+        PGrid.AutoSizeColumnsMode = If(PGrid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None, DataGridViewAutoSizeColumnsMode.Fill)
+    End Sub
+
+    ''' <summary>Keys in the lookup list: Enter takes the highlighted batch into the bill (as Enter in the barcode box
+    ''' does), Escape closes the list; both go back to the barcode box.</summary>
+    Private Sub CGrid_KeyDown(sender As Object, e As KeyEventArgs) Handles CGrid.KeyDown
+        If e.KeyCode = Keys.Enter AndAlso CGrid.CurrentRow IsNot Nothing Then SUPER_SALES_GRID(CGrid.CurrentRow.Index)
+        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then CGrid.Visible = False : TBatchNo.Focus() : e.Handled = True
+    End Sub
+
+    ''' <summary>With the search-grid option (SUPER_SALES_GRID_FOR_SEARCH), what is typed in the barcode box lists the
+    ''' batches it names (batch number or product name) in the lookup list: Down goes into it, Enter takes a row.</summary>
+    Private Sub TBatchNo_TextChanged(sender As Object, e As EventArgs) Handles TBatchNo.TextChanged
+        If Val(MAINFORM.GENERAL_OPTIONS_1("SUPER_SALES_GRID_FOR_SEARCH")) <> 1 Then Exit Sub
+        If TBatchNo.Text.Trim = "" Then CGrid.Visible = False : Exit Sub
+        CGrid.DataSource = Sql_Table("Select Top(50) B.ID,B.BatchNo,P.Name as Product,Convert(Decimal(15,2),B.MRP) as MRP,Convert(Decimal(15,2),B.SalesRate) as SRate,Convert(Decimal(15,2),B.Quantity) as Stock From Master_BatchList B Join Master_Product P On P.ID=B.Product Where IsNull(B.Stopsales,0)=0 And (B.BatchNo Like @P0 Or P.Name Like @P0) Order By P.Name", "%" & TBatchNo.Text & "%")
+        CGrid.Visible = CGrid.RowCount > 0
+    End Sub
+
+    ''' <summary>A line of the bill entered closes the lookup list of the barcode box.</summary>
+    Private Sub PGrid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles PGrid.CellEnter
+        CGrid.Visible = False
+    End Sub
+
+    ''' <summary>Each line shows its number in the row header, as on the default sales screen.</summary>
+    Private Sub PGrid_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles PGrid.RowsAdded
+        For I As Integer = e.RowIndex To PGrid.Rows.Count - 1 : PGrid.Rows(I).HeaderCell.Value = (I + 1).ToString : Next
+    End Sub
+
+    ''' <summary>The coupon label (Ctrl+M).</summary>
+    Private Sub Label13_Click(sender As Object, e As EventArgs) Handles Label13.Click
+        Coupen_Sales_Load()
+    End Sub
 End Class

@@ -117,9 +117,10 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
                 Total = Total + WBT + TAX
             End If
 
-            ' GROSS shows the amount before discount, and its tag keeps the unrounded net.
+            ' GROSS shows the amount before discount, and its tag keeps the value before tax and cess (the line's
+            ' Taxable), as on the sibling supermarket screens.
             PGrid.Rows(RN).Cells("GROSS").Value = Total_SF
-            PGrid.Rows(RN).Cells("GROSS").Tag = Total
+            PGrid.Rows(RN).Cells("GROSS").Tag = Total - WBT - TAX
             PGrid.Rows(RN).Cells("NetAmount").Value = Math.Round(Total, 2)
             PGrid.Rows(RN).Cells("Inclrate").Value = Total / Qty
         Catch ex As Exception

@@ -27,4 +27,30 @@ Partial Public Class Sales_Supermarket
         If Sales_BillDiscount(LDiscount_II, "") Then Summations("")
     End Sub
 
+    ''' <summary>The tender total: a click takes the cash tender, as F2 does.</summary>
+    Private Sub LTender_Click(sender As Object, e As EventArgs) Handles LTender.Click
+        Tender_Receipt("F2_Cash")
+    End Sub
+
+    ''' <summary>The cell entered is marked in the selected line, as on the default sales screen.</summary>
+    Private Sub PGrid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles PGrid.CellEnter
+        For Each C As DataGridViewCell In PGrid.Rows(e.RowIndex).Cells : C.Style.SelectionBackColor = Color.Empty : Next
+        PGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.SelectionBackColor = Color.Goldenrod
+    End Sub
+
+    ''' <summary>Each line shows its number in the row header; a line removed changes the totals.</summary>
+    Private Sub PGrid_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles PGrid.RowsAdded
+        For I As Integer = e.RowIndex To PGrid.Rows.Count - 1 : PGrid.Rows(I).HeaderCell.Value = (I + 1).ToString : Next
+    End Sub
+
+    Private Sub PGrid_RowsRemoved(sender As Object, e As DataGridViewRowsRemovedEventArgs) Handles PGrid.RowsRemoved
+        Summations("")
+    End Sub
+
+    ''' <summary>Quantity and rate boxes take numbers only: digits, one decimal point and control keys.</summary>
+    Private Sub Number_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TQuantity.KeyPress, TRate.KeyPress
+        If Char.IsControl(e.KeyChar) Or Char.IsDigit(e.KeyChar) Then Exit Sub
+        If e.KeyChar = "." AndAlso Not CStr(sender.Text & "").Contains(".") Then Exit Sub
+        e.Handled = True
+    End Sub
 End Class

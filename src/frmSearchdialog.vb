@@ -97,7 +97,8 @@ Public Class frmSearchdialog
             FIELD = " Master_Product "
             condition = "(Name Like '%#VALUES#%') and Isgroup=1 ORDER BY Name"
         End If
-        If Me.Tag = "ACCOUNT" Then
+        ' The sales screens' customer search (ACCOUNTSALES) finds a customer as ACCOUNT does: by name, phone or points ID.
+        If Me.Tag = "ACCOUNT" Or Me.Tag = "ACCOUNTSALES" Then
             FIELD1 = " Top(60) ID,Name ,City,Parent as GroupName"
             FIELD = " Master_Account "
             condition = "(Name Like '#VALUES#%') " & AccessibleDescription & " ORDER BY Name"
@@ -247,6 +248,10 @@ Public Class frmSearchdialog
             QUERY = " Select ID,Name from Master_Location Where Name Like'%#VALUES#%' Order By ID"
         End If
 
+        If Me.Tag = "Bill" Then
+            ' The print layouts of the sales bills (Settings > Print); the caller prints the bill with the one chosen.
+            QUERY = " Select 0 as ID,BillName From (Select BillName From GUI_Page_Settings Where Status=1 And BillFor Like 'SALES%' Union Select BillName From CUI_Page_Settings Where Status=1 And BillFor Like 'SALES%')T Order By BillName"
+        End If
         If Me.Tag = "SALESMAN" Then
             QUERY = " Select ID,Name from Master_Account Where Name Like'%#VALUES#%' And AccountType=6 Order By ID"
         End If
@@ -268,7 +273,7 @@ Public Class frmSearchdialog
                 QUERY = "SELECT " & FIELD1.ToUpper & " FROM " & FIELD & ""
 
             End If
-            If Me.Tag = "ACCOUNT" Then
+            If Me.Tag = "ACCOUNT" Or Me.Tag = "ACCOUNTSALES" Then
                 QUERY = "Select ID,Name,GroupName ,City ,Phone from (Select  ID,(Case When IsNull(PointsID,'')='#VALUES#' then 1 When Name='#VALUES#' Then 2 When Phone1 ='#VALUES#' Then 3 Else 4 End )as OID,Name ,City,Parent as GroupName,Phone1 AS Phone from master_Account Where (PointsID Like '%#VALUES#%' Or Name Like '%#VALUES#%' or Phone1 Like '%#VALUES#%') " & AccessibleDescription & ") T Order By ID"
             End If
             Try
@@ -325,7 +330,7 @@ Public Class frmSearchdialog
                 DGV.Columns("Name").FillWeight = 40
                 DGV.Columns("Combination").FillWeight = 60
             End If
-            If Me.Tag = "ACCOUNT" Then
+            If Me.Tag = "ACCOUNT" Or Me.Tag = "ACCOUNTSALES" Then
                 DGV.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
                 DGV.Columns("Name").FillWeight = 50
                 DGV.Columns("City").FillWeight = 32

@@ -23,8 +23,8 @@ Public Class frmdiscount
                 Me.Close()
 
             Else
-                ' Enter in the amount box moves on to the reason box.
-                SendKeys.Send("{TAB}")
+                ' Enter in the amount box moves on to the reason box (SendKeys reaches no box under Mono).
+                TDiscountReason.Focus()
 
             End If
         End If

@@ -250,27 +250,17 @@ Public Class SupermartTests
             Supermart.MartClose(F)
         End Try
     End Sub
-    ' A credit customer's bill: the customer chosen from the account box; the unpaid bill is the customer's debit.
+    ' A credit customer's bill: the customer found in the account box by part of the name; the unpaid bill is the customer's debit.
     <Fact>
     Public Sub SupermartCreditBillIsOnTheCustomersLedger()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
         Try
             Sales.SalesProduct("MART SALT", "MRT003", 20)
-            If Sales.SalesScalar("Select ID From Master_Account Where Name='MART CREDIT CUSTOMER'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status,Address1,City) Values('MART CREDIT CUSTOMER','MART CREDIT CUSTOMER','MART CREDIT CUSTOMER',3,0,'SUNDRY DEBTORS','SUNDRY DEBTORS','MART CREDIT CUSTOMER',1,'MAIN ROAD','TOWN')")
-            Dim Customer = CLng(Sales.SalesScalar("Select ID From Master_Account Where Name='MART CREDIT CUSTOMER'"))
-            Program.Answering(Sub(D)
-                                  Dim S = TryCast(D, frmSearchdialog)
-                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
-                                  S.SEARCHTXT.Text = "MART CREDIT CUSTOMER"
-                                  Session.ClickOn(S.BTN_OK)
-                              End Sub, Sub() Sales.PressSales(F, "TAccount"))
-            Assert.Equal(CStr(Customer), CStr(Supermart.MartTag(F, "TAccount")))
+            Dim Customer = Supermart.MartCustomer(F, "MART CREDIT CUSTOMER")
+            Assert.Equal("MART CREDIT CUSTOMER", Sales.SalesText(F, "TAccount"))
             Supermart.MartScan(F, "MRT003")
             Supermart.MartScan(F, "MRT003")
-            ' Save first takes the cashier to the cash box (nothing received on credit), then saves.
-            F.TCashreceipt.Text = "0"
-            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
-            Dim VNo = Supermart.MartSave(F, 0)
+            Dim VNo = Supermart.MartCreditSave(F)
             Assert.Equal(Customer, CLng(Sales.SalesScalar("Select Account From Sales_Header Where VNo=@P0", VNo)))
             Assert.Equal(40D, CDec(Sales.SalesScalar("Select Debit From S_AccountLedger Where VNo=@P0 And AccountID=@P1", VNo, Customer)))
         Finally
@@ -359,9 +349,10 @@ Public Class SupermartTests
                                   Session.ClickOn(P.BTNOk)
                               End Sub, Sub() Sales.PressSales(F, "LPointsDiscount"))
             Assert.Equal(70D, CDec(Val(Sales.SalesText(F, "LCInvoicevalue"))))
-            F.TCashreceipt.Text = "0"
-            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
-            Dim VNo = Supermart.MartSave(F, 0)
+            Dim VNo = Supermart.MartCreditSave(F)
+            ' Found again and saved again, the bill keeps its points customer and redemption.
+            Supermart.MartSearch(F, VNo)
+            Supermart.MartCreditSave(F)
             Assert.Equal(30D, CDec(Sales.SalesScalar("Select Credit From S_PointsLedger Where VNo=@P0 And AccountID=@P1", VNo, Member)))
             Assert.Equal(70D, CDec(Sales.SalesScalar("Select Debit From S_AccountLedger Where VNo=@P0 And AccountID=@P1", VNo, Customer)))
         Finally
@@ -392,6 +383,147 @@ Public Class SupermartTests
             Supermart.MartClose(F)
         End Try
     End Sub
+
+    ' A taxed line: the bill's Taxable is its value before tax, on the header and the line, and the e-invoice API takes the bill.
+    <Fact>
+    Public Sub SupermartTaxableIsTheValueBeforeTaxAndTheEInvoiceTakesIt()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Dim Oil = Sales.SalesProduct("MART OIL", "MRT011", 50)
+            If Sales.SalesScalar("Select ID From Master_Account Where Name='MART GST 5%'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status,TaxRate) Values('MART GST 5%','MART GST 5%','MART GST 5%',50,0,'DUTIES & TAXES','DUTIES & TAXES','MART GST 5%',1,5)")
+            Sales.SalesExec("Update Master_Product Set Tax=(Select ID From Master_Account Where Name='MART GST 5%') Where ID=@P0", Oil)
+            Sales.SalesExec("Update Master_Company Set Register='33AAAAA0000A1Z5' Where ID=1")
+            Supermart.MartCustomer(F, "MART GST CUSTOMER", "33BBBBB1111B1Z6")
+            Supermart.MartScan(F, "MRT011")
+            F.TQuantity.Text = "2"
+            Dim VNo = Supermart.MartCreditSave(F)
+            Assert.Equal(105D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(100D, CDec(Sales.SalesScalar("Select Taxable From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(100D, CDec(Sales.SalesScalar("Select Sum(Taxable) From Sales_Body Where VNo=@P0", VNo)))
+            Taxes.TaxArea.EInvoiceApi()
+            Assert.Equal("", New LanvaTec.E_invoice_Generate().GenerateIRN(VNo))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' R98: the salesman picked on the bill (LSalesman) is the bill's salesman, and stays when the bill is found and saved again.
+    <Fact>
+    Public Sub SupermartBillKeepsItsSalesman()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            If Sales.SalesScalar("Select ID From Master_Account Where Name='MART SELLER'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status) Values('MART SELLER','MART SELLER','MART SELLER',6,0,'SALESMAN','SALESMAN','MART SELLER',1)")
+            Dim Seller = CLng(Sales.SalesScalar("Select ID From Master_Account Where Name='MART SELLER'"))
+            Supermart.MartScan(F, "MRT003")
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, frmSearchdialog)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  S.SEARCHTXT.Text = "MART SELLER"
+                                  Session.ClickOn(S.BTN_OK)
+                              End Sub, Sub() Sales.PressSales(F, "LSalesman"))
+            Dim VNo = Supermart.MartSave(F, 20)
+            Assert.Equal(Seller, CLng(Sales.SalesScalar("Select Salesman From Sales_Header Where VNo=@P0", VNo)))
+            Supermart.MartSearch(F, VNo)
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Supermart.MartSave(F, 20)
+            Assert.Equal(Seller, CLng(Sales.SalesScalar("Select Salesman From Sales_Header Where VNo=@P0", VNo)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' Insert (the grid's menu): the bill number typed in is the one the bill is saved under.
+    <Fact>
+    Public Sub SupermartManualBillNumberIsSaved()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            Supermart.MartScan(F, "MRT003")
+            Program.Answering(Sub(D)
+                                  Dim T = Program.Controls(D).OfType(Of TextBox).FirstOrDefault()
+                                  If T Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  T.Text = "9" & Now.ToString("mmss")
+                                  Program.Press(D, "OK")
+                              End Sub, Sub() F.InsertManualBillToolStripMenuItem.PerformClick())
+            Dim Typed = F.TInvoice.Text
+            Assert.Equal(Typed, Supermart.MartSave(F, 20))
+            Assert.Equal(20D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", Typed)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' Shipping (LShipping, frmShipping): the ship-to name and the delivery boy given there are stored with the bill.
+    <Fact>
+    Public Sub SupermartBillKeepsItsShipping()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            If Sales.SalesScalar("Select ID From Master_Account Where Name='MART RIDER'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status) Values('MART RIDER','MART RIDER','MART RIDER',6,0,'SALESMAN','SALESMAN','MART RIDER',1)")
+            Dim Rider = CLng(Sales.SalesScalar("Select ID From Master_Account Where Name='MART RIDER'"))
+            Supermart.MartCustomer(F, "MART GST CUSTOMER", "33BBBBB1111B1Z6")
+            Supermart.MartScan(F, "MRT003")
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, LanvaTec.frmShipping)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  S.SName.Text = "GODOWN 2"
+                                  S.TDeliveryBy.Text = "MART RIDER"
+                                  S.BTNOk.PerformClick()
+                              End Sub, Sub() Sales.PressSales(F, "LShipping"))
+            Dim VNo = Supermart.MartCreditSave(F)
+            Assert.Equal("GODOWN 2", CStr(Sales.SalesScalar("Select SName From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(Rider, CLng(Sales.SalesScalar("Select DeliveryBoy From Sales_Header Where VNo=@P0", VNo)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' Multiprint with no lines: a print layout of the sales bills is chosen (search "Bill"), then the bill; the bill is printed.
+    <Fact>
+    Public Sub SupermartMultiprintPrintsAFoundBill()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            Supermart.MartScan(F, "MRT003")
+            Dim VNo = Supermart.MartSave(F, 20)
+            Dim Prints = IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "Prints")).FullName
+            Dim Before = IO.Directory.GetFiles(Prints).Length, Layouts = 0
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, frmSearchdialog)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  If CStr(S.Tag) = "Bill" Then Layouts = S.DGV.RowCount
+                                  S.SEARCHTXT.Text = If(CStr(S.Tag) = "Bill", If(Layouts > 0, CStr(S.DGV.Rows(0).Cells("BillName").Value), ""), VNo)
+                                  Session.ClickOn(S.BTN_OK)
+                              End Sub, Sub() Sales.PressSales(F, "BTNMultiprint"))
+            Assert.True(Layouts > 0)
+            Assert.True(IO.Directory.GetFiles(Prints).Length > Before)
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' The barcode box's lookup list: part of a batch product's name typed lists its batch; Enter in the list puts it on
+    ' the bill as line 1; Fill on the grid's menu lets the columns keep their own widths.
+    <Fact>
+    Public Sub SupermartLookupListTakesATypedBatch()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Dim Jam = Sales.SalesProduct("MART JAM", "MRT020", 30)
+            Sales.SalesExec("Update Master_Product Set Batch=1 Where ID=@P0", Jam)
+            If Sales.SalesScalar("Select ID From Master_BatchList Where BatchNo='JAM01'") Is Nothing Then Sales.SalesExec("Insert Into Master_BatchList(Product,BatchNo,Package,BDescription,SalesRate,SalesRate1,SalesRate2,SalesRate3,PurchaseRate,MRP,Discount,FreeProductQty,Quantity) Values(@P0,'JAM01','','',30,30,30,30,24,30,0,0,10)", Jam)
+            F.TBatchNo.Text = "RT JA"
+            Assert.True(F.CGrid.Visible)
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Supermart.MartKey(F.CGrid, Keys.Enter))
+            Assert.Equal(CStr(Jam), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
+            Assert.Equal("1", CStr(F.PGrid.Rows(0).HeaderCell.Value))
+            Assert.False(F.CGrid.Visible)
+            F.BTNFill.PerformClick()
+            Assert.Equal(DataGridViewAutoSizeColumnsMode.None, F.PGrid.AutoSizeColumnsMode)
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
 End Class
 
 ' Drives the supermarket sales screen as a cashier does: scans into the barcode box, presses its keys and labels.
@@ -405,11 +537,11 @@ Public Module Supermart
             Sales.SalesExec("Update General_Settings Set Value1='SUPERMARKET' Where Description='SUPERMART'")
             ' Credit points: one point for every 100 of a points product's value.
             Sales.SalesExec("Update General_Settings Set Value1='1',Value2='100',Value3='1',Value4='CREDITPOINTDISCOUNT' Where Description='POINTS'")
+            ' The barcode box's lookup list of batches.
+            Sales.SalesExec("Update General_Settings Set Value1='1' Where Description='SUPER_SALES_GRID_FOR_SEARCH'")
             Session.Login("ADMIN", "admin")
             Ready = True
         End If
-        ' The grid layout the screen's Save Template writes (GridName SM_ and the voucher type).
-        For Each T In {"SALES_1", "SALESRETURN_2", "SALESPERFORMA_3", "SALESORDER_4", "SALESPERFORMARETURN_5"} : Sales.SalesTemplate("SM_" & T) : Next
         Dim Before = Program.MainForm().MdiChildren.ToList()
         Program.Answering(AddressOf Sales.SalesReply, Sub() Session.Click(Item))
         Dim S = Program.MainForm().MdiChildren.OfType(Of MASTER_SALES_SUPERMART_NEW).Last(Function(M) Not Before.Contains(M))
@@ -458,6 +590,25 @@ Public Module Supermart
                           End Sub, Sub() Sales.PressSales(F, "BTNSearch"))
         Assert.Equal(VNo, F.TInvoice.Text)
     End Sub
+
+    ' A customer as the account screen saves one, found with the account box's search by part of its name (Enter takes the first row).
+    Public Function MartCustomer(ByVal F As MASTER_SALES_SUPERMART_NEW, ByVal Name As String, Optional ByVal Gstin As String = "") As Long
+        If Sales.SalesScalar("Select ID From Master_Account Where Name=@P0", Name) Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status,Address1,Address2,City,Pin,Phone1,RegisterNo,State,PartyType) Values(@P0,@P0,@P0,3,0,'SUNDRY DEBTORS','SUNDRY DEBTORS',@P0,1,'MAIN ROAD','','TOWN','','',@P1,'','Customer')", Name, Gstin)
+        Program.Answering(Sub(D)
+                              Dim S = TryCast(D, frmSearchdialog)
+                              If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                              S.SEARCHTXT.Text = Name.Substring(5)
+                              MartKey(S.SEARCHTXT, Keys.Enter)
+                          End Sub, Sub() Sales.PressSales(F, "TAccount"))
+        Return CLng(MartTag(F, "TAccount"))
+    End Function
+
+    ' A credit bill: the first Save takes the cashier to the cash box (nothing received), the second saves.
+    Public Function MartCreditSave(ByVal F As MASTER_SALES_SUPERMART_NEW) As String
+        F.TCashreceipt.Text = "0"
+        Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+        Return MartSave(F, 0)
+    End Function
 
     Public Function MartTag(ByVal F As MASTER_SALES_SUPERMART_NEW, ByVal Name As String) As Object
         Return Sales.SalesControl(Of Control)(F, Name).Tag

@@ -933,11 +933,14 @@ End Try
         Catch ex As Exception
         Finally
         End Try
-        ' A found bill keeps its points customer, points discount and salesman, so saving it again keeps them.
+        ' A found bill keeps its points customer, points discount and salesman, and each line its own value before tax
+        ' (the Taxable read above is the header's), so saving it again keeps them.
         Dim H As DataTable = Sql_Table("Select IsNull(PointsCustomer,0),IsNull(PointDiscount,0),IsNull(Salesman,0),IsNull((Select Name From Master_Account Where ID=SH.Salesman),'') From " & TableName & "_Header SH Where VNo=@P0", VNo)
         If Me.AccessibleName = "VIEW" And H.Rows.Count <> 0 Then
             LPointsCustomer.Tag = Val(H.Rows(0)(0)) : LPointsDiscount.Text = Val(H.Rows(0)(1))
             If Val(H.Rows(0)(2)) <> 0 Then LSalesman.Tag = Val(H.Rows(0)(2)) : LSalesman.Text = H.Rows(0)(3)
+            Dim B As DataTable = Sql_Table("Select IsNull(Taxable,0) From " & TableName & "_Body Where VNo=@P0 Order By ID", VNo)
+            For R As Integer = 0 To Math.Min(B.Rows.Count, PGrid.RowCount) - 1 : PGrid.Rows(R).Cells(Gross.Name).Tag = Val(B.Rows(R)(0)) : Next
         End If
         Summations("View")
         ''---------------------------------------condition view dealer account information       

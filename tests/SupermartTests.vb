@@ -394,12 +394,17 @@ Public Class SupermartTests
             Sales.SalesExec("Update Master_Product Set Tax=(Select ID From Master_Account Where Name='MART GST 5%') Where ID=@P0", Oil)
             Sales.SalesExec("Update Master_Company Set Register='33AAAAA0000A1Z5' Where ID=1")
             Supermart.MartCustomer(F, "MART GST CUSTOMER", "33BBBBB1111B1Z6")
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
             Supermart.MartScan(F, "MRT011")
             F.TQuantity.Text = "2"
+            Supermart.MartScan(F, "MRT003")
             Dim VNo = Supermart.MartCreditSave(F)
-            Assert.Equal(105D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
-            Assert.Equal(100D, CDec(Sales.SalesScalar("Select Taxable From Sales_Header Where VNo=@P0", VNo)))
-            Assert.Equal(100D, CDec(Sales.SalesScalar("Select Sum(Taxable) From Sales_Body Where VNo=@P0", VNo)))
+            Assert.Equal(125D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
+            ' Found again and saved again, the bill keeps its Taxable.
+            Supermart.MartSearch(F, VNo)
+            Supermart.MartCreditSave(F)
+            Assert.Equal(120D, CDec(Sales.SalesScalar("Select Taxable From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(100D, CDec(Sales.SalesScalar("Select Taxable From Sales_Body Where VNo=@P0 And Product=@P1", VNo, Oil)))
             Taxes.TaxArea.EInvoiceApi()
             Assert.Equal("", New LanvaTec.E_invoice_Generate().GenerateIRN(VNo))
         Finally

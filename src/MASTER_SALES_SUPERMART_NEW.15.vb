@@ -935,8 +935,8 @@ End Try
         End Try
         ' A found bill keeps its points customer, points discount and salesman, and each line its own value before tax
         ' (the Taxable read above is the header's), so saving it again keeps them.
-        Dim H As DataTable = Sql_Table("Select IsNull(PointsCustomer,0),IsNull(PointDiscount,0),IsNull(Salesman,0),IsNull((Select Name From Master_Account Where ID=SH.Salesman),'') From " & TableName & "_Header SH Where VNo=@P0", VNo)
-        If Me.AccessibleName = "VIEW" And H.Rows.Count <> 0 Then
+        Dim H As DataTable = If(Me.AccessibleName = "VIEW", Sql_Table("Select IsNull(PointsCustomer,0),IsNull(PointDiscount,0),IsNull(Salesman,0),IsNull((Select Name From Master_Account Where ID=SH.Salesman),'') From " & TableName & "_Header SH Where VNo=@P0", VNo), New DataTable)
+        If H.Rows.Count <> 0 Then
             LPointsCustomer.Tag = Val(H.Rows(0)(0)) : LPointsDiscount.Text = Val(H.Rows(0)(1))
             If Val(H.Rows(0)(2)) <> 0 Then LSalesman.Tag = Val(H.Rows(0)(2)) : LSalesman.Text = H.Rows(0)(3)
             Dim B As DataTable = Sql_Table("Select IsNull(Taxable,0) From " & TableName & "_Body Where VNo=@P0 Order By ID", VNo)

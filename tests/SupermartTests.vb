@@ -404,7 +404,6 @@ Public Class SupermartTests
             Supermart.MartCreditSave(F)
             Assert.Equal(120D, CDec(Sales.SalesScalar("Select Taxable From Sales_Header Where VNo=@P0", VNo)))
             Assert.Equal(100D, CDec(Sales.SalesScalar("Select Taxable From Sales_Body Where VNo=@P0 And Product=@P1", VNo, Oil)))
-            Taxes.TaxArea.EInvoiceApi()
             Assert.Equal("", New LanvaTec.E_invoice_Generate().GenerateIRN(VNo))
         Finally
             Supermart.MartClose(F)

@@ -698,9 +698,10 @@ SERVICECHECK:
                 Total = Total + WBT + TAX
             End If
 
-            ' GROSS shows the amount before discount, and its tag keeps the unrounded net.
+            ' GROSS shows the amount before discount, and its tag keeps the taxable amount: the
+            ' unrounded net less its tax and cess.
             PGrid.Rows(RN).Cells("GROSS").Value = Total_SF
-            PGrid.Rows(RN).Cells("GROSS").Tag = Total
+            PGrid.Rows(RN).Cells("GROSS").Tag = Total - WBT - TAX
             PGrid.Rows(RN).Cells("NetAmount").Value = Math.Round(Total, 2)
             PGrid.Rows(RN).Cells("Inclrate").Value = Total / Qty
         Catch ex As Exception

@@ -308,6 +308,8 @@ InvoiceNo:
                     Return False
                 Else
                     StoreShipping(TInvoice.Text)
+                    ' Each line's profit is its taxable amount less its cost; the bill's taxable amount is its lines'.
+                    Sql_Execute("Update " & TABLE & "_Body Set Profit=Taxable-IsNull(Purchaserate,0)*Quantity Where VNo=@P0 Update " & TABLE & "_Header Set Taxable=(Select Sum(Taxable) From " & TABLE & "_Body Where VNo=@P0) Where VNo=@P0", TInvoice.Text)
                     Save_Netcharges(CASHTYPE)
                     Delete_Sales_Order(Purchase_Order)
                     If Pointscustomer.Visible = True Then Cmd_Execute("update master_account set pointscredit=" & Val(Pointsadd2) & " Where Id='" & Val(Pointscustomer.Tag) & "'")

@@ -28,6 +28,28 @@ Public Class SalesTests
         End Try
     End Sub
 
+    ' A bill at 5% tax stores its lines' and its own taxable amount without the tax, and each line's profit as its
+    ' taxable amount less its cost.
+    <Fact>
+    Public Sub ABillStoresItsTaxableAmountAndProfitWithoutTheTax()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("E SOAP", "ES01", 10, 5)
+        Sales.SalesProduct("E OIL", "EO01", 50, 5)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "ES01")
+            Sales.TypeCell(F, 0, "Quantity", "10")
+            Sales.TypeCell(F, 1, "Barcode", "EO01")
+            Sales.TypeCell(F, 1, "Quantity", "2")
+            Dim VNo = Sales.SaveBill(F, 210)
+            Assert.Equal(200D, CDec(Sales.SalesScalar("Select Taxable From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal(100D, CDec(Sales.SalesScalar("Select Max(Taxable) From Sales_Body Where VNo=@P0", VNo)))
+            Assert.Equal(40D, CDec(Sales.SalesScalar("Select Sum(Profit) From Sales_Body Where VNo=@P0", VNo)))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
     ' SaveHeader refuses a bill with no product and says so in the status line.
     <Fact>
     Public Sub SavingWithNoProductIsRefusedWithTheProgramsMessage()
@@ -454,14 +476,15 @@ Public Module Sales
     End Function
 
     ' A product with its BASE price list row and unit, as the product screen's save writes them.
-    Public Function SalesProduct(ByVal Name As String, ByVal Barcode As String, ByVal Rate As Decimal) As Long
+    Public Function SalesProduct(ByVal Name As String, ByVal Barcode As String, ByVal Rate As Decimal, Optional ByVal TaxRate As Integer = 0) As Long
         Dim Id = SalesScalar("Select ID From Master_Product Where Name=@P0", Name)
         If Id IsNot Nothing Then Return CLng(Id)
         If SalesScalar("Select ID From Master_Unit Where Name='NOS'") Is Nothing Then SalesExec("Insert Into Master_Unit(Name,Description,Qty) Values('NOS','NUMBERS','1')")
         Dim Unit = CLng(SalesScalar("Select ID From Master_Unit Where Name='NOS'"))
         ' A tax account (account type 50) at 0%, as the account screen saves one; every product carries a tax.
-        If SalesScalar("Select ID From Master_Account Where Name='SALES GST 0%'") Is Nothing Then SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status,TaxRate) Values('SALES GST 0%','SALES GST 0%','SALES GST 0%',50,0,'DUTIES & TAXES','DUTIES & TAXES','SALES GST 0%',1,0)")
-        Dim Tax = CLng(SalesScalar("Select ID From Master_Account Where Name='SALES GST 0%'"))
+        Dim TaxName = "SALES GST " & TaxRate & "%"
+        If SalesScalar("Select ID From Master_Account Where Name=@P0", TaxName) Is Nothing Then SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status,TaxRate) Values(@P0,@P0,@P0,50,0,'DUTIES & TAXES','DUTIES & TAXES',@P0,1,@P1)", TaxName, TaxRate)
+        Dim Tax = CLng(SalesScalar("Select ID From Master_Account Where Name=@P0", TaxName))
         SalesExec("INSERT INTO Master_Product(Name,Root,Parent,Child,IsGroup,Batch,ExpiryDate,InclRate,Weightscale,Points,Status,DefaultQty,Shortname,BarCode,Description,AutoBatch,Openingstock,MaxQty,ProductType,MinQty,Date,Tax) VALUES(@P0,'PRODUCT','PRODUCT',@P0,0,0,0,0,0,0,0,'1',@P1,@P1,@P0,0,0,0,'Goods',0,GETDATE(),@P2)", Name, Barcode, Tax)
         Id = CLng(SalesScalar("Select ID From Master_Product Where Name=@P0", Name))
         SalesExec("INSERT INTO Master_Pricelist(Type,ProductName,Unit,Qty,PurchaseRate,MarginRate,MarginAmount,DiscountRate,DiscountAmount,Salesrate,MRPRate,Salesrate1,Salesrate2,Salesrate3,Freeproductqty,Comments,SPLINCLRATE) Values('BASE',@P0,@P1,1,@P2,0,0,0,0,@P3,@P3,@P3,@P3,@P3,0,'',0)", Id, Unit, Rate * 0.8D, Rate)

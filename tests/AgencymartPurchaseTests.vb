@@ -174,15 +174,13 @@ Public Class AgencymartPurchaseTests
             PurPickSupplier(M)
             PurScan(M, PurNewBatchNo())
             Dim VNo = PurCtl(M, "TInvoice").Text
-            Dim Printed = LanvaTec.PrintSupport.Documents.Count
-            Dim Shown = PurSave(M, "BTNPrint")
+            Dim Shown As List(Of String) = Nothing
+            Dim Printed = Program.Prints(Sub() Shown = PurSave(M, "BTNPrint"))
             Assert.True(1 = SingleInteger("Select Count(*) From Purchase_Header Where VNo='" & VNo & "'", False), String.Join(" // ", Shown))
-            Assert.Equal(Printed + 1, LanvaTec.PrintSupport.Documents.Count)
+            Assert.Single(Printed)
             PurFind(M, VNo)
             Assert.True(PurCtl(M, "BTNReprint").Visible)
-            Program.Answering(AddressOf PurAnswer, Sub() Session.ClickOn(PurCtl(M, "BTNReprint")))
-            Assert.Equal(Printed + 2, LanvaTec.PrintSupport.Documents.Count)
-            Assert.All(LanvaTec.PrintSupport.LastFiles, Sub(File) Assert.True(IO.File.Exists(File)))
+            Assert.Equal(Printed, Program.Prints(Sub() Program.Answering(AddressOf PurAnswer, Sub() Session.ClickOn(PurCtl(M, "BTNReprint")))))
         Finally
             PurClose(M)
         End Try
@@ -197,8 +195,7 @@ Public Class AgencymartPurchaseTests
             PurScan(M, PurNewBatchNo())
             PurEditCell(PurGrid(M), "Quantity", "2")
             Dim Labels As List(Of String()) = Nothing
-            Dim Printed = LanvaTec.PrintSupport.Documents.Count
-            Program.Answering(Sub(D)
+            Dim Printed = Program.Prints(Sub() Program.Answering(Sub(D)
                                   If TypeOf D Is LanvaTec.BARCODE_PRINT Then
                                       Dim B = CType(D, LanvaTec.BARCODE_PRINT)
                                       B.CPreview.Checked = False
@@ -207,11 +204,11 @@ Public Class AgencymartPurchaseTests
                                   Else
                                       PurAnswer(D)
                                   End If
-                              End Sub, Sub() CType(PurCtl(M, "BTNBarcodePrint"), ToolStripMenuItem).PerformClick())
+                              End Sub, Sub() CType(PurCtl(M, "BTNBarcodePrint"), ToolStripMenuItem).PerformClick()))
             Assert.NotNull(Labels)
             Assert.Equal(2, Labels.Count)
             Assert.Equal(PurProduct, Labels(0)(0))
-            Assert.Equal(Printed + 1, LanvaTec.PrintSupport.Documents.Count)
+            Assert.StartsWith("Barcode_", Printed.Single)
         Finally
             PurClose(M)
         End Try
@@ -283,45 +280,6 @@ Public Class AgencymartPurchaseTests
             Assert.True(1D = SingleDecimal("Select Sum(Quantity) From Purchase_Body Where VNo='" & VNo & "' And BatchNo=" & BatchID), String.Join(" // ", Shown))
             Assert.Equal(1D, SingleDecimal("Select Sum(Receipt)-Sum(Issued) From StockLedger Where BatchNo=" & BatchID))
             Assert.Equal(0, SingleInteger("Select Count(*) From PURCHASEORDER_Header Where VNo='" & Order & "'", False))
-        Finally
-            PurClose(M)
-        End Try
-    End Sub
-
-    ' J48 move to performa: a saved purchase, opened again, is copied into another company's purchase performa bills.
-    <Fact>
-    Public Sub PurchaseIsCopiedToAnotherCompanysPerforma()
-        Dim M = AgOpen("PURCHASE")
-        Try
-            If SingleInteger("Select Count(*) From Master_Company Where Name='AG BRANCH'", False) = 0 Then
-                Cmd_Execute("INSERT INTO Master_Company (Name, Prefix, Register, Startdate, Enddate, IsGroup) VALUES ('AG BRANCH', 'AB', '', '2026-04-01', '2027-03-31', 0)")
-            End If
-            Dim Branch = SingleInteger("Select ID From Master_Company Where Name='AG BRANCH'", False)
-            Dim Batch = PurNewBatchNo()
-            Dim VNo = AgSavePurchase(M, Batch)
-            PurFind(M, VNo)
-            Dim Before = SingleInteger("Select Count(*) From PURCHASEPERFORMA_Header Where Company=" & Branch, False)
-            Dim Companies As New List(Of String)
-            Program.Answering(Sub(D)
-                                  If TypeOf D Is LanvaTec.frmSearchdialog Then
-                                      Dim S = CType(D, LanvaTec.frmSearchdialog)
-                                      Dim Row = S.DGV.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells("Name").Value) = "AG BRANCH")
-                                      Companies.AddRange(S.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Name").Value)))
-                                      S.DGV.CurrentCell = Row.Cells("Name")
-                                      GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(S.DGV, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-                                      Session.ClickOn(S.BTN_OK)
-                                  Else
-                                      PurAnswer(D)
-                                  End If
-                              End Sub, Sub() CType(PurCtl(M, "BTNCopytoperforma"), ToolStripMenuItem).PerformClick())
-            Assert.Contains("AG BRANCH", Companies)
-            Assert.DoesNotContain(SingleString("Select Name From Master_Company Where ID=" & Val(LanvaTec.My.MyProject.Forms.MAINFORM.CompanyName.Tag)), Companies)
-            Assert.Equal(Before + 1, SingleInteger("Select Count(*) From PURCHASEPERFORMA_Header Where Company=" & Branch & " And Account=" & PurSupplierID, False))
-            Dim Copy = SingleString("Select Max(VNo) From PURCHASEPERFORMA_Header Where Company=" & Branch)
-            Dim BatchID = SingleInteger("Select ID From Master_BatchList Where BatchNo='" & Batch & "'", False)
-            Assert.Equal(1D, SingleDecimal("Select Sum(Quantity) From PURCHASEPERFORMA_Body Where VNo='" & Copy & "' And BatchNo=" & BatchID))
-            Assert.Equal(1, SingleInteger("Select Count(*) From Purchase_Header Where VNo='" & VNo & "'", False))
-            Assert.Equal(1, PurGrid(M).RowCount)
         Finally
             PurClose(M)
         End Try

@@ -17,8 +17,8 @@ Partial Public Class DAYCASH
         datechange = True
         ddate.Value = Now.Date
         datechange = False
-        Dim Current As String = CStr(MAINFORM.Username.Caption & "")
-        If txtuser.Items.Contains(Current) Then txtuser.Text = Current Else txtuser.SelectedIndex = 0
+        ' The day's clear is for all users ("All"); User Cash Clear keeps a user's clear apart.
+        txtuser.SelectedIndex = 0
         LoadData()
     End Sub
 

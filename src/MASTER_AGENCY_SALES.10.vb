@@ -206,6 +206,10 @@ Partial Public Class MASTER_AGENCY_SALES
 
         Catch ex As Exception
         End Try
+        Try
+            Manual_Tamil_Dummy_Product = Math.Abs(Val(MAINFORM.GENERAL_OPTIONS_1("Manual_Tamil_Dummy_Product")))
+        Catch ex As Exception
+        End Try
         ' Every column is hidden first, so only the fields listed in GridAdjustment for this sales
         ' type become visible.
         For Q = 0 To PGrid.ColumnCount - 1

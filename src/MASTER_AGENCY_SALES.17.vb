@@ -264,7 +264,8 @@ SERVICECHECK:
                         Dim Quant As Decimal = SingleDecimal("Select Quantity From Orderreport Where VNo='" + Replace(VNo, "'", "''") + "' And ID='" & DT.Rows(i)("ID") & "'")
                         PGrid.Rows(i).Cells("Quantity").Value = Quant
                         PGrid.Rows(i).Cells("OrderDeliveryVNo").Value = VNo
-                        TInvoice.Text = InvoiceID(Salestype.Text, TABLE + "_Header", Val(MAINFORM.Username.Tag), "", Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), TInvoice.Tag)
+                        ' An order taken into a new bill gets the bill's number; an order found on its own screen keeps its own.
+                        If Mode = "NEW" Then TInvoice.Text = InvoiceID(Salestype.Text, TABLE + "_Header", Val(MAINFORM.Username.Tag), "", Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), TInvoice.Tag)
                     End If
 
                 End If
@@ -797,7 +798,9 @@ SERVICECHECK:
                     LDiscount_II.Text = Math.Round(NETAmt * (DII / 100), 2)
                 End If
             Catch : End Try
-            LInvoiceamount.Text = Math.Round(Val(LNetamount.Text) - Val(LDiscount_II.Text) + Val(NetchargeLBL.Text), 2)
+            ' TCS is the LTCS percentage of the bill after its discount and net charges, and is added to it.
+            LTCSAmount.Text = Math.Round((Val(LNetamount.Text) - Val(LDiscount_II.Text) + Val(NetchargeLBL.Text)) * Val(LTCS.Text) / 100, 2)
+            LInvoiceamount.Text = Math.Round(Val(LNetamount.Text) - Val(LDiscount_II.Text) + Val(NetchargeLBL.Text) + Val(LTCSAmount.Text), 2)
             Dim INVAMT As Double = Val(LInvoiceamount.Text)
 
             ' Roundoff sets the number of decimal places, with halves rounded away from zero. With
@@ -1113,15 +1116,16 @@ SERVICECHECK:
 
             End Try
             Dim Index As Integer = 0
-            ' A result of 10001 means the batch is not yet on the grid.
-            Index = BATCHEXIST(DT.Rows(0)("BatchID"), 0, ExistQty)           'Check Already Exist In The Grid..... 
+            ' A batch picked in the grid fills the row it was picked in. Otherwise a result of 10001
+            ' means the batch is not yet on the grid.
+            Index = If(Indexfrom = "Grid", PGrid.CurrentRow.Index, BATCHEXIST(DT.Rows(0)("BatchID"), 0, ExistQty))           'Check Already Exist In The Grid..... 
             Dim BatchNo As String = DT.Rows(0)("BatchNO")
             Dim newDescription As String = ""
             Dim nagaraj1 As Decimal = 0
-            ' Batch "*" is an open item. Setting Index to 10001 always gives it a new row, even
-            ' when the same batch is already on the bill.
+            ' Batch "*" is an open item. Outside the grid, setting Index to 10001 always gives it a new
+            ' row, even when the same batch is already on the bill; in the grid it has its own row.
             If BatchNo = "*" Then
-                Index = 10001
+                If Indexfrom <> "Grid" Then Index = 10001
 ' Cancelling either name prompt gives blank text and repeats the prompt, so an open item cannot go
 ' further without a name.
 SalesDiscAmt:   If Manual_Tamil_Dummy_Product = 1 Then
@@ -1170,7 +1174,7 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
             PGrid.Rows(Index).Cells("Product").Tag = DT.Rows(0)("Product")                                                           'Category  )
             PGrid.CurrentCell = PGrid.Rows(Index).Cells("Product")
 
-            Dim StockQty As Decimal = Val(DT.Rows(0)("Quantity"))             'Stock Available Quantity
+            Dim StockQty As Decimal = Val(DT.Rows(0)("Quantity") & "")             'Stock Available Quantity
             Dim WeightScale As Integer = Math.Abs(Val(DT.Rows(0)("Weightscale")))         'WeightScale
             Dim Batch As Integer = Val(DT.Rows(0)("Batch"))
 
@@ -1593,7 +1597,7 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
             Dim F As New MASTER_NETCHARGES3
             F.TVNo.Text = TInvoice.Text
             F.Tag = Salestype.Text
-            F.SType = "Purchase"
+            F.SType = "Sales"
             F.NetchargeLBL.AccessibleDescription = Load_Netcharges()
 
 
@@ -1605,7 +1609,7 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
             For i As Integer = 0 To F.DGV.RowCount - cnt
                 NetchargeLBL.AccessibleDescription += F.DGV.Rows(i).Cells("type").Value & "`" & F.DGV.Rows(i).Cells("Account").Tag & "`" & F.DGV.Rows(i).Cells("Amount").Value & "`" & F.DGV.Rows(i).Cells("Remarks1").Value & "`" & F.DGV.Rows(i).Cells("Remarks2").Value & "`" & F.DGV.Rows(i).Cells("Remarks3").Value & "`" & F.DGV.Rows(i).Cells("Remarks4").Value & "`" & F.DGV.Rows(i).Cells("Remarks5").Value & "`" & F.DGV.Rows(i).Cells("Remarks5").Value & "~"
             Next
-            NetchargeLBL.Text = Val(F.NetchargeLBL.Text.ToString.Split("=")(1))
+            NetchargeLBL.Text = Val(F.NetchargeLBL.Text.ToString.Split("=").Last)
         End If
         OtherCost2Amount()
         Summations("")

@@ -121,6 +121,7 @@ Partial Public Class MASTER_AGENCY_SALES
                 If LTERM.Text = "CREDIT" Then TCashreceipt.Text = 0
             Else
                 If Not TCashreceipt.BackColor = Color.NavajoWhite Then
+                    Lstatus.Text = "Enter Cash Received And Save Again"
                     TCashreceipt.Focus()
                     Return False
                 End If
@@ -308,8 +309,9 @@ InvoiceNo:
                     Return False
                 Else
                     StoreShipping(TInvoice.Text)
-                    ' Each line's profit is its taxable amount less its cost; the bill's taxable amount is its lines'.
-                    Sql_Execute("Update " & TABLE & "_Body Set Profit=Taxable-IsNull(Purchaserate,0)*Quantity Where VNo=@P0 Update " & TABLE & "_Header Set Taxable=(Select Sum(Taxable) From " & TABLE & "_Body Where VNo=@P0) Where VNo=@P0", TInvoice.Text)
+                    ' Each line's profit is its taxable amount less its cost, and it carries the bill's date, party and value
+                    ' (the bulk invoice list reads them); the bill's taxable amount is its lines'.
+                    Sql_Execute("Update B Set Profit=B.Taxable-IsNull(B.Purchaserate,0)*B.Quantity,Date=H.Date,Account=H.Account,InvoiceValue=H.InvoiceValue From " & TABLE & "_Body B Join " & TABLE & "_Header H On H.VNo=B.VNo Where B.VNo=@P0 Update " & TABLE & "_Header Set Taxable=(Select Sum(Taxable) From " & TABLE & "_Body Where VNo=@P0) Where VNo=@P0", TInvoice.Text)
                     Save_Netcharges(CASHTYPE)
                     Delete_Sales_Order(Purchase_Order)
                     If Pointscustomer.Visible = True Then Cmd_Execute("update master_account set pointscredit=" & Val(Pointsadd2) & " Where Id='" & Val(Pointscustomer.Tag) & "'")

@@ -314,14 +314,14 @@ Partial Public Class MASTER_AGENCY_SALES
         TOT_Cessamount = 0
         LTERM.Text = "CASH"
         TInvoice.AccessibleDescription = ""
-        ' InvoiceID also receives TInvoice.Tag. If the Tag is still Nothing afterwards, the prefix
-        ' is read from settings_voucherprefix.
-        TInvoice.Text = General_Class.InvoiceID(Salestype.Text, Me.TABLE & "_Header", Val(MAINFORM.Username.Tag), "", Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), TInvoice.Tag)
+        ' InvoiceID also receives TInvoice.Tag. While the Tag is still Nothing, the prefix is read
+        ' from settings_voucherprefix first, so the number shown is built as the save builds it.
         If TInvoice.Tag Is Nothing Then
 
             TInvoice.Tag = General_Class.SingleString("select Defaultprefix from settings_voucherprefix Where formname='" & Salestype.Text.Replace("'", "''") & "'")
 
         End If
+        TInvoice.Text = General_Class.InvoiceID(Salestype.Text, Me.TABLE & "_Header", Val(MAINFORM.Username.Tag), "", Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), TInvoice.Tag)
 
         PricelistS = "STANDARD"
 

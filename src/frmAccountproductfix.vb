@@ -1,7 +1,6 @@
 ''' <summary>
-''' Bulk Update of the bulk invoices (frmBulkInvoice "Bulk Update"): the account and the product
-''' that the bulk sales bills of a day are fixed to. Pick both and the date; OK writes them to
-''' those bills' Sales_Body rows.
+''' Bulk Update of the bulk invoices (frmBulkInvoice "Bulk Update"): picks the account and the
+''' product (AccountID, ProductID) and gives them to its caller with OK.
 ''' </summary>
 Public Class frmAccountproductfix
     Inherits System.Windows.Forms.Form
@@ -9,7 +8,6 @@ Public Class frmAccountproductfix
     Public AccountID As Integer = 0
     Public ProductID As Integer = 0
     Private WithEvents BTNAccount As New Button, BTNProduct As New Button, BTNOk As New Button, BTNCancel As New Button
-    Private WithEvents TDate As New DateTimePicker
     Private LAccount As New Label, LProduct As New Label
 
     Public Sub New()
@@ -18,15 +16,13 @@ Public Class frmAccountproductfix
         StartPosition = FormStartPosition.CenterParent
         MaximizeBox = False : MinimizeBox = False
         ClientSize = New Size(440, 160)
-        Controls.Add(New Label With {.Text = "Date", .Left = 10, .Top = 14, .Width = 80})
-        TDate.SetBounds(100, 10, 150, 22) : TDate.Format = DateTimePickerFormat.Short
         BTNAccount.Text = "Account..." : BTNAccount.SetBounds(10, 44, 85, 26)
         LAccount.SetBounds(100, 49, 330, 20)
         BTNProduct.Text = "Product..." : BTNProduct.SetBounds(10, 78, 85, 26)
         LProduct.SetBounds(100, 83, 330, 20)
         BTNOk.Text = "OK" : BTNOk.SetBounds(250, 120, 85, 28)
         BTNCancel.Text = "Cancel" : BTNCancel.SetBounds(345, 120, 85, 28)
-        Controls.AddRange(New Control() {TDate, BTNAccount, LAccount, BTNProduct, LProduct, BTNOk, BTNCancel})
+        Controls.AddRange(New Control() {BTNAccount, LAccount, BTNProduct, LProduct, BTNOk, BTNCancel})
         CancelButton = BTNCancel
     End Sub
 
@@ -57,10 +53,7 @@ Public Class frmAccountproductfix
             MsgBox("Select the account and the product")
             Exit Sub
         End If
-        If MsgBox("Set " & LAccount.Text & " / " & LProduct.Text & " on the bulk invoices of " & Format(TDate.Value, "dd/MM/yyyy") & "?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
-        If Sql_Execute("Update Sales_Body Set Account=@P0, Product=@P1 Where Date=@P2", AccountID, ProductID, TDate.Value.Date) Then
-            DialogResult = DialogResult.OK
-        End If
+        DialogResult = DialogResult.OK
     End Sub
 
     Private Sub BTNCancel_Click(sender As Object, e As EventArgs) Handles BTNCancel.Click

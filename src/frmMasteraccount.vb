@@ -6,7 +6,7 @@
 ''' </summary>
 Public Class frmMasteraccount
 
-    ''' <summary>The account type each group of the frmAccount list stands for.</summary>
+    ''' <summary>The account type each group of the frmAccount list stands for (a Master_Group group: its Value).</summary>
     Public Shared Function GroupType(ByVal Group As String) As Integer
         Select Case Group.ToUpper
             Case "CASH" : Return 1
@@ -17,7 +17,7 @@ Public Class frmMasteraccount
             Case "INCOME" : Return 10
             Case "CAPITAL ACCOUNT" : Return 11
             Case "BRAND" : Return 19
-            Case Else : Return 0
+            Case Else : Return CInt(Sql_Decimal("Select IsNull(Max(Value),0) From Master_Group Where Name=@P0 And Value In (9,10)", Group))
         End Select
     End Function
 
@@ -74,6 +74,8 @@ Public Class frmMasteraccount
         Status.Text = ""
         Using F As New frmAccount
             F.Tag = 0
+            ' The groups of expense and income accounts (the net charges groups among them) follow the fixed list.
+            For Each R As DataRow In Sql_Table("Select Name From Master_Group Where Value In (9,10) And Type='GROUP'").Rows : F.Parenttxt.Items.Add(R("Name")) : Next
             If ID <> 0 Then
                 Dim Dt As DataTable = Sql_Table("Select Name,IsNull(Shortname,'') as Shortname,IsNull(Parent,'') as Parent From Master_Account Where ID=@P0", ID)
                 If Dt.Rows.Count = 0 Then Exit Sub

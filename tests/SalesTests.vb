@@ -50,6 +50,167 @@ Public Class SalesTests
         End Try
     End Sub
 
+    ' Issue 25.1: a sale to a customer picked with F7 asks for the cash received at the first Save and is stored at the
+    ' second; the customer's ledger is debited with the bill.
+    <Fact>
+    Public Sub ACreditSaleToACustomerIsSavedAndDebitsTheCustomer()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim Customer = AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER), "SALES CREDIT BUYER", "9000000025")
+        AccCloseAll()
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, frmSearchdialog)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  S.SEARCHTXT.Text = CStr(Sales.SalesScalar("Select Name From Master_Account Where ID=@P0", Customer))
+                                  Session.ClickOn(S.BTN_OK)
+                              End Sub, Sub() AccKey(F, Keys.F7))
+            Dim VNo = F.TInvoice.Text
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Assert.Equal("Enter Cash Received And Save Again", Sales.SalesText(F, "Lstatus"))
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Assert.Equal(20D, CDec(Sales.SalesScalar("Select Sum(Debit) From S_AccountLedger Where AccountID=@P0 And VNo=@P1", Customer, VNo)))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' Issue 25.2: Shipping on a cash bill opens with the cash account's details; the ship-to copied from them is stored.
+    <Fact>
+    Public Sub TheShippingOfACashBillIsStored()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, LanvaTec.frmShipping)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  S.BTNCopy.PerformClick()
+                                  S.BTNOk.PerformClick()
+                              End Sub, Sub() Sales.PressSales(F, "Lship"))
+            Dim VNo = Sales.SaveBill(F, 20)
+            Assert.Equal("CASH", CStr(Sales.SalesScalar("Select SName From Sales_Header Where VNo=@P0", VNo)))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' Issue 25.7: a batch product bought in a purchase is sold on a second line by the batch picked from the batch list
+    ' (Enter twice: the first one only arms the list).
+    <Fact>
+    Public Sub ABatchProductBoughtInAPurchaseIsSoldByItsBatch()
+        Dim M = PurOpen(Function(X) X.PI_PURCHASEINVOICE)
+        Dim Batch = PurNewBatchNo()
+        Try
+            PurPickSupplier(M) : PurScan(M, Batch) : PurSave(M, "BTNSave")
+        Finally
+            PurClose(M)
+        End Try
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Program.Answering(Sub(D)
+                                  Dim B = TryCast(D, LanvaTec.MASTER_BATCH)
+                                  If B Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  B.DGV.CurrentCell = B.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells("BatchNo").Value) = Batch).Cells("BatchNo")
+                                  For i = 1 To 2 : GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(B.DGV, {New KeyEventArgs(Keys.Enter)}) : Next
+                              End Sub, Sub() Sales.TypeCell(F, 1, "Product", PurProduct))
+            Dim VNo = Sales.SaveBill(F, 35)
+            Assert.Equal(2, CInt(Sales.SalesScalar("Select Count(*) From Sales_Body Where VNo=@P0", VNo)))
+            Assert.Equal(1D, CDec(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0 And BatchNo=(Select ID From Master_BatchList Where BatchNo=@P1)", VNo, Batch)))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' Issue 25.13: an open item (batch "*") takes its name from the Tamil name dialog when zgeneraloption.telvirix sets
+    ' Manual_Tamil_Dummy_Product, and its rate from the rate question.
+    <Fact>
+    Public Sub AnOpenItemTakesItsTamilNameAndRate()
+        Session.Login("ADMIN", "admin")
+        Dim Loose = Sales.SalesProduct("SALES LOOSE", "SAL009", 10)
+        If Sales.SalesScalar("Select ID From Master_BatchList Where Product=@P0", Loose) Is Nothing Then Sales.SalesExec("Update Master_Product Set Batch=1 Where ID=@P0 Insert Into Master_BatchList(BatchNo,Product,Purchaserate,SalesRate,Mrp,Discount,FreeProductQty) Values('*',@P0,5,10,10,0,0)", Loose)
+        Program.MainForm().GENERAL_OPTIONS_1("Manual_Tamil_Dummy_Product") = "1"
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Program.Answering(Sub(D)
+                                  Dim T = TryCast(D, LanvaTec.frmTamilproduct)
+                                  If T IsNot Nothing Then T.Nametxt.Text = "LOOSE TEA" : AccKey(T.Nametxt, Keys.Enter) : Exit Sub
+                                  Program.Controls(D).OfType(Of TextBox).First().Text = "30"
+                                  Program.Press(D, "OK")
+                              End Sub, Sub() Sales.TypeCell(F, 0, "Product", "SALES LOOSE"))
+            Assert.Equal("LOOSE TEA", CStr(F.PGrid.Rows(0).Cells("Description").Value))
+            Assert.Equal(30D, CDec(Sales.SalesText(F, "LInvoicevalue")))
+        Finally
+            Program.MainForm().GENERAL_OPTIONS_1.Remove("Manual_Tamil_Dummy_Product")
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' Issue 25.3: the day's clear (all users) and a user's clear are stored under numbers of their own.
+    <Fact>
+    Public Sub DayCashClearAndUserCashClearAreKeptApart()
+        Session.Login("ADMIN", "admin")
+        Dim Numbers As New List(Of String)
+        For Each Item In {Program.MainForm().SI_DAY_CASH_CLEAR, Program.MainForm().SI_USER_CASH_CLEAR}
+            Program.Answering(Sub(D)
+                                  Dim C = TryCast(D, LanvaTec.DAYCASH)
+                                  If C Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  Session.ClickOn(C.OK_Button)
+                                  Numbers.Add(C.vno.Text)
+                                  C.Close()
+                              End Sub, Sub() Session.Click(Item))
+        Next
+        Assert.Equal(2, CInt(Sales.SalesScalar("Select Count(*) From Daycash_clear Where VNo In (@P0,@P1)", Numbers(0), Numbers(1))))
+    End Sub
+
+    ' Issue 25.4: with a company prefix set, a new bill shows the number it is saved under.
+    <Fact>
+    Public Sub ANewBillShowsTheNumberItIsSavedUnder()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Sales.SalesExec("Update Master_Company Set Prefix='AL'")
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Dim Shown = Sales.SaveBill(F, 20)
+            Assert.Equal(1, CInt(Sales.SalesScalar("Select Count(*) From Sales_Header Where VNo=@P0", Shown)))
+        Finally
+            Sales.SalesExec("Update Master_Company Set Prefix=''")
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' Issue 25.10, 25.11: a TCS rate adds its amount to the bill, which stores it; Bulk Invoice lists the day's bill.
+    <Fact>
+    Public Sub TcsIsAddedToTheBillAndBulkInvoiceListsIt()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Sales.TypeCell(F, 0, "Quantity", "5")
+            Program.Answering(Sub(D)
+                                  Dim B = TryCast(D, LanvaTec.frmdiscount)
+                                  If B Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  B.Nametxt.Text = "1"
+                                  AccKey(B.Nametxt, Keys.Enter)
+                              End Sub, Sub() Sales.PressSales(F, "LTCS"))
+            Dim VNo = Sales.SaveBill(F, 101)
+            Assert.Equal(1D, CDec(Sales.SalesScalar("Select TCSAmount From Sales_Header Where VNo=@P0 And InvoiceValue=101", VNo)))
+            F.BTNBulkInvoice.PerformClick()
+            Dim Bulk = Program.MainForm().MdiChildren.OfType(Of LanvaTec.frmBulkInvoice).Single()
+            Assert.Contains(Bulk.DGV.Rows.Cast(Of DataGridViewRow), Function(R) CStr(R.Cells(Bulk.VNo.Name).Value) = VNo)
+            Bulk.Close()
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
     ' SaveHeader refuses a bill with no product and says so in the status line.
     <Fact>
     Public Sub SavingWithNoProductIsRefusedWithTheProgramsMessage()
@@ -247,7 +408,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' J36: a sales order is saved under its own voucher and takes no stock.
+    ' J36: a sales order is saved under its own voucher, takes no stock and is found again under its number.
     <Fact>
     Public Sub SalesOrderIsSavedWithoutTakingStock()
         Session.Login("ADMIN", "admin")
@@ -259,6 +420,7 @@ Public Class SalesTests
             Dim VNo = Sales.SaveBill(F, 120)
             Assert.Equal(120D, CDec(Sales.SalesScalar("Select InvoiceValue From Salesorder_Header Where VNo=@P0", VNo)))
             Assert.Null(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0", VNo))
+            Sales.SearchBill(F, VNo)
         Finally
             Sales.CloseSales(F)
         End Try
@@ -340,18 +502,20 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' Net charges (the net-charges dialog) and a bill discount go into the bill's value and are stored with it.
+    ' Net charges (the net-charges dialog, on a charges account made in General Account under the shipped sales charges
+    ' group) and a bill discount go into the bill's value and are stored with it; OK with no charge leaves the bill.
     <Fact>
     Public Sub NetChargesAndBillDiscountAreSavedWithTheBill()
         Session.Login("ADMIN", "admin")
         Sales.SalesProduct("SALES SALT", "SAL003", 20)
-        ' A charges account as the account screen saves one.
-        If Sales.SalesScalar("Select ID From Master_Account Where Name='FREIGHT CHARGES'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status) Values('FREIGHT CHARGES','FREIGHT CHARGES','FREIGHT CHARGES',10,0,'DIRECT CHARGES','DIRECT CHARGES','FREIGHT CHARGES',1)")
+        If Sales.SalesScalar("Select ID From Master_Account Where Name='FREIGHT CHARGES'") Is Nothing Then AccNewGeneral(AccOpen(Of frmMasteraccount)(Program.MainForm().AC_GENERALACCOUNT), "FREIGHT CHARGES", "SALES CHARGES") : AccCloseAll()
         Dim Freight = CLng(Sales.SalesScalar("Select ID From Master_Account Where Name='FREIGHT CHARGES'"))
         Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
         Try
             Sales.TypeCell(F, 0, "Barcode", "SAL003")
             Sales.TypeCell(F, 0, "Quantity", "5")
+            Program.Answering(Sub(D) If TypeOf D Is LanvaTec.MASTER_NETCHARGES3 Then Session.ClickOn(CType(D, LanvaTec.MASTER_NETCHARGES3).OK_Button) Else Sales.SalesReply(D), Sub() Sales.PressSales(F, "BTNNetcharges"))
+            Assert.Equal(100D, CDec(Sales.SalesText(F, "LInvoicevalue")))
             Program.Answering(Sub(D)
                                   Dim N = TryCast(D, LanvaTec.MASTER_NETCHARGES3)
                                   If N Is Nothing Then Sales.SalesReply(D) : Exit Sub

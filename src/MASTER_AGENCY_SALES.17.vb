@@ -1511,7 +1511,7 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
             Dim Dt1 As New DataTable
             ' The columns are read in the same order Save_Netcharges splits them, so the string
             ' can be saved again as it is.
-            Dt1 = Get_Datatable("Select Type,Account,Amount,Remarks1,Remarks2,Remarks3,Remarks4,Remarks5,Remarks6 From Netcharges_Body Where Vno='" & EscapeSqlText(TInvoice.Text) & "'")
+            Dt1 = Sql_Table("Select Type,Account,Amount,Remarks1,Remarks2,Remarks3,Remarks4,Remarks5,Remarks6 From Netcharges_Body Where Vno=@P0", TInvoice.Text)
             For Rows As Integer = 0 To Dt1.Rows.Count - 1
                 For Columns As Integer = 0 To Dt1.Columns.Count - 1
                     netchargestring += Dt1.Rows(Rows).Item(Columns) & "`"
@@ -1535,54 +1535,24 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
 
     Sub Save_Netcharges(ByVal acttype As Integer)
         Try
+            ' All saved charges for this voucher are removed first, so a save replaces the set
+            ' instead of adding to it.
+            Sql_Execute("Delete from Netcharges_Body Where VNo=@P0", TInvoice.Text)
             If NetchargeLBL.AccessibleDescription <> "" Then
-                ' All saved charges for this voucher are removed first, so a save replaces the set
-                ' instead of adding to it.
-                Cmd_Execute("Delete from Netcharges_Body Where VNo='" & EscapeSqlText(TInvoice.Text) & "'")
-                Dim Mquery As String
-                Dim Values As String
                 Dim QS() As String
                 Dim Detail() As String
-
-                Mquery = " Insert Into Netcharges_Body(VNo,Contra,Account,Type,Debit,Credit,Amount,Remarks1,Remarks2,Remarks3,Remarks4,Remarks5,Remarks6,Date)"
                 ' Charges are stored as records ending in "~" with fields split by "`": Type,
                 ' Account, Amount, then six remarks. Every record needs nine fields, and the
                 ' trailing "~" leaves an empty last element, so the loop stops at Length - 2.
                 Detail = NetchargeLBL.AccessibleDescription.Split(New Char() {"~"c})
                 For i = 0 To Detail.Length - 2
-                    Values = " Values ('" & EscapeSqlText(TInvoice.Text) & "','" & EscapeSqlText(Salestype.Tag) & "'"
                     QS = Detail(i).Split(New Char() {"`"c})
-
-                    Values += ",'" & EscapeSqlText(QS(1)) & "','" & EscapeSqlText(QS(0)) & "'"
-
                     ' For a purchase return the sides are reversed: "Add" goes to Credit, while on
                     ' a purchase "Less" goes to Credit.
-                    If TABLE.ToLower = "purchasereturn" Then
-                        If QS(0).ToLower = "add" Then
-                            Values += ",'0'"
-                            Values += ",'" & EscapeSqlText(QS(2)) & "'"
-                        Else
-                            Values += ",'" & EscapeSqlText(QS(2)) & "'"
-                            Values += ",'0'"
-                        End If
-                    Else
-                        If QS(0).ToLower = "less" Then
-                            Values += ",'0'"
-                            Values += ",'" & EscapeSqlText(QS(2)) & "'"
-                        Else
-                            Values += ",'" & EscapeSqlText(QS(2)) & "'"
-                            Values += ",'0'"
-                        End If
-                    End If
-                    Values += ",'" & EscapeSqlText(QS(2)) & "'"
-                    For Index As Integer = 3 To 8
-                        Values += ",'" & QS(Index).Replace("'", "''") & "'"
-                    Next
-                    Values += ",'" & Format(DateValue, "yyyy-MM-dd") & "'"
-                    Dim FLAG As Boolean = Cmd_Execute(Mquery & Values & ")")
+                    Dim ToCredit As Boolean = If(TABLE.ToLower = "purchasereturn", QS(0).ToLower = "add", QS(0).ToLower = "less")
+                    Sql_Execute("Insert Into Netcharges_Body(VNo,Contra,Account,Type,Debit,Credit,Amount,Remarks1,Remarks2,Remarks3,Remarks4,Remarks5,Remarks6,Date) Values(@P0,@P1,@P2,@P3,@P4,@P5,@P6,@P7,@P8,@P9,@P10,@P11,@P12,@P13)",
+                                TInvoice.Text, Salestype.Tag, QS(1), QS(0), If(ToCredit, "0", QS(2)), If(ToCredit, QS(2), "0"), QS(2), QS(3), QS(4), QS(5), QS(6), QS(7), QS(8), Format(DateValue, "yyyy-MM-dd"))
                 Next
-            Else
-                Cmd_Execute("Delete from Netcharges_Body Where VNo='" & EscapeSqlText(TInvoice.Text) & "'")
             End If
         Catch ex As Exception
 
@@ -1614,7 +1584,7 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
         OtherCost2Amount()
         Summations("")
 
-        If SingleInteger("Select Count(*) from " & TABLE & "_header Where vno='" & EscapeSqlText(TInvoice.Text) & "'", False) <> 0 Then
+        If Sql_Decimal("Select Count(*) from " & TABLE & "_header Where vno=@P0", TInvoice.Text) <> 0 Then
             Save_Netcharges(0)
         End If
     End Sub

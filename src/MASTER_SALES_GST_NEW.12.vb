@@ -918,12 +918,12 @@ NEXT_STEP:
             Catch ex As Exception
             End Try
             If LOCATION_WISE_STOCK_MAINTAIN = 1 Then
-                StocKLoc = " Location='" & 0 & "' And "
+                StocKLoc = " Location='0' And "
             End If
             ' Stock is read only for sales orders under location-wise or no-negative rules, or for
             ' sales under either rule. Otherwise StockQty stays 0.
             If (LWS = 1 Or NS = "NOT ALLOW") And TABLE = "SALESORDER" Then
-                StocKLoc = " Location='" & 0 & "' And "
+                StocKLoc = " Location='0' And "
             Else
                 If TABLE = "SALES" And (NEGATIVE_STOCK = "NOT ALLOW" Or LOCATION_WISE_STOCK_MAINTAIN = 1) Then
                 Else
@@ -1252,7 +1252,7 @@ CONTINUED:
             Dim ExistingQty As Decimal = 0
             Dim LOCSTR As String = ""
             ' Ends with "And" so it sits in front of the BatchNo condition.
-            If LOCATION_WISE_STOCK_MAINTAIN = 1 Then LOCSTR = " Location='" & 0 & "' And "
+            If LOCATION_WISE_STOCK_MAINTAIN = 1 Then LOCSTR = " Location='0' And "
             Try
                 ' If the stock query fails, the check is skipped and the item is still added.
                 If NEGATIVE_STOCK = "NOT ALLOW" Then
@@ -1637,4 +1637,18 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
         Return QTY
     End Function
 
+    Private Sub Master_Sales_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        PGrid.AllowUserToAddRows = True
+        DateValue = Now()
+        TDate.Text = Format(DateValue, "ddd,dd-MM-yyyy")
+        Goto_Edit(Nothing, Nothing)
+        If TABLE.ToLower = "salesreturn" Then PGrid.BackgroundColor = Color.LightGreen
+        If TABLE.ToLower = "salesorder" Then PGrid.BackgroundColor = Color.Turquoise
+        ' Sales returns may take stock below zero.
+        If TABLE = "SALESRETURN" Then NEGATIVE_STOCK = "ALLOW"
+    End Sub
+
+    Private Sub Master_Sales_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        PGrid.Focus()
+    End Sub
 End Class

@@ -540,8 +540,8 @@ Public Module Supermart
             Sales.SalesExec("Update General_Settings Set Value1='SUPERMARKET' Where Description='SUPERMART'")
             ' Credit points: one point for every 100 of a points product's value.
             Sales.SalesExec("Update General_Settings Set Value1='1',Value2='100',Value3='1',Value4='CREDITPOINTDISCOUNT' Where Description='POINTS'")
-            ' The barcode box's lookup list of batches.
-            Sales.SalesExec("Update General_Settings Set Value1='1' Where Description='SUPER_SALES_GRID_FOR_SEARCH'")
+            ' The barcode box's lookup list of batches (an option General Option does not set: the shipped seed leaves it out).
+            Sales.SalesExec("Insert Into General_Settings(Description,Value1,Value2,Value3,Value4) Values('SUPER_SALES_GRID_FOR_SEARCH','1','','','')")
             Session.Login("ADMIN", "admin")
             Ready = True
         End If

@@ -264,7 +264,8 @@ SERVICECHECK:
                         Dim Quant As Decimal = SingleDecimal("Select Quantity From Orderreport Where VNo='" + Replace(VNo, "'", "''") + "' And ID='" & DT.Rows(i)("ID") & "'")
                         PGrid.Rows(i).Cells("Quantity").Value = Quant
                         PGrid.Rows(i).Cells("OrderDeliveryVNo").Value = VNo
-                        TInvoice.Text = InvoiceID(Salestype.Text, TABLE + "_Header", Val(MAINFORM.Username.Tag), "", Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), TInvoice.Tag)
+                        ' An order taken into a new bill gets the bill's number; an order found on its own screen keeps its own.
+                        If Mode = "NEW" Then TInvoice.Text = InvoiceID(Salestype.Text, TABLE + "_Header", Val(MAINFORM.Username.Tag), "", Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), TInvoice.Tag)
                     End If
 
                 End If
@@ -698,9 +699,10 @@ SERVICECHECK:
                 Total = Total + WBT + TAX
             End If
 
-            ' GROSS shows the amount before discount, and its tag keeps the unrounded net.
+            ' GROSS shows the amount before discount, and its tag keeps the taxable amount: the
+            ' unrounded net less its tax and cess.
             PGrid.Rows(RN).Cells("GROSS").Value = Total_SF
-            PGrid.Rows(RN).Cells("GROSS").Tag = Total
+            PGrid.Rows(RN).Cells("GROSS").Tag = Total - WBT - TAX
             PGrid.Rows(RN).Cells("NetAmount").Value = Math.Round(Total, 2)
             PGrid.Rows(RN).Cells("Inclrate").Value = Total / Qty
         Catch ex As Exception
@@ -796,7 +798,9 @@ SERVICECHECK:
                     LDiscount_II.Text = Math.Round(NETAmt * (DII / 100), 2)
                 End If
             Catch : End Try
-            LInvoiceamount.Text = Math.Round(Val(LNetamount.Text) - Val(LDiscount_II.Text) + Val(NetchargeLBL.Text), 2)
+            ' TCS is the LTCS percentage of the bill after its discount and net charges, and is added to it.
+            LTCSAmount.Text = Math.Round((Val(LNetamount.Text) - Val(LDiscount_II.Text) + Val(NetchargeLBL.Text)) * Val(LTCS.Text) / 100, 2)
+            LInvoiceamount.Text = Math.Round(Val(LNetamount.Text) - Val(LDiscount_II.Text) + Val(NetchargeLBL.Text) + Val(LTCSAmount.Text), 2)
             Dim INVAMT As Double = Val(LInvoiceamount.Text)
 
             ' Roundoff sets the number of decimal places, with halves rounded away from zero. With
@@ -1112,15 +1116,16 @@ SERVICECHECK:
 
             End Try
             Dim Index As Integer = 0
-            ' A result of 10001 means the batch is not yet on the grid.
-            Index = BATCHEXIST(DT.Rows(0)("BatchID"), 0, ExistQty)           'Check Already Exist In The Grid..... 
+            ' A batch picked in the grid fills the row it was picked in. Otherwise a result of 10001
+            ' means the batch is not yet on the grid.
+            Index = If(Indexfrom = "Grid", PGrid.CurrentRow.Index, BATCHEXIST(DT.Rows(0)("BatchID"), 0, ExistQty))           'Check Already Exist In The Grid..... 
             Dim BatchNo As String = DT.Rows(0)("BatchNO")
             Dim newDescription As String = ""
             Dim nagaraj1 As Decimal = 0
-            ' Batch "*" is an open item. Setting Index to 10001 always gives it a new row, even
-            ' when the same batch is already on the bill.
+            ' Batch "*" is an open item. Outside the grid, setting Index to 10001 always gives it a new
+            ' row, even when the same batch is already on the bill; in the grid it has its own row.
             If BatchNo = "*" Then
-                Index = 10001
+                If Indexfrom <> "Grid" Then Index = 10001
 ' Cancelling either name prompt gives blank text and repeats the prompt, so an open item cannot go
 ' further without a name.
 SalesDiscAmt:   If Manual_Tamil_Dummy_Product = 1 Then
@@ -1169,7 +1174,7 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
             PGrid.Rows(Index).Cells("Product").Tag = DT.Rows(0)("Product")                                                           'Category  )
             PGrid.CurrentCell = PGrid.Rows(Index).Cells("Product")
 
-            Dim StockQty As Decimal = Val(DT.Rows(0)("Quantity"))             'Stock Available Quantity
+            Dim StockQty As Decimal = Val(DT.Rows(0)("Quantity") & "")             'Stock Available Quantity
             Dim WeightScale As Integer = Math.Abs(Val(DT.Rows(0)("Weightscale")))         'WeightScale
             Dim Batch As Integer = Val(DT.Rows(0)("Batch"))
 
@@ -1506,7 +1511,7 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
             Dim Dt1 As New DataTable
             ' The columns are read in the same order Save_Netcharges splits them, so the string
             ' can be saved again as it is.
-            Dt1 = Get_Datatable("Select Type,Account,Amount,Remarks1,Remarks2,Remarks3,Remarks4,Remarks5,Remarks6 From Netcharges_Body Where Vno='" & EscapeSqlText(TInvoice.Text) & "'")
+            Dt1 = Sql_Table("Select Type,Account,Amount,Remarks1,Remarks2,Remarks3,Remarks4,Remarks5,Remarks6 From Netcharges_Body Where Vno=@P0", TInvoice.Text)
             For Rows As Integer = 0 To Dt1.Rows.Count - 1
                 For Columns As Integer = 0 To Dt1.Columns.Count - 1
                     netchargestring += Dt1.Rows(Rows).Item(Columns) & "`"
@@ -1530,54 +1535,24 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
 
     Sub Save_Netcharges(ByVal acttype As Integer)
         Try
+            ' All saved charges for this voucher are removed first, so a save replaces the set
+            ' instead of adding to it.
+            Sql_Execute("Delete from Netcharges_Body Where VNo=@P0", TInvoice.Text)
             If NetchargeLBL.AccessibleDescription <> "" Then
-                ' All saved charges for this voucher are removed first, so a save replaces the set
-                ' instead of adding to it.
-                Cmd_Execute("Delete from Netcharges_Body Where VNo='" & EscapeSqlText(TInvoice.Text) & "'")
-                Dim Mquery As String
-                Dim Values As String
                 Dim QS() As String
                 Dim Detail() As String
-
-                Mquery = " Insert Into Netcharges_Body(VNo,Contra,Account,Type,Debit,Credit,Amount,Remarks1,Remarks2,Remarks3,Remarks4,Remarks5,Remarks6,Date)"
                 ' Charges are stored as records ending in "~" with fields split by "`": Type,
                 ' Account, Amount, then six remarks. Every record needs nine fields, and the
                 ' trailing "~" leaves an empty last element, so the loop stops at Length - 2.
                 Detail = NetchargeLBL.AccessibleDescription.Split(New Char() {"~"c})
                 For i = 0 To Detail.Length - 2
-                    Values = " Values ('" & EscapeSqlText(TInvoice.Text) & "','" & EscapeSqlText(Salestype.Tag) & "'"
                     QS = Detail(i).Split(New Char() {"`"c})
-
-                    Values += ",'" & EscapeSqlText(QS(1)) & "','" & EscapeSqlText(QS(0)) & "'"
-
                     ' For a purchase return the sides are reversed: "Add" goes to Credit, while on
                     ' a purchase "Less" goes to Credit.
-                    If TABLE.ToLower = "purchasereturn" Then
-                        If QS(0).ToLower = "add" Then
-                            Values += ",'0'"
-                            Values += ",'" & EscapeSqlText(QS(2)) & "'"
-                        Else
-                            Values += ",'" & EscapeSqlText(QS(2)) & "'"
-                            Values += ",'0'"
-                        End If
-                    Else
-                        If QS(0).ToLower = "less" Then
-                            Values += ",'0'"
-                            Values += ",'" & EscapeSqlText(QS(2)) & "'"
-                        Else
-                            Values += ",'" & EscapeSqlText(QS(2)) & "'"
-                            Values += ",'0'"
-                        End If
-                    End If
-                    Values += ",'" & EscapeSqlText(QS(2)) & "'"
-                    For Index As Integer = 3 To 8
-                        Values += ",'" & QS(Index).Replace("'", "''") & "'"
-                    Next
-                    Values += ",'" & Format(DateValue, "yyyy-MM-dd") & "'"
-                    Dim FLAG As Boolean = Cmd_Execute(Mquery & Values & ")")
+                    Dim ToCredit As Boolean = If(TABLE.ToLower = "purchasereturn", QS(0).ToLower = "add", QS(0).ToLower = "less")
+                    Sql_Execute("Insert Into Netcharges_Body(VNo,Contra,Account,Type,Debit,Credit,Amount,Remarks1,Remarks2,Remarks3,Remarks4,Remarks5,Remarks6,Date) Values(@P0,@P1,@P2,@P3,@P4,@P5,@P6,@P7,@P8,@P9,@P10,@P11,@P12,@P13)",
+                                TInvoice.Text, Salestype.Tag, QS(1), QS(0), If(ToCredit, "0", QS(2)), If(ToCredit, QS(2), "0"), QS(2), QS(3), QS(4), QS(5), QS(6), QS(7), QS(8), Format(DateValue, "yyyy-MM-dd"))
                 Next
-            Else
-                Cmd_Execute("Delete from Netcharges_Body Where VNo='" & EscapeSqlText(TInvoice.Text) & "'")
             End If
         Catch ex As Exception
 
@@ -1592,7 +1567,7 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
             Dim F As New MASTER_NETCHARGES3
             F.TVNo.Text = TInvoice.Text
             F.Tag = Salestype.Text
-            F.SType = "Purchase"
+            F.SType = "Sales"
             F.NetchargeLBL.AccessibleDescription = Load_Netcharges()
 
 
@@ -1604,12 +1579,12 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
             For i As Integer = 0 To F.DGV.RowCount - cnt
                 NetchargeLBL.AccessibleDescription += F.DGV.Rows(i).Cells("type").Value & "`" & F.DGV.Rows(i).Cells("Account").Tag & "`" & F.DGV.Rows(i).Cells("Amount").Value & "`" & F.DGV.Rows(i).Cells("Remarks1").Value & "`" & F.DGV.Rows(i).Cells("Remarks2").Value & "`" & F.DGV.Rows(i).Cells("Remarks3").Value & "`" & F.DGV.Rows(i).Cells("Remarks4").Value & "`" & F.DGV.Rows(i).Cells("Remarks5").Value & "`" & F.DGV.Rows(i).Cells("Remarks5").Value & "~"
             Next
-            NetchargeLBL.Text = Val(F.NetchargeLBL.Text.ToString.Split("=")(1))
+            NetchargeLBL.Text = Val(F.NetchargeLBL.Text.ToString.Split("=").Last)
         End If
         OtherCost2Amount()
         Summations("")
 
-        If SingleInteger("Select Count(*) from " & TABLE & "_header Where vno='" & EscapeSqlText(TInvoice.Text) & "'", False) <> 0 Then
+        If Sql_Decimal("Select Count(*) from " & TABLE & "_header Where vno=@P0", TInvoice.Text) <> 0 Then
             Save_Netcharges(0)
         End If
     End Sub

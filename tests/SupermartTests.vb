@@ -383,7 +383,8 @@ Public Class SupermartTests
         End Try
     End Sub
 
-    ' A taxed line: the bill's Taxable is its value before tax, on the header and the line, and the e-invoice API takes the bill.
+    ' A taxed line: the bill's Taxable is its value before tax, on the header and the line, its profit is taken on that
+    ' value, and the e-invoice API takes the bill.
     <Fact>
     Public Sub SupermartTaxableIsTheValueBeforeTaxAndTheEInvoiceTakesIt()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
@@ -404,6 +405,7 @@ Public Class SupermartTests
             Supermart.MartCreditSave(F)
             Assert.Equal(120D, CDec(Sales.SalesScalar("Select Taxable From Sales_Header Where VNo=@P0", VNo)))
             Assert.Equal(100D, CDec(Sales.SalesScalar("Select Taxable From Sales_Body Where VNo=@P0 And Product=@P1", VNo, Oil)))
+            Assert.Equal(20D, CDec(Sales.SalesScalar("Select Profit From Sales_Body Where VNo=@P0 And Product=@P1", VNo, Oil)))
             Assert.Equal("", New LanvaTec.E_invoice_Generate().GenerateIRN(VNo))
         Finally
             Supermart.MartClose(F)

@@ -125,7 +125,7 @@ Public Class MASTER_BULK_UNIT_RATE
     Private Sub BULK_PRODUCTMASTER_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         PGrid.Columns("Description").ReadOnly = True
         PGrid.Columns(Product_Name.Name).ReadOnly = True
-        PGrid.Columns("Shortname").ReadOnly = True
+        PGrid.Columns("ShortName").ReadOnly = True
         PGrid.Columns("Unit").ReadOnly = True
         PGrid.Columns("Type").ReadOnly = True
         Template()

@@ -168,7 +168,7 @@ Partial Public Class Master_Physicalstock2
                     ' The batch search runs only when Purchase_KeyDN is false. If it returns
                     ' False, the batch is cleared and the row is reset.
                     If CBool(My.Settings.Purchase_KeyDN) = False Then
-                        If BATCHSEARCH("NEW", CInt(Val(PGrid.CurrentRow.Cells("Product").Tag)), "Grid") = False Then
+                        If BATCHSEARCH("SELECT", CInt(Val(PGrid.CurrentRow.Cells("Product").Tag)), "Grid") = False Then
                             PGrid.CurrentRow.Cells("BatchNO").Value = ""
                             PGrid.CurrentRow.Cells("BatchNO").Tag = ""
                             Check_Error_Grid(PGrid.CurrentRow.Index)
@@ -836,7 +836,7 @@ Partial Public Class Master_Physicalstock2
     ''' Puts each batch of BatchValue (one Master_BatchList ID, or IDs joined by commas as the batch
     ''' dialog returns them) on PGrid: a batch already on the grid keeps its row, else the current
     ''' row (from the grid) or a new row is used. Product, unit, tax and location come from
-    ''' Grid_Row_Product_Only; batch number, code and rates from the batch. A Qty other than 0
+    ''' Grid_Row_Product_Only (for a row of another product or with no unit yet); batch number, code and rates from the batch. A Qty other than 0
     ''' becomes the row's quantity.
     ''' </summary>
     Public Sub Grid_Row_BatchAdd_Only(ByVal BatchValue As Object, ByVal Indexfrom As String, Optional ByVal Qty As Decimal = 0)
@@ -864,7 +864,7 @@ Partial Public Class Master_Physicalstock2
                 End If
                 UseCurrent = False
                 Dim OldQty As Decimal = Val(PGrid.Rows(RN).Cells("Quantity").Value)
-                If Val(PGrid.Rows(RN).Cells("Product").Tag) <> Val(BDT.Rows(0)("Product")) Then
+                If Val(PGrid.Rows(RN).Cells("Product").Tag) <> Val(BDT.Rows(0)("Product")) OrElse Val(PGrid.Rows(RN).Cells("Unit").Tag) = 0 Then
                     PGrid.Rows(RN).Cells("Quantity").Value = 0
                     Grid_Row_Product_Only(RN, "", CStr(BDT.Rows(0)("Product")))
                 End If

@@ -215,6 +215,8 @@ Partial Public Class Master_Productions
                 Product = Val(Search.SEARCHTXT.Tag)
                 frmProductionItems.SProduct = Product
                 frmProductionItems.SLocation = Val(Location)
+                ' Without location-wise stock the product's stock at every location is listed.
+                If LOCATION_WISE_STOCK_MAINTAIN <> 1 Then frmProductionItems.ByLocationWise = 1
                 If frmProductionItems.ShowDialog = Windows.Forms.DialogResult.OK Then
                     For ROW As Integer = 0 To frmProductionItems.DGV.Rows.Count - 1
                         ' Rows with no batch are not added to RGrid, but their quantity still adds
@@ -225,7 +227,14 @@ Partial Public Class Master_Productions
                             ' batch's purchase rate and tax price every sub-product batch below.
                             Batch = Val(frmProductionItems.DGV.Rows(ROW).Cells("Batch").Tag)
                         Else
-
+                            ' Stock kept without a batch is issued as the product itself, on the row
+                            ' a batch would take.
+                            If ROW = 0 Then RGrid.Rows.Clear()
+                            RGrid.Rows.Add()
+                            rGrid_Row_Product_Only(ROW, "Kitting", Product)
+                            If Location <> 0 Then RGrid.Rows(ROW).Cells(RLOCATION.Name).Tag = Location
+                            RGrid.Rows(ROW).Cells(RQuantity.Name).Value = Val(frmProductionItems.DGV.Rows(ROW).Cells("Qty").Value)
+                            RGrid_RowSummations(ROW)
                         End If
 
                         Qty += Val(frmProductionItems.DGV.Rows(ROW).Cells("Qty").Value)
@@ -238,6 +247,16 @@ Partial Public Class Master_Productions
 
                         For SUBPRO As Integer = 0 To DTSUBPRODUCT.Rows.Count - 1
                             Dim PRODID As Integer = Val(DTSUBPRODUCT.Rows(SUBPRO).Item(0))
+                            ' A sub-product kept without batches is received as the product itself,
+                            ' at its own rates; no batch is made for it.
+                            If Val(Sql_Scalar("Select Batch From Master_Product Where ID=@P0", PRODID)) = 0 Then
+                                If SUBPRO = 0 Then PGrid.Rows.Clear()
+                                PGrid.Rows.Add()
+                                PGrid_Row_Product_Only(SUBPRO, "Kitting", PRODID)
+                                PGrid.Rows(SUBPRO).Cells(PQuantity.Name).Value = Val(DTSUBPRODUCT.Rows(SUBPRO).Item(3))
+                                PGrid_RowSummations(SUBPRO)
+                                Continue For
+                            End If
                             ' The next batch number is the highest numeric batch number plus one,
                             ' or 1 when there is none. For example, a maximum of 1045 gives
                             ' "1046". Batch numbers that are not numeric are ignored.

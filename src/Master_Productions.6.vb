@@ -80,6 +80,8 @@ Partial Public Class Master_Productions
             Try
                 If PGrid.Columns(PGrid.CurrentCell.ColumnIndex).Name = "PProduct" Then
                     Dim CurRow As Integer = PGrid.CurrentRow.Index
+                    ' A product picked on the grid's new row makes it a row of its own, as typing does.
+                    If PGrid.CurrentRow.IsNewRow Then PGrid.Rows.Add() : PGrid.CurrentCell = PGrid.Rows(CurRow).Cells("PProduct")
                     Dim DIALOG As New frmSearchdialog
                     DIALOG.Tag = "GPRODUCT"
                     PGrid.CurrentCell.ReadOnly = True
@@ -142,6 +144,7 @@ Partial Public Class Master_Productions
             Try
                 If RGrid.Columns(RGrid.CurrentCell.ColumnIndex).Name = "RProduct" Then
                     Dim _Row As Integer = RGrid.CurrentRow.Index
+                    If RGrid.CurrentRow.IsNewRow Then RGrid.Rows.Add() : RGrid.CurrentCell = RGrid.Rows(_Row).Cells("RProduct")
 
                     Dim _SearchData As New frmSearchdialog
                     _SearchData.Tag = "GPRODUCT"
@@ -202,7 +205,7 @@ Partial Public Class Master_Productions
             Dim Updatemsg As String = ""
             SUCCESS = General_Class.Cmd_Execute("UPDATE PRODUCTION_Header SET Date='" & DueDate & "',BillTime='" & BillTime & "',Message='" & LMessage.Text.Replace("'", "''") & "',Type='" & "Production" & "',Company='" & Val(MAINFORM.CompanyName.Tag) & "' Where VNo='" & TInvoice.Text & "'")
 
-            If SUCCESS = False Then
+            If SUCCESS = True Then
                 General_Class.Cmd_Execute("delete from Rawmaterial_body where vno='" & TInvoice.Text & "'")
                 General_Class.Cmd_Execute("delete from Production_body where vno='" & TInvoice.Text & "'")
             End If
@@ -213,6 +216,8 @@ Partial Public Class Master_Productions
                 If RGrid.Rows(A).Cells("rBatchNO").Value.ToString.ToLower = "base" Then
                     RGrid.Rows(A).Cells("rBatchNO").Tag = "Null"
                 End If
+                ' A line with no location picked takes its product's own location, as the purchase screen does.
+                If Val(RGrid.Rows(A).Cells(RLOCATION.Name).Tag) = 0 Then RGrid.Rows(A).Cells(RLOCATION.Name).Tag = Val(Sql_Scalar("Select Location From Master_Product Where ID=@P0", Val(RGrid.Rows(A).Cells("rProduct").Tag)))
                 If Val(RGrid.Rows(A).Cells(RLOCATION.Name).Tag) = 0 Then
                     RGrid.Rows(A).Cells(RLOCATION.Name).Tag = "Null"
                 End If
@@ -229,6 +234,8 @@ Partial Public Class Master_Productions
                 If PGrid.Rows(A).Cells("pBatchNO").Value.ToString.ToLower = "base" Then
                     PGrid.Rows(A).Cells("pBatchNO").Tag = "Null"
                 End If
+                ' A line with no location picked takes its product's own location, as the purchase screen does.
+                If Val(PGrid.Rows(A).Cells(PLOCATION.Name).Tag) = 0 Then PGrid.Rows(A).Cells(PLOCATION.Name).Tag = Val(Sql_Scalar("Select Location From Master_Product Where ID=@P0", Val(PGrid.Rows(A).Cells("pProduct").Tag)))
                 If Val(PGrid.Rows(A).Cells(PLOCATION.Name).Tag) = 0 Then
                     PGrid.Rows(A).Cells(PLOCATION.Name).Tag = "Null"
                 End If
@@ -718,8 +725,8 @@ Partial Public Class Master_Productions
         ADV_BATCH.Tag = ProductID
         ADV_BATCH.Autobatch_Assign = True
         ADV_BATCH.AccessibleName = SingleString("SELECT NAME FROM MASTER_PRODUCT WHERE ID='" & ProductID & "'")
-        ' Checked before the dialog opens, so a product with no batches shows no dialog.
-        If SingleInteger("Select Count(*) From Master_BatchList Where Product='" & ProductID & "'", False) = 0 Then Return False
+        ' A product made here that has no batch yet gets its first batch made in the dialog.
+        If Val(Sql_Scalar("Select Count(*) From Master_BatchList Where Product=@P0", ProductID)) = 0 Then ADV_BATCH.AccessibleDescription = "NEW"
         Try
             If ADV_BATCH.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' The selected batch ID is checked again before it is added to the row.
@@ -949,7 +956,7 @@ Partial Public Class Master_Productions
             RGrid.CurrentCell = RGrid.Rows(I).Cells("RProduct")
             RGrid.Rows(I).Cells("RProduct").Value = DT.Rows(0).Item("Name")
             RGrid.Rows(I).Cells("RPACKAGE").Value = DT.Rows(0).Item("Package")
-            RGrid.Rows(I).Tag = SingleInteger("Select  Batch From Master_Product Where ID='" & DT.Rows(0).Item("Product") & "'", False)
+            RGrid.Rows(I).Tag = CInt(Sql_Decimal("Select Batch From Master_Product Where ID=@P0", DT.Rows(0).Item("Product")))
             ' A Batch flag of 0 marks a product without batches, shown with the batch number
             ' "BASE".
             If RGrid.Rows(I).Tag = 0 Then
@@ -957,11 +964,11 @@ Partial Public Class Master_Productions
             End If
             ' The Tag holds the pack quantity of the product's default unit. It is multiplied by
             ' the row quantity to give the unit quantity.
-            RGrid.Rows(I).Cells("RUnitQty").Tag = SingleDouble("Select Qty from  Master_Pricelist Where  ID=( Select DefaultUnit from Master_Product Where ID ='" & DT.Rows(0).Item("Product") & "')")
+            RGrid.Rows(I).Cells("RUnitQty").Tag = CDbl(Sql_Decimal("Select Qty from Master_Pricelist Where ID=(Select DefaultUnit from Master_Product Where ID=@P0)", DT.Rows(0).Item("Product")))
             RGrid.Rows(I).Cells("RQuantity").Value = 0
             Try
-                RGrid.Rows(I).Cells("RCompany").Tag = SingleString("Select Company From Master_Product where ID='" & DT.Rows(0).Item("Product") & "'")
-                RGrid.Rows(I).Cells("RCompany").Value = SingleString("Select Name From Master_Company where ID='" & Val(RGrid.Rows(I).Cells("RCompany").Tag) & "'")
+                RGrid.Rows(I).Cells("RCompany").Tag = Sql_String("Select Company From Master_Product where ID=@P0", DT.Rows(0).Item("Product"))
+                RGrid.Rows(I).Cells("RCompany").Value = Sql_String("Select Name From Master_Company where ID=@P0", Val(RGrid.Rows(I).Cells("RCompany").Tag))
             Catch ex As Exception
 
             End Try
@@ -975,7 +982,7 @@ Partial Public Class Master_Productions
 
             Dim DT1 As New System.Data.DataTable
 
-            RGrid.Rows(I).Cells("RUnit").Value = SingleString("Select (Select NAME From Master_Unit Where ID=P.Unit) from  Master_Pricelist P Where  ID=" & PLID)
+            RGrid.Rows(I).Cells("RUnit").Value = Sql_String("Select (Select NAME From Master_Unit Where ID=P.Unit) from Master_Pricelist P Where ID=@P0", PLID)
             RGrid.Rows(I).Cells("RUnit").Tag = PLID
 
             DT1 = Get_Datatable("Select IsNull(SalesRate,0) As SalesRate,IsNull(SalesRate1,0) as SalesRate1,IsNull(SalesRate2,0) As SalesRate2,IsNull(SalesRate3,0) As SalesRate3,IsNull(PurchaseRate,0) As PurchaseRate,IsNull(MRPRate,0) AS MRPRate,IsNull(DiscountRate,0) AS DiscountRate,IsNull(Freeproduct,0) AS Freeproduct,IsNull(Freeproductqty,0) AS Freeproductqty  From Master_PriceList Where ID='" & PLID & "'")
@@ -1017,13 +1024,13 @@ Partial Public Class Master_Productions
             RGrid.Rows(h).Cells("RBatchNO").Tag = DT.Rows(0).Item("BatchID")
             ' The row Tag keeps the product's Batch flag. RGrid_RowSummations treats a Tag of 1 as
             ' "price on unit quantity".
-            RGrid.Rows(h).Tag = SingleInteger("Select Batch From Master_Product Where ID='" & DT.Rows(0).Item("Product") & "'", False)
+            RGrid.Rows(h).Tag = CInt(Sql_Decimal("Select Batch From Master_Product Where ID=@P0", DT.Rows(0).Item("Product")))
             ' Picks the smallest pack quantity in the price list, then the smallest unit among
             ' those, then that unit's price list ID.
-            Dim MinQty As Integer = SingleInteger("Select MIN(Qty) From  Master_Pricelist Where ProductName ='" & RGrid.Rows(h).Cells("RProduct").Tag & "'", False)
-            Dim MinUnit As Integer = SingleInteger("Select MIN(Unit) From  Master_Pricelist Where ProductName ='" & RGrid.Rows(h).Cells("RProduct").Tag & "' And Qty='" & MinQty & "'", False)
+            Dim MinQty As Integer = CInt(Sql_Decimal("Select MIN(Qty) From Master_Pricelist Where ProductName=@P0", RGrid.Rows(h).Cells("RProduct").Tag))
+            Dim MinUnit As Integer = CInt(Sql_Decimal("Select MIN(Unit) From Master_Pricelist Where ProductName=@P0 And Qty=@P1", RGrid.Rows(h).Cells("RProduct").Tag, MinQty))
             Dim Unit As String = SingleString("Select Name From Master_Unit Where ID ='" & MinUnit & "'")
-            Dim PLID As Integer = SingleInteger("Select ID From  Master_Pricelist Where ProductName ='" & RGrid.Rows(h).Cells("RProduct").Tag & "' And Unit='" & MinUnit & "'", False)
+            Dim PLID As Integer = CInt(Sql_Decimal("Select ID From Master_Pricelist Where ProductName=@P0 And Unit=@P1", RGrid.Rows(h).Cells("RProduct").Tag, MinUnit))
             RGrid.Rows(h).Cells("RUnit").Tag = PLID
             RGrid.Rows(h).Cells("RUnit").Value = Unit
             ' For example, MinQty 12 and qty 3 give a unit quantity of 36. The Tag keeps 12 so
@@ -1035,17 +1042,17 @@ Partial Public Class Master_Productions
             Dim BatchQTY As Decimal = 0
             If LOCATION_WISE_STOCK_MAINTAIN = 1 Then
                 RGrid.Rows(h).Cells(RLOCATION.Name).Tag = L
-                RGrid.Rows(h).Cells(RLOCATION.Name).Value = SingleString("Select Name from Master_Location Where ID='" & L & "'")
+                RGrid.Rows(h).Cells(RLOCATION.Name).Value = Sql_String("Select Name from Master_Location Where ID=@P0", L)
                 ' This fragment ends in "And" because it is spliced in front of the BatchNo
                 ' condition.
-                LocationID = " Location='" & RGrid.Rows(h).Cells(RLOCATION.Name).Tag & "' And "
+                LocationID = " Location=@P1 And "
             End If
 
             Try
                 If LOCATION_WISE_STOCK_MAINTAIN = 1 Then
                     ' The balance is receipts minus issues for this batch at this location. For
                     ' example, 50 in and 20 out gives 30.
-                    BatchQTY = SingleDecimal("Select IsNull(Sum(Receipt),0)-IsNull(Sum(Issued),0) from StockLedger Where " & LocationID & " BatchNo='" & DT.Rows(0).Item("BatchID") & "' ")
+                    BatchQTY = Sql_Decimal("Select IsNull(Sum(Receipt),0)-IsNull(Sum(Issued),0) from StockLedger Where " & LocationID & " BatchNo=@P0", DT.Rows(0).Item("BatchID"), RGrid.Rows(h).Cells(RLOCATION.Name).Tag)
                 Else
                     ' Without location-wise stock, the balance is the quantity stored on the batch
                     ' itself.
@@ -1060,7 +1067,7 @@ Partial Public Class Master_Productions
             RGrid.Rows(h).Cells("RPurchaseRate").Value = DT.Rows(0).Item("PurchaseRate")
             Dim t As Decimal = (Val(DT.Rows(0).Item("SalesRate")) * 1.00000001)
             RGrid.Rows(h).Cells("RSalesRate").Value = Math.Round(t, 2)
-            RGrid.Rows(h).Cells("RDESCRIPTION").Value = SingleString("Select BDescription From Master_BatchList where ID='" & DT.Rows(0).Item("BatchID") & "'")
+            RGrid.Rows(h).Cells("RDESCRIPTION").Value = Sql_String("Select BDescription From Master_BatchList where ID=@P0", DT.Rows(0).Item("BatchID"))
 
             ' Recomputes this row's net amount and the form total.
             RGrid_RowSummations(h)
@@ -1135,10 +1142,10 @@ Partial Public Class Master_Productions
         If BARCODEVALUE = "" Then Return False
         Dim SPLITTER As String = MAINFORM.GENERAL_OPTIONS_1("BARCODESEARCH")
         If SPLITTER = "BARCODE" Or SPLITTER = "SHORTNAME" Then
-            Dim R_id_Bar As Integer = General_Class.SingleInteger("SELECT ID FROM MASTER_PRODUCT WHERE " & SPLITTER & "='" & BARCODEVALUE.Replace("'", "''") & "'", False)
+            Dim R_id_Bar As Integer = CInt(Sql_Decimal("SELECT ID FROM MASTER_PRODUCT WHERE " & SPLITTER & "=@P0", BARCODEVALUE))
             If R_id_Bar = 0 Then Return False
-            If General_Class.SingleInteger("Select Batch From Master_Product Where ID='" & R_id_Bar & "'", False) = 1 Then
-                If General_Class.SingleInteger("Select Count(*) From Master_BatchList Where Product='" & R_id_Bar & "'", False) = 0 Then
+            If Sql_Decimal("Select Batch From Master_Product Where ID=@P0", R_id_Bar) = 1 Then
+                If Sql_Decimal("Select Count(*) From Master_BatchList Where Product=@P0", R_id_Bar) = 0 Then
                     MsgBox("No Batch Found")
                     Return False
                 End If
@@ -1153,7 +1160,7 @@ Partial Public Class Master_Productions
                 RGrid_Row_BatchAdd_Only(BatchID, Indexfrom, r, 0, 0)
                 Return True
             End If
-            Dim ProductID As Integer = General_Class.SingleInteger("SELECT ID FROM MASTER_PRODUCT WHERE BARCODE='" & BARCODEVALUE.Replace("'", "''") & "' AND BATCH=0", False)
+            Dim ProductID As Integer = CInt(Sql_Decimal("SELECT ID FROM MASTER_PRODUCT WHERE BARCODE=@P0 AND BATCH=0", BARCODEVALUE))
             If ProductID <> 0 Then
                 rGrid_Row_Product_Only(r, Indexfrom, ProductID)
                 Return True

@@ -2,6 +2,32 @@
 ' (its PGrid routines on RGrid and the R columns), and RGrid_RowSummations from Master_Productions.
 Partial Public Class Master_Productions_back
 
+    ' The form's keys, load and first show, as Master_Productions has them.
+    Private Sub Master_Manufacture_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If Not My.Computer.Keyboard.CtrlKeyDown Then Exit Sub
+        Select Case e.KeyCode
+            Case Keys.S : BTNSave_Click(sender, e)
+            Case Keys.T : TDate_Click(sender, e)
+            Case Keys.P : BTNPrint_Click(sender, e)
+            Case Keys.H : BTNSearch_Click(sender, e)
+            Case Keys.D : BTNDelete_Click(sender, e)
+            Case Keys.E : BTNEdit_Click(sender, e)
+            Case Keys.N : BTNNew_Click(sender, e)
+        End Select
+    End Sub
+
+    Private Sub Master_Manufacture_II_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        TEMPLATE()
+    End Sub
+
+    Private Sub MASTER_DAYBOOK_ENTRY_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        RGrid.AllowUserToAddRows = True
+        PGrid.AllowUserToAddRows = True
+        BTNNew_Click(sender, e)
+        If G_VNo <> "" Then Loaddata(G_VNo)
+        G_VNo = ""
+    End Sub
+
     Function rBATCHSEARCH(ByVal AccessDesc As String, ByVal ProductID As Integer, ByVal Indexfrom As String, r As Integer) As Boolean
         Dim ADV_BATCH As New MASTER_BATCH
         ADV_BATCH.AccessibleDescription = AccessDesc
@@ -46,7 +72,7 @@ Partial Public Class Master_Productions_back
             RGrid.CurrentCell = RGrid.Rows(I).Cells("RProduct")
             RGrid.Rows(I).Cells("RProduct").Value = DT.Rows(0).Item("Name")
             RGrid.Rows(I).Cells("RPACKAGE").Value = DT.Rows(0).Item("Package")
-            RGrid.Rows(I).Tag = SingleInteger("Select  Batch From Master_Product Where ID='" & DT.Rows(0).Item("Product") & "'", False)
+            RGrid.Rows(I).Tag = CInt(Sql_Decimal("Select Batch From Master_Product Where ID=@P0", DT.Rows(0).Item("Product")))
             ' A Batch flag of 0 marks a product without batches, shown with the batch number
             ' "BASE".
             If RGrid.Rows(I).Tag = 0 Then
@@ -54,11 +80,11 @@ Partial Public Class Master_Productions_back
             End If
             ' The Tag holds the pack quantity of the product's default unit. It is multiplied by
             ' the row quantity to give the unit quantity.
-            RGrid.Rows(I).Cells("RUnitQty").Tag = SingleDouble("Select Qty from  Master_Pricelist Where  ID=( Select DefaultUnit from Master_Product Where ID ='" & DT.Rows(0).Item("Product") & "')")
+            RGrid.Rows(I).Cells("RUnitQty").Tag = CDbl(Sql_Decimal("Select Qty from Master_Pricelist Where ID=(Select DefaultUnit from Master_Product Where ID=@P0)", DT.Rows(0).Item("Product")))
             RGrid.Rows(I).Cells("RQuantity").Value = 0
             Try
-                RGrid.Rows(I).Cells("RCompany").Tag = SingleString("Select Company From Master_Product where ID='" & DT.Rows(0).Item("Product") & "'")
-                RGrid.Rows(I).Cells("RCompany").Value = SingleString("Select Name From Master_Company where ID='" & Val(RGrid.Rows(I).Cells("RCompany").Tag) & "'")
+                RGrid.Rows(I).Cells("RCompany").Tag = Sql_String("Select Company From Master_Product where ID=@P0", DT.Rows(0).Item("Product"))
+                RGrid.Rows(I).Cells("RCompany").Value = Sql_String("Select Name From Master_Company where ID=@P0", Val(RGrid.Rows(I).Cells("RCompany").Tag))
             Catch ex As Exception
 
             End Try
@@ -72,7 +98,7 @@ Partial Public Class Master_Productions_back
 
             Dim DT1 As New System.Data.DataTable
 
-            RGrid.Rows(I).Cells("RUnit").Value = SingleString("Select (Select NAME From Master_Unit Where ID=P.Unit) from  Master_Pricelist P Where  ID=" & PLID)
+            RGrid.Rows(I).Cells("RUnit").Value = Sql_String("Select (Select NAME From Master_Unit Where ID=P.Unit) from Master_Pricelist P Where ID=@P0", PLID)
             RGrid.Rows(I).Cells("RUnit").Tag = PLID
 
             DT1 = Get_Datatable("Select IsNull(SalesRate,0) As SalesRate,IsNull(SalesRate1,0) as SalesRate1,IsNull(SalesRate2,0) As SalesRate2,IsNull(SalesRate3,0) As SalesRate3,IsNull(PurchaseRate,0) As PurchaseRate,IsNull(MRPRate,0) AS MRPRate,IsNull(DiscountRate,0) AS DiscountRate,IsNull(Freeproduct,0) AS Freeproduct,IsNull(Freeproductqty,0) AS Freeproductqty  From Master_PriceList Where ID='" & PLID & "'")
@@ -114,13 +140,13 @@ Partial Public Class Master_Productions_back
             RGrid.Rows(h).Cells("RBatchNO").Tag = DT.Rows(0).Item("BatchID")
             ' The row Tag keeps the product's Batch flag. RGrid_RowSummations treats a Tag of 1 as
             ' "price on unit quantity".
-            RGrid.Rows(h).Tag = SingleInteger("Select Batch From Master_Product Where ID='" & DT.Rows(0).Item("Product") & "'", False)
+            RGrid.Rows(h).Tag = CInt(Sql_Decimal("Select Batch From Master_Product Where ID=@P0", DT.Rows(0).Item("Product")))
             ' Picks the smallest pack quantity in the price list, then the smallest unit among
             ' those, then that unit's price list ID.
-            Dim MinQty As Integer = SingleInteger("Select MIN(Qty) From  Master_Pricelist Where ProductName ='" & RGrid.Rows(h).Cells("RProduct").Tag & "'", False)
-            Dim MinUnit As Integer = SingleInteger("Select MIN(Unit) From  Master_Pricelist Where ProductName ='" & RGrid.Rows(h).Cells("RProduct").Tag & "' And Qty='" & MinQty & "'", False)
+            Dim MinQty As Integer = CInt(Sql_Decimal("Select MIN(Qty) From Master_Pricelist Where ProductName=@P0", RGrid.Rows(h).Cells("RProduct").Tag))
+            Dim MinUnit As Integer = CInt(Sql_Decimal("Select MIN(Unit) From Master_Pricelist Where ProductName=@P0 And Qty=@P1", RGrid.Rows(h).Cells("RProduct").Tag, MinQty))
             Dim Unit As String = SingleString("Select Name From Master_Unit Where ID ='" & MinUnit & "'")
-            Dim PLID As Integer = SingleInteger("Select ID From  Master_Pricelist Where ProductName ='" & RGrid.Rows(h).Cells("RProduct").Tag & "' And Unit='" & MinUnit & "'", False)
+            Dim PLID As Integer = CInt(Sql_Decimal("Select ID From Master_Pricelist Where ProductName=@P0 And Unit=@P1", RGrid.Rows(h).Cells("RProduct").Tag, MinUnit))
             RGrid.Rows(h).Cells("RUnit").Tag = PLID
             RGrid.Rows(h).Cells("RUnit").Value = Unit
             ' For example, MinQty 12 and qty 3 give a unit quantity of 36. The Tag keeps 12 so
@@ -132,17 +158,17 @@ Partial Public Class Master_Productions_back
             Dim BatchQTY As Decimal = 0
             If LOCATION_WISE_STOCK_MAINTAIN = 1 Then
                 RGrid.Rows(h).Cells(RLOCATION.Name).Tag = L
-                RGrid.Rows(h).Cells(RLOCATION.Name).Value = SingleString("Select Name from Master_Location Where ID='" & L & "'")
+                RGrid.Rows(h).Cells(RLOCATION.Name).Value = Sql_String("Select Name from Master_Location Where ID=@P0", L)
                 ' This fragment ends in "And" because it is spliced in front of the BatchNo
                 ' condition.
-                LocationID = " Location='" & RGrid.Rows(h).Cells(RLOCATION.Name).Tag & "' And "
+                LocationID = " Location=@P1 And "
             End If
 
             Try
                 If LOCATION_WISE_STOCK_MAINTAIN = 1 Then
                     ' The balance is receipts minus issues for this batch at this location. For
                     ' example, 50 in and 20 out gives 30.
-                    BatchQTY = SingleDecimal("Select IsNull(Sum(Receipt),0)-IsNull(Sum(Issued),0) from StockLedger Where " & LocationID & " BatchNo='" & DT.Rows(0).Item("BatchID") & "' ")
+                    BatchQTY = Sql_Decimal("Select IsNull(Sum(Receipt),0)-IsNull(Sum(Issued),0) from StockLedger Where " & LocationID & " BatchNo=@P0", DT.Rows(0).Item("BatchID"), RGrid.Rows(h).Cells(RLOCATION.Name).Tag)
                 Else
                     ' Without location-wise stock, the balance is the quantity stored on the batch
                     ' itself.
@@ -157,7 +183,7 @@ Partial Public Class Master_Productions_back
             RGrid.Rows(h).Cells("RPurchaseRate").Value = DT.Rows(0).Item("PurchaseRate")
             Dim t As Decimal = (Val(DT.Rows(0).Item("SalesRate")) * 1.00000001)
             RGrid.Rows(h).Cells("RSalesRate").Value = Math.Round(t, 2)
-            RGrid.Rows(h).Cells("RDESCRIPTION").Value = SingleString("Select BDescription From Master_BatchList where ID='" & DT.Rows(0).Item("BatchID") & "'")
+            RGrid.Rows(h).Cells("RDESCRIPTION").Value = Sql_String("Select BDescription From Master_BatchList where ID=@P0", DT.Rows(0).Item("BatchID"))
 
             ' Recomputes this row's net amount and the form total.
             RGrid_RowSummations(h)

@@ -101,16 +101,82 @@ Public Class StockTests
         Assert.Equal(Before, StockSteps.StkValue("Select Count(*) From Master_Product"))
     End Sub
 
-    ' J57: raw material issued and the product received under the production's voucher.
+    ' J57: raw material issued and the product received under the production's voucher, at the products' location
+    ' (no location is picked on the lines).
     <Fact>
     Public Sub AProductionTurnsRawMaterialsIntoAProduct()
-        Dim Raw = StockSteps.StkProduct("STK FLOUR", 30, 35)
-        Dim Made = StockSteps.StkProduct("STK BREAD", 60, 80)
+        StockSteps.StkLocation("STK BAKERY")
+        Dim Raw = StockSteps.StkProduct("STK FLOUR", 30, 35, "STK BAKERY")
+        Dim Made = StockSteps.StkProduct("STK BREAD", 60, 80, "STK BAKERY")
         Dim Shown As New List(Of String)
         Dim VNo = StockSteps.StkProduce("STK FLOUR", 10, "STK BREAD", 4, Shown)
         Assert.Equal({"Production" & vbCrLf & "Job " & VNo & " Created"}, Shown.ToArray())
-        Assert.Equal("-10", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where VNo='" & VNo & "' And Product=" & Raw))
-        Assert.Equal("4", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where VNo='" & VNo & "' And Product=" & Made))
+        Assert.Equal("-10", StockSteps.StkLedger(Raw, "STK BAKERY"))
+        Assert.Equal("4", StockSteps.StkLedger(Made, "STK BAKERY"))
+    End Sub
+
+    ' J57 edit and print: a found production edited (raw material 4 to 6) and printed replaces its lines, so the
+    ' stock moves once, and the voucher prints by its default format (a page in Prints/).
+    <Fact>
+    Public Sub AnEditedProductionReplacesItsLinesAndPrints()
+        Dim Raw = StockSteps.StkProduct("STK MAIDA", 30, 35)
+        StockSteps.StkProduct("STK BUN", 60, 80)
+        Dim VNo = StockSteps.StkProduce("STK MAIDA", 4, "STK BUN", 1, New List(Of String))
+        Dim Pages = IO.Directory.GetFiles(PrintSupport.PrintsFolder())
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_Production)
+        Dim P = F.MdiChildren.OfType(Of Master_Productions)().Last()
+        StockSteps.StkAnswering(Sub(D)
+                                    If TypeOf D Is frmSearchdialog Then StockSteps.StkPick(CType(D, frmSearchdialog), VNo) Else PurchaseScreen.PurAnswer(D)
+                                End Sub, Sub() StockSteps.StkPress(P.BTNSearch))
+        StockSteps.StkPress(P.BTNEdit)
+        P.RGrid.Rows(0).Cells("RQuantity").Value = 6D
+        StockSteps.StkRaise(P.RGrid, "OnCellEndEdit", New DataGridViewCellEventArgs(P.RGrid.Columns("RQuantity").Index, 0))
+        Dim Shown As New List(Of String)
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() StockSteps.StkPress(P.BTNPrint))
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() P.Close())
+        Assert.Equal({"Production" & vbCrLf & "Job " & VNo & " Created"}, Shown.ToArray())
+        Assert.Equal("-6", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where VNo='" & VNo & "' And Product=" & Raw))
+        Assert.Single(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "PRODUCTION_" & VNo & "_*").Except(Pages))
+    End Sub
+
+    ' J57 with a batch-kept product made: having no batch yet, it gets its first batch made in the batch dialog
+    ' (MASTER_BATCH in NEW mode), and the production saves with it.
+    <Fact>
+    Public Sub AProductionMakesTheFirstBatchOfABatchProduct()
+        StockSteps.StkProduct("STK SYRUP BASE", 30, 35)
+        Dim Made = StockSteps.StkProduct("STK SYRUP", 60, 80, "", True)
+        Dim Shown As New List(Of String)
+        Dim VNo = StockSteps.StkProduce("STK SYRUP BASE", 2, "STK SYRUP", 3, Shown)
+        Assert.Equal({"Production" & vbCrLf & "Job " & VNo & " Created"}, Shown.ToArray())
+        Assert.Equal("3", StockSteps.StkValue("Select Convert(Int,Sum(Receipt)) From StockLedger Where VNo='" & VNo & "' And BatchNo=(Select Max(ID) From Master_BatchList Where Product=" & Made & ")"))
+    End Sub
+
+    ' J57 from a sub-product recipe (the Raw Material label): a product kept without batches is issued as itself and its
+    ' sub-product received as itself at its own rate, with no batch made.
+    <Fact>
+    Public Sub AProductionFromARecipeWithoutBatchesIssuesAndReceivesTheProducts()
+        Dim Sack = StockSteps.StkStockAt("STK RICE SACK", "STK STORE S", 10)
+        Dim Packet = StockSteps.StkProduct("STK RICE PACKET", 8, 10)
+        Sql_Execute(SqlOnError.Raise, "Insert Into Master_Sub_Product(Product,SubProduct,Qty,Production) Values(@P0,@P1,1,5)", Sack, Packet)
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_Production)
+        Dim P = F.MdiChildren.OfType(Of Master_Productions)().Last()
+        StockSteps.StkAnswering(Sub(D)
+                                    If TypeOf D Is frmSearchdialog Then StockSteps.StkPick(CType(D, frmSearchdialog), "STK RICE SACK")
+                                    Dim Items = TryCast(D, frmProductionItems)
+                                    If Items Is Nothing Then Exit Sub
+                                    If Items.DGV.RowCount > 0 Then Items.DGV.Rows(0).Cells("Qty").Value = 2
+                                    Session.ClickOn(Items.BTN_OK)
+                                End Sub, Sub() Session.ClickOn(P.Label1))
+        Dim VNo = P.TInvoice.Text
+        Dim Shown As New List(Of String)
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() StockSteps.StkPress(P.BTNSave))
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() P.Close())
+        Assert.Equal({"Production" & vbCrLf & "Job " & VNo & " Created"}, Shown.ToArray())
+        Assert.Equal("-2", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where VNo='" & VNo & "' And Product=" & Sack))
+        Assert.Equal("5", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where VNo='" & VNo & "' And Product=" & Packet))
+        Assert.Equal("0", StockSteps.StkValue("Select Count(*) From Master_BatchList Where Product=" & Packet))
     End Sub
 
     ' A product the stock ledger names is not deleted ("Could Not Deleted!"); one no entry names is.
@@ -161,6 +227,51 @@ Public Class StockTests
         Assert.Equal("5", StockSteps.StkValue("Select Convert(Int,Openingstock) From Master_Product Where ID=" & Id))
     End Sub
 
+    ' J25 Search Group: the group's products listed with their tax and stock; the list the master opens with shows
+    ' the tax too.
+    <Fact>
+    Public Sub SearchGroupListsTheProductsWithTaxAndStock()
+        Dim Id = StockSteps.StkStockAt("STK GHEE", "STK STORE G", 5)
+        Dim Master = StockSteps.StkProductMaster()
+        Dim Line = Function() CType(PurchaseScreen.PurCtl(Master, "DGV"), DataGridView).Rows.Cast(Of DataGridViewRow).First(Function(R) CInt(Val(R.Tag)) = Id)
+        Assert.Equal("STK GST 5", CStr(Line().Cells("Tax").Value))
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkPick(CType(D, frmSearchdialog), "STK GHEE GROUP"), Sub() Master.BTNSearch_Group.PerformClick())
+        Dim Shown = {CStr(Line().Cells("Tax").Value), CStr(Line().Cells("Stock").Value)}
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
+        Assert.Equal({"STK GST 5", "5"}, Shown)
+    End Sub
+
+    ' Bulk Rate Update opens on the group picked, with its products' price lines.
+    <Fact>
+    Public Sub BulkRateUpdateListsTheGroupsPriceLines()
+        StockSteps.StkProduct("STK OATS", 40, 48)
+        Dim Master = StockSteps.StkProductMaster()
+        Dim Listed As New List(Of String)
+        StockSteps.StkAnswering(Sub(D)
+                                    If TypeOf D Is frmSearchdialog Then StockSteps.StkPick(CType(D, frmSearchdialog), "STK OATS GROUP")
+                                    Dim B = TryCast(D, MASTER_BULK_UNIT_RATE)
+                                    If B IsNot Nothing Then Listed.AddRange(From R In B.PGrid.Rows.Cast(Of DataGridViewRow) Where Not R.IsNewRow Select CStr(R.Cells("Product_Name").Value))
+                                End Sub, Sub() Master.BTNBulk_Update.PerformClick())
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
+        Assert.Equal({"STK OATS"}, Listed.ToArray())
+    End Sub
+
+    ' Repair Product Stock sets a product's physical stock from the stock ledger.
+    <Fact>
+    Public Sub RepairProductStockTakesTheLedgersStock()
+        Dim Id = StockSteps.StkStockAt("STK RAVA", "STK STORE R", 7)
+        Dim Master = StockSteps.StkProductMaster()
+        StockSteps.StkAnswering(Sub(D)
+                                    Dim U = TryCast(D, Update_Profit)
+                                    If U Is Nothing Then Exit Sub
+                                    U.OK_Button.PerformClick()
+                                    Dim Until = Now.AddSeconds(30)
+                                    While U.Visible AndAlso Now < Until : Application.DoEvents() : Threading.Thread.Sleep(50) : End While
+                                End Sub, Sub() Master.BTN_Repair_ProductStock.PerformClick())
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
+        Assert.Equal("7", StockSteps.StkValue("Select Convert(Int,Physicalstock) From Master_Product Where ID=" & Id))
+    End Sub
+
     ' J60: the count's variance enters the stock ledger.
     <Fact>
     Public Sub APhysicalStockCountAdjustsStock()
@@ -176,6 +287,34 @@ Public Class StockTests
         StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() P.Close())
         Assert.Empty(Shown)
         Assert.Equal("3", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where Type='PHYSICALSTOCK' And Product=" & Id))
+    End Sub
+
+    ' J60: a batch product's line opens the picker of its batches (MASTER_BATCH SELECT) and takes the batch picked with
+    ' the product's unit; a product kept without batches on the next line keeps its product.
+    <Fact>
+    Public Sub APhysicalStockLineOfABatchProductTakesThePickedBatch()
+        Dim Soap = StockSteps.StkProduct("STK SOAP", 20, 25)
+        PurchaseScreen.PurFixture()
+        Dim BatchID = CInt(Val(StockSteps.StkValue("Select ID From Master_BatchList Where BatchNo='PURB0'")))
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_PHYSICAL_STOCK)
+        Dim P = F.MdiChildren.OfType(Of Master_Physicalstock2)().Last()
+        Dim Dialogs As New List(Of String)
+        StockSteps.StkAnswering(Sub(D)
+                                    Dialogs.Add(D.GetType().Name & " " & D.AccessibleDescription)
+                                    Dim B = TryCast(D, MASTER_BATCH)
+                                    Dim Row = If(B Is Nothing, Nothing, B.DGV.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(R) CInt(Val(R.Tag)) = BatchID))
+                                    If Row Is Nothing Then Exit Sub
+                                    B.DGV.Focus()
+                                    B.DGV.CurrentCell = Row.Cells("BatchNo")
+                                    PurchaseScreen.PurKey(Keys.Enter)
+                                End Sub, Sub() StockSteps.StkCell(P.PGrid, 0, "Product", PurchaseScreen.PurBarcode))
+        StockSteps.StkCell(P.PGrid, 1, "Product", "STK SOAP")
+        Dim Lines = {CStr(P.PGrid.Rows(0).Cells("BatchNO").Value), CStr(P.PGrid.Rows(0).Cells("Unit").Value), CStr(P.PGrid.Rows(1).Cells("Product").Value)}
+        P.PGrid.Rows.Clear()
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() P.Close())
+        Assert.Equal({"MASTER_BATCH SELECT"}, Dialogs)
+        Assert.Equal({"PURB0", "PURNOS", "STK SOAP"}, Lines)
     End Sub
 
     ' J59: stock found at its location by the product's code, moved to another location.
@@ -385,7 +524,7 @@ Public Module StockSteps
 
     ' A new product made on the product master's New screen: its group, tax, unit (picked in the unit
     ' grid), purchase and sales rates and a photo picked in the file dialog. Returns its ID.
-    Public Function StkProduct(ByVal Name As String, ByVal Purchase As Decimal, ByVal Sales As Decimal, Optional ByVal Location As String = "") As Integer
+    Public Function StkProduct(ByVal Name As String, ByVal Purchase As Decimal, ByVal Sales As Decimal, Optional ByVal Location As String = "", Optional ByVal Batch As Boolean = False) As Integer
         StkLogin()
         If StkValue("Select Count(*) From Master_Product Where Name='" & Name & "'") <> "0" Then Return CInt(StkValue("Select ID From Master_Product Where Name='" & Name & "'"))
         StkTax("STK GST 5", 5)
@@ -410,6 +549,7 @@ Public Module StockSteps
                                         P.TaxTxt.Text = "STK GST 5"
                                         P.BarcodeTxt.Text = Name.Replace(" ", "")
                                         P.LocationTxt.Text = Location
+                                        P.BatchChk.Checked = Batch
                                         StkRaise(P.DGV, "OnCellDoubleClick", New DataGridViewCellEventArgs(P.DGV.Columns("UNIT").Index, 0))
                                         P.DGV.Rows(0).Cells("PURCHASERATE").Value = Purchase
                                         P.DGV.Rows(0).Cells("SALESRATE").Value = Sales
@@ -421,15 +561,17 @@ Public Module StockSteps
         Return CInt(Val(StkValue("Select ID From Master_Product Where Name='" & Name & "'")))
     End Function
 
-    ' A product typed into an entry grid's new row (its search dialog answered with Name), then its quantity.
+    ' A product typed into an entry grid's new row (its search dialog answered with Name, a batch dialog with a new
+    ' batch), then its quantity.
     Public Sub StkGridRow(ByVal Grid As DataGridView, ByVal ProductColumn As String, ByVal QtyColumn As String, ByVal Name As String, ByVal Qty As Decimal)
-        ' Typing into the grid's new row makes it a row of its own.
         Dim Row = Grid.NewRowIndex
-        Grid.Rows.Add()
         Grid.CurrentCell = Grid.Rows(Row).Cells(ProductColumn)
         StockSteps.StkAnswering(Sub(D)
-                                    If TypeOf D Is frmSearchdialog Then StkPick(CType(D, frmSearchdialog), Name) Else StkMessage(D, New List(Of String))
-                                End Sub, Sub() StkRaise(Grid, "OnKeyPress", New KeyPressEventArgs(Name(0))))
+                                    If TypeOf D Is frmSearchdialog Then StkPick(CType(D, frmSearchdialog), Name) Else PurchaseScreen.PurAnswer(D)
+                                End Sub, Sub()
+                                             PurchaseScreen.PurSetBatch(PurchaseScreen.PurNewBatchNo())
+                                             StkRaise(Grid, "OnKeyPress", New KeyPressEventArgs(Name(0)))
+                                         End Sub)
         Grid.Rows(Row).Cells(QtyColumn).Value = Qty
         StkRaise(Grid, "OnCellEndEdit", New DataGridViewCellEventArgs(Grid.Columns(QtyColumn).Index, Row))
     End Sub

@@ -383,7 +383,8 @@ Public Class SupermartTests
         End Try
     End Sub
 
-    ' A taxed line: the bill's Taxable is its value before tax, on the header and the line, and the e-invoice API takes the bill.
+    ' A taxed line: the bill's Taxable is its value before tax, on the header and the line, its profit is taken on that
+    ' value, and the e-invoice API takes the bill.
     <Fact>
     Public Sub SupermartTaxableIsTheValueBeforeTaxAndTheEInvoiceTakesIt()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
@@ -404,6 +405,7 @@ Public Class SupermartTests
             Supermart.MartCreditSave(F)
             Assert.Equal(120D, CDec(Sales.SalesScalar("Select Taxable From Sales_Header Where VNo=@P0", VNo)))
             Assert.Equal(100D, CDec(Sales.SalesScalar("Select Taxable From Sales_Body Where VNo=@P0 And Product=@P1", VNo, Oil)))
+            Assert.Equal(20D, CDec(Sales.SalesScalar("Select Profit From Sales_Body Where VNo=@P0 And Product=@P1", VNo, Oil)))
             Assert.Equal("", New LanvaTec.E_invoice_Generate().GenerateIRN(VNo))
         Finally
             Supermart.MartClose(F)
@@ -540,8 +542,8 @@ Public Module Supermart
             Sales.SalesExec("Update General_Settings Set Value1='SUPERMARKET' Where Description='SUPERMART'")
             ' Credit points: one point for every 100 of a points product's value.
             Sales.SalesExec("Update General_Settings Set Value1='1',Value2='100',Value3='1',Value4='CREDITPOINTDISCOUNT' Where Description='POINTS'")
-            ' The barcode box's lookup list of batches.
-            Sales.SalesExec("Update General_Settings Set Value1='1' Where Description='SUPER_SALES_GRID_FOR_SEARCH'")
+            ' The barcode box's lookup list of batches (an option General Option does not set: the shipped seed leaves it out).
+            Sales.SalesExec("Insert Into General_Settings(Description,Value1,Value2,Value3,Value4) Values('SUPER_SALES_GRID_FOR_SEARCH','1','','','')")
             Session.Login("ADMIN", "admin")
             Ready = True
         End If

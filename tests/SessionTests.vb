@@ -64,10 +64,12 @@ Public Class SessionTests
     End Sub
 
     ' The settings saved (New Company, the exit) and read at the next start: the connection set is kept, and those never
-    ' set keep their defaults (the addresses of the e-invoice API and the update, the scale's port).
+    ' set keep their defaults (the addresses of the e-invoice API and the update, the scale's port); a grid a report
+    ' keeps in the settings does not stop the save.
     <Fact>
     Public Sub SettingsSavedAndReadAtTheNextStartKeepTheDefaultsOfThoseNeverSet()
         Session.EnsureCompany()
+        LanvaTec.My.MySettings.Default.Super_DGV = New Windows.Forms.DataGridView
         LanvaTec.My.MySettings.Default.Save()
         Dim NextStart As New LanvaTec.My.MySettings
         Assert.Equal(LanvaTec.My.MySettings.Default.ConnectionString, NextStart.ConnectionString)

@@ -513,13 +513,20 @@ Namespace My
             End Get
         End Property
 
-        ' Mono's settings provider writes every value it is handed, one still at its default as empty. As .NET
-        ' does, it is handed only the settings set or read from the saved file: the others keep their defaults.
+        ' Mono's settings provider writes every value it is handed, one still at its default as empty, and stops at
+        ' one it cannot write (a grid a report keeps in Super_DGV). As .NET does, it is handed only the settings set or
+        ' read from the saved file that can be written: the others keep their defaults.
         Public Overrides Sub Save()
             Dim Unset As New Global.System.Collections.Generic.List(Of Global.System.Configuration.SettingsPropertyValue)
             For Each p As Global.System.Configuration.SettingsProperty In Me.Properties
                 Dim current = Me(p.Name)
-                If Me.PropertyValues(p.Name).UsingDefaultValue Then Unset.Add(Me.PropertyValues(p.Name))
+                Dim Written As Boolean = True
+                Try
+                    Dim Text = Me.PropertyValues(p.Name).SerializedValue
+                Catch ex As Exception
+                    Written = False
+                End Try
+                If Me.PropertyValues(p.Name).UsingDefaultValue OrElse Not Written Then Unset.Add(Me.PropertyValues(p.Name))
             Next
             For Each v In Unset : Me.PropertyValues.Remove(v.Name) : Next
             Try

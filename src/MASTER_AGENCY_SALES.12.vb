@@ -24,11 +24,11 @@ Partial Public Class MASTER_AGENCY_SALES
 
     ''' <summary>
     ''' Fills CGrid with lookup rows for the column just entered, filtered by the text already typed
-    ''' in that cell. CGrid is hidden first and only the Allocation and Quantity branches show it
-    ''' again.
+    ''' in that cell. CGrid is hidden first (not while the cell is being edited, when the typing refills it) and
+    ''' only the Allocation and Quantity branches show it again; PGrid_CellBeginEdit shows it for a lookup column.
     ''' </summary>
     Private Sub PGrid_CellENTER(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PGrid.CellEnter
-        CGrid.Visible = False
+        If Not PGrid.IsCurrentCellInEditMode Then CGrid.Visible = False
         PGrid.CurrentCell.Style.SelectionBackColor = Color.Goldenrod
         ' Resets the highlight on the previously entered cell. The row count check covers a row
         ' that has been removed since then.

@@ -1738,6 +1738,21 @@ NEXT_STEP:
         End If
     End Sub
 
+    ' The lookup list shows while a lookup column is edited (PGrid_CellENTER hides it again), as on the sibling screen.
+    Private Sub PGrid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles PGrid.CellBeginEdit
+        Try
+            Dim J As String = PGrid.Columns(e.ColumnIndex).Name
+            If J = Product.Name Or J = Allocation.Name Or J = Groupname.Name Or Unit.Name = J Then
+                CGrid.Visible = True
+            End If
+            If J = Quantity.Name And Not CGrid.Rows.Count = 0 Then
+                CGrid.Visible = True
+            End If
+        Catch ex As Exception
+
+        End Try
+        Clear_Un_Releted_GridValue(e.RowIndex, e.ColumnIndex, "B")
+    End Sub
 
     Private Sub PGrid_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PGrid.CellEndEdit
         C_E_i_t = 1
@@ -2766,6 +2781,7 @@ NEXT_STEP:
 
 
     Private Sub Master_Sales_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        CGrid.Height = Me.Height
         PGrid.AllowUserToAddRows = True
         Template()
         DateValue = Now()

@@ -79,6 +79,16 @@ Public Class MyDataGridView
         MyBase.OnBindingContextChanged(e)
     End Sub
 
+    ''' <summary>
+    ''' A grid whose columns fill it: .NET shares its width among them by their FillWeight whenever a column or its
+    ''' weight changes. Mono does so only when the grid is laid out, so a lookup list bound and given its weights while
+    ''' hidden showed cramped columns with its names cut off; here they are shared before the grid is painted.
+    ''' </summary>
+    Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+        If OnMono AndAlso AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill Then GetType(DataGridView).GetMethod("AutoResizeColumnsInternal", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Me, Nothing)
+        MyBase.OnPaint(e)
+    End Sub
+
     Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
         MyBase.OnEditingControlShowing(e)
         RemoveHandler e.Control.TextChanged, AddressOf EditingTextChanged

@@ -99,7 +99,8 @@ Public Class SalesTests
     End Sub
 
     ' Issue 25.7: a batch product bought in a purchase is sold on a second line by the batch picked from the batch list
-    ' (Enter twice: the first one only arms the list).
+    ' (Enter twice: the first one only arms the list). Issue 26.6: the batch line (no location is picked on it) is
+    ' stored at its product's location, not at the first line's.
     <Fact>
     Public Sub ABatchProductBoughtInAPurchaseIsSoldByItsBatch()
         Dim M = PurOpen(Function(X) X.PI_PURCHASEINVOICE)
@@ -110,6 +111,10 @@ Public Class SalesTests
             PurClose(M)
         End Try
         Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        For Each P In {"SALES SALT", PurProduct}
+            Sales.SalesExec("Insert Into Master_Location(Name,Company) Values(@P0,1)", P & " PLACE")
+            Sales.SalesExec("Update Master_Product Set Location=(Select Max(ID) From Master_Location Where Name=@P1) Where Name=@P0", P, P & " PLACE")
+        Next
         Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
         Try
             Sales.TypeCell(F, 0, "Barcode", "SAL003")
@@ -122,6 +127,7 @@ Public Class SalesTests
             Dim VNo = Sales.SaveBill(F, 35)
             Assert.Equal(2, CInt(Sales.SalesScalar("Select Count(*) From Sales_Body Where VNo=@P0", VNo)))
             Assert.Equal(1D, CDec(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0 And BatchNo=(Select ID From Master_BatchList Where BatchNo=@P1)", VNo, Batch)))
+            Assert.Equal(PurProduct & " PLACE", CStr(Sales.SalesScalar("Select L.Name From Sales_Body B Join Master_Location L On L.ID=B.Location Where B.VNo=@P0 And B.BatchNo=(Select ID From Master_BatchList Where BatchNo=@P1)", VNo, Batch)))
         Finally
             Sales.CloseSales(F)
         End Try
@@ -599,7 +605,8 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' The product lookup under the grid follows what the user types into the Product cell; Enter takes its first product.
+    ' The product lookup list shows while the user types into the Product cell (issue 26.9) and follows what is typed;
+    ' Enter takes its first product.
     <Fact>
     Public Sub TheProductLookupFollowsWhatIsTyped()
         Session.Login("ADMIN", "admin")
@@ -615,6 +622,7 @@ Public Class SalesTests
                 T.SelectedText = C.ToString()
                 Application.DoEvents()
             Next
+            Assert.True(F.CGrid.Visible)
             Assert.Equal(1, F.CGrid.RowCount)
             Assert.Equal("SALES SUGAR", CStr(F.CGrid.Rows(0).Cells("Name").Value))
             F.PGrid.EndEdit()
@@ -669,10 +677,7 @@ Public Module Sales
         For Each T In {"SALES_1", "SALESRETURN_2", "SALESPERFORMA_3", "SALESORDER_4", "SALESPERFORMARETURN_5"} : SalesTemplate(T) : Next
         Dim Before = Program.MainForm().MdiChildren.ToList()
         Program.Answering(AddressOf SalesReply, Sub() Session.Click(Item))
-        Dim S = Program.MainForm().MdiChildren.OfType(Of MASTER_AGENCY_SALES).Last(Function(F) Not Before.Contains(F))
-        ' Mono's grid binds a DataSource only once it has a window handle; .NET binds the hidden lookup grid at once.
-        S.CGrid.Handle.ToString()
-        Return S
+        Return Program.MainForm().MdiChildren.OfType(Of MASTER_AGENCY_SALES).Last(Function(F) Not Before.Contains(F))
     End Function
 
     Public Function SalesControl(Of T)(ByVal F As Object, ByVal Name As String) As T

@@ -342,11 +342,13 @@ Public Class StockTests
         Assert.Equal("4", StockSteps.StkLedger(Id, "STK STORE B"))
     End Sub
 
-    ' J58: stock issued from its location and received at the chosen one.
+    ' J58: stock issued from its location and received at the chosen one; Print saves the transfer and prints it by
+    ' its default format (a page in Prints/).
     <Fact>
     Public Sub AnInternalTransferMovesStock()
         Dim Id = StockSteps.StkStockAt("STK COFFEE", "STK STORE C", 8)
         StockSteps.StkLocation("STK STORE D")
+        Dim Pages = IO.Directory.GetFiles(PrintSupport.PrintsFolder())
         Dim F = Program.MainForm()
         Session.Click(F.PR_INTERNALTRANSFER)
         Dim T = F.MdiChildren.OfType(Of frmInternaltransfer)().Last()
@@ -358,9 +360,10 @@ Public Class StockTests
         Row.Cells(T.MQty.Name).Value = 3
         StockSteps.StkRaise(T.Pgrid, "OnCellEndEdit", New DataGridViewCellEventArgs(T.MQty.Index, 0))
         Dim Shown As New List(Of String)
-        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() StockSteps.StkPress(T.BTNSave))
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() StockSteps.StkPress(T.BTNPrint))
         StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() T.Close())
         Assert.Single(Shown, Function(S) S.StartsWith("Production" & vbCrLf & "Job IT-"))
+        Assert.Single(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "INTERNALTRANSFER_IT-*").Except(Pages))
         Assert.Equal("5", StockSteps.StkLedger(Id, "STK STORE C"))
         Assert.Equal("3", StockSteps.StkLedger(Id, "STK STORE D"))
     End Sub

@@ -549,9 +549,7 @@ Public Module Supermart
         End If
         Dim Before = Program.MainForm().MdiChildren.ToList()
         Program.Answering(AddressOf Sales.SalesReply, Sub() Session.Click(Item))
-        Dim S = Program.MainForm().MdiChildren.OfType(Of MASTER_SALES_SUPERMART_NEW).Last(Function(M) Not Before.Contains(M))
-        S.CGrid.Handle.ToString()
-        Return S
+        Return Program.MainForm().MdiChildren.OfType(Of MASTER_SALES_SUPERMART_NEW).Last(Function(M) Not Before.Contains(M))
     End Function
 
     ' A key pressed in one of the screen's boxes (or on the form, which previews its keys).

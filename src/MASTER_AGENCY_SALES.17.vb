@@ -1738,14 +1738,12 @@ NEXT_STEP:
         End If
     End Sub
 
-    ' The lookup list shows while a lookup column is edited (PGrid_CellENTER hides it again), as on the sibling screen.
+    ' The lookup list shows while a lookup column is edited (PGrid_CellENTER hides it again), as on the sibling screen;
+    ' the Quantity list (a customer's last sales) is shown or not by PGrid_CellENTER, as this screen decides it.
     Private Sub PGrid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles PGrid.CellBeginEdit
         Try
             Dim J As String = PGrid.Columns(e.ColumnIndex).Name
             If J = Product.Name Or J = Allocation.Name Or J = Groupname.Name Or Unit.Name = J Then
-                CGrid.Visible = True
-            End If
-            If J = Quantity.Name And Not CGrid.Rows.Count = 0 Then
                 CGrid.Visible = True
             End If
         Catch ex As Exception

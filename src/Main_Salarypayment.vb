@@ -38,8 +38,8 @@ Public Class Main_Salarypayment
         Try
             Dim mTable As New DataTable
 
-            mTable = Sql_Table("Select ID,VNo as VNo,'_'+convert(nvarchar(20),Account) as aid,Convert(nvarchar(20),Date,103) as Date,(Select Name from Master_Account Where Id=(Select Account from Cash_Header Where VNo=H.VNo)) as SName,(Select Name from Master_Account Where H.Account =ID) as Name,(Select Phone1 from Master_Account Where H.Account =ID ) as Phone," &
-                      "(Select Debit from Cash_Header Where h.VNo =VNo) as Debit,IsNull((Select BasicSalary from Salarysummary Where VNo=h.vno And H.Account=Account),0) as BasicSalary,Isnull((Select Duties from Salarysummary Where VNo=h.vno  And H.Account=Account),0) as Duties,Isnull((Select TWdays from Salarysummary Where VNo=h.vno  And H.Account=Account),0) as TWdays, Credit as Salary,IsNull(Comment3,'0') as NetPay from Cash_Body H Where  vno=(select max(vno) from cash_body where type='Salary' and Date=@P0) And type='Salary' Order By Name,VNo  Desc ", CDate(LDate.Tag))
+            mTable = General_Class.Get_Datatable("Select ID,VNo as VNo,'_'+convert(nvarchar(20),Account) as aid,Convert(nvarchar(20),Date,103) as Date,(Select Name from Master_Account Where Id=(Select Account from Cash_Header Where VNo=H.VNo)) as SName,(Select Name from Master_Account Where H.Account =ID) as Name,(Select Phone1 from Master_Account Where H.Account =ID ) as Phone," &
+                      "(Select Debit from Cash_Header Where h.VNo =VNo) as Debit,IsNull((Select BasicSalary from Salarysummary Where VNo=h.vno And H.Account=Account),0) as BasicSalary,Isnull((Select Duties from Salarysummary Where VNo=h.vno  And H.Account=Account),0) as Duties,Isnull((Select TWdays from Salarysummary Where VNo=h.vno  And H.Account=Account),0) as TWdays, Credit as Salary,IsNull(Comment3,'0') as NetPay from Cash_Body H Where  vno=(select max(vno) from cash_body where type='Salary' and Date='" & LDate.Tag & "') And type='Salary' Order By Name,VNo  Desc ")
             GV.Rows.Clear()
             Dim mGridRow As Integer = 0
             Dim mVno As String = ""

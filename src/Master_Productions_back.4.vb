@@ -87,7 +87,7 @@ Partial Public Class Master_Productions_back
             Dim Updatemsg As String = ""
             SUCCESS = General_Class.Cmd_Execute("UPDATE PRODUCTION_Header SET Date='" & DueDate & "',BillTime='" & BillTime & "',Message='" & LMessage.Text.Replace("'", "''") & "',Type='" & "Production" & "',Company='" & Val(MAINFORM.CompanyName.Tag) & "' Where VNo='" & TInvoice.Text & "'")
 
-            If SUCCESS = True Then
+            If SUCCESS = False Then
                 General_Class.Cmd_Execute("delete from Rawmaterial_body where vno='" & TInvoice.Text & "'")
                 General_Class.Cmd_Execute("delete from Production_body where vno='" & TInvoice.Text & "'")
             End If

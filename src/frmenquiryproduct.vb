@@ -46,7 +46,7 @@ Public Class frmenquiryproduct
             If FRMSearchdialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' A new request starts at quantity 1, with an empty narration and PENDING status.
                 ' Its MRP is the highest batch MRP for that product.
-                If Sql_Execute("Insert into Enquiry_Product(Product,Username,Narration,Qty ,MRP,Status)vALUES(@P0,@P1,'',1,(select max(Mrp) from Master_batchlist where Product=@P0) ,'PENDING')", Val(FRMSearchdialog.SEARCHTXT.Tag), Val(MAINFORM.Username.Tag)) Then
+                If Cmd_Execute("Insert into Enquiry_Product(Product,Username,Narration,Qty ,MRP,Status)vALUES('" & Val(FRMSearchdialog.SEARCHTXT.Tag) & "','" & MAINFORM.Username.Tag & "','',1,(select max(Mrp) from Master_batchlist where Product='" & Val(FRMSearchdialog.SEARCHTXT.Tag) & "') ,'PENDING')") Then
                     Call frmBillClear_Load(Nothing, Nothing)
                 End If
             End If

@@ -121,7 +121,6 @@ Partial Public Class MASTER_AGENCY_SALES
                 If LTERM.Text = "CREDIT" Then TCashreceipt.Text = 0
             Else
                 If Not TCashreceipt.BackColor = Color.NavajoWhite Then
-                    Lstatus.Text = "Enter Cash Received And Save Again"
                     TCashreceipt.Focus()
                     Return False
                 End If

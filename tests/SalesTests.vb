@@ -69,7 +69,7 @@ Public Class SalesTests
                               End Sub, Sub() AccKey(F, Keys.F7))
             Dim VNo = F.TInvoice.Text
             Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
-            Assert.Equal("Enter Cash Received And Save Again", Sales.SalesText(F, "Lstatus"))
+            Assert.Equal(0, CInt(Sales.SalesScalar("Select Count(*) From Sales_Header Where VNo=@P0", VNo)))
             Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
             Assert.Equal(20D, CDec(Sales.SalesScalar("Select Sum(Debit) From S_AccountLedger Where AccountID=@P0 And VNo=@P1", Customer, VNo)))
         Finally

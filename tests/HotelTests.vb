@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.Windows.Forms
 Imports LanvaTec
 
@@ -79,7 +80,7 @@ Public Class HotelTests
         Dim CheckIn = Hotel.HostedScreen(Of frmRoomCheckIN)(FrontOffice)
         CheckIn.LoadGroup()
         Hotel.TickTile(CheckIn.Floor, Booking.ToString)
-        Dim Restaurant As String = "", Previewed As Boolean
+        Dim Restaurant As String = "", Previewed As List(Of Image) = Nothing
         Dim Replies As New Queue(Of String)({"Cash"})
         Program.Answering(Sub(F)
                               Dim R = TryCast(F, frmReservationform)
@@ -89,16 +90,16 @@ Public Class HotelTests
                                   Session.ClickOn(R.BTN_AddReceipt)
                                   R.BTNSave.PerformClick()
                               ElseIf Program.Controls(F).OfType(Of PagePreview).Any() Then
-                                  Previewed = True
+                                  Previewed = Program.Controls(F).OfType(Of PictureBox).Select(Function(P) CType(New Bitmap(P.Image), Image)).ToList
                                   F.Close()
                               End If
                               Hotel.HotelReply(F, Shown, "Yes", Replies)
                           End Sub, Sub() CheckIn.BTN_CheckOUT.PerformClick())
         Assert.Equal(60D, CDec(Val(Restaurant)))
         Assert.Contains("Press Yes To Print?", Shown)
-        Assert.True(Previewed, "checkout bill preview")
+        Assert.NotNull(Previewed)
         Assert.Equal("CHECKOUT", Sql_String("Select Status from HotelBooking_Body Where ID=@p0", Booking))
-        Assert.Equal("802", Hotel.Printed("HOTELCHECKOUT", Booking.ToString).First)
+        Assert.Contains("802", Printing.PrintArea.Printed("HOTELCHECKOUT", Booking.ToString, Previewed))
 
         ' The room is free for booking again.
         FrontOffice.BTN_RoomBook.PerformClick()
@@ -165,8 +166,9 @@ Public Class HotelTests
         Dim Held = Function(Table As String) Kot.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Kot.KTable.Name).Value) = Table)
         Dim Hold = CStr(Held("HTL T1").Tag)
         Assert.Equal({"KOT_" & Hold}, Pages)
-        Dim Kitchen = Hotel.Printed("KOT", Hold)
-        Assert.Equal({"HTL DOSA", "HTL VADA"}, Kitchen.Take(2))
+        Dim Kitchen = Printing.PrintArea.Printed("KOT", Hold)
+        Assert.Contains("HTL DOSA", Kitchen)
+        Assert.Contains("HTL VADA", Kitchen)
         Assert.Contains("Net Amount: 120.00", Kitchen)
         Hotel.TakeOrder(Kot, "HTL T2", "HTL BOY", "HD1", 1)
         Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Session.ClickOn(Kot.BTN_Hold))
@@ -187,7 +189,7 @@ Public Class HotelTests
         Assert.Equal({"KOTBILL_" & Bill}, Program.Prints(Sub() Program.Answering(Sub(F) Hotel.HotelReply(F, Shown, "Yes"), Sub() Session.ClickOn(Kot.BTN_Save))))
         Assert.Contains("Press Yes To Print?", Shown)
         Assert.Equal(45D, Sql_Decimal("Select NetAmount from Sales_Header Where VNo=@p0", Bill))
-        Assert.Contains("Net Amount: 45.00", Hotel.Printed("KOTBILL", Bill))
+        Assert.Contains("Net Amount: 45.00", Printing.PrintArea.Printed("KOTBILL", Bill))
         Assert.Equal(0D, Sql_Decimal("Select Count(*) from Hold_Header Where Remarks1='HTL T2'"))
         Kot.Close()
         Session.Logout()
@@ -303,15 +305,6 @@ Public Module Hotel
         Assert.Contains(Grid(Charges).Rows.Cast(Of DataGridViewRow), Function(R) CStr(R.Cells(Charges.Product.Name).Value) = Name)
         Hub.Close()
     End Sub
-
-    ' What the default graphic format of BillFor prints for the voucher: the first column of each line (its body
-    ' query), then the footer's captions with their values.
-    Public Function Printed(ByVal BillFor As String, ByVal VNo As String) As List(Of String)
-        Dim H As DataTable = Nothing, B As DataTable = Nothing
-        Dim L = BillLayout.Load("GUI", CLng(Sql_Decimal("Select Max(ID) from GUI_Page_Settings Where BillFor=@p0 And SetDefault=1", BillFor)))
-        L.Fetch(VNo, H, B)
-        Return B.Rows.Cast(Of DataRow).Select(Function(R) CStr(R(0))).Concat(L.Items.Where(Function(I) I.Section = "FOOTER").Select(Function(I) I.Caption & BillLayout.FieldText(I.Field, H, B))).ToList
-    End Function
 
     Public Function AddHotelRoom(ByVal RoomNo As String, ByVal Charge As String) As frmRooms
         Session.Click(Program.MainForm().FO_ROOMSMASTER)

@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports DevExpress.XtraBars
 Imports LanvaTec
 Imports LanvaTec.Tests.Printing
@@ -12,12 +13,12 @@ Public Class PrintTests
         PrintArea.Ready()
         Dim VNo = PrintArea.SaveSale("PRN BUYER", "", 2D, 100D)
         Assert.Equal({"SALES_1_" & VNo}, Program.Prints(Sub() General_Class.Set_PrintInfo("SALES_1", VNo, False, "", 0, "")).ToArray)
-        Dim Doc = PrintArea.Bill("SALES_1", VNo)
-        Assert.Contains("Party: PRN BUYER", Doc.Printed)
-        Assert.Contains("PRN RICE", Doc.Printed)
-        Assert.Contains("2.00", Doc.Printed)
-        Assert.Contains("Tax: 24.00", Doc.Printed)
-        Assert.Contains("Net Amount: 224.00", Doc.Printed)
+        Dim Printed = PrintArea.Printed("SALES_1", VNo)
+        Assert.Contains("Party: PRN BUYER", Printed)
+        Assert.Contains("PRN RICE", Printed)
+        Assert.Contains("2.00", Printed)
+        Assert.Contains("Tax: 24.00", Printed)
+        Assert.Contains("Net Amount: 224.00", Printed)
     End Sub
 
     ' The purchase save's print: the purchase layout prints the lines at the purchase rate.
@@ -26,11 +27,11 @@ Public Class PrintTests
         PrintArea.Ready()
         Dim VNo = PrintArea.SavePurchase(5D, 80D)
         Assert.Equal({"PURCHASE_6_" & VNo}, Program.Prints(Sub() General_Class.Set_PrintInfo("PURCHASE_6", VNo, False, "", 0, "")).ToArray)
-        Dim Doc = PrintArea.Bill("PURCHASE_6", VNo)
-        Assert.Contains("PRN RICE", Doc.Printed)
-        Assert.Contains("80.00", Doc.Printed)
-        Assert.Contains("Total Qty: 5.00", Doc.Printed)
-        Assert.Contains("Net Amount: 448.00", Doc.Printed)
+        Dim Printed = PrintArea.Printed("PURCHASE_6", VNo)
+        Assert.Contains("PRN RICE", Printed)
+        Assert.Contains("80.00", Printed)
+        Assert.Contains("Total Qty: 5.00", Printed)
+        Assert.Contains("Net Amount: 448.00", Printed)
     End Sub
 
     ' J40 day cash: Print on the day-cash dialog stores the cashier's day and prints its slip.
@@ -48,7 +49,7 @@ Public Class PrintTests
                                                    End Sub))
         Assert.Equal(1, CInt(Sql_Scalar(SqlOnError.Raise, "SELECT COUNT(*) FROM Daycash_clear WHERE VNo=@p0 AND comments='PRN COUNTED'", VNo)))
         Assert.Equal({"DAYCASH_" & VNo}, Docs.ToArray)
-        Dim Slip = PrintArea.Bill("DAYCASH", VNo).Printed
+        Dim Slip = PrintArea.Printed("DAYCASH", VNo)
         Assert.Contains("VNo: " & VNo, Slip)
         Assert.Contains(Slip, Function(T) T.EndsWith(": PRN COUNTED"))
     End Sub
@@ -304,14 +305,34 @@ Public Module PrintArea
         Return VNo
     End Function
 
-    ' The graphic bill VNo drawn as a print of BillFor's default format draws it (GUI_Voucher's layout and data).
-    Public Function Bill(ByVal BillFor As String, ByVal VNo As String) As BillPrintDocument
-        Dim L = BillLayout.Load("GUI", CLng(Sql_Scalar(SqlOnError.Raise, "SELECT ID FROM GUI_Page_Settings WHERE SetDefault=1 AND BillFor=@p0", BillFor)))
+    ' The texts of the graphic bill VNo as the program printed it: its pages (Pages, else the last ones it wrote for the
+    ' bill in its Prints folder) are, pixel for pixel, those BillFor's default format draws for VNo, whose texts these are.
+    Public Function Printed(ByVal BillFor As String, ByVal VNo As String, Optional ByVal Pages As List(Of Image) = Nothing) As List(Of String)
+        Dim L = BillLayout.Load("GUI", CLng(Sql_Scalar(SqlOnError.Raise, "SELECT MAX(ID) FROM GUI_Page_Settings WHERE SetDefault=1 AND BillFor=@p0", BillFor)))
         Dim H As DataTable = Nothing, B As DataTable = Nothing
         L.Fetch(VNo, H, B)
         Dim Doc As New BillPrintDocument(L, H, B, VNo)
-        Doc.RenderPages()
-        Return Doc
+        Dim Drawn = Doc.RenderPages()
+        If Pages Is Nothing Then
+            Dim Files = IO.Directory.GetFiles(PrintSupport.PrintsFolder(), Doc.DocumentName.Replace(" ", "_") & "_*_p*.png")
+            Dim Last = Files.Max(Function(F) F.Substring(0, F.LastIndexOf("_p")))
+            Pages = Files.Where(Function(F) F.StartsWith(Last & "_p")).OrderBy(Function(F) F.Length).ThenBy(Function(F) F).Select(Function(F) Image.FromFile(F)).ToList
+        End If
+        Assert.Equal(Drawn.Count, Pages.Count)
+        For I = 0 To Drawn.Count - 1
+            Assert.True(Pixels(Drawn(I)).SequenceEqual(Pixels(Pages(I))), "page " & (I + 1) & " of " & Doc.DocumentName)
+        Next
+        Return Doc.Printed
+    End Function
+
+    Private Function Pixels(ByVal Page As Image) As Byte()
+        Using Bmp As New Bitmap(Page)
+            Dim D = Bmp.LockBits(New Rectangle(0, 0, Bmp.Width, Bmp.Height), Imaging.ImageLockMode.ReadOnly, Imaging.PixelFormat.Format32bppArgb)
+            Dim Bytes(D.Stride * D.Height - 1) As Byte
+            Runtime.InteropServices.Marshal.Copy(D.Scan0, Bytes, 0, Bytes.Length)
+            Bmp.UnlockBits(D)
+            Return Bytes
+        End Using
     End Function
 
     ' The messages shown while Action ran, each answered Yes (or OK).

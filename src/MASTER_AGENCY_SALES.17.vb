@@ -1738,7 +1738,7 @@ NEXT_STEP:
         End If
     End Sub
 
-    ' The lookup list shows while a lookup column is edited (PGrid_CellENTER hides it again), as on the sibling screen;
+    ' The lookup list shows while a lookup column is edited (PGrid_CellENTER hides it again);
     ' the Quantity list (a customer's last sales) is shown or not by PGrid_CellENTER, as this screen decides it.
     Private Sub PGrid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles PGrid.CellBeginEdit
         Try

@@ -1,5 +1,4 @@
-' Handlers of this batch screen's menu items and buttons that nothing joined, as MASTER_BATCH has them
-' (its grid-adjust menu item is the BTN_GridAdjust label here).
+' Handlers of this batch screen's menu items and buttons (the grid layout is opened by the BTN_GridAdjust label).
 Partial Public Class MASTER_BATCH1
     Inherits DevExpress.XtraEditors.XtraForm
 

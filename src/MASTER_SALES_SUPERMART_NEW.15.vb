@@ -429,9 +429,8 @@ SaveBody:
 
             Next
             If CashTran = True Then
-                ' The columns the copied header statement leaves out: the points discount, the salesman picked on the
-                ' bill and the value before tax (the lines' Taxable); each line's profit is its taxable amount less its cost, as
-                ' on the default screen; then the shipping details.
+                ' The header also keeps the points discount, the salesman picked on the bill and the value before tax (the
+                ' lines' Taxable); each line's profit is its taxable amount less its cost; then the shipping details.
                 Sql_Execute("Update " & TABLE & "_Header Set PointDiscount=@P0,Salesman=@P1,Taxable=@P2 Where VNo=@P3 Update " & TABLE & "_Body Set Profit=Taxable-IsNull(Purchaserate,0)*Quantity Where VNo=@P3", Val(LPointsDiscount.Text), If(Val(LSalesman.Tag) = 0, Nothing, CObj(Val(LSalesman.Tag))), Math.Round(PGrid.Rows.Cast(Of DataGridViewRow).Sum(Function(R) CDec(Val(R.Cells(Gross.Name).Tag))), 2), TInvoice.Text)
                 StoreShipping(TInvoice.Text)
                 TInvoice.AccessibleDescription = ""

@@ -118,7 +118,7 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
             End If
 
             ' GROSS shows the amount before discount, and its tag keeps the value before tax and cess (the line's
-            ' Taxable), as on the sibling supermarket screens.
+            ' Taxable).
             PGrid.Rows(RN).Cells("GROSS").Value = Total_SF
             PGrid.Rows(RN).Cells("GROSS").Tag = Total - WBT - TAX
             PGrid.Rows(RN).Cells("NetAmount").Value = Math.Round(Total, 2)

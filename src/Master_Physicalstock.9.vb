@@ -1,7 +1,6 @@
-' Members this screen calls and its pieces lack, taken from its purchase siblings: Load, new entry,
-' account and edit routines from MASTER_PURCHASE_GST_NEW (its Clear is this screen's Footerclear and
-' HeaderClear), the row routines from frmPurchaseinfo, NEGATIVESTOCK from MASTER_SALES_SUPERMART,
-' Grid_Row_BatchAdd_Only as in MASTER_PURCHASE_GST_NEW; Check_Relationship from frmPurchaseinfo; the Load and New handlers its events call for.
+' The physical stock screen's load and new entry, the relationship check, the party's defaults, edit, the extra
+' amounts, the product and batch lines (Grid_Row_Product_Only, Grid_Row_BatchAdd_Only), the close check and the
+' negative stock check.
 Partial Public Class Master_Physicalstock
 
     Private Sub Master_Physicalstock_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -1,9 +1,6 @@
-' Members this screen calls and its pieces lack: save, delete, re-print, template, clear, view and
-' check routines from Master_Physicalstock; Load, new entry, account and edit routines from
-' MASTER_PURCHASE_GST_NEW (its Clear is Footerclear and HeaderClear here); the row routines from
-' frmPurchaseinfo; NEGATIVESTOCK from MASTER_SALES_SUPERMART; Grid_Row_BatchAdd_Only as in
-' MASTER_PURCHASE_GST_NEW; Check_Relationship and the grid event handlers from frmPurchaseinfo, cancel,
-' grid delete and cell-enter handlers from Master_Physicalstock; the Load and New handlers its events call for.
+' The physical stock screen's load and new entry, cancel, line delete, the lines grid's handlers, the relationship
+' check, save, delete, re-print, template, clear and view, the party's defaults, edit, the extra amounts, the product
+' and batch lines (Grid_Row_Product_Only, Grid_Row_BatchAdd_Only), the close check and the negative stock check.
 Partial Public Class Master_Physicalstock2
 
     Private Sub Master_Physicalstock2_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -1,7 +1,6 @@
-' Members this screen calls and lacks. The handlers (joined to their buttons, barcode print included), SaveHeader, SqlText,
-' Clear, EnabledData, DisabledData, TEMPLATE, Loaddata, ErrorCheck and the PGrid (finished goods) routines come from Master_Productions_back; the RGrid (raw
-' material) routines are the same routines on RGrid and its R columns, and rBARCODESEARCH is
-' pBARCODESEARCH for RGrid.
+' The production screen's buttons (barcode print included), save (SaveHeader, SqlText), clear, enabling, template,
+' load and checks, and the finished goods (PGrid) and raw material (RGrid) line routines: batch and product lines,
+' batch and barcode searches, cell entry and keys.
 Partial Public Class Master_Productions
 
     Private Sub BTNSave_Click(sender As Object, e As EventArgs) Handles BTNSave.Click

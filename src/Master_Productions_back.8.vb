@@ -1,8 +1,7 @@
-' The raw-material (RGrid) routines this older copy calls and lacks, as written for Master_Productions
-' (its PGrid routines on RGrid and the R columns), and RGrid_RowSummations from Master_Productions.
+' The form's keys, load and first show, and the raw material (RGrid) line routines: batch search, product and
+' batch lines, clearing, cell entry and sums.
 Partial Public Class Master_Productions_back
 
-    ' The form's keys, load and first show, as Master_Productions has them.
     Private Sub Master_Manufacture_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If Not My.Computer.Keyboard.CtrlKeyDown Then Exit Sub
         Select Case e.KeyCode

@@ -1,8 +1,6 @@
-' Members this copy of the purchase screen calls and lacks, taken from frmPurchaseinfo (the screen it
-' was copied from, with this screen's label and user/company controls for its fields; its Clear is
-' Footerclear and HeaderClear here; VIEWRowAdd as frmPurchaseinfo has it; Accountinfor as
-' MASTER_PURCHASE_GST_NEW has it, NEGATIVESTOCK from MASTER_SALES_SUPERMART) and Grid_Row_BatchAdd_Only as in
-' MASTER_PURCHASE_GST_NEW.
+' The purchase screen's load, new entry and edit, its totals and line sums, the lines of a viewed bill
+' (VIEWRowAdd), the product and batch lines (Grid_Row_Product_Only, Grid_Row_BatchAdd_Only), the party's
+' defaults, the extra amounts, the rounding and the negative stock check.
 Partial Public Class Master_Purchase_SUPERMART
 
     Dim LOCATION_WISE_STOCK_MAINTAIN As Integer = 0
@@ -951,11 +949,9 @@ Partial Public Class Master_Purchase_SUPERMART
 
 End Class
 
-' The lines grid's and lookup list's handlers and the form's close check this screen lacks, taken from
-' frmPurchaseinfo (the screen it was copied from, the same grid columns), with the checks, rate pairs and
-' batch, barcode and product searches they call, those searches as MASTER_PURCHASE_GST_NEW has them.
+' The lines grid's and lookup list's handlers and the form's close check, with the checks, rate pairs and
+' batch, barcode and product searches they call.
 Partial Public Class Master_Purchase_SUPERMART
-    Inherits System.Windows.Forms.Form
 
     Private Sub PGrid_CellBeginEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles PGrid.CellBeginEdit
         Dim J As String = PGrid.Columns(e.ColumnIndex).Name

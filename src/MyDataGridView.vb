@@ -5,7 +5,7 @@
 Public Class MyDataGridView
     Inherits System.Windows.Forms.DataGridView
 
-    ''' <summary>Under Mono, whose DataGridView differs from .NET's in the ways mended below.</summary>
+    ''' <summary>True on Mono, whose DataGridView the members below make behave as .NET's.</summary>
     Private Shared ReadOnly OnMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
 
     ''' <summary>

@@ -32,7 +32,7 @@ Partial Public Class Sales_Supermarket
         Tender_Receipt("F2_Cash")
     End Sub
 
-    ''' <summary>The cell entered is marked in the selected line, as on the default sales screen.</summary>
+    ''' <summary>The cell entered is marked in the selected line.</summary>
     Private Sub PGrid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles PGrid.CellEnter
         For Each C As DataGridViewCell In PGrid.Rows(e.RowIndex).Cells : C.Style.SelectionBackColor = Color.Empty : Next
         PGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.SelectionBackColor = Color.Goldenrod

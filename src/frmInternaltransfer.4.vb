@@ -1,5 +1,4 @@
-' Save, search, delete, new, date and batch-pick of the transfer, which this screen calls and lacks,
-' taken from frmInternaltransfer_newmodern (its Cal is the Calcul called here); LoadOrders, which the
+' Save, search, delete, new, date and batch-pick of the transfer and its totals (Calcul); LoadOrders, which the
 ' order reports call, loads a sales order's lines as a transfer (ImportBill, frmInternaltransfer.5.vb).
 Partial Public Class frmInternaltransfer
     Inherits DevExpress.XtraEditors.XtraForm

@@ -1,6 +1,6 @@
-' Handlers of this transfer screen's buttons and menu items that nothing joined: import of a purchase
-' bill or a sales order as transfer lines, status line cleared, re-print, line value on edit, re-load
-' of stock and change of a line's location (as the production screen changes one).
+' Handlers of this transfer screen's buttons and menu items: import of a purchase bill or a sales order as
+' transfer lines, status line cleared, re-print, line value on edit, re-load of stock and change of a line's
+' location.
 Partial Public Class frmInternaltransfer
     Inherits DevExpress.XtraEditors.XtraForm
 

@@ -1,6 +1,5 @@
-' Numbering, checks, save, search, delete, new, date and batch-pick of the transfer, which this screen
-' calls and lacks, taken from frmInternaltransfer_newmodern (its Cal is the Calcul called here), with
-' this screen's voucher prefix (LT-, as LocationTransfered numbers them) and type LocationTransfer.
+' Numbering, totals (Calcul), checks, save, search, delete, new, date and batch-pick of the transfer, under the
+' voucher prefix LT- (as LocationTransfered numbers them) and type LocationTransfer.
 Partial Public Class frmLocationTransfer
     Inherits DevExpress.XtraEditors.XtraForm
 

@@ -1,6 +1,5 @@
-' Handlers of this transfer screen's buttons and menu items that nothing joined: import of a purchase
-' bill or a sales order as transfer lines, re-print, line value on edit, re-load of stock and change
-' of a line's location (as the production screen changes one).
+' Handlers of this transfer screen's buttons and menu items: import of a purchase bill or a sales order as
+' transfer lines, re-print, line value on edit, re-load of stock and change of a line's location.
 Partial Public Class frmLocationTransfer
     Inherits DevExpress.XtraEditors.XtraForm
 

@@ -1,8 +1,7 @@
 Imports System.Data.SqlClient
 
-' Members this screen calls and its pieces lack: VIEWRowAdd from Master_Physicalstock,
-' NEGATIVESTOCK from MASTER_SALES_SUPERMART, Grid_Row_BatchAdd_Only as in MASTER_PURCHASE_GST_NEW,
-' and the Load and New handlers the form's events call for.
+' The lines of a viewed bill (VIEWRowAdd), the negative stock check, the batch lines (Grid_Row_BatchAdd_Only)
+' and the form's Load and New handlers.
 Partial Public Class frmPurchaseinfo
     Inherits DevExpress.XtraEditors.XtraForm
 

@@ -1,5 +1,5 @@
-' AssignBatchPrefix and SpecialConditions, which this screen calls and lacks, and its Load (with
-' LoadCombo and GoToEdit), taken from frm_Product_info; the Cancel button's handler.
+' The product form's Load (with LoadCombo and GoToEdit), AssignBatchPrefix and SpecialConditions, and the
+' Cancel button's handler.
 Partial Public Class frm_Product_Inventory
 
     Private Sub frm_Product_Inventory_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load

@@ -23,7 +23,7 @@ Public Class frmdiscount
                 Me.Close()
 
             Else
-                ' Enter in the amount box moves on to the reason box (SendKeys reaches no box under Mono).
+                ' Enter in the amount box moves on to the reason box.
                 TDiscountReason.Focus()
 
             End If

@@ -513,9 +513,8 @@ Namespace My
             End Get
         End Property
 
-        ' Mono's settings provider writes every value it is handed, one still at its default as empty, and stops at
-        ' one it cannot write (a grid a report keeps in Super_DGV). As .NET does, it is handed only the settings set or
-        ' read from the saved file that can be written: the others keep their defaults.
+        ' The settings provider is handed only the settings set or read from the saved file that can be written (not a
+        ' grid a report keeps in Super_DGV): the others keep their defaults.
         Public Overrides Sub Save()
             Dim Unset As New Global.System.Collections.Generic.List(Of Global.System.Configuration.SettingsPropertyValue)
             For Each p As Global.System.Configuration.SettingsProperty In Me.Properties

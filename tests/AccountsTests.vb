@@ -223,6 +223,24 @@ Public Class AccountsTests
         Assert.Equal(25D, AccountBalance(AccountID("ACC POWER")))
         AccCloseAll()
     End Sub
+
+    <Fact>
+    Public Sub EnterInTheEntryDialogMovesToTheNextField()
+        Dim F = AccOpen(Of Master_Accountsentry)(Program.MainForm().AC_ACCOUNTSENTRY)
+        F.TType.SelectedIndex = 0
+        Dim Moved As Boolean
+        AccAnswering(Sub(D)
+                         If Not TypeOf D Is frmAccountsentry Then AccReply(D) : Exit Sub
+                         Dim E = CType(D, frmAccountsentry)
+                         E.TMode.Text = "Cheque"
+                         E.TChequeno.Focus()
+                         AccKey(E.TChequeno.MaskBox, Keys.Return)
+                         Moved = E.TAmount.ContainsFocus
+                         E.DialogResult = DialogResult.Cancel
+                     End Sub, Sub() F.BTNNew.PerformClick())
+        Assert.True(Moved)
+        AccCloseAll()
+    End Sub
 End Class
 
 ' Drives the accounts screens as a user does: ribbon items, dialogs answered, search picks.

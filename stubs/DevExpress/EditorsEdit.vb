@@ -156,10 +156,12 @@ Namespace DevExpress.XtraEditors
             If ap.Options.UseBackColor AndAlso Not ap.BackColor.IsEmpty Then BackColor = ap.BackColor
         End Sub
 
-        ' Hooks the inner control so its input events come out of this control.
+        ' Hooks the inner control so its input events come out of this control. The inner control is no tab
+        ' stop of its own: the editor is one stop, and focus given to it passes to the inner control.
         Protected Sub AttachInner(c As Control)
             Inner = c
             c.Dock = DockStyle.Fill
+            c.TabStop = False
             AddHandler c.KeyDown, Sub(s, e) OnKeyDown(e)
             AddHandler c.KeyUp, Sub(s, e) OnKeyUp(e)
             AddHandler c.KeyPress, Sub(s, e) OnKeyPress(e)

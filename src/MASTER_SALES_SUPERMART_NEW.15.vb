@@ -1124,6 +1124,9 @@ End Try
             If e.KeyCode = Keys.B Then
                 BTNDeliveryboy_CLick(sender, e)
             End If
+            If e.KeyCode = Keys.I Then
+                Salesman_Click(sender, e)
+            End If
             If e.KeyCode = Keys.T Then
                 Dim INV As String = ""
                 Using frm As New frmSearchdialog

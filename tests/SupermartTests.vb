@@ -412,7 +412,7 @@ Public Class SupermartTests
         End Try
     End Sub
 
-    ' R98: the salesman picked on the bill (LSalesman) is the bill's salesman, and stays when the bill is found and saved again.
+    ' R98: the salesman picked on the bill (Ctrl+I, as the screen's Salesman label says) is the bill's salesman, and stays when the bill is found and saved again.
     <Fact>
     Public Sub SupermartBillKeepsItsSalesman()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
@@ -426,7 +426,7 @@ Public Class SupermartTests
                                   If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
                                   S.SEARCHTXT.Text = "MART SELLER"
                                   Session.ClickOn(S.BTN_OK)
-                              End Sub, Sub() Sales.PressSales(F, "LSalesman"))
+                              End Sub, Sub() Sales.SalesCtrlKey(F, Keys.I))
             Dim VNo = Supermart.MartSave(F, 20)
             Assert.Equal(Seller, CLng(Sales.SalesScalar("Select Salesman From Sales_Header Where VNo=@P0", VNo)))
             Supermart.MartSearch(F, VNo)

@@ -263,6 +263,8 @@ Namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
         Private ReadOnly _docProps As New DocumentProperties
         Private _strip As ToolStrip
         Private _parent As Form
+        Private ReadOnly _sized As New HashSet(Of Form)
+        Private ReadOnly _focused As New Dictionary(Of Form, Control)
 
         Public Sub New()
         End Sub
@@ -317,14 +319,20 @@ Namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
             For Each t As ToolStripItem In _strip.Items
                 Dim f = TryCast(t.Tag, Form)
                 If f IsNot Nothing Then RemoveHandler f.TextChanged, AddressOf OnFormTextChanged
+                If f IsNot Nothing Then RemoveHandler f.Deactivate, AddressOf OnFormDeactivate
             Next
             _strip.Items.Clear()
+            _sized.RemoveWhere(Function(f) Not Documents.Any(Function(d) d.Form Is f))
+            For Each f In _focused.Keys.Where(Function(k) Not Documents.Any(Function(d) d.Form Is k)).ToList()
+                _focused.Remove(f)
+            Next
             For Each d In Documents
                 Dim f = d.Form
                 Dim tab As New ToolStripButton(TabText(f))
                 tab.Tag = f
                 AddHandler tab.Click, Sub() ActivateForm(f)
                 AddHandler f.TextChanged, AddressOf OnFormTextChanged
+                AddHandler f.Deactivate, AddressOf OnFormDeactivate
                 _strip.Items.Add(tab)
                 ' A document has no window menu: without a MainMenuStrip Mono puts a maximized child's caption buttons in
                 ' a menu bar over the parent, which moves the parent's client area and leaves the old status bar drawn.
@@ -346,6 +354,25 @@ Namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
             _strip.Visible = Documents.Count > 0
             _strip.ResumeLayout()
             If _parent IsNot Nothing Then OnActivated(_parent.ActiveMdiChild)
+        End Sub
+
+        ' A document's restore size is the document area itself: a document left for another tab keeps its size and
+        ' its layout, and shows as it was left when its tab is chosen again.
+        Private Sub KeepSize(f As Form)
+            If f.IsDisposed OrElse f.WindowState <> FormWindowState.Maximized Then Return
+            Dim area = f.Bounds
+            f.SuspendLayout()
+            f.WindowState = FormWindowState.Normal
+            f.Bounds = area
+            f.WindowState = FormWindowState.Maximized
+            f.ResumeLayout()
+        End Sub
+
+        ' The control a document's focus is in when the user leaves the document; it has the focus again when the
+        ' document is shown again.
+        Private Sub OnFormDeactivate(sender As Object, e As EventArgs)
+            Dim f = CType(sender, Form)
+            If f.ActiveControl IsNot Nothing Then _focused(f) = f.ActiveControl
         End Sub
 
         Private Shared Function TabText(f As Form) As String
@@ -372,6 +399,14 @@ Namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
 
         Friend Overrides Sub OnActivated(child As Form)
             If _strip Is Nothing Then Return
+            If child IsNot Nothing AndAlso child.IsHandleCreated AndAlso Documents.Any(Function(d) d.Form Is child) Then
+                If _sized.Add(child) Then child.BeginInvoke(New MethodInvoker(Sub() KeepSize(child)))
+                Dim c As Control = Nothing
+                If _focused.TryGetValue(child, c) Then
+                    _focused.Remove(child)
+                    If Not c.IsDisposed AndAlso c.Visible AndAlso c.Enabled Then child.ActiveControl = c
+                End If
+            End If
             For Each t As ToolStripItem In _strip.Items
                 Dim b = TryCast(t, ToolStripButton)
                 If b IsNot Nothing AndAlso b.Tag IsNot Nothing Then b.Checked = b.Tag Is child

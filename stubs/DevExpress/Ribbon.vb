@@ -601,6 +601,14 @@ Namespace DevExpress.XtraBars.Ribbon
         End Sub
     End Class
 
+    ' A ribbon item's button: a click runs the item and leaves the keyboard focus where it was, in the document.
+    Friend Class RibbonItemButton
+        Inherits Button
+        Public Sub New()
+            SetStyle(ControlStyles.Selectable, False)
+        End Sub
+    End Class
+
     ' One ribbon page group: its item buttons in columns (large items one to a column, small ones three), with the
     ' group caption under them.
     Friend Class RibbonGroupView
@@ -625,7 +633,7 @@ Namespace DevExpress.XtraBars.Ribbon
                 If item Is Nothing Then Continue For
                 Dim large = IsLarge(item)
                 Dim showText = (item.RibbonStyle And RibbonItemStyles.SmallWithoutText) = 0 OrElse item.RibbonStyle = RibbonItemStyles.All OrElse BarRender.SmallImage(item) Is Nothing
-                Dim b As New Button
+                Dim b As Button = New RibbonItemButton
                 b.FlatStyle = FlatStyle.Flat
                 b.FlatAppearance.BorderSize = 0
                 b.Name = item.Name

@@ -83,7 +83,8 @@ Public Class E_invoice_Generate
         If t.Rows.Count = 0 Then Return "No bill " & VNo
         Dim r = t.Rows(0)
         If PrintSql.Str(r, "Irn") = "" Then Return "Generate the IRN of " & VNo & " first"
-        Dim mode = PrintSql.Str(r, "TransMode").Trim
+        ' The mode is stored as the Shipping dialog holds it ("1-Road"); the API takes its number.
+        Dim mode = Strings.Left(PrintSql.Str(r, "TransMode").Trim, 1)
         If mode = "" Then mode = "1"
         Dim docDt = PrintSql.Str(r, "TransDocDate").Trim
         If docDt = "" Then docDt = Format(r("Date"), "dd/MM/yyyy")

@@ -81,10 +81,11 @@ Public Class TaxTests
         End Try
     End Sub
 
-    ' J44 e-way: refused before the bill has an IRN, then generated from the transport details saved on the bill.
+    ' J44 e-way: refused before the bill has an IRN, then generated from the transport details the sales screen's
+    ' Shipping dialog saved on the bill.
     <Fact>
     Public Sub EWayBillNeedsTheIrnAndIsStoredOnTheBill()
-        Dim Bill = TaxArea.OtherStateSale(1D)
+        Dim Bill = TaxArea.ShippedSale()
         Dim F = PrintArea.OpenChild(Of E_invoice_Generate)(Program.MainForm().SI_TAX_E_INVOICE)
         Try
             TaxArea.Pick(F.DGV, Bill)
@@ -180,6 +181,40 @@ Public Module TaxArea
     Public Function OtherStateSale(ByVal Qty As Decimal) As String
         Company()
         Return PrintArea.SaveSale("TAX KA BUYER", "29CCCCC2222C1Z7", Qty, 100D, "TAX RICE", "TAXS")
+    End Function
+
+    ' A sale on the sales screen to a customer of state 29 (made on the customer screen, picked with F7), the transport
+    ' typed into its Shipping dialog, whose Trans Mode is left as the screen fills it; its number is returned.
+    Public Function ShippedSale() As String
+        Company()
+        Dim Buyer = AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER), "TAX SHIP BUYER", "9300000001")
+        AccCloseAll()
+        Sql_Execute(SqlOnError.Raise, "UPDATE Master_Account SET RegisterNo='29CCCCC2222C1Z7' WHERE ID=@p0", Buyer)
+        Sales.SalesProduct("TAX SALT", "TAXSALT", 100D, 12)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "TAXSALT")
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, frmSearchdialog)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  S.SEARCHTXT.Text = CStr(Sql_Scalar(SqlOnError.Raise, "SELECT Name FROM Master_Account WHERE ID=@p0", Buyer))
+                                  Session.ClickOn(S.BTN_OK)
+                              End Sub, Sub() AccKey(F, Keys.F7))
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, frmShipping)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  S.Distance.Text = "120"
+                                  S.TVehicle.Text = "TN01AB1234"
+                                  S.BTNOk.PerformClick()
+                              End Sub, Sub() Sales.PressSales(F, "Lship"))
+            Dim VNo = F.TInvoice.Text
+            ' A credit bill: the first Save asks for the cash received, the second saves it.
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Return VNo
+        Finally
+            Sales.CloseSales(F)
+        End Try
     End Function
 
     Public Function Row(ByVal Grid As DataGridView, ByVal Column As String, ByVal Value As String) As DataGridViewRow

@@ -117,6 +117,20 @@ Public Class ReportTests
         End Using
     End Sub
 
+    ' The debtors summary drills to the ledger of a bill saved on the To Date (a bill's time is later than midnight).
+    <Fact>
+    Public Sub DebtorSummaryDrillsToABillOfTheToDate()
+        ReportData.EnsureReportVouchers()
+        Dim Day = New Date(2031, 5, 20)
+        Sql_Execute("Insert Into Master_Account (Name,AccountType,IsGroup,Parent,Root) Values ('REP MAY CUSTOMER',3,0,'REP MAY DEBTORS','REP MAY DEBTORS')")
+        Sql_Execute("Insert Into Sales_Header (VNo,Date,Billingtime,Account,Company,InvoiceValue,CashReceipt) Values ('REPINV2',@P0,@P1,(Select Max(ID) From Master_Account Where Name='REP MAY CUSTOMER'),1,364,0)", Day, Day.AddHours(10.5))
+        Using F As New ReportRun(Function(M) M.AC_DEBTOR_SUMMARY, Day, Day, "REP MAY DEBTORS")
+            F.DrillDown(0)
+            F.DrillDown(0)
+            Assert.Equal({"REPINV2"}, F.Rows().Rows.Cast(Of DataRow).Skip(1).Select(Function(R) CStr(R("VNo"))))
+        End Using
+    End Sub
+
     ' Special case: the debtors bill balance drills into the ageing pivot (days before the from date).
     <Fact>
     Public Sub DebtorsBillBalanceDrillsIntoTheAgeingPivot()

@@ -74,8 +74,8 @@ Partial Public Class MASTER_REPORT2
     ''' <summary>
     ''' The first column of the query's rows as a bracketed list for PIVOT ... IN ( ) and a
     ''' select list: "[Shop],[Store]". No rows give the one blank column "[ ]" (PIVOT … IN () is no
-    ''' SQL): Product Location Info of a company with no location shows its products, their stock
-    ''' without a location under it.
+    ''' SQL). A list of locations gets the blank column too while some stock has no location:
+    ''' Product Location Info shows that stock under it.
     ''' </summary>
     Function Get_Columns_Square(ByVal Qry As String) As String
         Dim Str As String = ""
@@ -86,11 +86,16 @@ Partial Public Class MASTER_REPORT2
             If Str <> "" Then Str &= ","
             Str &= "[" & Row(0).ToString.Replace("]", "]]") & "]"
         Next
-        If Str = "" Then Str = "[ ]"
+        If Str = "" Then
+            Str = "[ ]"
+        ElseIf NoLocationStock(Qry) Then
+            Str &= ",[ ]"
+        End If
         Return Str
     End Function
     ''' <summary>
-    ''' The same columns added up: "IsNull([Shop],0)+IsNull([Store],0)" ("IsNull([ ],0)" for no rows).
+    ''' The same columns added up: "IsNull([Shop],0)+IsNull([Store],0)" ("IsNull([ ],0)" for no rows,
+    ''' and added for stock with no location).
     ''' </summary>
     Function Get_Columns_Square_Total(ByVal Qry As String) As String
         Dim Str As String = ""
@@ -101,8 +106,16 @@ Partial Public Class MASTER_REPORT2
             If Str <> "" Then Str &= "+"
             Str &= "IsNull([" & Row(0).ToString.Replace("]", "]]") & "],0)"
         Next
-        If Str = "" Then Str = "IsNull([ ],0)"
+        If Str = "" Then
+            Str = "IsNull([ ],0)"
+        ElseIf NoLocationStock(Qry) Then
+            Str &= "+IsNull([ ],0)"
+        End If
         Return Str
+    End Function
+    ''' <summary>True when Qry lists locations and some stock rows name no location.</summary>
+    Private Function NoLocationStock(ByVal Qry As String) As Boolean
+        Return Qry.Contains("Master_Location") AndAlso Val(General_Class.Sql_Scalar("Select Count(*) From StockLedger S Where (Select Name From Master_Location Where ID=S.Location) Is Null")) > 0
     End Function
 #End Region
 

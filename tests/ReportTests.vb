@@ -154,6 +154,20 @@ Public Class ReportTests
         End Using
     End Sub
 
+    ' Stock kept at no location shows under the blank column beside the company's locations.
+    <Fact>
+    Public Sub ProductLocationInfoKeepsTheStockWithNoLocation()
+        ReportData.EnsureReportVouchers()
+        Sql_Execute("Insert Into Master_Product (Name,IsGroup,Parent) Values ('REP OIL',0,'REP GOODS')")
+        Sql_Execute("Insert Into OPENINGSTOCK_Header (VNo,Date,Company) Values ('REPOS1',@P0,1)", March1)
+        Sql_Execute("Insert Into OPENINGSTOCK_Body (VNo,Product,UnitQty,Location,Company) Select 'REPOS1',ID,4,(Select Max(ID) From Master_Location Where Name='REP SHOP'),1 From Master_Product Where Name='REP OIL' " &
+                    "Union All Select 'REPOS1',ID,17,Null,1 From Master_Product Where Name='REP OIL'")
+        Using F As New ReportRun(Function(M) M.PR_PRODUCT_LOCATION_INFO, March1, March31, "", "REP OIL")
+            Dim R = F.Rows().Rows(0)
+            Assert.Equal({4D, 17D, 21D}, {CDec(R("REP SHOP")), CDec(R(" ")), CDec(R("Total"))})
+        End Using
+    End Sub
+
     ' J62: Stock Analysis fills its pivot from the stock ledger analysis.
     <Fact>
     Public Sub StockAnalysisShowsTheProductsStock()

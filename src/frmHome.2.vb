@@ -25,7 +25,7 @@ Partial Public Class frmHome
     ''' <summary>The dashboard account tile opens that account's ledger.</summary>
     Private Sub TI_Dash_Board_Account_ItemClick(sender As Object, e As DevExpress.XtraEditors.TileItemEventArgs) Handles TI_Dash_Board_Account.ItemClick
         Using FRM As New frmLedger
-            FRM.Types = "Ledger"
+            FRM.Types = "Account"
             FRM.RefName = TI_Dash_Board_Account.Text
             FRM.ShowDialog()
         End Using

@@ -1,6 +1,7 @@
 ''' <summary>
-''' The ledger of one account (RefName) as the dashboard shows it: every entry of the account
-''' ledger view with a running balance (Types "Ledger"), or its points ledger (Types "Points").
+''' The ledger of one account (RefName) as the dashboard shows it, with a running balance: its entries in
+''' S_B_AccountLedger (Types "Ledger"), in S_AccountLedger, the cash and bank side of bills and vouchers
+''' included (Types "Account"), or its points ledger (Types "Points").
 ''' </summary>
 Public Class frmLedger
     Public Types As String = "Ledger"
@@ -13,6 +14,9 @@ Public Class frmLedger
         Text = Title.Text
         If Types = "Points" Then
             Entries = Sql_Table("Select Date,VNo,'Points' as Particular,IsNull(Debit,0) as Debit,IsNull(Credit,0) as Credit From S_PointsLedger Where AccountID=@P0 Order By Date,VNo", ID)
+        ElseIf Types = "Account" Then
+            ' The entries the dashboard account tile adds up.
+            Entries = Sql_Table("Select Date,VNo,IsNull(Contra,'') as Particular,IsNull(Debit,0) as Debit,IsNull(Credit,0) as Credit From S_AccountLedger Where AccountID=@P0 Order By Date,VNo", ID)
         Else
             Entries = Sql_Table("Select Date,VNo,IsNull(Contra,'') as Particular,IsNull(Debit,0) as Debit,IsNull(Credit,0) as Credit From S_B_AccountLedger Where Account=@P0 Order By Date,VNo", ID)
         End If

@@ -144,6 +144,24 @@ Public Class DashboardTests
         Assert.Contains("DASHINV1", Ledger)
     End Sub
 
+    ' The dashboard account (CASH) tile's ledger lists the entries that make the tile's figure, a cash sale's among them.
+    <Fact>
+    Public Sub TheDashboardAccountsLedgerAddsUpToItsTile()
+        Sql_Execute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,Company) Values('DASHCASH1',@P0,@P0,37,70,70,1)", Date.Today)
+        Dim H = DashHome()
+        Dim Total = "", Listed As New List(Of String)
+        AccAnswering(Sub(D)
+                         Dim L = TryCast(D, frmLedger)
+                         If L Is Nothing Then Exit Sub
+                         Total = L.LTotal.Text
+                         Listed.AddRange(L.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(W) CStr(W.Cells(L.LVNo.Name).Value)))
+                         L.Close()
+                     End Sub, Sub() DashTap(H.TI_Dash_Board_Account))
+        Assert.Contains("DASHCASH1", Listed)
+        Dim Tile = H.TI_Dash_Board_Account.Elements(1).Text
+        Assert.Equal(CDec(Val(Tile.Substring(3))) * If(Tile.StartsWith("Cr"), -1, 1), CDec(Val(Total)) * If(Total.EndsWith("Cr"), -1, 1))
+    End Sub
+
     ' A post-dated cheque from the customer counts only once cleared, in the tile as in its drill-down.
     <Fact>
     Public Sub ACustomerUnpaidForFifteenDaysShowsInTheAgeBalance()

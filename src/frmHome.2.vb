@@ -27,6 +27,8 @@ Partial Public Class frmHome
         Using FRM As New frmLedger
             FRM.Types = "Account"
             FRM.RefName = TI_Dash_Board_Account.Text
+            FRM.ToDate = CDate(TL_Date.Tag)
+            If CompanyWise = 1 Then FRM.Company = CInt(Val(MAINFORM.CompanyName.Tag))
             FRM.ShowDialog()
         End Using
     End Sub

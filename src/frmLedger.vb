@@ -6,6 +6,8 @@
 Public Class frmLedger
     Public Types As String = "Ledger"
     Public RefName As String = ""
+    ' The day and the company (0: all) up to which the "Account" ledger lists, as the dashboard tile counts.
+    Public ToDate As Date = Date.MaxValue, Company As Integer = 0
     Private Entries As New DataTable
 
     Private Sub frmLedger_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -16,7 +18,7 @@ Public Class frmLedger
             Entries = Sql_Table("Select Date,VNo,'Points' as Particular,IsNull(Debit,0) as Debit,IsNull(Credit,0) as Credit From S_PointsLedger Where AccountID=@P0 Order By Date,VNo", ID)
         ElseIf Types = "Account" Then
             ' The entries the dashboard account tile adds up.
-            Entries = Sql_Table("Select Date,VNo,IsNull(Contra,'') as Particular,IsNull(Debit,0) as Debit,IsNull(Credit,0) as Credit From S_AccountLedger Where AccountID=@P0 Order By Date,VNo", ID)
+            Entries = Sql_Table("Select Date,VNo,IsNull(Contra,'') as Particular,IsNull(Debit,0) as Debit,IsNull(Credit,0) as Credit From S_AccountLedger Where AccountID=@P0 And CONVERT(DATE,Date)<=@P1 And (@P2=0 Or Company=@P2) Order By Date,VNo", ID, ToDate, Company)
         Else
             Entries = Sql_Table("Select Date,VNo,IsNull(Contra,'') as Particular,IsNull(Debit,0) as Debit,IsNull(Credit,0) as Credit From S_B_AccountLedger Where Account=@P0 Order By Date,VNo", ID)
         End If

@@ -148,6 +148,7 @@ Public Class DashboardTests
     <Fact>
     Public Sub TheDashboardAccountsLedgerAddsUpToItsTile()
         Sql_Execute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,Company) Values('DASHCASH1',@P0,@P0,37,70,70,1)", Date.Today)
+        Sql_Execute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,Company) Values('DASHCASH2',@P0,@P0,37,90,90,1)", Date.Today.AddDays(1))
         Dim H = DashHome()
         Dim Total = "", Listed As New List(Of String)
         AccAnswering(Sub(D)
@@ -158,6 +159,7 @@ Public Class DashboardTests
                          L.Close()
                      End Sub, Sub() DashTap(H.TI_Dash_Board_Account))
         Assert.Contains("DASHCASH1", Listed)
+        Assert.DoesNotContain("DASHCASH2", Listed)
         Dim Tile = H.TI_Dash_Board_Account.Elements(1).Text
         Assert.Equal(CDec(Val(Tile.Substring(3))) * If(Tile.StartsWith("Cr"), -1, 1), CDec(Val(Total)) * If(Total.EndsWith("Cr"), -1, 1))
     End Sub

@@ -83,12 +83,13 @@ Public Class E_invoice_Generate
         If t.Rows.Count = 0 Then Return "No bill " & VNo
         Dim r = t.Rows(0)
         If PrintSql.Str(r, "Irn") = "" Then Return "Generate the IRN of " & VNo & " first"
-        ' The mode is stored as the Shipping dialog holds it ("1-Road"); the API takes its number.
+        ' The mode and vehicle type are stored as the sales screen sets them ("1-Road", "Regular"); the API takes
+        ' their codes, the first letter.
         Dim mode = Strings.Left(PrintSql.Str(r, "TransMode").Trim, 1)
         If mode = "" Then mode = "1"
         Dim docDt = PrintSql.Str(r, "TransDocDate").Trim
         If docDt = "" Then docDt = Format(r("Date"), "dd/MM/yyyy")
-        Dim vt = PrintSql.Str(r, "VehType").Trim
+        Dim vt = Strings.Left(PrintSql.Str(r, "VehType").Trim, 1)
         If vt = "" Then vt = "R"
         LastResponse = EinvoiceGetEWay(VNo, PrintSql.Str(r, "Irn"), CStr(CInt(PrintSql.Dec(r, "Distance"))), """" & mode & """", "", PrintSql.Str(r, "Transporter"), docDt,
                                        PrintSql.Str(r, "TransDocNo"), PrintSql.Str(r, "VehNo").Replace(" ", ""), vt)

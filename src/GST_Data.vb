@@ -174,9 +174,9 @@ Friend Module GST_Data
             {"toPlace", Str(h, "BLoc")}, {"toPincode", CInt(Val(Str(h, "BPin")))}, {"actToStateCode", bSt}, {"toStateCode", bSt}, {"transactionType", 1},
             {"totalValue", Dec(h, "AssVal")}, {"cgstValue", Dec(h, "CgstVal")}, {"sgstValue", Dec(h, "SgstVal")}, {"igstValue", Dec(h, "IgstVal")}, {"cessValue", Dec(h, "CesVal")},
             {"cessNonAdvolValue", 0}, {"otherValue", Dec(h, "OthChrg") - Dec(h, "Discount") + Dec(h, "RndOffAmt")}, {"totInvValue", Dec(h, "TotInvVal")},
-            {"transMode", If(Str(h, "TransMode").Trim = "", "1", Str(h, "TransMode"))}, {"transDistance", CInt(Val(Str(h, "Distance")))}, {"transporterName", Str(h, "Transporter")},
+            {"transMode", If(Str(h, "TransMode").Trim = "", "1", Strings.Left(Str(h, "TransMode").Trim, 1))}, {"transDistance", CInt(Val(Str(h, "Distance")))}, {"transporterName", Str(h, "Transporter")},
             {"transporterId", ""}, {"transDocNo", Str(h, "TransDocNo")}, {"transDocDate", ""}, {"vehicleNo", Str(h, "VehNo").Replace(" ", "")},
-            {"vehicleType", If(Str(h, "VehType").Trim = "", "R", Str(h, "VehType"))}, {"itemList", items}}
+            {"vehicleType", If(Str(h, "VehType").Trim = "", "R", Strings.Left(Str(h, "VehType").Trim, 1))}, {"itemList", items}}
         Return o
     End Function
 End Module

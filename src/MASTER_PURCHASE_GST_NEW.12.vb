@@ -41,7 +41,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
     End Sub
 
     Private Sub PGrid_CellENTER(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PGrid.CellEnter
-        CGrid.Visible = False
+        If Not PGrid.IsCurrentCellInEditMode Then CGrid.Visible = False
         PGrid.CurrentCell.Style.SelectionBackColor = Color.Goldenrod
         If PGrid.Rows.Count > OLDCellRIndex Then
             PGrid.Rows.Item(OLDCellRIndex).Cells(OLDCellCIndex).Style.SelectionBackColor = PGrid.CurrentRow.DefaultCellStyle.SelectionBackColor
@@ -50,6 +50,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
         OLDCellRIndex = PGrid.CurrentCell.RowIndex
         HeaderIn = False
         Grid_Search_By = "Body"
+        PGridSearch = PGrid.Columns(PGrid.CurrentCell.ColumnIndex).Name
 
         Select Case PGrid.Columns(PGrid.CurrentCell.ColumnIndex).Name
             Case "BENEFIT"
@@ -59,9 +60,9 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
                 Dim STR As String = "''"
                 If PGrid.CurrentRow.Cells("groupname").Value <> "" Then STR = "'" & SqlText(PGrid.CurrentRow.Cells("groupname").Value) & "'"
                 CGrid.DataSource = Nothing
-                CGrid.DataSource = Get_Datatable("Select TOP(" & MAINFORM.GENERAL_OPTIONS_1("TOPSEARCH") & ") MP.ID,Barcode as BN,MP.NAME " & _
+                CGrid.DataSource = Sql_Table("Select TOP(" & MAINFORM.GENERAL_OPTIONS_1("TOPSEARCH") & ") MP.ID,Barcode as BN,MP.NAME " & _
                     "From Master_Product MP  Where (" & STR & "='' Or Parent=" & STR & ") and IsNull(Status,0)=0 and Isgroup=0" & _
-                    " Order By MP.Shortname")
+                    " And (MP.ShortName Like @P0 Or MP.Name Like @P0) Order By MP.Shortname", "%" & Convert.ToString(PGrid.CurrentRow.Cells("Product").Value) & "%")
                 If Not CGrid.DataSource Is Nothing Then CGrid.Columns("ID").Visible = False : CGrid.Columns("BN").FillWeight = 25 : CGrid.Columns("NAME").FillWeight = 75
             Case "FreeProduct"
                 CGrid.DataSource = Nothing

@@ -208,7 +208,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
         HeaderIn = False
         MAINFORM.Current_Grid_Form = "PURCHASE"
         ' This tells the main form that its grid actions apply to this purchase form.
-        MAINFORM.SalesFNO = Tag
+        MAINFORM.PurchaseFNO = Tag
     End Sub
 
     Private Sub BTNBarcodePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNBarcodePrint.Click

@@ -283,7 +283,7 @@ Partial Public Class Master_Purchase_SUPERMART
     Private Sub PGrid_MouseEnter(sender As Object, e As System.EventArgs) Handles PGrid.MouseEnter
         HeaderIn = False
         MAINFORM.Current_Grid_Form = "PURCHASE"
-        MAINFORM.SalesFNO = Me.Tag
+        MAINFORM.PurchaseFNO = Me.Tag
     End Sub
     Private Sub BTNBarcodePrint_Click(sender As Object, e As System.EventArgs) Handles BTNBarcodePrint.Click
         Using frm As New BARCODE_PRINT

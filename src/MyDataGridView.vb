@@ -110,6 +110,16 @@ Public Class MyDataGridView
     End Sub
 
     ''' <summary>
+    ''' An edit of the new row ends (also with nothing typed): Mono makes the row a row of its own only after
+    ''' CellEndEdit, so what a screen's CellEndEdit puts in the row (the lookup's product, its batch) reads empty there;
+    ''' on .NET the current row keeps what is put in it. Here the row is made a row of its own before CellEndEdit.
+    ''' </summary>
+    Protected Overrides Sub OnCellEndEdit(ByVal e As DataGridViewCellEventArgs)
+        If e.RowIndex = NewRowIndex Then CommitNewRow()
+        MyBase.OnCellEndEdit(e)
+    End Sub
+
+    ''' <summary>
     ''' On .NET the first change typed into the new row makes it a row of its own and a new row follows it, so
     ''' the row's cells hold what is stored in them. Mono does that only when the edit ends, after CellEndEdit,
     ''' and until then the cells of the row read empty (its CellEndEdit and lookups see nothing typed); here it

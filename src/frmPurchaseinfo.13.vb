@@ -220,7 +220,7 @@ Partial Public Class frmPurchaseinfo
     Private Sub PGrid_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PGrid.MouseEnter
         HeaderIn = False
         MAINFORM.Current_Grid_Form = "PURCHASE"
-        MAINFORM.SalesFNO = CInt(Me.Tag)
+        MAINFORM.PurchaseFNO = CInt(Me.Tag)
     End Sub
     Private Sub BTNBarcodePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNBarcodePrint.Click
         Dim newSearch As BARCODE_PRINT = New BARCODE_PRINT

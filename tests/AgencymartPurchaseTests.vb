@@ -285,6 +285,42 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
+    ' Issue 33: the lookup list follows what is typed into a line's Product cell, so the product typed by name is the one
+    ' put on the line. A Product cell left empty takes the list's first product (the batch product): its batch dialog
+    ' cancelled, the line is marked as wanting its batch and takes another product.
+    <Fact>
+    Public Sub TheProductTypedByNameIsPutOnTheLine()
+        Dim M = AgOpen("PURCHASE")
+        Try
+            If SingleInteger("Select Count(*) From Master_Product Where Name='AG TEA'", False) = 0 Then
+                Cmd_Execute("INSERT INTO Master_Product (Name, Shortname, Batch, IsGroup, Status, Parent, Root) VALUES ('AG TEA','ZAGT',0,0,0,'PUR GROUP','PUR GROUP')")
+                Cmd_Execute("INSERT INTO Master_Pricelist (ProductName, Unit, Qty, Purchaserate, SalesRate, MRPRate) VALUES ((Select ID From Master_Product Where Name='AG TEA'), (Select Max(ID) From Master_Unit), 1, 20, 25, 26)")
+                Cmd_Execute("UPDATE Master_Product SET DefaultUnit=(Select Max(ID) From Master_Pricelist Where ProductName=Master_Product.ID) Where Name='AG TEA'")
+            End If
+            Dim G = PurGrid(M), L = CType(PurCtl(M, "CGrid"), DataGridView)
+            Dim Type = Function(Name As String) As String
+                           G.CurrentCell = G.Rows(0).Cells("Product")
+                           G.BeginEdit(False)
+                           For Each C In Name
+                               CType(G.EditingControl, TextBox).SelectedText = C.ToString()
+                               Application.DoEvents()
+                           Next
+                           Dim Listed = If(L.Visible AndAlso L.RowCount > 0, CStr(L.Rows(0).Cells("NAME").Value), "")
+                           G.EndEdit()
+                           Application.DoEvents()
+                           Return Listed
+                       End Function
+            Program.Answering(Sub(D) D.Close(), Sub() Assert.Equal(PurProduct, Type("")))
+            Assert.Equal(PurProduct, CStr(G.Rows(0).Cells("Product").Value))
+            Assert.Equal("Invalid BatchNO", G.Rows(0).Cells("BatchNO").ErrorText)
+            Program.Answering(Sub(D) D.Close(), Sub() Assert.Equal("AG TEA", Type("AG TEA")))
+            Assert.Equal(CStr(SingleInteger("Select ID From Master_Product Where Name='AG TEA'", False)), CStr(G.Rows(0).Cells("Product").Tag))
+            Assert.Equal("BASE", CStr(G.Rows(0).Cells("BatchNO").Value))
+        Finally
+            PurClose(M)
+        End Try
+    End Sub
+
     ' J48 stock location adjustment: from a line, the product's stock is moved between two locations.
     <Fact>
     Public Sub StockLocationAdjustmentMovesTheProductBetweenLocations()

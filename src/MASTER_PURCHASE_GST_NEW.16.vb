@@ -1,10 +1,8 @@
 Imports System.Data.SqlClient
 
-' Members this screen calls and its pieces lack, taken from its siblings: Footerclear, estimate amount,
-' SaveHeader, BTNSave_Click,
-' SaveTemplate_Click, Template and ViewDataInfo from Master_Purchase_SUPERMART, Grid_Row_Clear from
-' frmPurchaseinfo, NEGATIVESTOCK from MASTER_SALES_SUPERMART; Grid_Row_BatchAdd_Only is the purchase form of it;
-' the net charges button and label joined to BTNNetcharges_Click.
+' The screen's footer clear, estimate amount, header save, Save button, template save and load, view, line
+' clear, negative stock check and batch line (Grid_Row_BatchAdd_Only); the net charges button and label open
+' BTNNetcharges_Click.
 Partial Public Class MASTER_PURCHASE_GST_NEW
     Inherits System.Windows.Forms.Form
 

@@ -370,7 +370,7 @@ skipstock:
         Dim k As Integer = 0
         If MODE <> "NEW" Then GoTo CheckView
         ' A number typed in with the menu's Insert (TInvoice.AccessibleDescription) is saved as it is, and refused
-        ' when it is taken, as on the default sales screen.
+        ' when it is taken.
         If TInvoice.AccessibleDescription <> "Insert" Then TInvoice.Text = General_Class.InvoiceID(Salestype.Text, TABLE & "_Header", Val(MAINFORM.Username.Tag), TInvoice.Tag, Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), "")
         If General_Class.SingleInteger("Select Count(*) From " & TABLE & "_Header Where VNO='" & TInvoice.Text & "' ", 0) = 0 Then GoTo InsertHeader
         If TInvoice.AccessibleDescription = "Insert" Then
@@ -1682,7 +1682,7 @@ End Try
         CGrid.Visible = False
     End Sub
 
-    ''' <summary>Each line shows its number in the row header, as on the default sales screen.</summary>
+    ''' <summary>Each line shows its number in the row header.</summary>
     Private Sub PGrid_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles PGrid.RowsAdded
         For I As Integer = e.RowIndex To PGrid.Rows.Count - 1 : PGrid.Rows(I).HeaderCell.Value = (I + 1).ToString : Next
     End Sub

@@ -529,6 +529,28 @@ Public Class SupermartTests
             Supermart.MartClose(F)
         End Try
     End Sub
+
+    ' Issue 34.2: a batch made in a purchase's batch dialog (which leaves its Quantity out), picked from the lookup
+    ' list, makes a whole line at the batch's rate and the bill's totals take it.
+    <Fact>
+    Public Sub SupermartTakesABatchMadeInAPurchase()
+        Dim M = PurOpen(Function(X) X.PI_PURCHASEINVOICE)
+        Dim Batch = PurNewBatchNo()
+        Try
+            PurPickSupplier(M) : PurScan(M, Batch) : PurSave(M, "BTNSave")
+        Finally
+            PurClose(M)
+        End Try
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            F.TBatchNo.Text = Batch
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Supermart.MartKey(F.CGrid, Keys.Enter))
+            Assert.Equal(Batch, CStr(F.PGrid.Rows(0).Cells("BatchNO").Value))
+            Assert.Equal(15D, CDec(Val(Sales.SalesText(F, "LInvoicevalue"))))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
 End Class
 
 ' Drives the supermarket sales screen as a cashier does: scans into the barcode box, presses its keys and labels.

@@ -693,7 +693,7 @@ CREATE TABLE Master_BatchList (
   FreeProduct bigint NULL, FreeProductQty decimal(18,3) NULL, Issued decimal(18,3) NULL, Manufacturer bigint NULL, Mrp decimal(18,2) NULL,
   Openingstock decimal(18,3) NULL, Package nvarchar(50) NULL, Pattern bigint NULL, Physicalstock decimal(18,3) NULL, Product bigint NULL,
   ProductName bigint NULL, PTax decimal(18,2) NULL, Purchase decimal(18,2) NULL, Purchaserate decimal(18,2) NULL,
-  Purchasereturn decimal(18,2) NULL, Quantity decimal(18,3) NULL, Receipt decimal(18,3) NULL, Sales decimal(18,2) NULL,
+  Purchasereturn decimal(18,2) NULL, Quantity decimal(18,3) NULL DEFAULT 0, Receipt decimal(18,3) NULL, Sales decimal(18,2) NULL,
   SalesRate decimal(18,2) NULL, SalesRate1 decimal(18,3) NULL, SalesRate2 decimal(18,3) NULL, SalesRate3 decimal(18,3) NULL,
   Salesreturn decimal(18,2) NULL, Size bigint NULL, SMonth decimal(18,2) NULL, SPLInclRate decimal(18,2) NULL, STax bigint NULL,
   Stopsales decimal(18,2) NULL, Style bigint NULL, Unit bigint NULL, UnitQty decimal(18,3) NULL, Username bigint NULL,

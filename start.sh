@@ -13,7 +13,9 @@ trap 'kill $server $einvoice 2>/dev/null || true' EXIT
 for i in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done
 export MONO_IOMAP=all
 if [ -n "${DISPLAY:-}" ]; then
-  mono src/bin/Release/net48/LanvaTec.exe
+  # Through a pipe, so the script (and with it the stand-ins) stays until the program that About > Update's
+  # update.bat starts in this one's place, which holds the same pipe, has ended too.
+  mono src/bin/Release/net48/LanvaTec.exe | cat
 else
   xvfb-run -a mono src/bin/Release/net48/LanvaTec.exe
 fi

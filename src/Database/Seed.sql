@@ -405,7 +405,7 @@ INSERT INTO CUI_Page_Settings (BillFor, BillName, SetDefault, Status, Copy, Prin
 INSERT INTO CUI_Page_Settings (BillFor, BillName, SetDefault, Status, Copy, Printtype) VALUES ('SALARYPRINT', 'SALARYPRINT', 0, 1, 1, 'Print')
 GO
 
--- Grid templates the purchase, physical stock, batch and production screens read (GridAdjustment):
+-- Grid templates the purchase, physical stock, batch, production, product unit and bulk rate screens read (GridAdjustment):
 -- each screen first hides every column, then shows the ones listed for its grid name.
 -- Grid names carry the voucher-type account IDs of Seed.sql (PURCHASE=6 ... OPENING STOCK=12, PHYSICAL STOCK=15).
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SM_PURCHASE_6', 'Product', 220, 'Product', 1, 0, 'False')
@@ -573,6 +573,22 @@ INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Displa
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_PRODUCT_UNIT', 'PURCHASERATE', 80, 'PRATE', 1, 3, 'False')
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_PRODUCT_UNIT', 'SALESRATE', 80, 'SRATE', 1, 4, 'False')
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_PRODUCT_UNIT', 'MRPRATE', 80, 'MRP', 1, 5, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'Product_Name', 200, 'Name', 1, 1, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'Unit', 70, 'Unit', 1, 4, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'Type', 70, 'Type', 1, 5, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'Qty', 60, 'Qty', 1, 6, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'PurchaseRate', 80, 'PRate', 1, 7, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'FRate', 80, 'FRate', 1, 8, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'MarginRate', 80, 'MarginRate', 1, 9, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'MarginAmount', 90, 'MarginAmount', 1, 10, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'DiscountRate', 80, 'DiscountRate', 1, 11, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'DiscountAmount', 90, 'DiscountAmount', 1, 12, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'Salesrate', 80, 'Salesrate', 1, 13, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'Salesrate1', 80, 'Salesrate1', 1, 14, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'Salesrate2', 80, 'Salesrate2', 1, 15, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'Salesrate3', 80, 'Salesrate3', 1, 16, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'MRPRate', 80, 'MRPRate', 1, 17, 'False')
+INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('MASTER_BULK_UNIT_RATE', 'Comments', 120, 'Comments', 1, 18, 'False')
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('RAWMATERIAL', 'RProduct', 220, 'Product', 1, 0, 'False')
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('RAWMATERIAL', 'RBatchNO', 110, 'BatchNO', 1, 1, 'False')
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('RAWMATERIAL', 'RUnit', 70, 'Unit', 1, 2, 'False')

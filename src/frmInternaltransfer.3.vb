@@ -111,7 +111,7 @@ Partial Public Class frmInternaltransfer
                     If PQty <> Nothing Then
                         Pgrid.Rows(n).Cells(MQty.Name).Value = PQty
                     End If
-                    If IsDBNull(Pgrid.Rows(n).Cells(MBatchNo.Name).Tag) Then Pgrid.Rows(n).Cells(MBatchNo.Name).Tag = 0
+                    If IsDBNull(Pgrid.Rows(n).Cells(MBatchNo.Name).Tag) Then Pgrid.Rows(n).Cells(MBatchNo.Name).Tag = 0 : Pgrid.Rows(n).Cells(MBatchNo.Name).Value = "BASE"
                     If Val(Pgrid.Rows(n).Cells(MBatchNo.Name).Tag) <> 0 Then
                         Pgrid.Rows(n).Cells(Rate.Name).Value = SingleSingle("Select SPLinclrate from  master_batchlist Where ID='" & Itemdt.Rows(k)("batch") & "' ")
 

@@ -241,19 +241,23 @@ Public Class StockTests
         Assert.Equal({"STK GST 5", "5"}, Shown)
     End Sub
 
-    ' Bulk Rate Update opens on the group picked, with its products' price lines.
+    ' Bulk Rate Update opens on the group picked, with its products' price lines in the columns its template shows.
     <Fact>
     Public Sub BulkRateUpdateListsTheGroupsPriceLines()
         StockSteps.StkProduct("STK OATS", 40, 48)
         Dim Master = StockSteps.StkProductMaster()
         Dim Listed As New List(Of String)
+        Dim Visible As New List(Of String)
         StockSteps.StkAnswering(Sub(D)
                                     If TypeOf D Is frmSearchdialog Then StockSteps.StkPick(CType(D, frmSearchdialog), "STK OATS GROUP")
                                     Dim B = TryCast(D, MASTER_BULK_UNIT_RATE)
                                     If B IsNot Nothing Then Listed.AddRange(From R In B.PGrid.Rows.Cast(Of DataGridViewRow) Where Not R.IsNewRow Select CStr(R.Cells("Product_Name").Value))
+                                    If B IsNot Nothing Then Visible.AddRange(From C In B.PGrid.Columns.Cast(Of DataGridViewColumn) Where C.Visible Select C.Name)
                                 End Sub, Sub() Master.BTNBulk_Update.PerformClick())
         StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
         Assert.Equal({"STK OATS"}, Listed.ToArray())
+        Assert.Contains("Product_Name", Visible)
+        Assert.Contains("Salesrate", Visible)
     End Sub
 
     ' Repair Product Stock sets a product's physical stock from the stock ledger.
@@ -366,6 +370,15 @@ Public Class StockTests
         Assert.Single(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "INTERNALTRANSFER_IT-*").Except(Pages))
         Assert.Equal("5", StockSteps.StkLedger(Id, "STK STORE C"))
         Assert.Equal("3", StockSteps.StkLedger(Id, "STK STORE D"))
+        ' Issue 34.5: the lines keep no batch, as the counted stock, so the next transfer's Add shows what is left.
+        Session.Click(F.PR_INTERNALTRANSFER)
+        T = F.MdiChildren.OfType(Of frmInternaltransfer)().Last()
+        T.SCompany.Text = F.CompanyName.Caption
+        T.SLocation.Text = "STK STORE D"
+        T.TCode.Text = "STKCOFFEE"
+        T.BTN_Add.PerformClick()
+        Assert.Equal("5", CStr(T.Pgrid.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(T.MLocation.Name).Value) = "STK STORE C").Cells(T.MStock.Name).Value))
+        T.Close()
     End Sub
 
     ' The sales invoice's product lookup (PRODUCTSEARCH) lists a product made on the product master.

@@ -41,6 +41,22 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
         Public Property FormBorderEffect As FormBorderEffect
+
+        ' Application.Exit called while this form is a dialog (About > Update ends the program from its
+        ' dialog) ends the main message loop too, as Windows Forms does: Mono's Exit ends the dialog's loop
+        ' alone and posts the main loop's quit to the main window, which is gone by then. Once the dialog's
+        ' loop is over, the main loop is sent its quit through a live window.
+        Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)
+            MyBase.OnFormClosing(e)
+            If e.Cancel OrElse Not Modal OrElse e.CloseReason <> CloseReason.ApplicationExitCall Then Exit Sub
+            Dim Ctx = Threading.SynchronizationContext.Current
+            Ctx.Post(Sub(s) Ctx.Post(Sub(s2)
+                                         Dim Flags = Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+                                         Dim X = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+                                         Dim Msg = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
+                                         X.GetMethod("PostMessage", Flags, Nothing, {GetType(IntPtr), Msg, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, {New Form().Handle, [Enum].ToObject(Msg, &H12), IntPtr.Zero, IntPtr.Zero})
+                                     End Sub, Nothing), Nothing)
+        End Sub
     End Class
 
     Public Class XtraDialogForm

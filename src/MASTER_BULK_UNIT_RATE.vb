@@ -39,7 +39,7 @@ Public Class MASTER_BULK_UNIT_RATE
                 PGrid.Rows(i).Cells("Comments").Value = DT.Rows(i)("Comments")
 
                 PGrid.Rows(i).Cells(FRate.Name).Value = Val(DT.Rows(i)("SPLINCLRATE"))
-                PGrid.Rows(i).Cells(FRate.Name).Tag = Val(DT.Rows(i)("TaxRate"))
+                PGrid.Rows(i).Cells(FRate.Name).Tag = Val(Convert.ToString(DT.Rows(i)("TaxRate")))
             Next
         Finally
             If DT IsNot Nothing Then DT.Dispose()

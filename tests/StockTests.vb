@@ -241,10 +241,13 @@ Public Class StockTests
         Assert.Equal({"STK GST 5", "5"}, Shown)
     End Sub
 
-    ' Bulk Rate Update opens on the group picked, with its products' price lines in the columns its template shows.
+    ' Bulk Rate Update opens on the group picked, with its products' price lines in the columns its template shows; a
+    ' product with no tax (as the product master saves one whose tax is left empty) has all its lines listed.
     <Fact>
     Public Sub BulkRateUpdateListsTheGroupsPriceLines()
-        StockSteps.StkProduct("STK OATS", 40, 48)
+        Dim Id = StockSteps.StkProduct("STK OATS", 40, 48)
+        Sales.SalesExec("Update Master_Product Set Tax=0 Where ID=@P0", Id)
+        Sales.SalesExec("Insert Into Master_Pricelist(ProductName,Unit,Qty,Purchaserate,SalesRate,Type) Select ProductName,Unit,10,400,480,'BOX' From Master_Pricelist Where ProductName=@P0", Id)
         Dim Master = StockSteps.StkProductMaster()
         Dim Listed As New List(Of String)
         Dim Visible As New List(Of String)
@@ -255,7 +258,7 @@ Public Class StockTests
                                     If B IsNot Nothing Then Visible.AddRange(From C In B.PGrid.Columns.Cast(Of DataGridViewColumn) Where C.Visible Select C.Name)
                                 End Sub, Sub() Master.BTNBulk_Update.PerformClick())
         StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
-        Assert.Equal({"STK OATS"}, Listed.ToArray())
+        Assert.Equal({"STK OATS", "STK OATS"}, Listed.ToArray())
         Assert.Contains("Product_Name", Visible)
         Assert.Contains("Salesrate", Visible)
     End Sub

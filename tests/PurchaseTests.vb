@@ -496,6 +496,18 @@ Public Module PurchaseScreen
         Return "PB" & (Now.Ticks \ 10000 Mod 100000000).ToString()
     End Function
 
+    ' A purchase invoice saved with a new batch of the purchase product; the batch number is returned.
+    Public Function PurBoughtBatch() As String
+        Dim M = PurOpen(Function(X) X.PI_PURCHASEINVOICE)
+        Dim Batch = PurNewBatchNo()
+        Try
+            PurPickSupplier(M) : PurScan(M, Batch) : PurSave(M, "BTNSave")
+        Finally
+            PurClose(M)
+        End Try
+        Return Batch
+    End Function
+
     ' Logs in, clicks the ribbon item and returns the purchase screen it opened.
     Public Function PurOpen(ByVal Item As Func(Of LanvaTec.MAINFORM, BarItem), Optional ByVal Login As Boolean = True) As Form
         If Login Then Session.Login("ADMIN", "admin")

@@ -61,12 +61,7 @@ Public Class SalesTests
         Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
         Try
             Sales.TypeCell(F, 0, "Barcode", "SAL003")
-            Program.Answering(Sub(D)
-                                  Dim S = TryCast(D, frmSearchdialog)
-                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
-                                  S.SEARCHTXT.Text = CStr(Sales.SalesScalar("Select Name From Master_Account Where ID=@P0", Customer))
-                                  Session.ClickOn(S.BTN_OK)
-                              End Sub, Sub() AccKey(F, Keys.F7))
+            Sales.PickCustomer(F, Customer)
             Dim VNo = F.TInvoice.Text
             Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
             Assert.Equal(0, CInt(Sales.SalesScalar("Select Count(*) From Sales_Header Where VNo=@P0", VNo)))
@@ -103,13 +98,7 @@ Public Class SalesTests
     ' stored at its product's location, not at the first line's.
     <Fact>
     Public Sub ABatchProductBoughtInAPurchaseIsSoldByItsBatch()
-        Dim M = PurOpen(Function(X) X.PI_PURCHASEINVOICE)
-        Dim Batch = PurNewBatchNo()
-        Try
-            PurPickSupplier(M) : PurScan(M, Batch) : PurSave(M, "BTNSave")
-        Finally
-            PurClose(M)
-        End Try
+        Dim Batch = PurBoughtBatch()
         Sales.SalesProduct("SALES SALT", "SAL003", 20)
         For Each P In {"SALES SALT", PurProduct}
             Sales.SalesExec("Insert Into Master_Location(Name,Company) Values(@P0,1)", P & " PLACE")
@@ -637,6 +626,16 @@ End Class
 
 ' Drives the sales screens as a user does: products made the way the product screen's save writes them, cells typed into.
 Public Module Sales
+    ' F7 on the sales screen, the customer's name typed into the search dialog and OK.
+    Public Sub PickCustomer(ByVal F As MASTER_AGENCY_SALES, ByVal Customer As Long)
+        Program.Answering(Sub(D)
+                              Dim S = TryCast(D, frmSearchdialog)
+                              If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                              S.SEARCHTXT.Text = CStr(Sales.SalesScalar("Select Name From Master_Account Where ID=@P0", Customer))
+                              Session.ClickOn(S.BTN_OK)
+                          End Sub, Sub() AccKey(F, Keys.F7))
+    End Sub
+
     Public Function SalesExec(ByVal Sql As String, ParamArray Values() As Object) As Boolean
         Return LanvaTec.General_Class.Sql_Execute(Sql, Values)
     End Function

@@ -534,13 +534,7 @@ Public Class SupermartTests
     ' list, makes a whole line at the batch's rate and the bill's totals take it.
     <Fact>
     Public Sub SupermartTakesABatchMadeInAPurchase()
-        Dim M = PurOpen(Function(X) X.PI_PURCHASEINVOICE)
-        Dim Batch = PurNewBatchNo()
-        Try
-            PurPickSupplier(M) : PurScan(M, Batch) : PurSave(M, "BTNSave")
-        Finally
-            PurClose(M)
-        End Try
+        Dim Batch = PurBoughtBatch()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
         Try
             F.TBatchNo.Text = Batch

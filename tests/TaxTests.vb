@@ -194,12 +194,7 @@ Public Module TaxArea
         Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
         Try
             Sales.TypeCell(F, 0, "Barcode", "TAXSALT")
-            Program.Answering(Sub(D)
-                                  Dim S = TryCast(D, frmSearchdialog)
-                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
-                                  S.SEARCHTXT.Text = CStr(Sql_Scalar(SqlOnError.Raise, "SELECT Name FROM Master_Account WHERE ID=@p0", Buyer))
-                                  Session.ClickOn(S.BTN_OK)
-                              End Sub, Sub() AccKey(F, Keys.F7))
+            Sales.PickCustomer(F, Buyer)
             Program.Answering(Sub(D)
                                   Dim S = TryCast(D, frmShipping)
                                   If S Is Nothing Then Sales.SalesReply(D) : Exit Sub

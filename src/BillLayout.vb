@@ -274,8 +274,6 @@ Public Class BillPrintDocument
     Private ReadOnly H As DataTable
     Private ReadOnly B As DataTable
     Private _row As Integer
-    ''' <summary>The texts drawn on the pages, in order.</summary>
-    Public ReadOnly Printed As New List(Of String)
 
     Public Sub New(ByVal Layout As BillLayout, ByVal Header As DataTable, ByVal Body As DataTable, ByVal VNo As String)
         L = Layout : H = Header : B = Body
@@ -286,12 +284,10 @@ Public Class BillPrintDocument
 
     Protected Overrides Sub OnBeginPrint(ByVal e As PrintEventArgs)
         _row = 0
-        Printed.Clear()
         MyBase.OnBeginPrint(e)
     End Sub
 
     Private Sub DrawItem(ByVal g As Graphics, ByVal it As BillLayoutItem, ByVal Text As String, ByVal Left As Single, ByVal Top As Single)
-        Printed.Add(Text)
         Using f As New Font("Arial", Math.Max(5.0F, it.FontSize), If(it.Bold, FontStyle.Bold, FontStyle.Regular))
             Dim sf As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap}
             sf.Alignment = If(it.Align = "R", StringAlignment.Far, If(it.Align = "C", StringAlignment.Center, StringAlignment.Near))

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports DevExpress.XtraBars
 
-' Issue 9: the administration screens, each opened from the ribbon or the application menu after login, and
+' The administration screens, each opened from the ribbon or the application menu after login, and
 ' what each saves read back by the program afterwards (login, rights, voucher numbers, option switches).
 Public Module AdminScreens
     ' Clicks Item and answers what opens: the admin password dialog gets Password, the screen T is handed to

@@ -285,7 +285,7 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
-    ' Issue 33: the lookup list follows what is typed into a line's Product cell, so the product typed by name is the one
+    ' The lookup list follows what is typed into a line's Product cell, so the product typed by name is the one
     ' put on the line. A Product cell left empty takes the list's first product (the batch product): its batch dialog
     ' cancelled, the line is marked as wanting its batch and takes another product.
     <Fact>

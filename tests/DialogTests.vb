@@ -1,4 +1,4 @@
-' Issue 7: the shared dialogs, each opened from a screen that uses it, returning what that screen reads back.
+' The shared dialogs, each opened from a screen that uses it, returning what that screen reads back.
 ' (The product lookup through frmSearchdialog and Message_Box with OK are in AdminTests: Stock and Enquiry Product.)
 Public Class DialogTests
     Implements IDisposable

@@ -162,13 +162,12 @@ Public Class HotelTests
         Assert.Equal(120D, CDec(Val(Kot.LAmount.Text)))
         Dim Pages = Program.Prints(Sub() Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Session.ClickOn(Kot.BTN_Hold)))
         Assert.Equal(0, Kot.PGrid.Rows.Count)
-        ' The KOT print lists both lines and the total.
+        ' The KOT print lists both lines, in the order taken, and the total.
         Dim Held = Function(Table As String) Kot.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Kot.KTable.Name).Value) = Table)
         Dim Hold = CStr(Held("HTL T1").Tag)
         Assert.Equal({"KOT_" & Hold}, Pages)
         Dim Kitchen = Printing.PrintArea.Printed("KOT", Hold)
-        Assert.Contains("HTL DOSA", Kitchen)
-        Assert.Contains("HTL VADA", Kitchen)
+        Assert.Equal({"HTL DOSA", "HTL VADA"}, Kitchen.Where(Function(T) T = "HTL DOSA" OrElse T = "HTL VADA"))
         Assert.Contains("Net Amount: 120.00", Kitchen)
         Hotel.TakeOrder(Kot, "HTL T2", "HTL BOY", "HD1", 1)
         Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Session.ClickOn(Kot.BTN_Hold))

@@ -306,7 +306,8 @@ Public Module PrintArea
     End Function
 
     ' The texts of the graphic bill VNo as the program printed it: its pages (Pages, else the last ones it wrote for the
-    ' bill in its Prints folder) are, pixel for pixel, those BillFor's default format draws for VNo, whose texts these are.
+    ' bill in its Prints folder) are, pixel for pixel, those BillFor's default format draws for VNo; the texts are that
+    ' format's header, body captions and lines, and footer, filled from the header and body it fetched for VNo.
     Public Function Printed(ByVal BillFor As String, ByVal VNo As String, Optional ByVal Pages As List(Of Image) = Nothing) As List(Of String)
         Dim L = BillLayout.Load("GUI", CLng(Sql_Scalar(SqlOnError.Raise, "SELECT MAX(ID) FROM GUI_Page_Settings WHERE SetDefault=1 AND BillFor=@p0", BillFor)))
         Dim H As DataTable = Nothing, B As DataTable = Nothing
@@ -322,7 +323,13 @@ Public Module PrintArea
         For I = 0 To Drawn.Count - 1
             Assert.True(Pixels(Drawn(I)).SequenceEqual(Pixels(Pages(I))), "page " & (I + 1) & " of " & Doc.DocumentName)
         Next
-        Return Doc.Printed
+        Dim Cols = L.BodyColumns(B)
+        Dim Texts = L.Expand("HEADER", H).Select(Function(It) It.Caption & BillLayout.FieldText(It.Field, H, B)).Concat(Cols.Select(Function(C) C.Caption)).ToList
+        For Each R As DataRow In B.Rows
+            Texts.AddRange(Cols.Select(Function(C) BillLayout.FieldText(C.Field, H, B, R)))
+        Next
+        Texts.AddRange(L.Expand("FOOTER", H).Select(Function(It) It.Caption & BillLayout.FieldText(It.Field, H, B)))
+        Return Texts
     End Function
 
     Private Function Pixels(ByVal Page As Image) As Byte()

@@ -50,7 +50,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' Issue 25.1: a sale to a customer picked with F7 asks for the cash received at the first Save and is stored at the
+    ' A sale to a customer picked with F7 asks for the cash received at the first Save and is stored at the
     ' second; the customer's ledger is debited with the bill.
     <Fact>
     Public Sub ACreditSaleToACustomerIsSavedAndDebitsTheCustomer()
@@ -72,7 +72,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' Issue 25.2: Shipping on a cash bill opens with the cash account's details; the ship-to copied from them is stored.
+    ' Shipping on a cash bill opens with the cash account's details; the ship-to copied from them is stored.
     <Fact>
     Public Sub TheShippingOfACashBillIsStored()
         Session.Login("ADMIN", "admin")
@@ -93,8 +93,8 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' Issue 25.7: a batch product bought in a purchase is sold on a second line by the batch picked from the batch list
-    ' (Enter twice: the first one only arms the list). Issue 26.6: the batch line (no location is picked on it) is
+    ' A batch product bought in a purchase is sold on a second line by the batch picked from the batch list
+    ' (Enter twice: the first one only arms the list). The batch line (no location is picked on it) is
     ' stored at its product's location, not at the first line's.
     <Fact>
     Public Sub ABatchProductBoughtInAPurchaseIsSoldByItsBatch()
@@ -122,7 +122,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' Issue 25.13: an open item (batch "*") takes its name from the Tamil name dialog when zgeneraloption.telvirix sets
+    ' An open item (batch "*") takes its name from the Tamil name dialog when zgeneraloption.telvirix sets
     ' Manual_Tamil_Dummy_Product, and its rate from the rate question.
     <Fact>
     Public Sub AnOpenItemTakesItsTamilNameAndRate()
@@ -146,7 +146,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' Issue 25.3: the day's clear (all users) and a user's clear are stored under numbers of their own.
+    ' The day's clear (all users) and a user's clear are stored under numbers of their own.
     <Fact>
     Public Sub DayCashClearAndUserCashClearAreKeptApart()
         Session.Login("ADMIN", "admin")
@@ -163,7 +163,7 @@ Public Class SalesTests
         Assert.Equal(2, CInt(Sales.SalesScalar("Select Count(*) From Daycash_clear Where VNo In (@P0,@P1)", Numbers(0), Numbers(1))))
     End Sub
 
-    ' Issue 25.4: with a company prefix set, a new bill shows the number it is saved under.
+    ' With a company prefix set, a new bill shows the number it is saved under.
     <Fact>
     Public Sub ANewBillShowsTheNumberItIsSavedUnder()
         Session.Login("ADMIN", "admin")
@@ -180,7 +180,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' Issue 25.10, 25.11: a TCS rate adds its amount to the bill, which stores it; Bulk Invoice lists the day's bill.
+    ' A TCS rate adds its amount to the bill, which stores it; Bulk Invoice lists the day's bill.
     <Fact>
     Public Sub TcsIsAddedToTheBillAndBulkInvoiceListsIt()
         Session.Login("ADMIN", "admin")
@@ -594,7 +594,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' The product lookup list shows while the user types into the Product cell (issue 26.9) and follows what is typed;
+    ' The product lookup list shows while the user types into the Product cell and follows what is typed;
     ' Enter takes its first product.
     <Fact>
     Public Sub TheProductLookupFollowsWhatIsTyped()

@@ -373,7 +373,7 @@ Public Class StockTests
         Assert.Single(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "INTERNALTRANSFER_IT-*").Except(Pages))
         Assert.Equal("5", StockSteps.StkLedger(Id, "STK STORE C"))
         Assert.Equal("3", StockSteps.StkLedger(Id, "STK STORE D"))
-        ' Issue 34.5: the lines keep no batch, as the counted stock, so the next transfer's Add shows what is left.
+        ' The lines keep no batch, as the counted stock, so the next transfer's Add shows what is left.
         Session.Click(F.PR_INTERNALTRANSFER)
         T = F.MdiChildren.OfType(Of frmInternaltransfer)().Last()
         T.SCompany.Text = F.CompanyName.Caption

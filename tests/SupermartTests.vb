@@ -530,7 +530,7 @@ Public Class SupermartTests
         End Try
     End Sub
 
-    ' Issue 34.2: a batch made in a purchase's batch dialog (which leaves its Quantity out), picked from the lookup
+    ' A batch made in a purchase's batch dialog (which leaves its Quantity out), picked from the lookup
     ' list, makes a whole line at the batch's rate and the bill's totals take it.
     <Fact>
     Public Sub SupermartTakesABatchMadeInAPurchase()

@@ -933,9 +933,9 @@ End Try
         Catch ex As Exception
         Finally
         End Try
-        ' A found bill keeps its points customer, points discount and salesman, and each line its own value before tax
+        ' A found or recalled held bill keeps its points customer, points discount and salesman, and each line its own value before tax
         ' (the Taxable read above is the header's), so saving it again keeps them.
-        Dim H As DataTable = If(Me.AccessibleName = "VIEW", Sql_Table("Select IsNull(PointsCustomer,0),IsNull(PointDiscount,0),IsNull(Salesman,0),IsNull((Select Name From Master_Account Where ID=SH.Salesman),'') From " & TableName & "_Header SH Where VNo=@P0", VNo), New DataTable)
+        Dim H As DataTable = If(Me.AccessibleName = "VIEW" Or TableName = "HOLD", Sql_Table("Select IsNull(PointsCustomer,0),IsNull(PointDiscount,0),IsNull(Salesman,0),IsNull((Select Name From Master_Account Where ID=SH.Salesman),'') From " & TableName & "_Header SH Where VNo=@P0", VNo), New DataTable)
         If H.Rows.Count <> 0 Then
             LPointsCustomer.Tag = Val(H.Rows(0)(0)) : LPointsDiscount.Text = Val(H.Rows(0)(1))
             If Val(H.Rows(0)(2)) <> 0 Then LSalesman.Tag = Val(H.Rows(0)(2)) : LSalesman.Text = H.Rows(0)(3)

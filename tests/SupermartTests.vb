@@ -418,20 +418,32 @@ Public Class SupermartTests
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
         Try
             Sales.SalesProduct("MART SALT", "MRT003", 20)
-            If Sales.SalesScalar("Select ID From Master_Account Where Name='MART SELLER'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status) Values('MART SELLER','MART SELLER','MART SELLER',6,0,'SALESMAN','SALESMAN','MART SELLER',1)")
-            Dim Seller = CLng(Sales.SalesScalar("Select ID From Master_Account Where Name='MART SELLER'"))
             Supermart.MartScan(F, "MRT003")
-            Program.Answering(Sub(D)
-                                  Dim S = TryCast(D, frmSearchdialog)
-                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
-                                  S.SEARCHTXT.Text = "MART SELLER"
-                                  Session.ClickOn(S.BTN_OK)
-                              End Sub, Sub() Sales.SalesCtrlKey(F, Keys.I))
+            Dim Seller = Supermart.MartSalesman(F)
             Dim VNo = Supermart.MartSave(F, 20)
             Assert.Equal(Seller, CLng(Sales.SalesScalar("Select Salesman From Sales_Header Where VNo=@P0", VNo)))
             Supermart.MartSearch(F, VNo)
             Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
             Supermart.MartSave(F, 20)
+            Assert.Equal(Seller, CLng(Sales.SalesScalar("Select Salesman From Sales_Header Where VNo=@P0", VNo)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' A bill held with a salesman comes back from its hold key with him, and the bill then saved is his.
+    <Fact>
+    Public Sub SupermartHeldBillKeepsItsSalesman()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            Dim Seller = Supermart.MartSalesman(F)
+            Supermart.MartScan(F, "MRT003")
+            ' Held and recalled; the first Save on the recalled bill takes the cashier to the cash box.
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "hold1"))
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "hold1"))
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Dim VNo = Supermart.MartSave(F, 20)
             Assert.Equal(Seller, CLng(Sales.SalesScalar("Select Salesman From Sales_Header Where VNo=@P0", VNo)))
         Finally
             Supermart.MartClose(F)
@@ -590,6 +602,18 @@ Public Module Supermart
                               Session.ClickOn(S.BTN_OK)
                           End Sub, Sub() MartKey(F.TBatchNo, Keys.F5))
     End Sub
+
+    ' Ctrl+I picks the salesman MART SELLER in the search dialog; returns his account id.
+    Public Function MartSalesman(ByVal F As MASTER_SALES_SUPERMART_NEW) As Long
+        If Sales.SalesScalar("Select ID From Master_Account Where Name='MART SELLER'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status) Values('MART SELLER','MART SELLER','MART SELLER',6,0,'SALESMAN','SALESMAN','MART SELLER',1)")
+        Program.Answering(Sub(D)
+                              Dim S = TryCast(D, frmSearchdialog)
+                              If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                              S.SEARCHTXT.Text = "MART SELLER"
+                              Session.ClickOn(S.BTN_OK)
+                          End Sub, Sub() Sales.SalesCtrlKey(F, Keys.I))
+        Return CLng(Sales.SalesScalar("Select ID From Master_Account Where Name='MART SELLER'"))
+    End Function
 
     ' Cash received typed, then Save; returns the bill number saved.
     Public Function MartSave(ByVal F As MASTER_SALES_SUPERMART_NEW, ByVal Cash As Decimal, Optional ByVal Button As String = "BTNSave") As String

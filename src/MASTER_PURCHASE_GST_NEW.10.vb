@@ -79,6 +79,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
             PGrid.CurrentRow.Tag = SingleInteger("Select Batch From Master_Product Where ID='" & PGrid.CurrentRow.Cells("Product").Tag & "'",False)
             PGrid.CurrentRow.Cells("Weightscale").Tag = SingleInteger("Select Weightscale From Master_Product Where ID='" & PGrid.CurrentRow.Cells("Product").Tag & "'",False)
             If PGrid.CurrentRow.Tag = 1 Then
+                Grid_Row_Product_Only(PGrid.CurrentRow.Index, "Grid", PGrid.CurrentRow.Cells("Product").Tag)
                 Try
                     If My.Settings.Purchase_KeyDN = False Then
                         If Not BATCHSEARCH("SELECT", Val(PGrid.CurrentRow.Cells("Product").Tag), "Grid") Then

@@ -285,9 +285,10 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
-    ' Issue 33: the lookup list follows what is typed into a line's Product cell, so the product typed by name is the one
+    ' The lookup list follows what is typed into a line's Product cell, so the product typed by name is the one
     ' put on the line. A Product cell left empty takes the list's first product (the batch product): its batch dialog
-    ' cancelled, the line is marked as wanting its batch and takes another product.
+    ' cancelled, the line is marked as wanting its batch and takes another product. A batch product typed over it takes
+    ' the batch picked in its dialog and the product's unit and tax, and the line is saved with them.
     <Fact>
     Public Sub TheProductTypedByNameIsPutOnTheLine()
         Dim M = AgOpen("PURCHASE")
@@ -316,6 +317,16 @@ Public Class AgencymartPurchaseTests
             Program.Answering(Sub(D) D.Close(), Sub() Assert.Equal("AG TEA", Type("AG TEA")))
             Assert.Equal(CStr(SingleInteger("Select ID From Master_Product Where Name='AG TEA'", False)), CStr(G.Rows(0).Cells("Product").Tag))
             Assert.Equal("BASE", CStr(G.Rows(0).Cells("BatchNO").Value))
+            Dim Oil = Sales.SalesProduct("AG OIL", "AGOIL", 10, 5)
+            Sales.SalesExec("UPDATE Master_Product SET Batch=1 Where ID=@P0", Oil)
+            Sales.SalesExec("INSERT INTO Master_BatchList (BatchNo, Product, Purchaserate, SalesRate, Mrp, Discount, FreeProductQty) VALUES ('AGB1',@P0,8,10,10,0,0)", Oil)
+            Program.Answering(Sub(D)
+                                  If TypeOf D Is LanvaTec.MASTER_BATCH Then CType(D, LanvaTec.MASTER_BATCH).DGV.Focus() : PurKey(Keys.Enter) Else PurAnswer(D)
+                              End Sub, Sub() Type("AG OIL"))
+            PurPickSupplier(M)
+            Dim VNo = PurCtl(M, "TInvoice").Text
+            Dim Shown = PurSave(M, "BTNSave")
+            Assert.True(1 = CInt(Sales.SalesScalar("Select Count(*) From Purchase_Body Where VNo=@P0 And Product=@P1 And Unit=(Select DefaultUnit From Master_Product Where ID=@P1) And Tax=(Select Tax From Master_Product Where ID=@P1)", VNo, Oil)), String.Join(" // ", Shown))
         Finally
             PurClose(M)
         End Try

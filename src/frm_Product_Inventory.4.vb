@@ -79,7 +79,7 @@ Partial Public Class frm_Product_Inventory
             Me.DGV.Rows(i).Cells("FREEPRODUCT").Tag = (Dt.Rows(i).Item("FREEPRODUCT"))
             Me.DGV.Rows(i).Cells("FREEPRODUCTQTY").Value = Dt.Rows(i).Item("FREEPRODUCTQTY")
             Me.DGV.Rows(i).Cells(SPINCLRATE.Name).Value = Val(Dt.Rows(i).Item("SPLINCLRATE"))
-            Me.DGV.Rows(i).Cells(SPINCLRATE.Name).Tag = Val(Dt.Rows(i).Item("TaxRate"))
+            Me.DGV.Rows(i).Cells(SPINCLRATE.Name).Tag = Val(Convert.ToString(Dt.Rows(i).Item("TaxRate")))
             If i = 0 Then MrginList(i)
         Next
         DEFAULT_UNIT_SET(0, False)

@@ -82,6 +82,25 @@ Public Class StockTests
         Assert.Equal("1", StockSteps.StkValue("Select Count(*) From Master_Pricelist Where ProductName=" & Id))
     End Sub
 
+    ' A product saved with its Tax box left empty opens from the list's Edit Product cell with its card filled.
+    <Fact>
+    Public Sub AProductWithNoTaxOpensFilledForEdit()
+        Dim Id = StockSteps.StkProduct("STK ROCK SALT", 10, 12, Tax:="")
+        Dim Master = StockSteps.StkProductMaster()
+        Dim Grid = Program.Controls(Master).OfType(Of DataGridView).First(Function(G) G.Name = "DGV")
+        Dim Card As String() = Nothing
+        StockSteps.StkAnswering(Sub(D)
+                                    Dim P = TryCast(D, frm_Product_Inventory)
+                                    If P IsNot Nothing Then Card = {P.IDTxt.Text, P.NameTxt.Text, String.Join(",", From R In P.DGV.Rows.Cast(Of DataGridViewRow)() Select CStr(Val(R.Cells("SALESRATE").Value)))}
+                                End Sub, Sub()
+                                             Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow)().First(Function(R) Val(R.Tag) = Id).Cells("Nosil")
+                                             StockSteps.StkRaise(Grid, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+                                         End Sub)
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
+        Assert.Equal("", StockSteps.StkValue("Select TaxRate From Master_Account Where ID=(Select Tax From Master_Product Where ID=" & Id & ")"))
+        Assert.Equal({CStr(Id), "STK ROCK SALT", "12"}, Card)
+    End Sub
+
     ' CHECK_ERROR_GRID refuses a product with no name with the program's message; nothing is stored.
     <Fact>
     Public Sub AProductWithNoNameIsRefused()
@@ -541,9 +560,9 @@ Public Module StockSteps
         StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
     End Sub
 
-    ' A new product made on the product master's New screen: its group, tax, unit (picked in the unit
-    ' grid), purchase and sales rates and a photo picked in the file dialog. Returns its ID.
-    Public Function StkProduct(ByVal Name As String, ByVal Purchase As Decimal, ByVal Sales As Decimal, Optional ByVal Location As String = "", Optional ByVal Batch As Boolean = False) As Integer
+    ' A new product made on the product master's New screen: its group, tax (Tax; "" leaves it empty), unit
+    ' (picked in the unit grid), purchase and sales rates and a photo picked in the file dialog. Returns its ID.
+    Public Function StkProduct(ByVal Name As String, ByVal Purchase As Decimal, ByVal Sales As Decimal, Optional ByVal Location As String = "", Optional ByVal Batch As Boolean = False, Optional ByVal Tax As String = "STK GST 5") As Integer
         StkLogin()
         If StkValue("Select Count(*) From Master_Product Where Name='" & Name & "'") <> "0" Then Return CInt(StkValue("Select ID From Master_Product Where Name='" & Name & "'"))
         StkTax("STK GST 5", 5)
@@ -565,7 +584,7 @@ Public Module StockSteps
                                         Dim P = CType(D, frm_Product_Inventory)
                                         P.NameTxt.Text = Name
                                         P.GroupNameTxt.Text = Name & " GROUP"
-                                        P.TaxTxt.Text = "STK GST 5"
+                                        P.TaxTxt.Text = Tax
                                         P.BarcodeTxt.Text = Name.Replace(" ", "")
                                         P.LocationTxt.Text = Location
                                         P.BatchChk.Checked = Batch

@@ -843,7 +843,7 @@ Partial Class frmAccountsentry : Inherits DevExpress.XtraEditors.XtraForm
         Me.PanelControl1.Location = New System.Drawing.Point(0, 616)
         Me.PanelControl1.Name = "PanelControl1"
         Me.PanelControl1.Size = New System.Drawing.Size(633, 41)
-        Me.PanelControl1.TabIndex = 34
+        Me.PanelControl1.TabIndex = 92
         '
         'BTNPrint
         '

@@ -675,7 +675,7 @@ Partial Class frmdaybooksentry
         Me.PanelControl1.Location = New System.Drawing.Point(0, 556)
         Me.PanelControl1.Name = "PanelControl1"
         Me.PanelControl1.Size = New System.Drawing.Size(633, 41)
-        Me.PanelControl1.TabIndex = 34
+        Me.PanelControl1.TabIndex = 92
         '
         'BTNPrint
         '

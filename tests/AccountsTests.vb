@@ -241,6 +241,31 @@ Public Class AccountsTests
         Assert.True(Moved)
         AccCloseAll()
     End Sub
+
+    ' With Mode chosen, Enter where the focus is: Mode, Bank (CASH), Amount (typed), Remarks, then on Save.
+    <Fact>
+    Public Sub AVoucherIsEnteredWithEnterAloneFromModeToSave()
+        Dim C = AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER), "ACC ENTER CUSTOMER", "9000000011")
+        Dim F = AccOpen(Of Master_Accountsentry)(Program.MainForm().AC_ACCOUNTSENTRY)
+        F.TType.SelectedIndex = 0
+        Dim VNo As String = ""
+        AccAnswering(Sub(D)
+                         If TypeOf D Is frmSearchdialog Then AccPick(D, "ACC ENTER CUSTOMER") : Exit Sub
+                         If Not TypeOf D Is frmAccountsentry Then AccReply(D) : Exit Sub
+                         Dim E = CType(D, frmAccountsentry)
+                         Session.ClickOn(E.TAccount)
+                         VNo = E.LVNo.Text
+                         E.TMode.Focus()
+                         For i = 1 To 5
+                             If E.TAmount.ContainsFocus Then E.TAmount.MaskBox.Text = "90"
+                             Dim At = Program.Controls(E).First(Function(X) X.Focused)
+                             If TypeOf At Is Button Then CType(At, Button).PerformClick() Else AccKey(At, Keys.Return)
+                         Next
+                     End Sub, Sub() F.BTNNew.PerformClick())
+        Assert.Equal(90D, Sql_Decimal("Select Debit From Cash_Header Where VNo=@P0", VNo))
+        Assert.Equal(90D, Sql_Decimal("Select Sum(Credit) From Cash_Body Where VNo=@P0 And Account=@P1", VNo, C))
+        AccCloseAll()
+    End Sub
 End Class
 
 ' Drives the accounts screens as a user does: ribbon items, dialogs answered, search picks.

@@ -521,7 +521,7 @@ Namespace DevExpress.XtraEditors
 
         Protected Sub ClosePopup()
             If _popup IsNot Nothing AndAlso _popup.Visible Then _popup.Close()
-            If MaskBox.CanFocus Then MaskBox.Focus()
+            If MaskBox.CanFocus Then MaskBox.Focus() Else Focus()
         End Sub
 
         Protected Overrides Sub OnClickButton(button As EditorButton)

@@ -324,11 +324,13 @@ Public Class StockTests
         Assert.Equal({"PURB0", "PURNOS", "STK SOAP"}, Lines)
     End Sub
 
-    ' J59: stock found at its location by the product's code, moved to another location.
+    ' J59: stock found at its location by the product's code, moved to another location; Print saves the transfer and
+    ' prints its lines by its default format (a page in Prints/).
     <Fact>
     Public Sub ALocationTransferMovesStockBetweenLocations()
         Dim Id = StockSteps.StkStockAt("STK TEA", "STK STORE A", 10)
         StockSteps.StkLocation("STK STORE B")
+        Dim Pages = IO.Directory.GetFiles(PrintSupport.PrintsFolder())
         Dim F = Program.MainForm()
         Session.Click(F.PR_LOCATIONTRANSFER)
         Dim T = F.MdiChildren.OfType(Of frmLocationTransfer)().Last()
@@ -342,9 +344,14 @@ Public Class StockTests
         Row.Cells(T.MQty.Name).Value = 4
         StockSteps.StkRaise(T.Pgrid, "OnCellEndEdit", New DataGridViewCellEventArgs(T.MQty.Index, 0))
         Dim Shown As New List(Of String)
-        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() StockSteps.StkPress(T.BTNSave))
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() StockSteps.StkPress(T.BTNPrint))
         StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() T.Close())
-        Assert.Single(Shown, Function(S) S.StartsWith("Location Transfer" & vbCrLf & "Voucher LT-"))
+        Dim VNo = Shown.Single(Function(S) S.StartsWith("Location Transfer" & vbCrLf & "Voucher LT-")).Split(" "c)(2)
+        Assert.Single(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "LOCATIONTRANSFER_" & VNo & "_*").Except(Pages))
+        Dim H As DataTable = Nothing, B As DataTable = Nothing
+        BillLayout.Load("GUI", CLng(StockSteps.StkValue("Select ID From GUI_Page_Settings Where BillFor='LOCATIONTRANSFER'"))).Fetch(VNo, H, B)
+        Assert.Equal("STK TEA", CStr(B.Rows(0)("ProductName")))
+        Assert.Equal(4D, CDec(B.Rows(0)("Quantity")))
         Assert.Equal("6", StockSteps.StkLedger(Id, "STK STORE A"))
         Assert.Equal("4", StockSteps.StkLedger(Id, "STK STORE B"))
     End Sub

@@ -379,6 +379,7 @@ INSERT INTO GUI_Page_Settings (BillFor, BillName, SetDefault, Status, Copy, Prin
 INSERT INTO GUI_Page_Settings (BillFor, BillName, SetDefault, Status, Copy, Printtype) VALUES ('DAMAGED_16', 'DAMAGED_16', 1, 1, 1, 'Print')
 INSERT INTO GUI_Page_Settings (BillFor, BillName, SetDefault, Status, Copy, Printtype) VALUES ('PRODUCTION', 'PRODUCTION', 1, 1, 1, 'Print')
 INSERT INTO GUI_Page_Settings (BillFor, BillName, SetDefault, Status, Copy, Printtype) VALUES ('INTERNALTRANSFER', 'INTERNALTRANSFER', 1, 1, 1, 'Print')
+INSERT INTO GUI_Page_Settings (BillFor, BillName, SetDefault, Status, Copy, Printtype) VALUES ('LOCATIONTRANSFER', 'LOCATIONTRANSFER', 1, 1, 1, 'Print')
 INSERT INTO GUI_Page_Settings (BillFor, BillName, SetDefault, Status, Copy, Printtype) VALUES ('HOLD', 'HOLD', 1, 1, 1, 'Print')
 INSERT INTO GUI_Page_Settings (BillFor, BillName, SetDefault, Status, Copy, Printtype) VALUES ('DAYCASH', 'DAYCASH', 1, 1, 1, 'Print')
 INSERT INTO GUI_Page_Settings (BillFor, BillName, SetDefault, Status, Copy, Printtype) VALUES ('SALARYPRINT', 'SALARYPRINT', 1, 1, 1, 'Print')

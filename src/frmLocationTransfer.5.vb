@@ -1,4 +1,4 @@
-' Numbering, totals (Calcul), checks, save, search, delete, new, date and batch-pick of the transfer, under the
+' Numbering, totals of quantity and value (Calcul), checks, save, search, delete, new, date and batch-pick of the transfer, under the
 ' voucher prefix LT- (as LocationTransfered numbers them) and type LocationTransfer.
 Partial Public Class frmLocationTransfer
     Inherits DevExpress.XtraEditors.XtraForm
@@ -6,10 +6,12 @@ Partial Public Class frmLocationTransfer
     Public Sub Calcul()
         Try
             A_Qty.Text = 0
+            LNetvalue.Text = 0
 
             For i As Integer = 0 To Pgrid.Rows.Count - 1
 
                 A_Qty.Text = Val(A_Qty.Text) + Val(Pgrid.Rows(i).Cells(MQty.Name).Value)
+                LNetvalue.Text = Val(LNetvalue.Text) + Val(Pgrid.Rows(i).Cells(Netvalue.Name).Value)
 
             Next
         Catch ex As Exception

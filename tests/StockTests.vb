@@ -362,6 +362,8 @@ Public Class StockTests
         Assert.Equal(10D, CDec(Row.Cells(T.MStock.Name).Value))
         Row.Cells(T.MQty.Name).Value = 4
         StockSteps.StkRaise(T.Pgrid, "OnCellEndEdit", New DataGridViewCellEventArgs(T.MQty.Index, 0))
+        Row.Cells(T.Rate.Name).Value = 10
+        StockSteps.StkRaise(T.Pgrid, "OnCellEndEdit", New DataGridViewCellEventArgs(T.Rate.Index, 0))
         Dim Shown As New List(Of String)
         StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() StockSteps.StkPress(T.BTNPrint))
         StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() T.Close())
@@ -371,6 +373,8 @@ Public Class StockTests
         BillLayout.Load("GUI", CLng(StockSteps.StkValue("Select ID From GUI_Page_Settings Where BillFor='LOCATIONTRANSFER'"))).Fetch(VNo, H, B)
         Assert.Equal("STK TEA", CStr(B.Rows(0)("ProductName")))
         Assert.Equal(4D, CDec(B.Rows(0)("Quantity")))
+        Assert.Equal(40D, CDec(B.Rows(0)("NetAmount")))
+        Assert.Equal(40D, CDec(H.Rows(0)("InvoiceValue")))
         Assert.Equal("6", StockSteps.StkLedger(Id, "STK STORE A"))
         Assert.Equal("4", StockSteps.StkLedger(Id, "STK STORE B"))
     End Sub

@@ -122,8 +122,8 @@ Public Class BillLayout
             If k = "INTERNALTRANSFER" Then HeaderQuery = "SELECT H.*, '' AS AccountName, '' AS AccountAddress, '' AS AccountGSTIN, ISNULL(MC.Name,'') AS CompanyName, ISNULL(MC.Register,'') AS CompanyGSTIN, CONVERT(nvarchar(10),H.Date,103) AS BillDate FROM " & headerTable & " H LEFT JOIN Master_Company MC ON MC.ID=H.Company WHERE H.VNo=@VNo"
             BodyQuery = "SELECT ISNULL(MP.Name,'') AS ProductName, ISNULL(B.Quantity,0) AS Quantity, ISNULL(B." & rateColumn & ",0) AS Rate, " &
                 "ISNULL(B.TaxAmount,0) AS TaxAmount, ISNULL(B.NetAmount,0) AS NetAmount FROM " & bodyTable & " B LEFT JOIN Master_Product MP ON MP.ID=B.Product WHERE B.VNo=@VNo ORDER BY B.ID"
-            ' The products a production, an internal or a location transfer moved; their body (Production_Body) keeps no tax.
-            If k = "PRODUCTION" Or k = "INTERNALTRANSFER" Or k = "LOCATIONTRANSFER" Then BodyQuery = BodyQuery.Replace("ISNULL(B.TaxAmount,0)", "0")
+            ' The products a production or a transfer moved; their body (Production_Body) keeps no tax.
+            If bodyTable = "Production_Body" Then BodyQuery = BodyQuery.Replace("ISNULL(B.TaxAmount,0)", "0")
             Dim title = If(BillName = "", BillFor, BillName)
             ' The KOT screen stores its bill total in NetAmount.
             Dim total = If(k.StartsWith("KOT"), "NetAmount", "InvoiceValue")

@@ -242,7 +242,7 @@ Public Class AccountsTests
         AccCloseAll()
     End Sub
 
-    ' With Mode chosen, Enter where the focus is: Mode, Bank (CASH), Amount (typed), Remarks, then on Save.
+    ' Mode left as the entry opens it, then Enter where the focus is: Mode, Bank (CASH), Amount (typed), Remarks, then on Save.
     <Fact>
     Public Sub AVoucherIsEnteredWithEnterAloneFromModeToSave()
         Dim C = AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER), "ACC ENTER CUSTOMER", "9000000011")

@@ -440,7 +440,7 @@ Public Class ReportRun
     End Sub
 End Class
 
-' The vouchers of the issue entered on the screens, once per database: products E SOAP (8/10) and E OIL (40/50) at 5%
+' The vouchers the reports are checked on, entered on the screens, once per database: products E SOAP (8/10) and E OIL (40/50) at 5%
 ' on the product master, a cash sale of 10 and 2 with a salesman, a cheque receipt of 150 from a customer into E BANK,
 ' a journal of 40 (E RENT to E OWNER) and a production of 1 E OIL from 1 E SOAP.
 Public Module ScreenData

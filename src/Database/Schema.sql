@@ -1077,7 +1077,7 @@ GO
 CREATE VIEW gstr1b AS
 SELECT SB.VNo, SB.Company, CASE WHEN ISNULL(SB.TaxAmount,0)<>0 THEN 'GST' ELSE 'NONGST' END AS BF, SB.NetAmount FROM Sales_Body SB
 GO
--- ===== Payroll (issue 16): the salary a month's attendance gives =====
+-- ===== Payroll: the salary a month's attendance gives =====
 -- Salarysummary lists, for each salary month of Staffholidays_master (VNo = its Name, e.g. Dec-2026-Salary) and
 -- each staff member (type 6) who attended in it, what frmSalarycredits pays and Main_Salarypayment shows: the basic
 -- pay with the increments dated up to the month's end, the duties payable (TWDays, the month's days less holidays),
@@ -1106,7 +1106,7 @@ SELECT SH.VNo, 'GST' AS TaxSch, 'B2B' AS SupTyp, 'N' AS IgstOnIntra, 'N' AS RegR
  ISNULL(SH.Distance,0) AS Distance, ISNULL(SH.TransMode,'') AS TransMode, ISNULL(SH.TransDocNo,'') AS TransDocNo, ISNULL(SH.Transporter,'') AS Transporter, ISNULL(SH.SVehicle,'') AS VehNo, ISNULL(SH.VehType,'') AS VehType, ISNULL(SH.Shipping,'') AS Shipping
 FROM Sales_Header SH JOIN Sales_Body SB ON SB.VNo=SH.VNo JOIN Master_Company MC ON MC.ID=SH.Company LEFT JOIN Master_Account MA ON MA.ID=SH.Account LEFT JOIN Master_Product MP ON MP.ID=SB.Product
 GO
--- ===== Hotel front office (issue 17): receipts of a booking kept by frmReservationform =====
+-- ===== Hotel front office: receipts of a booking kept by frmReservationform =====
 ALTER TABLE HotelRoomReceipt_Body ADD Particular nvarchar(200) NULL
 GO
 ALTER TABLE HotelRoomReceipt_Body ADD Amount decimal(18,2) NULL
@@ -1121,7 +1121,7 @@ ALTER TABLE HotelRoomReceipt_Body ADD CardType nvarchar(50) NULL
 GO
 ALTER TABLE HotelRoomReceipt_Body ADD BankName nvarchar(50) NULL
 GO
--- ===== Reports (issue 10): views the report catalogue (ReportCatalogue.vb) reads =====
+-- ===== Reports: views the report catalogue (ReportCatalogue.vb) reads =====
 CREATE VIEW Report_VoucherDate AS
 SELECT VNo, Date, 'PURCHASE' AS Type FROM Purchase_Header
 UNION ALL SELECT VNo, Date, 'SALESRETURN' FROM SALESRETURN_Header
@@ -1154,7 +1154,7 @@ UNION ALL SELECT VNo, Date, Company, (SELECT MIN(ID) FROM Master_Account WHERE A
 UNION ALL SELECT VNo, Date, Company, (SELECT MIN(ID) FROM Master_Account WHERE AccountType=202), 'PURCHASE RETURN '+ISNULL((SELECT Name FROM Master_Account WHERE ID=SH.Account),''), 0, ISNULL(InvoiceValue,0) FROM PURCHASERETURN_Header SH
 GO
 
--- ===== Added for the stock screens (issue 14, h-stock): tables the new masters keep =====
+-- ===== Stock screens: tables the new masters keep =====
 -- MASTER_NOSIL: pump nozzles (nosils) of a fuel product.
 CREATE TABLE Master_Nosil (
   ID bigint IDENTITY(1,1) NOT NULL PRIMARY KEY, Name nvarchar(100) NULL, NosilType nvarchar(200) NULL, Product bigint NULL,
@@ -1162,7 +1162,7 @@ CREATE TABLE Master_Nosil (
 )
 GO
 
--- ===== Printing and pump closing (issues 8 and 11) =====
+-- ===== Printing and pump closing =====
 -- Bill_Layout: the layout of a graphic (PageType GUI) or text (CUI) bill format, one row per item of the
 -- GUI_/CUI_Page_Settings row PageID. Section PAGE holds the page (X = width, Y = height: hundredths of an
 -- inch for GUI, characters and lines for CUI; Width = printer number 1-5); HQUERY and BQUERY hold the
@@ -1188,7 +1188,7 @@ GO
 
 
 
--- ===== Purchase (issue 13): order, material-request and delivery-note numbers a purchase line came from =====
+-- ===== Purchase: order, material-request and delivery-note numbers a purchase line came from =====
 -- frmPurchaseinfo (Main_Purchase) SaveHeader writes OrderNo, MaterialNo and DeliveryNo on every line of each purchase kind;
 -- PURCHASEPERFORMA_Header takes the estimate amount as the other purchase headers do.
 ALTER TABLE Purchase_Body ADD OrderNo nvarchar(100) NULL
@@ -1242,7 +1242,7 @@ GO
 ALTER TABLE PURCHASEPERFORMA_Header ADD ESTIMATEVALUE decimal(18,2) NULL
 GO
 
--- ===== Stock screens (issue 14, t-stock): physical stock and indent entry (Master_Physicalstock2) write the =====
+-- ===== Stock screens: physical stock and indent entry (Master_Physicalstock2) write the =====
 -- order, material-request and delivery-note numbers into their body tables as the purchase bodies do.
 ALTER TABLE PHYSICALSTOCK_Body ADD OrderNo nvarchar(100) NULL
 GO
@@ -1257,7 +1257,7 @@ GO
 ALTER TABLE INDENTENTRY_Body ADD DeliveryNo nvarchar(100) NULL
 GO
 
--- ===== purB (issue 13): columns the purchase screens read from every purchase kind's header =====
+-- ===== Purchase: columns the purchase screens read from every purchase kind's header =====
 -- The bill search (frmSearchdialog, Tag INVOICE) lists each header's PointsCustomer, TaxType and OrderTaken; MASTER_PURCHASE_GST_NEW's
 -- VIEWRowAdd reads TaxType and its Copy to Performa writes it into PURCHASEPERFORMA_Header.
 ALTER TABLE Purchase_Header ADD PointsCustomer bigint NULL

@@ -650,7 +650,7 @@ INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Displa
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('SM_SALESPERFORMARETURN_5', 'NetAmount', 90, 'NetAmount', 1, 4, 'True')
 GO
 
--- ===== purA (issue 13): the net charges grid (MASTER_NETCHARGES) of each purchase kind: its Template shows only the
+-- ===== Purchase: the net charges grid (MASTER_NETCHARGES) of each purchase kind: its Template shows only the
 -- columns named here (GridName = the kind's Salestype and _NETCHARGES). =====
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASE_6_NETCHARGES', 'Type', 70, 'Type', 1, 0, 'False')
 INSERT INTO GridAdjustment (GridName, Field, Width, LabelName, Visiblity, Display_At, Readonlyfield) VALUES ('PURCHASE_6_NETCHARGES', 'Account', 200, 'Account', 1, 1, 'False')

@@ -112,6 +112,7 @@ Partial Public Class frmLocationTransfer
         DateValue = Format(Now.Date, "yyyy-MM-dd")
 
         A_Qty.Text = "0.00"
+        LNetvalue.Text = "0.00"
 
         ID_V = 0
 

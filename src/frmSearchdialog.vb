@@ -199,7 +199,7 @@ Public Class frmSearchdialog
             condition = "(NAME Like '%#VALUES#%')"
         End If
 
-        If Me.Tag = "INVOICE" Then
+        If Me.Tag = "INVOICE" Or Me.Tag = "PRODUCTION_HEADER" Then
 
             Dim vnousername As String = ""
             If MAINFORM.GENERAL_OPTIONS_1("Uservisevno_sales") = 1 Then vnousername = " And Username=" & Val(MAINFORM.Username.Tag) & ""

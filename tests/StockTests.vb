@@ -344,7 +344,7 @@ Public Class StockTests
     End Sub
 
     ' J59: stock found at its location by the product's code, moved to another location; Print saves the transfer and
-    ' prints its lines by its default format (a page in Prints/).
+    ' prints its lines and its Net Amount by its default format (the page in Prints/).
     <Fact>
     Public Sub ALocationTransferMovesStockBetweenLocations()
         Dim Id = StockSteps.StkStockAt("STK TEA", "STK STORE A", 10)
@@ -369,14 +369,46 @@ Public Class StockTests
         StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() T.Close())
         Dim VNo = Shown.Single(Function(S) S.StartsWith("Location Transfer" & vbCrLf & "Voucher LT-")).Split(" "c)(2)
         Assert.Single(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "LOCATIONTRANSFER_" & VNo & "_*").Except(Pages))
-        Dim H As DataTable = Nothing, B As DataTable = Nothing
-        BillLayout.Load("GUI", CLng(StockSteps.StkValue("Select ID From GUI_Page_Settings Where BillFor='LOCATIONTRANSFER'"))).Fetch(VNo, H, B)
-        Assert.Equal("STK TEA", CStr(B.Rows(0)("ProductName")))
-        Assert.Equal(4D, CDec(B.Rows(0)("Quantity")))
-        Assert.Equal(40D, CDec(B.Rows(0)("NetAmount")))
-        Assert.Equal(40D, CDec(H.Rows(0)("InvoiceValue")))
+        Dim Printed = Printing.PrintArea.Printed("LOCATIONTRANSFER", VNo)
+        Assert.Contains("STK TEA", Printed)
+        Assert.Contains("4.00", Printed)
+        Assert.Contains("Net Amount: 40.00", Printed)
         Assert.Equal("6", StockSteps.StkLedger(Id, "STK STORE A"))
         Assert.Equal("4", StockSteps.StkLedger(Id, "STK STORE B"))
+    End Sub
+
+    ' J59 after a save: New shows the quantity and the value at 0.00, and Search (behind the admin password) lists
+    ' the day's transfer, which loads with its line when picked.
+    <Fact>
+    Public Sub ASavedLocationTransferIsClearedByNewAndFoundBySearch()
+        StockSteps.StkStockAt("STK SUGAR", "STK STORE E", 5)
+        StockSteps.StkLocation("STK STORE F")
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_LOCATIONTRANSFER)
+        Dim T = F.MdiChildren.OfType(Of frmLocationTransfer)().Last()
+        T.SCompany.Text = F.CompanyName.Caption
+        T.SLocation.Text = "STK STORE F"
+        T.TCode.Text = "STKSUGAR"
+        T.BTN_Add.PerformClick()
+        T.Pgrid.Rows(0).Cells(T.MQty.Name).Value = 2
+        StockSteps.StkRaise(T.Pgrid, "OnCellEndEdit", New DataGridViewCellEventArgs(T.MQty.Index, 0))
+        T.Pgrid.Rows(0).Cells(T.Rate.Name).Value = 10
+        StockSteps.StkRaise(T.Pgrid, "OnCellEndEdit", New DataGridViewCellEventArgs(T.Rate.Index, 0))
+        Dim VNo = T.TInvoice.Text
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() StockSteps.StkPress(T.BTNSave))
+        Dim Cleared = {T.A_Qty.Text, T.LNetvalue.Text}
+        Dim Listed As New List(Of String)
+        StockSteps.StkAnswering(Sub(D)
+                                    Dim S = TryCast(D, frmSearchdialog)
+                                    If S Is Nothing Then PurchaseScreen.PurAnswer(D) : Exit Sub
+                                    Listed.AddRange(S.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(1).Value)))
+                                    StockSteps.StkPick(S, VNo)
+                                End Sub, Sub() StockSteps.StkPress(T.BTNSearch))
+        Dim Loaded = {T.TInvoice.Text, CStr(T.Pgrid.Rows(0).Cells(T.MProduct.Name).Value), CStr(T.Pgrid.Rows(0).Cells(T.MQty.Name).Value)}
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() T.Close())
+        Assert.Equal({"0.00", "0.00"}, Cleared)
+        Assert.Contains(VNo, Listed)
+        Assert.Equal({VNo, "STK SUGAR", "2"}, Loaded)
     End Sub
 
     ' J58: stock issued from its location and received at the chosen one; Print saves the transfer and prints it by

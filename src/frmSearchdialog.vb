@@ -108,7 +108,7 @@ Public Class frmSearchdialog
             FIELD = " Master_Account "
             condition = "(Name Like '#VALUES#%') AND ISGROUP=1 " & AccessibleDescription & " ORDER BY Name"
         End If
-        If Me.Tag = "PRODUCTGROUP" Then
+        If Me.Tag = "PRODUCTGROUP" Or Me.Tag = "SearchproductGroup" Then
             FIELD1 = " Top(50) ID,Name "
             FIELD = " Master_PRODUCT "
             condition = "(Name Like '#VALUES#%') AND ISGROUP=1 " & AccessibleDescription & " ORDER BY Name"

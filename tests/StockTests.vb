@@ -260,6 +260,40 @@ Public Class StockTests
         Assert.Equal({"STK GST 5", "5"}, Shown)
     End Sub
 
+    ' J24: the Group button on the product card lists the groups made on the group screen whose names begin with what
+    ' is typed; the group picked fills the card's Group.
+    <Fact>
+    Public Sub TheProductCardsGroupButtonListsTheGroups()
+        Dim Master = StockSteps.StkProductMaster()
+        Dim Listed As New List(Of String)
+        Dim Group As String = Nothing
+        StockSteps.StkAnswering(Sub(D)
+                                    If StockSteps.StkMessage(D, New List(Of String)) Then Exit Sub
+                                    If TypeOf D Is PRODUCTGROUP Then
+                                        Dim G = CType(D, PRODUCTGROUP)
+                                        G.NameTxt.Text = "STK PICKLES"
+                                        G.BTNSave.PerformClick()
+                                        G.BTNClose.PerformClick()
+                                    ElseIf TypeOf D Is frmSearchdialog Then
+                                        Dim S = CType(D, frmSearchdialog)
+                                        S.SEARCHTXT.Text = "STK PICK"
+                                        Listed.AddRange(From R In S.DGV.Rows.Cast(Of DataGridViewRow) Select CStr(R.Cells("Name").Value))
+                                        StockSteps.StkPick(S, "STK PICK")
+                                    ElseIf TypeOf D Is frm_Product_Inventory Then
+                                        Dim P = CType(D, frm_Product_Inventory)
+                                        Session.ClickOn(Program.Controls(P.GroupNameTxt).OfType(Of Button)().First())
+                                        Group = P.GroupNameTxt.Text
+                                        P.DialogResult = DialogResult.Cancel
+                                    End If
+                                End Sub, Sub()
+                                             Master.MPGroup.PerformClick()
+                                             Master.BTN_Newproduct.PerformClick()
+                                         End Sub)
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
+        Assert.Equal({"STK PICKLES"}, Listed.ToArray())
+        Assert.Equal("STK PICKLES", Group)
+    End Sub
+
     ' Bulk Rate Update opens on the group picked, with its products' price lines in the columns its template shows; a
     ' product with no tax (as the product master saves one whose tax is left empty) has all its lines listed.
     <Fact>
@@ -341,6 +375,34 @@ Public Class StockTests
         StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() P.Close())
         Assert.Equal({"MASTER_BATCH SELECT"}, Dialogs)
         Assert.Equal({"PURB0", "PURNOS", "STK SOAP"}, Lines)
+    End Sub
+
+    ' J60/J61 Search: a saved physical stock count and a saved indent are listed by Search on the entry's date, and the
+    ' one picked loads with its line.
+    <Fact>
+    Public Sub PhysicalStockAndIndentEntriesAreFoundBySearchAndLoaded()
+        Dim Id = StockSteps.StkProduct("STK JAGGERY", 30, 36)
+        Dim F = Program.MainForm()
+        Dim Found As New List(Of String), Saved As New List(Of String)
+        For Each Item In {F.PR_PHYSICAL_STOCK, F.PR_INDENT_ENTRY}
+            Session.Click(Item)
+            Dim P = F.MdiChildren.OfType(Of Master_Physicalstock2)().Last()
+            StockSteps.StkCell(P.PGrid, 0, "Product", "STK JAGGERY")
+            StockSteps.StkCell(P.PGrid, 0, "Quantity", "2")
+            StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Found), Sub() StockSteps.StkPress(P.BTNSave))
+            Dim VNo = StockSteps.StkValue("Select Max(VNo) From " & P.TABLE & "_Body Where Product=" & Id)
+            Saved.Add(VNo)
+            StockSteps.StkAnswering(Sub(D)
+                                        If StockSteps.StkMessage(D, Found) Then Exit Sub
+                                        Dim S = CType(D, frmSearchdialog)
+                                        S.SEARCHTXT.Text = VNo
+                                        Found.AddRange(From R In S.DGV.Rows.Cast(Of DataGridViewRow) Where CStr(R.Cells("VNo").Value) = VNo Select "listed " & VNo)
+                                        StockSteps.StkPick(S, VNo)
+                                    End Sub, Sub() StockSteps.StkPress(P.BTNSearch))
+            Found.Add(PurchaseScreen.PurCtl(P, "TInvoice").Text & " " & CStr(P.PGrid.Rows(0).Cells("Product").Value))
+            StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() P.Close())
+        Next
+        Assert.Equal(Saved.SelectMany(Function(V) {"listed " & V, V & " STK JAGGERY"}).ToArray(), Found.ToArray())
     End Sub
 
     ' J59: stock found at its location by the product's code, moved to another location; Print saves the transfer and

@@ -630,7 +630,7 @@ CREATE TABLE PHYSICALSTOCK_Header (
   VNo nvarchar(50) NULL, Account bigint NULL, BillTime datetime NULL, CashAccount bigint NULL, CashReceipt decimal(18,3) NULL,
   Company bigint NULL, Contra bigint NULL, Date datetime NULL, Discount decimal(18,2) NULL, Discount1 decimal(18,2) NULL,
   DiscountID bigint NULL, Doctor bigint NULL, FreeProductQty decimal(18,3) NULL, Gross decimal(18,2) NULL, InvoiceValue decimal(18,2) NULL,
-  Message nvarchar(200) NULL, NetAmount decimal(18,2) NULL, Netcharges decimal(18,2) NULL, Patient bigint NULL, Pricelist nvarchar(50) NULL,
+  Message nvarchar(200) NULL, NetAmount decimal(18,2) NULL, Netcharges decimal(18,2) NULL, OrderTaken nvarchar(100) NULL, Patient bigint NULL, PointsCustomer bigint NULL, Pricelist nvarchar(50) NULL,
   Quantity nvarchar(50) NULL, RefVNo nvarchar(50) NULL, Remarks6 nvarchar(200) NULL, RoundedPaise decimal(18,2) NULL, Salesman bigint NULL,
   Status int NULL, Systemname nvarchar(200) NULL, Tax decimal(18,2) NULL, TotalItems decimal(18,2) NULL, TowardsVNo nvarchar(50) NULL,
   Username bigint NULL
@@ -640,9 +640,9 @@ CREATE TABLE INDENTENTRY_Header (
   VNo nvarchar(50) NULL, Account bigint NULL, BillTime datetime NULL, CashAccount bigint NULL, CashReceipt decimal(18,3) NULL,
   Company bigint NULL, Contra bigint NULL, Date datetime NULL, Discount decimal(18,2) NULL, Discount1 decimal(18,2) NULL,
   DiscountID bigint NULL, Doctor bigint NULL, FreeProductQty decimal(18,3) NULL, Gross decimal(18,2) NULL, InvoiceValue decimal(18,2) NULL,
-  Message nvarchar(200) NULL, NetAmount decimal(18,2) NULL, Netcharges decimal(18,2) NULL, Patient bigint NULL, Pricelist nvarchar(50) NULL,
+  Message nvarchar(200) NULL, NetAmount decimal(18,2) NULL, Netcharges decimal(18,2) NULL, OrderTaken nvarchar(100) NULL, Patient bigint NULL, PointsCustomer bigint NULL, Pricelist nvarchar(50) NULL,
   Quantity nvarchar(50) NULL, RefVNo nvarchar(50) NULL, Remarks6 nvarchar(200) NULL, RoundedPaise decimal(18,2) NULL, Salesman bigint NULL,
-  Status int NULL, Systemname nvarchar(200) NULL, Tax decimal(18,2) NULL, TotalItems decimal(18,2) NULL, TowardsVNo nvarchar(50) NULL,
+  Status int NULL, Systemname nvarchar(200) NULL, Tax decimal(18,2) NULL, TaxType nvarchar(50) NULL, TotalItems decimal(18,2) NULL, TowardsVNo nvarchar(50) NULL,
   Username bigint NULL
 )
 GO

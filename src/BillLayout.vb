@@ -123,10 +123,10 @@ Public Class BillLayout
             BodyQuery = "SELECT ISNULL(MP.Name,'') AS ProductName, ISNULL(B.Quantity,0) AS Quantity, ISNULL(B." & rateColumn & ",0) AS Rate, " &
                 "ISNULL(B.TaxAmount,0) AS TaxAmount, ISNULL(B.NetAmount,0) AS NetAmount FROM " & bodyTable & " B LEFT JOIN Master_Product MP ON MP.ID=B.Product WHERE B.VNo=@VNo ORDER BY B.ID"
             ' The products a production or a transfer moved; their body (Production_Body) keeps no tax.
-            If bodyTable = "Production_Body" Then BodyQuery = BodyQuery.Replace("ISNULL(B.TaxAmount,0)", "0")
+            If bodyTable = "Production_Body" Then BodyQuery = BodyQuery.Replace("ISNULL(B.TaxAmount,0)", "0.00")
             Dim title = If(BillName = "", BillFor, BillName)
-            ' The KOT screen stores its bill total in NetAmount.
-            Dim total = If(k.StartsWith("KOT"), "NetAmount", "InvoiceValue")
+            ' The KOT screen stores its bill total in NetAmount; a production stores none, its total is the sum of its lines.
+            Dim total = If(k.StartsWith("KOT"), "NetAmount", If(k = "PRODUCTION", "SUM(NetAmount)", "InvoiceValue"))
             If cui Then
                 AddItem("HEADER", "", "CompanyName", 0, 0, 48, "C", True)
                 AddItem("HEADER", "GSTIN: ", "CompanyGSTIN", 0, 0, 48, "C")

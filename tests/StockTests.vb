@@ -135,7 +135,8 @@ Public Class StockTests
     End Sub
 
     ' J57 edit and print: a found production edited (raw material 4 to 6) and printed replaces its lines, so the
-    ' stock moves once, and the voucher prints by its default format (a page in Prints/).
+    ' stock moves once, and the voucher prints by its default format (a page in Prints/): the made product's line with
+    ' its tax as 0.00, and the production's total as its Net Amount.
     <Fact>
     Public Sub AnEditedProductionReplacesItsLinesAndPrints()
         Dim Raw = StockSteps.StkProduct("STK MAIDA", 30, 35)
@@ -157,6 +158,9 @@ Public Class StockTests
         Assert.Equal({"Production" & vbCrLf & "Job " & VNo & " Created"}, Shown.ToArray())
         Assert.Equal("-6", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where VNo='" & VNo & "' And Product=" & Raw))
         Assert.Single(IO.Directory.GetFiles(PrintSupport.PrintsFolder(), "PRODUCTION_" & VNo & "_*").Except(Pages))
+        Dim Printed = Printing.PrintArea.Printed("PRODUCTION", VNo)
+        Assert.Equal({"STK BUN", "1.00", "60.00", "0.00", "60.00"}, Printed.Skip(Printed.IndexOf("Amount") + 1).Take(5))
+        Assert.Contains("Net Amount: 60.00", Printed)
     End Sub
 
     ' J57 with a batch-kept product made: having no batch yet, it gets its first batch made in the batch dialog

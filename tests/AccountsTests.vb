@@ -242,6 +242,37 @@ Public Class AccountsTests
         AccCloseAll()
     End Sub
 
+    ' Mode picked from its list with the keys: F4 opens the list, Down moves to Bank, Enter takes it and closes the
+    ' list; the voucher is saved as a Bank receipt.
+    <Fact>
+    Public Sub AModePickedFromItsListWithF4DownAndEnterIsSaved()
+        AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER), "ACC MODE CUSTOMER", "9000000012")
+        AccNewGeneral(AccOpen(Of frmMasteraccount)(Program.MainForm().AC_GENERALACCOUNT), "ACC MODE BANK", "BANK")
+        Dim F = AccOpen(Of Master_Accountsentry)(Program.MainForm().AC_ACCOUNTSENTRY)
+        F.TType.SelectedIndex = 0
+        Dim VNo As String = ""
+        Dim Shown As String = ""
+        AccAnswering(Sub(D)
+                         If TypeOf D Is frmSearchdialog Then AccPick(D, "ACC MODE CUSTOMER") : Exit Sub
+                         If Not TypeOf D Is frmAccountsentry Then AccReply(D) : Exit Sub
+                         Dim E = CType(D, frmAccountsentry)
+                         Session.ClickOn(E.TAccount)
+                         VNo = E.LVNo.Text
+                         E.TMode.Focus()
+                         AccPress(New Queue(Of Keys)({Keys.F4, Keys.Down, Keys.Return}), Sub()
+                                                                                          Shown = E.TMode.Text
+                                                                                          E.TBankName.Text = "ACC MODE BANK"
+                                                                                          E.TAmount.Text = "70"
+                                                                                          E.Ok_btn.PerformClick()
+                                                                                          If E.DialogResult = DialogResult.None Then E.DialogResult = DialogResult.Cancel
+                                                                                      End Sub)
+                     End Sub, Sub() F.BTNNew.PerformClick())
+        Assert.Equal("Bank", Shown)
+        Assert.Equal("Bank", CStr(Sql_Scalar("Select Type From Cash_Header Where VNo=@P0", VNo)))
+        Assert.Equal(70D, Sql_Decimal("Select Debit From Cash_Header Where VNo=@P0", VNo))
+        AccCloseAll()
+    End Sub
+
     ' With Mode chosen, Enter where the focus is: Mode, Bank (CASH), Amount (typed), Remarks, then on Save.
     <Fact>
     Public Sub AVoucherIsEnteredWithEnterAloneFromModeToSave()
@@ -328,6 +359,21 @@ Public Module AccountsDrive
 
     Public Sub AccKey(ByVal C As Control, ByVal K As Keys)
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(C, {New KeyEventArgs(K)})
+    End Sub
+
+    ' Presses the keys one after another as the keyboard gives them: each goes through the message loop of the open
+    ' window to the control that has the focus when it comes; then Done runs.
+    Public Sub AccPress(ByVal Pressed As Queue(Of Keys), ByVal Done As Action)
+        If Pressed.Count = 0 Then Done() : Exit Sub
+        Dim Flags = BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public
+        Dim X = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim Msg = GetType(Control).Assembly.GetType("System.Windows.Forms.Msg")
+        Dim Post = X.GetMethod("PostMessage", Flags, Nothing, {GetType(IntPtr), Msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
+        Dim Focus = X.GetMethod("GetFocus", Flags).Invoke(Nothing, Nothing)
+        Dim K = Pressed.Dequeue()
+        Post.Invoke(Nothing, {Focus, [Enum].ToObject(Msg, &H100), New IntPtr(CInt(K)), IntPtr.Zero})
+        Post.Invoke(Nothing, {Focus, [Enum].ToObject(Msg, &H101), New IntPtr(CInt(K)), IntPtr.Zero})
+        Program.MainForm().BeginInvoke(Sub() AccPress(Pressed, Done))
     End Sub
 
     ' New party through the screen's New button (frmAddCustomer); returns its ID (0 when not saved).

@@ -512,7 +512,7 @@ Namespace DevExpress.XtraEditors
             Dim c = CreatePopupControl()
             If c Is Nothing Then Return
             If _popup IsNot Nothing Then _popup.Dispose()
-            _popup = New ToolStripDropDown With {.AutoSize = True, .Padding = Padding.Empty}
+            _popup = New PopupDropDown With {.AutoSize = True, .Padding = Padding.Empty}
             Dim host As New ToolStripControlHost(c) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = c.Size}
             _popup.Items.Add(host)
             _popup.Show(Me, New Point(0, Height))
@@ -523,6 +523,22 @@ Namespace DevExpress.XtraEditors
             If _popup IsNot Nothing AndAlso _popup.Visible Then _popup.Close()
             If MaskBox.CanFocus Then MaskBox.Focus() Else Focus()
         End Sub
+
+        ' The drop-down holding the popup control. The keys go to that control (arrows move in the list, Enter and
+        ' Escape reach its handlers) instead of to the drop-down's own item navigation, and once closed the
+        ' drop-down gives the keyboard back (its Escape does that).
+        Private Class PopupDropDown
+            Inherits ToolStripDropDown
+
+            Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+                Return False
+            End Function
+
+            Protected Overrides Sub OnClosed(e As ToolStripDropDownClosedEventArgs)
+                MyBase.ProcessDialogKey(Keys.Escape)
+                MyBase.OnClosed(e)
+            End Sub
+        End Class
 
         Protected Overrides Sub OnClickButton(button As EditorButton)
             MyBase.OnClickButton(button)

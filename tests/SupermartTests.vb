@@ -174,6 +174,41 @@ Public Class SupermartTests
         End Try
     End Sub
 
+    ' A product made on the product master with the 0% tax a new company offers, sold beside a second product,
+    ' comes back whole from a hold and from Search (its quantity and amount, and the line after it); the bill
+    ' found again saves.
+    <Fact>
+    Public Sub SupermartNoTaxLineComesBackWhole()
+        StockSteps.StkProduct("MART PLAIN RICE", 8, 10, Tax:="0%")
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Dim Salt = Sales.SalesProduct("MART SALT", "MRT003", 20)
+            Supermart.MartScan(F, "MARTPLAINRICE")
+            F.TQuantity.Text = "3"
+            Supermart.MartScan(F, "MRT003")
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "hold1"))
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "hold1"))
+            Assert.Equal(2, F.PGrid.RowCount)
+            Assert.Equal(3D, CDec(F.PGrid.Rows(0).Cells("Quantity").Value))
+            Assert.Equal(CStr(Salt), CStr(F.PGrid.Rows(1).Cells("Product").Tag))
+            Assert.Equal(50D, CDec(Val(Sales.SalesText(F, "LInvoicevalue"))))
+            ' The first Save on a recalled or found bill takes the cashier to the cash box; the second saves.
+            F.TCashreceipt.Text = "50"
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Dim VNo = Supermart.MartSave(F, 50)
+            Supermart.MartSearch(F, VNo)
+            Assert.Equal(2, F.PGrid.RowCount)
+            Assert.Equal(30D, CDec(F.PGrid.Rows(0).Cells("NetAmount").Value))
+            Assert.Equal(50D, CDec(Val(Sales.SalesText(F, "LInvoicevalue"))))
+            F.TCashreceipt.Text = "50"
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
+            Supermart.MartSave(F, 50)
+            Assert.Equal(50D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
     ' J41: a points customer's bill earns points (S_PointsLedger) and Points Customer shows them.
     <Fact>
     Public Sub SupermartPointsCustomerEarnsPoints()

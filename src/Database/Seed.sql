@@ -317,7 +317,7 @@ INSERT INTO General_Settings (Description, Value1, Value2, Value3, Value4) VALUE
 INSERT INTO General_Settings (Description, Value1, Value2, Value3, Value4) VALUES ('Dash_Board_Account', '37', '', '', '')
 INSERT INTO General_Settings (Description, Value1, Value2, Value3, Value4) VALUES ('GST_BENEFIT_PRO', '', '', '', '')
 GO
--- Voucher-type accounts (ids 1-16, one per account type 101-105, 201-206, 301-305) and the cash account 37
+-- Voucher-type accounts (ids 1-16, one per account type 101-105, 201-206, 301-305), the 0% tax account 34 and the cash account 37
 INSERT INTO Master_Account (Name, Shortname, FullName, AccountType, IsGroup, Parent, Root, Child, Status) VALUES ('SALES', 'SALES', 'SALES', 101, 0, 'VOUCHER TYPES', 'VOUCHER TYPES', 'SALES', 1)
 INSERT INTO Master_Account (Name, Shortname, FullName, AccountType, IsGroup, Parent, Root, Child, Status) VALUES ('SALES RETURN', 'SALES RETURN', 'SALES RETURN', 102, 0, 'VOUCHER TYPES', 'VOUCHER TYPES', 'SALES RETURN', 1)
 INSERT INTO Master_Account (Name, Shortname, FullName, AccountType, IsGroup, Parent, Root, Child, Status) VALUES ('SALES PERFORMA', 'SALES PERFORMA', 'SALES PERFORMA', 103, 0, 'VOUCHER TYPES', 'VOUCHER TYPES', 'SALES PERFORMA', 1)
@@ -336,6 +336,7 @@ INSERT INTO Master_Account (Name, Shortname, FullName, AccountType, IsGroup, Par
 INSERT INTO Master_Account (Name, Shortname, FullName, AccountType, IsGroup, Parent, Root, Child, Status) VALUES ('DAMAGED', 'DAMAGED', 'DAMAGED', 305, 0, 'VOUCHER TYPES', 'VOUCHER TYPES', 'DAMAGED', 1)
 UPDATE Master_Account SET Partytype = REPLACE(Name, ' ', '') WHERE Parent = 'VOUCHER TYPES' AND IsGroup = 0
 SET IDENTITY_INSERT Master_Account ON
+INSERT INTO Master_Account (ID, Name, Shortname, FullName, AccountType, IsGroup, Parent, Root, Child, TaxRate, Status) VALUES (34, '0%', '0%', '0%', 50, 0, 'DUTIES & TAXES', 'DUTIES & TAXES', '0%', 0, 1)
 INSERT INTO Master_Account (ID, Name, Shortname, FullName, AccountType, IsGroup, Parent, Root, Child, Status) VALUES (37, 'CASH', 'CASH', 'CASH', 1, 0, 'CASH IN HAND', 'CASH IN HAND', 'CASH', 1)
 SET IDENTITY_INSERT Master_Account OFF
 UPDATE Master_Account SET Address1 = '', Address2 = '', City = '', Pin = '', Phone1 = '', RegisterNo = '', State = ''

@@ -680,6 +680,10 @@ Namespace DevExpress.XtraEditors
                                        ElseIf e.KeyCode = Keys.Escape Then
                                            ClosePopup()
                                            e.Handled = True
+                                       ElseIf (e.KeyCode = Keys.Down OrElse e.KeyCode = Keys.Up) AndAlso lb.SelectedIndex < 0 AndAlso lb.Items.Count > 0 Then
+                                           ' Down or Up with nothing picked yet takes the first item
+                                           lb.SelectedIndex = 0
+                                           e.Handled = True
                                        End If
                                    End Sub
             Return lb

@@ -513,6 +513,7 @@ Namespace DevExpress.XtraEditors
             If c Is Nothing Then Return
             If _popup IsNot Nothing Then _popup.Dispose()
             _popup = New PopupDropDown With {.AutoSize = True, .Padding = Padding.Empty}
+            AddHandler _popup.Closed, Sub() If MaskBox.CanFocus Then MaskBox.Focus() Else Focus()
             Dim host As New ToolStripControlHost(c) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = c.Size}
             _popup.Items.Add(host)
             _popup.Show(Me, New Point(0, Height))
@@ -526,7 +527,7 @@ Namespace DevExpress.XtraEditors
 
         ' The drop-down holding the popup control. The keys go to that control (arrows move in the list, Enter and
         ' Escape reach its handlers) instead of to the drop-down's own item navigation, and once closed the
-        ' drop-down gives the keyboard back (its Escape does that).
+        ' drop-down gives up the keyboard (its Escape does that) and the editor takes it back, however it closed.
         Private Class PopupDropDown
             Inherits ToolStripDropDown
 
@@ -543,6 +544,12 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnClickButton(button As EditorButton)
             MyBase.OnClickButton(button)
             If button.Kind = ButtonPredefines.Combo OrElse button.Kind = ButtonPredefines.DropDown Then ShowPopup()
+        End Sub
+
+        ' Alt+Down is a key of the editor (it opens the list), not a focus key of the inner text box.
+        Protected Overrides Sub OnPreviewKeyDown(e As PreviewKeyDownEventArgs)
+            MyBase.OnPreviewKeyDown(e)
+            If e.Alt AndAlso e.KeyCode = Keys.Down Then e.IsInputKey = True
         End Sub
 
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)

@@ -750,7 +750,8 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Protected Overrides Function CreatePopupControl() As Control
-            Dim cal As New MonthCalendar With {.MaxSelectionCount = 1}
+            ' In the drop-down's font (the menu font), which it is drawn with there, so that it is sized for it.
+            Dim cal As New MonthCalendar With {.MaxSelectionCount = 1, .Font = SystemFonts.MenuFont}
             If TypeOf EditValue Is DateTime Then
                 Try
                     cal.SetDate(CDate(EditValue))

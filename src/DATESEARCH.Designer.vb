@@ -29,6 +29,7 @@ Partial Class DATESEARCH
         '
         'MCalender
         '
+        Me.MCalender.Font = New System.Drawing.Font("Verdana", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MCalender.Location = New System.Drawing.Point(9, 9)
         Me.MCalender.MaxSelectionCount = 1
         Me.MCalender.Name = "MCalender"
@@ -39,7 +40,7 @@ Partial Class DATESEARCH
         Me.OK_Button.BackColor = System.Drawing.Color.Transparent
         Me.OK_Button.Font = New System.Drawing.Font("Verdana", 6.75!, System.Drawing.FontStyle.Bold)
         Me.OK_Button.ForeColor = System.Drawing.Color.Black
-        Me.OK_Button.Location = New System.Drawing.Point(9, 180)
+        Me.OK_Button.Location = New System.Drawing.Point(9, 189)
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Size = New System.Drawing.Size(108, 28)
         Me.OK_Button.TabIndex = 1
@@ -52,7 +53,7 @@ Partial Class DATESEARCH
         Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Cancel_Button.Font = New System.Drawing.Font("Verdana", 6.75!, System.Drawing.FontStyle.Bold)
         Me.Cancel_Button.ForeColor = System.Drawing.Color.Black
-        Me.Cancel_Button.Location = New System.Drawing.Point(123, 180)
+        Me.Cancel_Button.Location = New System.Drawing.Point(123, 189)
         Me.Cancel_Button.Name = "Cancel_Button"
         Me.Cancel_Button.Size = New System.Drawing.Size(108, 28)
         Me.Cancel_Button.TabIndex = 2
@@ -64,7 +65,7 @@ Partial Class DATESEARCH
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Cancel_Button
-        Me.ClientSize = New System.Drawing.Size(240, 216)
+        Me.ClientSize = New System.Drawing.Size(240, 225)
         Me.Controls.Add(Me.Cancel_Button)
         Me.Controls.Add(Me.OK_Button)
         Me.Controls.Add(Me.MCalender)

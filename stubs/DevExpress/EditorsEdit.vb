@@ -522,7 +522,6 @@ Namespace DevExpress.XtraEditors
 
         Protected Sub ClosePopup()
             If _popup IsNot Nothing AndAlso _popup.Visible Then _popup.Close()
-            If MaskBox.CanFocus Then MaskBox.Focus() Else Focus()
         End Sub
 
         ' The drop-down holding the popup control. The keys go to that control (arrows move in the list, Enter and

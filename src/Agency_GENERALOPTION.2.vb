@@ -34,10 +34,9 @@ Partial Public Class Agency_GENERALOPTION
             ' them onto separate lines would run the later assignments for every row.
             If Description = "COMBINED_STOCK_ALL_LOCATION_WISE_IN_SALES_SEARCH" Then CHK_COMBINED_STOCK_ALL_LOCATION_WISE_IN_SALES_SEARCH.CheckState = Val(Value1) : CHK_COMBINED_STOCK_ALL_LOCATION_WISE_IN_SALES_SEARCH2.Text = Value2
             If Description = "Sales_History_Qty_Entry" Then Txt_Sales_History_Qty_Entry.Text = Value1
-            ' This branch converts Value1 to CheckState without Val, so Value1 must hold a number.
-            ' An empty or non-numeric value fails the conversion here instead of becoming 0. The
-            ' same applies to the other branches that assign Value1 directly to CheckState.
-            If Description = "ALLOW_WHOLE_SALE_QTY" Then CHK_ALLOW_WHOLE_SALE_QTY.CheckState = Value1
+            ' This branch reads Value1 through Val as well, so an empty or non-numeric value
+            ' clears the box.
+            If Description = "ALLOW_WHOLE_SALE_QTY" Then CHK_ALLOW_WHOLE_SALE_QTY.CheckState = Val(Value1)
             If Description = "DAYBOOK_ENTRY" Then CMB_DAYBOOK_ENTRY.Text = Value1
             If Description = "ENABLE_LAST_YEAR_PURCHASE_HISTORY" Then CHK_ENABLE_LAST_YEAR_PURCHASE_HISTORY.CheckState = Val(Value1) : CMB_ENABLE_LAST_YEAR_PURCHASE_HISTORY2.Text = Value2
             If Description = "Salesperforma_affect_stock_and_accounts" Then CHK_Salesperforma_affect_stock_and_accounts.CheckState = Val(Value1)
@@ -55,7 +54,7 @@ Partial Public Class Agency_GENERALOPTION
             If Description = "Sales_Account_Search" Then CMB_Sales_Account_Search.Text = Value1
             If Description = "CONTINUOUS_ACCOUNTS_ENTRY" Then CHK_CONTINUOUS_ACCOUNTS_ENTRY.CheckState = Val(Value1)
             If Description = "SHORTCUT_MENU" Then CHK_SHORTCUT_MENU.CheckState = Val(Value1) : CMB_SHORTCUT_MENU1.Text = Value2 : CMB_SHORTCUT_MENU2.Text = Value3
-            If Description = "Auto_Print_Barcode_Dialog" Then CHK_Auto_Print_Barcode_Dialog.CheckState = Value1
+            If Description = "Auto_Print_Barcode_Dialog" Then CHK_Auto_Print_Barcode_Dialog.CheckState = Val(Value1)
             If Description = "COMPANY_WISE_ACCOUNT_TYPE" Then CMB_COMPANY_WISE_ACCOUNT_TYPE.Text = Value1
             If Description = "Sales_POS_Search" Then CMB_Sales_POS_Search.Text = Value1
             If Description = "Purchase_Account_Search" Then CMB_Purchase_Account_Search.Text = Value1
@@ -73,7 +72,7 @@ Partial Public Class Agency_GENERALOPTION
             If Description = "START_MENU_OPTION_ADMIN_ONLY" Then CHK_START_MENU_OPTION_ADMIN_ONLY.CheckState = Val(Value1)
             If Description = "E_Invoice_List_Show" Then CMB_E_Invoice_List_Show.Text = Value1
             If Description = "SALES_BATCH_IN_BILL_SEARCH_DIALOG" Then CHK_SALES_BATCH_IN_BILL_SEARCH_DIALOG.CheckState = Val(Value1)
-            If Description = "LOCATION_WISE_STOCK_MAINTAIN" Then CHK_LOCATION_WISE_STOCK_MAINTAIN.CheckState = Value1 : TXT_LOCATION_WISE_STOCK_MAINTAIN_OPTIONS.Text = Value2
+            If Description = "LOCATION_WISE_STOCK_MAINTAIN" Then CHK_LOCATION_WISE_STOCK_MAINTAIN.CheckState = Val(Value1) : TXT_LOCATION_WISE_STOCK_MAINTAIN_OPTIONS.Text = Value2
             If Description = "BARCODESEARCH" Then CMB_BARCODESEARCH.Text = Value1
             If Description = "SALES_DISCOUNT_FROM" Then CMB_SALES_DISCOUNT_FROM.Text = Value1
             If Description = "ACCOUNT_MAINDETAILS_ONLY" Then CHK_ACCOUNT_MAINDETAILS_ONLY.CheckState = Val(Value1)
@@ -105,7 +104,7 @@ Partial Public Class Agency_GENERALOPTION
             ' The POINTSDISCOUNT row has no branch of its own in this loop. It is fetched with a
             ' separate query only when the POINTS row is processed, so it shows only if a POINTS
             ' row exists.
-            If Description = "POINTS" Then CHK_POINTS.CheckState = Value1 : TXT_POINTSAMOUNT.Text = Value2 : TXT_POINTSPOINTS.Text = Value3 : CMB_POINTSTYPE.Text = Value4 : Txt_POINTSDISCOUNT.Text = General_Class.SingleString("Select Value1 From General_Settings Where Description='POINTSDISCOUNT'")
+            If Description = "POINTS" Then CHK_POINTS.CheckState = Val(Value1) : TXT_POINTSAMOUNT.Text = Value2 : TXT_POINTSPOINTS.Text = Value3 : CMB_POINTSTYPE.Text = Value4 : Txt_POINTSDISCOUNT.Text = General_Class.SingleString("Select Value1 From General_Settings Where Description='POINTSDISCOUNT'")
             ' The minimum and maximum go through Val, so blank values display as 0 rather than
             ' blank.
             If Description = "MANUALBARCODE" Then CHK_MANUALBARCODE.CheckState = Val(Value1) : TXT_MANUALBARCODE.Text = Value2 : TXT_MBMin.Text = Val(Value3) : TXT_MBMax.Text = Val(Value4)
@@ -161,13 +160,13 @@ Partial Public Class Agency_GENERALOPTION
             If Description = "CODE" Then CHK_CODE.CheckState = Val(Value1)
             If Description = "GROUPGRANDONLY" Then CHK_GROUPGRANDONLY.CheckState = Val(Value1)
             If Description = "CREDIT_ALLOW" Then CHK_CREDIT_ALLOW.CheckState = Val(Value1)
-            ' These cashier and edit options also assign Value1 to CheckState without Val, so each
-            ' one needs a numeric Value1.
-            If Description = "NETAMOUNT_ADJUST_QTY" Then CHK_NETAMOUNT_ADJUST_QTY.CheckState = Value1
-            If Description = "EDITCOMPANYUSER" Then CHK_EDITCOMPANYUSER.CheckState = Value1
-            If Description = "UNSET_REPRINT_SEARCH_SETPRINT_CASHIER" Then CHK_UNSET_REPRINT_SEARCH_SETPRINT_CASHIER.CheckState = Value1
-            If Description = "SET_ENABLE_QTY_ONLY_CASHIER" Then CHK_SET_ENABLE_QTY_ONLY_CASHIER.CheckState = Value1 : TXT_SET_ENABLE_QTY_ONLY_CASHIER.Text = Value2
-            If Description = "SET_DISABLE_USERDISCOUNT_ONLY_CASHIER" Then CHK_SET_DISABLE_USERDISCOUNT_ONLY_CASHIER.CheckState = Value1
+            ' These cashier and edit options also read Value1 through Val, so an empty or
+            ' non-numeric Value1 clears the box.
+            If Description = "NETAMOUNT_ADJUST_QTY" Then CHK_NETAMOUNT_ADJUST_QTY.CheckState = Val(Value1)
+            If Description = "EDITCOMPANYUSER" Then CHK_EDITCOMPANYUSER.CheckState = Val(Value1)
+            If Description = "UNSET_REPRINT_SEARCH_SETPRINT_CASHIER" Then CHK_UNSET_REPRINT_SEARCH_SETPRINT_CASHIER.CheckState = Val(Value1)
+            If Description = "SET_ENABLE_QTY_ONLY_CASHIER" Then CHK_SET_ENABLE_QTY_ONLY_CASHIER.CheckState = Val(Value1) : TXT_SET_ENABLE_QTY_ONLY_CASHIER.Text = Value2
+            If Description = "SET_DISABLE_USERDISCOUNT_ONLY_CASHIER" Then CHK_SET_DISABLE_USERDISCOUNT_ONLY_CASHIER.CheckState = Val(Value1)
             If Description = "DEFAULT_ACCOUNT" Then CHK_DEFAULT_ACCOUNT.CheckState = Val(Value1)
             If Description = "SALESALERT" Then CHK_SALESALERT.CheckState = Val(Value1)
             If Description = "ALLOW_PROFIT_OPTION_IN_BATCHDIALOG" Then CHK_ALLOW_PROFIT_OPTION_IN_BATCHDIALOG.CheckState = Val(Value1)

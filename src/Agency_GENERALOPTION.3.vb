@@ -402,7 +402,8 @@ Partial Public Class Agency_GENERALOPTION
             Str_Value1 = Val(CHK_COMPANYWISE_PRODUCT_SALES.CheckState)
         ElseIf Ctrl_Name = "AFTER_SALES_DIRECT_GRID_FOCUS" Then
             Str_Value1 = Val(CHK_AFTER_SALES_DIRECT_GRID_FOCUS.CheckState)
-        ElseIf Ctrl_Name = "UNSET_SALES_DELETE" Then
+        ElseIf Ctrl_Name = "CHK_UNSET_SALES_DELETE" Then
+            Ctrl_Name = "UNSET_SALES_DELETE"
             Str_Value1 = Val(CHK_UNSET_SALES_DELETE.CheckState)
         ElseIf Ctrl_Name = "EDITCOMPANYUSER" Then
             Str_Value1 = Val(CHK_EDITCOMPANYUSER.CheckState)

@@ -48,6 +48,7 @@ Public Class Commissionform
                 PGrid.Rows(i).Cells(0).Value = TEMP.Rows(i).Item("Commission")
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -77,12 +78,15 @@ Public Class Commissionform
         Try
             For i As Integer = 0 To PGrid.Rows.Count - 1
                 ' Every listed row is written, including rows left at 0. DialogResult becomes OK
-                ' once any update reports success.
+                ' once any update reports success; a bill whose update fails is named in a message.
                 If General_Class.Cmd_Execute("Update Sales_Header Set Commission='" & Val(PGrid.Rows(i).Cells(Commission.Name).Value) & "' Where ID='" & Val(PGrid.Rows(i).Tag) & "'") Then
                     Me.DialogResult = System.Windows.Forms.DialogResult.OK
+                Else
+                    MsgBox(PGrid.Rows(i).Cells(1).Value & " failed, please check the error", MsgBoxStyle.Critical)
                 End If
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Public Sub opendata()
@@ -100,6 +104,7 @@ Public Class Commissionform
                 PGrid.Rows(i).Cells(3).Value = TEMP.Rows(i).Item("InvoiceValue")
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 

@@ -77,7 +77,7 @@ Partial Public Class DAYCASH
         ' in that order. Both grids must hold at least 12 rows in denomination order. Val turns
         ' blank or non-numeric cells into 0. odgv's text goes to opendesc and cdgv's to closedesc.
         Dim resuslt As Boolean = General_Class.Cmd_Execute("Insert Into Daycash_clear(VNo,Date ,opendesc,closedesc,opencash,closecash,balance,todaycash,excess,shortages,comments,remarks,UserName,Company,Systemname,[O0.5],[O1],[O2],[O5],[O10],[O20],[O50],[O100],[O200],[O500],[O1000],[O2000],[C0.5],[C1],[C2],[C5],[C10],[C20],[C50],[C100],[C200],[C500],[C1000],[C2000]) Values ('" & vno.Text & "','" & dateinfo & "','" & remarks & "','" & comments & "','" & Val(copeningcash.Text) & "','" & Val(cclosingcash.Text) & "','" & Val(cbbalance.Text) & "' ,'" & Val(ctodaycash.Text) & "' ,'" & Val(cexcess.Text) & "','" & Val(cshortage.Text) & "','" & tcomments.Text.Replace("'", "''") & "','','" & usrid & "','" & Val(MAINFORM.CompanyName.Tag) & "','" & My.User.Name & "','" & Val(odgv.Rows(0).Cells(1).Value) & "','" & Val(odgv.Rows(1).Cells(1).Value) & "','" & Val(odgv.Rows(2).Cells(1).Value) & "','" & Val(odgv.Rows(3).Cells(1).Value) & "','" & Val(odgv.Rows(4).Cells(1).Value) & "','" & Val(odgv.Rows(5).Cells(1).Value) & "','" & Val(odgv.Rows(6).Cells(1).Value) & "','" & Val(odgv.Rows(7).Cells(1).Value) & "','" & Val(odgv.Rows(8).Cells(1).Value) & "','" & Val(odgv.Rows(9).Cells(1).Value) & "','" & Val(odgv.Rows(10).Cells(1).Value) & "','" & Val(odgv.Rows(11).Cells(1).Value) & "','" & Val(cdgv.Rows(0).Cells(1).Value) & "','" & Val(cdgv.Rows(1).Cells(1).Value) & "','" & Val(cdgv.Rows(2).Cells(1).Value) & "','" & Val(cdgv.Rows(3).Cells(1).Value) & "','" & Val(cdgv.Rows(4).Cells(1).Value) & "','" & Val(cdgv.Rows(5).Cells(1).Value) & "','" & Val(cdgv.Rows(6).Cells(1).Value) & "','" & Val(cdgv.Rows(7).Cells(1).Value) & "','" & Val(cdgv.Rows(8).Cells(1).Value) & "','" & Val(cdgv.Rows(9).Cells(1).Value) & "','" & Val(cdgv.Rows(10).Cells(1).Value) & "','" & Val(cdgv.Rows(11).Cells(1).Value) & "')")
-        Return True
+        Return resuslt
 
     End Function
 
@@ -181,7 +181,7 @@ Partial Public Class DAYCASH
         ctodayvoucher.Text = General_Class.SingleDecimal("select isnull(SUM(Voucher),0) from sales_header s where  dATE in ('" & datestr & "') " & t)
 
 
-        ctodaycredit.Text = General_Class.SingleDecimal("select Isnull(Invoicevalue,0)-isnull(SUM(BankReceipt),0)-isnull(SUM(Voucher),0)-IsNull(CashReceipt,0)+IsNull(CashRefund,0) from sales_header s where  dATE in ('" & datestr & "') " & t)
+        ctodaycredit.Text = General_Class.SingleDecimal("select Isnull(SUM(Invoicevalue),0)-isnull(SUM(BankReceipt),0)-isnull(SUM(Voucher),0)-IsNull(SUM(CashReceipt),0)+IsNull(SUM(CashRefund),0) from sales_header s where  dATE in ('" & datestr & "') " & t)
         tdgv.Rows.Add()
         tdgv.Rows(i).Cells(0).Value = "Sales"
         tdgv.Rows(i).Cells(1).Value = General_Class.SingleDecimal("select isnull(SUM(invoicevalue),0) from sales_header s where  dATE in ('" & datestr & "') " & t)
@@ -333,12 +333,13 @@ Partial Public Class DAYCASH
 
 
     Private Sub btnadvance_Click(sender As System.Object, e As System.EventArgs) Handles btnadvance.Click
-        Dim MR As New frmDaybook_Advance
+        Using MR As New frmDaybook_Advance
         MR.UserID = General_Class.SingleInteger("select id from master_user where name='" & txtuser.Text.Replace("'", "''") & "'", False)
         MR.Datevalue = dateinfo
         If MR.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
         End If
+        End Using
         ' Reloads and recalculates whatever the dialog result, so advances changed before a cancel
         ' still show.
         lOADADVANCE()

@@ -19,7 +19,7 @@ Public Class Doctor_Consultant
             ' Lists orders that are neither marked CANCEL nor referenced by any Sales_Header
             ' RefVno, meaning not yet invoiced; a null RefVno counts as '0'. Grouping gives one
             ' row per order, patient and doctor.
-            dt1 = General_Class.Get_Datatable("Select VNo,Account as patient,(select Name from Master_Account Where M.Account =ID) as PatientNAME,isnull(Doctor,0) as doctor,(select fATHERNAME from Master_Account Where M.Patient =ID) as fATHERNAME,isnull((select Name from Master_Account Where M.Doctor =ID),'') as Doctorname,(select Phone1 from Master_Account Where M.Patient =ID) as Phone  From Doctor_ProductOrder M Where ISNULL(REFVNO,'')<>'CANCEL' AND VNo Not In (Select IsNull(RefVno,'0') from Sales_Header)   Group By Vno,Patient,Doctor Order By VNO  ")
+            dt1 = General_Class.Get_Datatable("Select VNo,Patient as patient,(select Name from Master_Account Where M.Patient =ID) as PatientNAME,isnull(Doctor,0) as doctor,(select fATHERNAME from Master_Account Where M.Patient =ID) as fATHERNAME,isnull((select Name from Master_Account Where M.Doctor =ID),'') as Doctorname,(select Phone1 from Master_Account Where M.Patient =ID) as Phone  From Doctor_ProductOrder M Where ISNULL(REFVNO,'')<>'CANCEL' AND VNo Not In (Select IsNull(RefVno,'0') from Sales_Header)   Group By Vno,Patient,Doctor Order By VNO  ")
             REPORTGRID.Rows.Clear()
             Dim j As Integer = 0
             Dim i As Integer = 0
@@ -39,6 +39,7 @@ Public Class Doctor_Consultant
                 j = j + 1
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -56,9 +57,9 @@ Public Class Doctor_Consultant
                     ' Setting RefVNo to CANCEL hides the order from the list query.
                     Call General_Class.Cmd_Execute("Update Doctor_ProductOrder Set RefVNo='CANCEL' Where VNo='" & Val(REPORTGRID.Rows(e.RowIndex).Cells(VNo.Name).Value) & "'")
                 End If
-                ' Runs whether or not the user confirmed, so the dialog closes with OK either way,
-                ' without the order number set in Me.Text.
-                Me.DialogResult = Windows.Forms.DialogResult.OK
+                ' Runs whether or not the user confirmed, so the dialog closes with Cancel either way,
+                ' and the caller reads no order number.
+                Me.DialogResult = Windows.Forms.DialogResult.Cancel
 
             End If
 

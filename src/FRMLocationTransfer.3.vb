@@ -238,7 +238,6 @@ NEXTI:
     End Sub
 
     Private Sub FLocation_SelectedIndexChanged(sender As Object, e As EventArgs) Handles FLocation.SelectedIndexChanged
-        LoadToSection()
     End Sub
 
     Private Sub BTNCOUNTER_Click(sender As Object, e As EventArgs)

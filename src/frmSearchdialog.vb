@@ -130,7 +130,7 @@ Public Class frmSearchdialog
             condition = "(Name Like '%#VALUES#%') " & AccessibleDescription & "  AND ISGROUP=0 ORDER BY Name"
         End If
         If Me.Tag = "USERRIGHTS" Then
-            FIELD1 = " 0 AS ID,DISTINCT([USERTYPE])"
+            FIELD1 = " DISTINCT 0 AS ID,[USERTYPE]"
             FIELD = " USER_RIGHTS "
             condition = "(USERTYPE Like '%#VALUES#%') " & AccessibleDescription & " ORDER BY USERTYPE"
         End If
@@ -170,7 +170,8 @@ Public Class frmSearchdialog
             Try
                 If Val(MAINFORM.GENERAL_OPTIONS_1("MULTIUSER_BILLING")) = 1 And MAINFORM.Usertype.Caption <> "ADMIN" Then 'Note:This code is for if Admin 1 and Operators Only Show Own Sales 
                     Adminuser = " And Username='" & Val(MAINFORM.Username.Tag) & "'"
-                Else : Adminuser = ""
+                Else
+                    If MAINFORM.GENERAL_OPTIONS_1("Uservisevno_sales") <> 1 Then Adminuser = ""
                 End If
             Catch ex As Exception
 
@@ -184,13 +185,13 @@ Public Class frmSearchdialog
         If Me.Tag = "DAYCASH" Then
             FIELD1 = " Top(50) ID,VNO,DATE ,BALANCE,TODAYCASH"
             FIELD = " Daycash_clear "
-            condition = "(VNO Like '%#VALUES#%') AND (Convert(Varchar(20),Date,103) Like '%#VALUES#%')"
+            condition = "(VNO Like '%#VALUES#%') OR (Convert(Varchar(20),Date,103) Like '%#VALUES#%')"
         End If
 
         If Me.Tag = "DAYCASH" Then
             FIELD1 = " Top(50) ID,VNO,DATE ,BALANCE,TODAYCASH"
             FIELD = " Daycash_clear "
-            condition = "(VNO Like '%#VALUES#%') AND (Convert(Varchar(20),Date,103) Like '%#VALUES#%')"
+            condition = "(VNO Like '%#VALUES#%') OR (Convert(Varchar(20),Date,103) Like '%#VALUES#%')"
         End If
         If Me.Tag.ToString.ToUpper = "LOCATION" Then
             DGV.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
@@ -274,7 +275,7 @@ Public Class frmSearchdialog
 
             End If
             If Me.Tag = "ACCOUNT" Or Me.Tag = "ACCOUNTSALES" Then
-                QUERY = "Select ID,Name,GroupName ,City ,Phone from (Select  ID,(Case When IsNull(PointsID,'')='#VALUES#' then 1 When Name='#VALUES#' Then 2 When Phone1 ='#VALUES#' Then 3 Else 4 End )as OID,Name ,City,Parent as GroupName,Phone1 AS Phone from master_Account Where (PointsID Like '%#VALUES#%' Or Name Like '%#VALUES#%' or Phone1 Like '%#VALUES#%') " & AccessibleDescription & ") T Order By ID"
+                QUERY = "Select ID,Name,GroupName ,City ,Phone from (Select  ID,(Case When IsNull(PointsID,'')='#VALUES#' then 1 When Name='#VALUES#' Then 2 When Phone1 ='#VALUES#' Then 3 Else 4 End )as OID,Name ,City,Parent as GroupName,Phone1 AS Phone from master_Account Where (PointsID Like '%#VALUES#%' Or Name Like '%#VALUES#%' or Phone1 Like '%#VALUES#%') " & AccessibleDescription & ") T Order By OID,ID"
             End If
             Try
                 If Me.Tag = "ACCOUNTDEBITBILL" Then

@@ -25,6 +25,11 @@ Partial Module General_Class
     Function EInvoice(ByVal V_No As String) As String
         Try
             Dim Dt As DataTable = Get_Datatable(" SELECT  TaxSch,SupTyp,IgstOnIntra,RegRev,Typ,No,DT ,SGstin,SLglNm,SAddr1,SAddr2,SLoc,SPin,SStcd,SPh,SEm,BGstin,BLglNm,BAddr1,BAddr2,BLoc,BPin,BStcd,BPh,BEm,ShName,ShAddress1,ShAddress2 ,ShCity,ShStcd ,ShPhone, ShPin, AssVal,IgstVal,CgstVal,SgstVal,CesVal,StCesVal,Discount,OthChrg,RndOffAmt,TotInvVal,SlNo,PrdDesc,IsServc,HsnCd,PQty,PFreeQty,PUnit,PUnitPrice,Convert(decimal(15,4),PTotAmt) as PTotAmt,PDiscount,PPreTaxVal,PAssAmt,PGstRt,PIgstAmt,PCgstAmt,PSgstAmt,PCesRt,PCesAmt,PCesNonAdvlAmt,PStateCesRt,PStateCesAmt,PStateCesNonAdvlAmt,POthChrg,PTotItemVal,Distance,TransMode ,TransDocNo ,Transporter,VehNo,VehType,Shipping FROM E_Invoice Where  Vno='" & Replace(V_No, "'", "''") & "' And  BStcd<>'' Order By VNo,SLNo")
+            For Each R As DataRow In Dt.Rows
+                For Each C As DataColumn In Dt.Columns
+                    If C.DataType Is GetType(String) AndAlso Not IsDBNull(R(C)) Then R(C) = CStr(R(C)).Replace("\", "\\").Replace("""", "\""").Replace("~", "\u007e")
+                Next
+            Next
             Dim EInvoice_Str As String = ""
             Dim Temp_JSON As String = " "
             Dim SLNo As Integer = 0

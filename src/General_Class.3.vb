@@ -36,6 +36,9 @@ Partial Module General_Class
             For Each row As Newtonsoft.Json.Linq.JObject In data
                 Dim dr As DataRow = tb.NewRow
                 For Each jProperty As Newtonsoft.Json.Linq.JProperty In row.Properties
+                    If Not tb.Columns.Contains(jProperty.Name) Then
+                        tb.Columns.Add(jProperty.Name, GetType(String))
+                    End If
                     dr(jProperty.Name) = jProperty.Value.ToString()
                 Next
                 tb.Rows.Add(dr)
@@ -102,10 +105,10 @@ Partial Module General_Class
 
             End If
 
-            MAINFORM.GENERAL_OPTIONS_1("PRODUCTIONWIDTH") = Values1
-            MAINFORM.GENERAL_OPTIONS_2("PRODUCTIONWIDTH") = Values2
-            MAINFORM.GENERAL_OPTIONS_3("PRODUCTIONWIDTH") = Values3
-            MAINFORM.GENERAL_OPTIONS_4("PRODUCTIONWIDTH") = Values4
+            MAINFORM.GENERAL_OPTIONS_1(Fieldname) = Values1
+            MAINFORM.GENERAL_OPTIONS_2(Fieldname) = Values2
+            MAINFORM.GENERAL_OPTIONS_3(Fieldname) = Values3
+            MAINFORM.GENERAL_OPTIONS_4(Fieldname) = Values4
 
             If vStatus Then
                 MsgBox("Stored Successfully")
@@ -358,21 +361,19 @@ Partial Module General_Class
     End Function
     Public Sub Grid_Template_Update(ByVal PGrid As DataGridView, ByVal GridName As String)
         Dim c As Integer
-        Dim vStatus As Boolean = False
+        Dim vStatus As Boolean = True
         For c = 0 To PGrid.ColumnCount - 1
             If SingleInteger("Select Count(*) From GridAdjustment Where Field='" & Replace(PGrid.Columns(c).Name, "'", "''") & "' And GridName='" & Replace(GridName, "'", "''") & "'", False) = 0 Then
-                vStatus = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & Replace(GridName, "'", "''") & "','" & Replace(PGrid.Columns(c).Name, "'", "''") & "','" & PGrid.Columns(c).Width & "','" & Replace(PGrid.Columns(c).HeaderText, "'", "''") & "','" & PGrid.Columns(c).Visible & "','" & PGrid.Columns(c).DisplayIndex & "')")
+                vStatus = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & Replace(GridName, "'", "''") & "','" & Replace(PGrid.Columns(c).Name, "'", "''") & "','" & PGrid.Columns(c).Width & "','" & Replace(PGrid.Columns(c).HeaderText, "'", "''") & "','" & PGrid.Columns(c).Visible & "','" & PGrid.Columns(c).DisplayIndex & "')") And vStatus
             Else
-                vStatus = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(c).Width & "',LabelName='" & Replace(PGrid.Columns(c).HeaderText, "'", "''") & "' Where Field='" & Replace(PGrid.Columns(c).Name, "'", "''") & "' And GridName='" & Replace(GridName, "'", "''") & "'")
+                vStatus = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(c).Width & "',LabelName='" & Replace(PGrid.Columns(c).HeaderText, "'", "''") & "' Where Field='" & Replace(PGrid.Columns(c).Name, "'", "''") & "' And GridName='" & Replace(GridName, "'", "''") & "'") And vStatus
             End If
         Next
         c = 0
         If vStatus Then
-            If vStatus Then
-                MsgBox("Template Saved")
-            Else
-                MsgBox("Try Again! Failed")
-            End If
+            MsgBox("Template Saved")
+        Else
+            MsgBox("Try Again! Failed")
         End If
     End Sub
 

@@ -5,7 +5,7 @@ Imports System.Security.Cryptography
 Partial Module General_Class
     Public Sub Grid_Template_Update_Dev(ByVal PGrid As GridView, ByVal GridName As String)
         Dim Ret As Integer
-            Dim Sucess As Boolean = False
+            Dim Sucess As Boolean = True
             ' All saved rows for this grid are removed first, so the loop below rebuilds the
             ' layout from the current column set only.
             Cmd_Execute("Delete From GridAdjustment Where  GridName='" & Replace(GridName, "'", "''") & "'")
@@ -16,15 +16,15 @@ Partial Module General_Class
                     ' Visible is stored as the text True or False. VisibleIndex is -1 for a hidden
                     ' column.
                     Sucess = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)" & _
-                                                            "Values('" & Replace(GridName, "'", "''") & "','" & Replace(PGrid.Columns(Cnt).FieldName, "'", "''") & "','" & PGrid.Columns(Cnt).Width & "','" & Replace(PGrid.Columns(Cnt).Caption, "'", "''") & "','" & PGrid.Columns(Cnt).Visible & "','" & PGrid.Columns(Cnt).VisibleIndex & "')")
+                                                            "Values('" & Replace(GridName, "'", "''") & "','" & Replace(PGrid.Columns(Cnt).FieldName, "'", "''") & "','" & PGrid.Columns(Cnt).Width & "','" & Replace(PGrid.Columns(Cnt).Caption, "'", "''") & "','" & PGrid.Columns(Cnt).Visible & "','" & PGrid.Columns(Cnt).VisibleIndex & "')") And Sucess
                 Else
                     Sucess = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(Cnt).Width & "',LabelName='" & Replace(PGrid.Columns(Cnt).Caption, "'", "''") & "' " & _
-                                             "Where Field='" & Replace(PGrid.Columns(Cnt).FieldName, "'", "''") & "' And GridName='" & Replace(GridName, "'", "''") & "'")
+                                             "Where Field='" & Replace(PGrid.Columns(Cnt).FieldName, "'", "''") & "' And GridName='" & Replace(GridName, "'", "''") & "'") And Sucess
                 End If
             Next
             Ret = 0
-            ' Sucess holds the result of the last column's statement only.
-            If Sucess = True Then
+            ' Sucess is False when any column's statement failed.
+            If PGrid.Columns.Count > 0 Then
                 If Sucess = True Then
                     MsgBox("Template Saved")
 
@@ -91,8 +91,8 @@ Partial Module General_Class
     ''' Uses its own connection from ConStr and leaves the shared Con untouched.
     ''' </summary>
     Function Cmd_SearchDB_Execute(ByVal Qry As String, ByVal ConStr As String) As Boolean
+        Dim Con1 As SqlConnection = Nothing
         Try
-            Dim Con1 As SqlConnection
             Con1 = New SqlConnection()
             With Con1
                 .ConnectionString = ConStr
@@ -107,6 +107,7 @@ Partial Module General_Class
             Error_Update(ex.Message + Qry)
             Return False
         Finally
+            If Con1 IsNot Nothing Then Con1.Dispose()
         End Try
     End Function
     ''' <summary>
@@ -168,6 +169,8 @@ Partial Module General_Class
             ConStatus = True
         Catch ex As Exception
             ConStatus = False
+        Finally
+            ConClosed()
         End Try
     End Function
     Public Function Sys_amc_Security() As String
@@ -206,8 +209,8 @@ Partial Module General_Class
 
     Function Get_SearchDB_Datatable(ByVal Qry As String, ByVal ConStr As String) As DataTable
         Dim Status As Boolean = False
+        Dim Con1 As SqlConnection = Nothing
         Try
-            Dim Con1 As SqlConnection
             Con1 = New SqlConnection()
             With Con1
                 .ConnectionString = ConStr
@@ -224,6 +227,8 @@ Partial Module General_Class
         Catch ex As Exception
             ' Both branches end in Nothing.
             If ex.Message.Contains("Timeout expired.  The timeout period elapsed prior to completion of the operation or the server is not responding") Then Status = True Else Return Nothing
+        Finally
+            If Con1 IsNot Nothing Then Con1.Dispose()
         End Try
         Return Nothing
     End Function
@@ -255,7 +260,7 @@ Partial Module General_Class
             ' lowest company Id.
             Str += " Select '' as VNo,(Select min(Startdate) from Master_Company ) as Date,(Select min(Id) from Master_Company ) as company ,  ID AS Account,NAME,'OPENING BALANCE' as Narrations  ,DEBIT_OLD, CREDIT_OLD,'' as Comment1 from Master_Account   sh Where IsNull(Credit_OLD ,0)<>0 OR IsNull(Debit_OLD  ,0)<>0 " & vbCrLf
             Str += " Union All" & vbCrLf
-            Str += " Select VNo, Date,company , Account,(Select Name From Master_Account Where sh.Account=id),IsNull((Select Name From Master_Account Where sh.Contra=id),'') as Narrations  ,Debit, Credit,'' as Comment1 from Cash_Header  sh Where IsNull(Account,0)<>0  AND TYPE  IN ('Cash','Bank','Card','UPI','Voucher','Openingbalance') OR ( TYPE='Cheque' AND  IsNull(Chequestatus,'')='CLEARED')" & vbCrLf
+            Str += " Select VNo, Date,company , Account,(Select Name From Master_Account Where sh.Account=id),IsNull((Select Name From Master_Account Where sh.Contra=id),'') as Narrations  ,Debit, Credit,'' as Comment1 from Cash_Header  sh Where IsNull(Account,0)<>0  AND (TYPE  IN ('Cash','Bank','Card','UPI','Voucher','Openingbalance') OR ( TYPE='Cheque' AND  IsNull(Chequestatus,'')='CLEARED'))" & vbCrLf
             Str += " Union All" & vbCrLf
             Str += " Select VNo , Date,company ,Account,(Select Name From Master_Account Where sh.Account=id),Type+' '+Producttype+' ('+IsNull((Select Name From Master_Account Where sh.Contra=id),'')+') '+IsNull(Comment1,'') as Narrations  ,Debit, Credit,'' as Comment1  from Cash_Body sh Where IsNull(Account,0)<>0 AND VNO iN (SELECT VNO FROM CASH_HEADER WHERE   TYPE  IN ('Cash','Bank','Card','UPI','Voucher','Openingbalance') OR ( TYPE='Cheque' AND  IsNull(Chequestatus,'')='CLEARED')) " & vbCrLf
             If Cmd_Execute(Str) = True Then

@@ -298,7 +298,7 @@ Partial Module General_Class
             ' the same text but another ID prevents the insert.
             Cmd_Execute("Insert Into Menu_settings( REPORTNAME,	HEADERTEXT,	REPORTID,	CLICK,	VISIBLITY) Values('RPG_PRODUCT','PR_INDENT_ENTRY','M1_1_7','1','1')")
         End If
-        If SingleInteger("SELECT count(*) FROM Menu_settings WHere HEADERTEXT='Date' ", False) = 0 Then
+        If SingleInteger("SELECT COUNT(*) FROM [INFORMATION_SCHEMA].[COLUMNS] WHERE TABLE_NAME ='Master_Product' AND COLUMN_NAME = 'Date'", False) = 0 Then
             Cmd_Execute("Alter Table Master_Product Add Date Date null")
         End If
         If SingleInteger("SELECT count(*) FROM Menu_settings WHere HEADERTEXT='RPG_SELF_ACCOUNT_BOOK' ", False) = 0 Then

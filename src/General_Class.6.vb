@@ -66,7 +66,7 @@ Partial Module General_Class
                 Try
                     Dim form_res As String
                     form_res = form.Split("_")(0)
-                    Cmd_Execute("EXECUTE [dbo].[SP_Edited_History] '" & vno.Replace("'", "''") & "','SALES'")
+                    Cmd_Execute("EXECUTE [dbo].[SP_Edited_History] '" & vno.Replace("'", "''") & "','" & form_res.Replace("'", "''") & "'")
                 Catch ex As Exception
                 End Try
             Catch ex As Exception
@@ -197,6 +197,7 @@ Partial Module General_Class
                 Dt = New DataTable
                 sdr.Fill(Dt)
             End Using
+            ConClosed()
             Return Dt
         Catch ex As Exception
             ConClosed()
@@ -206,9 +207,8 @@ Partial Module General_Class
     Public Function DATAADAPTER(ByVal Qry As String) As SqlDataAdapter
         Try
             ConOpen()
-            Using da = New SqlDataAdapter(Qry, Con)
-                Return da
-            End Using
+            Dim da = New SqlDataAdapter(Qry, Con)
+            Return da
         Catch ex As Exception
             Return Nothing
         End Try
@@ -329,11 +329,13 @@ Partial Module General_Class
             Catch ex As Exception
             End Try
             Try
+                Dim Found As Boolean = False
                 Dim MetaList() As String = ContentFull.Split("~")
                 For I As Integer = 0 To MetaList.Length - 1
                     If MetaList(I).Contains(",") Then
                         Dim NameVale() As String = MetaList(I).Split(",")
-                        If NameVale(0).Contains(FieldName) Then
+                        If NameVale(0) = FieldName Then
+                            Found = True
                             NameVale(0) = FieldName
                             NameVale(1) = Value
                             MAINFORM.GENERAL_OPTIONS_1.Item(NameVale(0).ToString) = NameVale(1)
@@ -345,8 +347,8 @@ Partial Module General_Class
                         End If
                     End If
                 Next
-                If Not ContentFull.ToString.Contains(FieldName) Then
-                    newContent = newContent & FieldName & "," & Val(Value).ToString & "~"
+                If Not Found Then
+                    newContent = newContent & FieldName & "," & Value & "~"
                 End If
             Catch ex As Exception
             End Try
@@ -356,6 +358,7 @@ Partial Module General_Class
                 SW.Close()
                 MsgBox("Changed Successfully")
             Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
 
         ElseIf AssignORGet = "Get" Then

@@ -40,7 +40,7 @@ Partial Module General_Class
             End If
             Using Cmd As New SqlCommand(Qry, Con)
                 ' No CommandTimeout is set, so the SqlCommand default of 30 seconds applies.
-                ' Unlike SingleDecimal, errors are not logged.
+                ' As in SingleDecimal, errors are logged.
                 Rdr = Cmd.ExecuteScalar
             End Using
 
@@ -63,6 +63,7 @@ Partial Module General_Class
             End If
             Return Bool
         Catch ex As Exception
+            Error_Update(ex.Message & vbNewLine & Qry)
             Return False
         Finally
             ConClosed()
@@ -83,8 +84,8 @@ Partial Module General_Class
                 ' comes out as "". CLng rounds any fraction away.
                 numValue = CLng(Val(Num))
                 tridgit = 0
-                ' A 14-digit value returns an empty string.
-                If numValue.Length = 14 Then
+                ' A value of 14 or more digits returns an empty string.
+                If numValue.Length >= 14 Then
                     NumToWord = ""
                     Exit Function
                 End If
@@ -144,7 +145,7 @@ Partial Module General_Class
             TNumValue = CLng(Val(Num))
 
             FraValue = "0"
-            If TNumValue.Length = 14 Then
+            If TNumValue.Length >= 14 Then
                 NumToWord = ""
                 Exit Function
             End If
@@ -324,6 +325,7 @@ Partial Module General_Class
         RG.BTN_SHOW_Click(sender, e)
         If RG.ShowDialog = Windows.Forms.DialogResult.OK Then
         End If
+        RG.Dispose()
     End Sub
     Function SingleWeightscale(ByVal str As String) As Double
         Try

@@ -105,7 +105,8 @@ JUMP1:
 
         End If
         If Type = "SALES" Then
-            Bal = ParamInteger("Select Sum(NetAmount)-Sum(PaidAmount) From Sales_Header  Where Customer=@Value", Person)
+            Dim R As Object = ParamScalar("Select Sum(NetAmount)-Sum(PaidAmount) From Sales_Header  Where Customer=@Value", Person)
+            If R IsNot Nothing AndAlso Not IsDBNull(R) Then Bal = Convert.ToDouble(R)
         End If
         Return Bal
     End Function
@@ -141,7 +142,8 @@ JUMP1:
                 BindText += Dr.GetString(0) + ".Enabled = True" + vbNewLine
                 BindDisable += Dr.GetString(0) + ".Enabled = False" + vbNewLine
             Loop
-            Final = InsertQuery.Substring(0, InsertQuery.Length - 2) + ") #" + ValuesQuery.Substring(0, ValuesQuery.Length - 2) + ")" + vbNewLine + " #" + UpdateQuery + " Where #" & vbNewLine & BindMemory & "#" + vbNewLine + BindText & "#" & vbNewLine & BindDisable & "#" & vbNewLine
+            Dr.Close()
+            Final = InsertQuery.Substring(0, InsertQuery.Length - 1) + ") #" + ValuesQuery.Substring(0, ValuesQuery.Length - 2) + ")" + vbNewLine + " #" + UpdateQuery + " Where #" & vbNewLine & BindMemory & "#" + vbNewLine + BindText & "#" & vbNewLine & BindDisable & "#" & vbNewLine
         Catch ex As Exception
             ConClosed()
             Final = Nothing
@@ -174,8 +176,8 @@ JUMP1:
                 Dim HT As New Hashtable
                 HT.Add("@BIMAGE", B_Image)
                 Cmd_ExecuteParameter(Qry, HT)
-                If TableName = "Master_Product" Then Cmd_Execute("Update Master_Product Set ImageValues='" + System.Convert.ToBase64String(B_Image) + "'  WHERE " & Condition)
-                If TableName = "Master_Account" Then Cmd_Execute("Update Master_Account Set ImageValues='" + System.Convert.ToBase64String(B_Image) + "'  WHERE " & Condition)
+                If B_Image IsNot Nothing AndAlso TableName = "Master_Product" Then Cmd_Execute("Update Master_Product Set ImageValues='" + System.Convert.ToBase64String(B_Image) + "'  WHERE " & Condition)
+                If B_Image IsNot Nothing AndAlso TableName = "Master_Account" Then Cmd_Execute("Update Master_Account Set ImageValues='" + System.Convert.ToBase64String(B_Image) + "'  WHERE " & Condition)
             End If
             Exit Sub
 JUMP1:      MsgBox("File Format Is Not Supported", MsgBoxStyle.Critical)
@@ -237,10 +239,12 @@ JUMP1:      MsgBox("File Format Is Not Supported", MsgBoxStyle.Critical)
         Try
             Dim fi As New FileInfo(ImgPath)
             Dim numBytes As Long = fi.Length
-            Dim fStream As New FileStream(fi.FullName, FileMode.Open, FileAccess.Read)
-            Dim br As New BinaryReader(fStream)
-            Dim imgdata As Byte() = br.ReadBytes(CType(numBytes, Integer))
-            Return imgdata
+            Using fStream As New FileStream(fi.FullName, FileMode.Open, FileAccess.Read)
+                Using br As New BinaryReader(fStream)
+                    Dim imgdata As Byte() = br.ReadBytes(CType(numBytes, Integer))
+                    Return imgdata
+                End Using
+            End Using
         Catch ex As Exception
             Return Nothing
         End Try

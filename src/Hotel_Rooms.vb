@@ -36,14 +36,16 @@ Public Class Hotel_Rooms
                     f = 1
                 End If
             Next
-            ' A new editor is embedded only when none was found, so each screen is created once
-            ' and reused.
+            ' A new editor is embedded only when none was found; otherwise the one just made is
+            ' disposed and the found one is reused.
             If f = 0 Then
                 CPanel.Controls.Add(objfrm)
                 objfrm.Show()
+            Else
+                objfrm.Dispose()
             End If
         Catch ex As Exception
-
+            Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -66,9 +68,11 @@ Public Class Hotel_Rooms
             If f = 0 Then
                 CPanel.Controls.Add(objfrm)
                 objfrm.Show()
+            Else
+                objfrm.Dispose()
             End If
         Catch ex As Exception
-
+            Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
     End Sub

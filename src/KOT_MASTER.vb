@@ -32,6 +32,8 @@ Public Class KOT_MASTER
                 If IsExist = 0 Then
                     CPanel.Controls.Add(_Form)
                     _Form.Show()
+                Else
+                    _Form.Dispose()
                 End If
             End With
         Catch ex As Exception
@@ -60,6 +62,8 @@ Public Class KOT_MASTER
             If IsExist = 0 Then
                 CPanel.Controls.Add(_Form)
                 _Form.Show()
+            Else
+                _Form.Dispose()
             End If
         Catch ex As Exception
 
@@ -84,6 +88,8 @@ Public Class KOT_MASTER
                 If IsExist = 0 Then
                     CPanel.Controls.Add(_Form)
                     _Form.Show()
+                Else
+                    _Form.Dispose()
                 End If
             End With
         Catch ex As Exception

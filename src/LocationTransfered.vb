@@ -63,6 +63,7 @@ Public Class LocationTransfered
             PGrid.Rows(PGrid.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.Black
             PGrid.Rows(PGrid.Rows.Count - 1).ReadOnly = True
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Calculation()
     End Sub
@@ -227,6 +228,7 @@ Public Class LocationTransfered
                 End If
             End Using
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -133,14 +133,14 @@ Partial Public Class MAINFORM
 
         Try
             ' The file format is "key,value~key,value". For example, "A,1~B,2" adds A="1" and
-            ' B="2". Any text after a second comma is ignored. If a key already came from
-            ' General_Settings, Add throws, and the remaining entries are skipped.
+            ' B="2". Any text after a second comma is ignored. A key that already came from
+            ' General_Settings or the file keeps its earlier value, and the loop goes on.
             Dim words As String() = myphone.Split("~")
             ' Loop over each word in the string.
             For x As Integer = 0 To words.Length - 1
                 If words(x).Contains(",") Then
                     Dim y As String() = words(x).Split(",")
-                    GENERAL_OPTIONS_1.Add(y(0), y(1))
+                    If Not GENERAL_OPTIONS_1.ContainsKey(y(0)) Then GENERAL_OPTIONS_1.Add(y(0), y(1))
                 End If
             Next
         Catch ex As Exception
@@ -208,12 +208,12 @@ Partial Public Class MAINFORM
             ' "A,B,C", PRINTER1 to PRINTER3 are set and then the index error is swallowed, leaving
             ' PRINTER4 and PRINTER5 unchanged.
             Dim AR() As String = sr.ReadToEnd.Split(",")
+            sr.Close()
             My.Settings.PRINTER1 = AR(0)
             My.Settings.PRINTER2 = AR(1)
             My.Settings.PRINTER3 = AR(2)
             My.Settings.PRINTER4 = AR(3)
             My.Settings.PRINTER5 = AR(4)
-            sr.Close()
         Catch ex As Exception
         End Try
     End Sub

@@ -11,8 +11,9 @@ Partial Public Class MAINFORM
         Dim TDt As DataTable = Get_Datatable("SELECT REPORTID,REPORTNAME,HEADERTEXT,CLICK FROM MENU_SETTINGS mp WHERE  VISIBLITY='True'  AND REPORTID IN(SELECT REPORT_ID FROM User_Rights WHERE Company='" & Val(CompanyName.Tag) & "' And USERTYPE=(Select Id From Master_UserRights Where Name=(select UserType   from Master_User Where ID='" & Username.Tag & "'))) and REPORTNAME ='HEAD'and click=1 ORDER BY REPORTID")
         For I As Integer = 0 To TDt.Rows.Count - 1
             Dim head As String = TDt.Rows(I).Item(2)
-            ' This lookup has no Try, so each HEAD row's HEADERTEXT must match a ribbon page name.
-            ribbonControl.Pages.GetPageByName(head).Visible = True
+            ' HEAD rows whose HEADERTEXT names no ribbon page are skipped.
+            Dim page As DevExpress.XtraBars.Ribbon.RibbonPage = ribbonControl.Pages.GetPageByName(head)
+            If page IsNot Nothing Then page.Visible = True
         Next
 
         ' Groups are the rows whose HEADERTEXT starts with RPG_. Names with no matching group are
@@ -50,7 +51,7 @@ Partial Public Class MAINFORM
 
         End Try
 
-        HP_HELP.Visibility = CType(-1, BarItemVisibility)
+        HP_HELP.Visibility = BarItemVisibility.Always
 
         If Usertype.Caption = "ADMIN" Or HideDashboard = 0 Then
             Menu_Company.Visibility = BarItemVisibility.Always

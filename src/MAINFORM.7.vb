@@ -6,6 +6,9 @@ Partial Public Class MAINFORM
 
 
     Public Sub Shortcuts()
+        For i As Integer = MainPanel.Controls.Count - 1 To 0 Step -1
+            If TypeOf MainPanel.Controls(i) Is frmShortcut Then MainPanel.Controls(i).Dispose()
+        Next
         Dim INCOME_SHORTCUT As New frmShortcut
         ' A form must have TopLevel set to False before it can be added to a control's Controls
         ' collection.
@@ -48,10 +51,11 @@ Partial Public Class MAINFORM
 
     Private Sub Menu_Connection_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles Menu_Connection.ItemClick
         RibbonMinMize()
-        Dim Connect As New Connection
-        If Connect.ShowDialog = Windows.Forms.DialogResult.OK Then
+        Using Connect As New Connection
+            If Connect.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-        End If
+            End If
+        End Using
     End Sub
     Public Sub LOGIN_MENU_CLICK(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim LogOn As New Logon

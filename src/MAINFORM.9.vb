@@ -105,10 +105,11 @@ Partial Public Class MAINFORM
     End Sub
     Private Sub BTNENQUIRY_PRODUCT_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTNENQUIRY_PRODUCT.ItemClick
         Try
-            Dim frm As New frmenquiryproduct
-            ' The dialog result is not acted on, so OK and Cancel end the same way.
-            If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-            End If
+            Using frm As New frmenquiryproduct
+                ' The dialog result is not acted on, so OK and Cancel end the same way.
+                If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                End If
+            End Using
         Catch ex As Exception
         End Try
     End Sub

@@ -124,12 +124,12 @@ Partial Public Class MAINFORM2
         Try
 
             Dim sts() As String = str.Split("~"c)
-            ' Hashtable.Add throws on a key already loaded from the database or the file, and the
-            ' Catch then ends the loop, so no entries after that one are added.
+            ' A key already loaded from the database or the file keeps its earlier value, and the
+            ' loop goes on with the entries after it.
             For l = 0 To sts.Length - 1
                 If sts(l).Contains(",") Then
                     Dim stw() As String = sts(l).Split(","c)
-                    GENERAL_OPTIONS_1.Add(stw(0), stw(1))
+                    If Not GENERAL_OPTIONS_1.ContainsKey(stw(0)) Then GENERAL_OPTIONS_1.Add(stw(0), stw(1))
                 End If
             Next
         Catch ex As Exception
@@ -202,6 +202,7 @@ Partial Public Class MAINFORM2
             Dim printers() As String
             Dim printer_Reader As New StreamReader(PRINTER_PATH)
             Dim Contents As String = printer_Reader.ReadToEnd()
+            printer_Reader.Close()
             ' The file holds five comma-separated names. With fewer, the first missing index
             ' throws, and the settings assigned before it keep their new values.
             printers = Contents.Split(","c)
@@ -211,7 +212,6 @@ Partial Public Class MAINFORM2
             My.Settings.PRINTER4 = printers(3)
             My.Settings.PRINTER5 = printers(4)
 
-            printer_Reader.Close()
         Catch ex As Exception
 
         End Try

@@ -601,7 +601,7 @@ Partial Class MAINFORM2
 
 
         ' - Sha Series
-        TAMIL.Add("Sh", " க்ஷ்")
+        TAMIL.Add("Sh", "க்ஷ்")
         ' Capital "Sh" gives the conjunct க்ஷ, and "x" below gives the same letters.
         TAMIL.Add("Sha", "க்ஷ")
         TAMIL.Add("Shaa", "க்ஷா")
@@ -618,7 +618,7 @@ Partial Class MAINFORM2
 
 
         ' - x Series
-        TAMIL.Add("x", " க்ஷ்")
+        TAMIL.Add("x", "க்ஷ்")
         TAMIL.Add("xa", "க்ஷ")
         TAMIL.Add("xaa", "க்ஷா")
         TAMIL.Add("xi", "க்ஷி")

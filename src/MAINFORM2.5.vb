@@ -11,9 +11,9 @@ Partial Public Class MAINFORM2
         Dim DT As DataTable = Get_Datatable("SELECT REPORTID,REPORTNAME,HEADERTEXT,CLICK FROM MENU_SETTINGS mp WHERE  VISIBLITY='True'  AND REPORTID IN(SELECT REPORT_ID FROM User_Rights WHERE Company='" & Val(CompanyName.Tag) & "' And USERTYPE=(Select Id From Master_UserRights Where Name=(select UserType   from Master_User Where ID='" & Replace(CStr(Username.Tag), "'", "''") & "'))) and REPORTNAME ='HEAD'and click=1 ORDER BY REPORTID")
         For i = 0 To DT.Rows.Count - 1
             Dim Page As String = DT.Rows(i)(2)
-            ' This loop has no Try, so a page name with no matching page throws here and ends
-            ' LoadRights.
-            ribbonControl.Pages.GetPageByName(Page).Visible = True
+            ' A page name with no matching page is skipped.
+            Dim PG As RibbonPage = ribbonControl.Pages.GetPageByName(Page)
+            If PG IsNot Nothing Then PG.Visible = True
         Next
         ' The RPG_ prefix on HEADERTEXT marks group rows. Unmatched group names are skipped.
         DT = Get_Datatable("SELECT REPORTID,REPORTNAME,HEADERTEXT,CLICK FROM MENU_SETTINGS mp WHERE  VISIBLITY='True'  AND REPORTID IN(SELECT REPORT_ID FROM User_Rights WHERE  Company='" & Val(CompanyName.Tag) & "' And USERTYPE=(Select Id From Master_UserRights Where Name=(select UserType   from Master_User Where ID='" & Replace(CStr(Username.Tag), "'", "''") & "'))) and   HEADERTEXT  LIKE 'RPG_%' And click=1 ORDER BY REPORTID")
@@ -42,7 +42,7 @@ Partial Public Class MAINFORM2
             StartMenuOPtionAdminOnly = GENERAL_OPTIONS_1("START_MENU_OPTION_ADMIN_ONLY")
         Catch ex As Exception
         End Try
-        HP_HELP.Visibility = True
+        HP_HELP.Visibility = BarItemVisibility.Always
 
         ' False converts to 0, so any nonzero option limits these menus to ADMIN.
         If Me.Usertype.Caption = "ADMIN" Or StartMenuOPtionAdminOnly = False Then

@@ -385,9 +385,10 @@ Partial Public Class MAINFORM2
                     End If
                 End Using
             ElseIf docname = Menu_Voucher_Settings.Caption Then
-                Dim FM As New VOUCHERPREFIX
-                FM.Text = docname
-                FM.ShowDialog()
+                Using FM As New VOUCHERPREFIX
+                    FM.Text = docname
+                    FM.ShowDialog()
+                End Using
             ElseIf docname = Menu_SMS_Settings.Caption Then
                 Dim FM As New frmSMSSETTINGS
                 FM.Text = docname

@@ -76,6 +76,7 @@ Partial Public Class MASTER_AGENCY_SALES
                 End If
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         ' These are reset even when SaveHeader returns False.
         TInvoice.AccessibleDescription = ""
@@ -143,15 +144,20 @@ Partial Public Class MASTER_AGENCY_SALES
     Public Sub Change_Company()
         ' Only a new, non-estimate voucher may switch company.
         If VNoId = 0 And Me.AccessibleName <> "ESTIMATED" Then
+            Dim oldCaption As String = MAINFORM.CompanyName.Caption
+            Dim oldTag As Object = MAINFORM.CompanyName.Tag
+            Dim oldPrefix As Object = TInvoice.Tag
             Try
                 Dim cpname As String
                 cpname = ""
-                ' This picks the first listed company other than the current one, so two companies
-                ' toggle. With one, the caption stays the same.
+                ' This picks the first company after the current one in the list whose name
+                ' differs, wrapping round, so with A, B and C it goes A, B, C, A. With one, the
+                ' caption stays the same.
+                Dim StartIndex As Integer = CList.IndexOf(MAINFORM.CompanyName.Caption) + 1
                 For I As Integer = 0 To CList.Count - 1
                     cpname = MAINFORM.CompanyName.Caption
-                    If cpname <> CList(I) Then
-                        MAINFORM.CompanyName.Caption = CList(I)
+                    If cpname <> CList((StartIndex + I) Mod CList.Count) Then
+                        MAINFORM.CompanyName.Caption = CList((StartIndex + I) Mod CList.Count)
                         cpname = MAINFORM.CompanyName.Caption
                         Exit For
                     End If
@@ -160,6 +166,10 @@ Partial Public Class MASTER_AGENCY_SALES
                 TInvoice.Tag = General_Class.SingleString("select Defaultprefix from settings_voucherprefix Where formname='" & Salestype.Text & "'")
                 TInvoice.Text = General_Class.InvoiceID(Salestype.Text, TABLE + "_Header", Val(MAINFORM.Username.Tag), "", Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), TInvoice.Tag)
             Catch ex As Exception
+                MAINFORM.CompanyName.Caption = oldCaption
+                MAINFORM.CompanyName.Tag = oldTag
+                TInvoice.Tag = oldPrefix
+                MessageBox.Show(ex.Message)
             End Try
         End If
     End Sub

@@ -87,7 +87,7 @@ NOCLIENT:
         If TABLE.ToLower = "salesreturn" Then
             Dim BILLDATE As String = ""
             Dim VNO_ As String = ""
-            If General_Class.SingleInteger("Select AccountType from Master_Account Where Name='" & Convert.ToString(TAccount.Tag).Replace("'", "''") & "'", False) = 1 Then Return ""
+            If General_Class.SingleInteger("Select AccountType from Master_Account Where Id='" & Val(TAccount.Tag) & "'", False) = 1 Then Return ""
             Using Return_Adjustment As New MASTER_RETURNADJUSTMENTS
                 With Return_Adjustment
                     .TVNo.Text = VNO
@@ -174,7 +174,7 @@ NOCLIENT:
 
     Private Sub BTNChangeuser_Click(sender As Object, e As EventArgs) Handles BTNChangeuser.Click
         Try
-            Dim SEARCH As New frmSEARCH
+            Using SEARCH As New frmSEARCH
             SEARCH.Query = "Select Id,Name from Master_User Where Name Like '#values#%'"
             If SEARCH.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' The product is taken from the Product cell's Tag. The success message shows only
@@ -183,6 +183,7 @@ NOCLIENT:
                     MsgBox("Updated Successfully")
                 End If
             End If
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -303,18 +304,19 @@ NOCLIENT:
     Private Sub BTN_ChangeVNo_Click(sender As Object, e As EventArgs) Handles BTN_ChangeVNo.Click
         Try
             Dim CVN As String = My.Settings.ChangeVNo
-            Dim COMPANY_SEARCH As New frmSearchdialog
+            Dim CompanyID As Integer = 0
+            Using COMPANY_SEARCH As New frmSearchdialog
             COMPANY_SEARCH.TABLENAME = "Company"
             COMPANY_SEARCH.Tag = "Company"
             ' The current company is excluded from the list, so a bill can only move elsewhere.
             COMPANY_SEARCH.AccessibleDescription = "  ID<>" & Val(MAINFORM.CompanyName.Tag)
 
-            Dim CompanyID As Integer = 0
             If COMPANY_SEARCH.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 CompanyID = Val(COMPANY_SEARCH.SEARCHTXT.Tag)
             Else
                 Exit Sub
             End If
+            End Using
 
             Dim NEWVNO As String = ""
             Dim PREFIX = General_Class.SingleString("select Prefix from Master_Company Where ID='" & Val(CompanyID) & "'")
@@ -338,9 +340,9 @@ NOCLIENT:
                         If Result = "True" Then
                             Try
                                 ' These run after the rename, so they filter on the new number. A
-                                ' failure here is ignored and the bill keeps its old company.
-                                General_Class.Cmd_Execute("Update Sales_Header Set Company='" & CompanyID & "' Where VNo='" & NVNO.Replace("'", "''") & "'")
-                                General_Class.Cmd_Execute("Update Sales_Body Set Company='" & CompanyID & "' Where VNo='" & NVNO.Replace("'", "''") & "'")
+                                ' failure is shown in a message.
+                                If Not (General_Class.Cmd_Execute("Update Sales_Header Set Company='" & CompanyID & "' Where VNo='" & NVNO.Replace("'", "''") & "'") AndAlso
+                                        General_Class.Cmd_Execute("Update Sales_Body Set Company='" & CompanyID & "' Where VNo='" & NVNO.Replace("'", "''") & "'")) Then MsgBox("Company Update Failed For " & NVNO)
                             Catch ex As Exception
 
                             End Try

@@ -20,13 +20,13 @@ Partial Public Class MASTER_AGENCY_SALES
         dt = Get_Datatable("Select FullName,Address1,Address2,City,isnull(Pin,'') as PIN,ISNULL(Phone1,'') AS Phone1,Registerno,State from Master_Account Where ID='" & Replace(CStr(TAccount.Tag), "'", "''") & "'")
         If dt.Rows.Count <> 0 Then
             SHIPFORM.TName.Text = dt.Rows(0).Item("Fullname")
-            SHIPFORM.TAddress1.Text = dt.Rows(0).Item("Address1")
-            SHIPFORM.TAddress2.Text = dt.Rows(0).Item("Address2")
-            SHIPFORM.TCity.Text = dt.Rows(0).Item("City")
+            SHIPFORM.TAddress1.Text = dt.Rows(0).Item("Address1").ToString
+            SHIPFORM.TAddress2.Text = dt.Rows(0).Item("Address2").ToString
+            SHIPFORM.TCity.Text = dt.Rows(0).Item("City").ToString
             SHIPFORM.TPin.Text = dt.Rows(0).Item("Pin")
             SHIPFORM.TPhone.Text = dt.Rows(0).Item("Phone1")
-            SHIPFORM.TGST.Text = dt.Rows(0).Item("Registerno")
-            SHIPFORM.TState.Text = dt.Rows(0).Item("State")
+            SHIPFORM.TGST.Text = dt.Rows(0).Item("Registerno").ToString
+            SHIPFORM.TState.Text = dt.Rows(0).Item("State").ToString
             Try
                 ' The state code is the first two characters of the registration number. A blank
                 ' or shorter number leaves it empty instead of failing.
@@ -144,8 +144,6 @@ Partial Public Class MASTER_AGENCY_SALES
             DIALOG.AccessibleName = "Top"
 
             If DIALOG.ShowDialog = Windows.Forms.DialogResult.OK Then
-                ' A number with no matching header leaves the form unchanged.
-                If SingleInteger("Select Count(*) from " & CURTABLE & "_Header where VNo='" & DIALOG.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 Then Exit Sub
                 If DIALOG.SEARCHTXT.Text.Replace(" ", "").Replace(".", "") = "" Then
                     Try
                         Clear()
@@ -153,6 +151,8 @@ Partial Public Class MASTER_AGENCY_SALES
                     End Try
                     Exit Sub
                 End If
+                ' A number with no matching header leaves the form unchanged.
+                If SingleInteger("Select Count(*) from " & CURTABLE & "_Header where VNo='" & DIALOG.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 Then Exit Sub
 
                 ' Cancelled bills carry TaxType CANCELSALES and cannot be used for a credit note.
                 If SingleString("Select TaxType from " & CURTABLE & "_Header Where VNo='" & DIALOG.SEARCHTXT.Text.Replace("'", "''") & "'") = "CANCELSALES" Then
@@ -177,11 +177,12 @@ Partial Public Class MASTER_AGENCY_SALES
                     TABLE = CURTABLE
                     StopCreditNote = True
                     Call ViewDataInfo()
-                    StopCreditNote = False
-                    TABLE = TEMPTABLE
 
                 Catch ex As Exception
 
+                Finally
+                    StopCreditNote = False
+                    TABLE = TEMPTABLE
                 End Try
                 ' The earlier invoice number is copied here, before TInvoice is overwritten with a
                 ' fresh number, so the new voucher keeps a reference to the bill it answers.
@@ -235,8 +236,10 @@ Partial Public Class MASTER_AGENCY_SALES
         Data = ""
         ' TEMPSALES.TXT must exist in the startup folder. Its first two backtick-separated fields
         ' are kept; a missing second field is ignored by the catch.
-        Dim Sr As StreamReader = New StreamReader(FileName)
-        Dim Str As String = Sr.ReadToEnd
+        Dim Str As String
+        Using Sr As StreamReader = New StreamReader(FileName)
+            Str = Sr.ReadToEnd
+        End Using
         Dim B() As String = Str.Split("`")
         Try
             MAINFORM.Tempsales.Tag = B(0)
@@ -246,7 +249,7 @@ Partial Public Class MASTER_AGENCY_SALES
         End Try
         MAINFORM.Tempsales.Description = "#textname1# #textname2# #textname3# #textname4# Sales Bill Detailed Summary from #fromdate# To #todate#"
         ' Each line reads placeholder$source$label$flag and defines one filter of the report.
-        MAINFORM.Tempsales.AccessibleName = "#quick#$none$Quick$1" & vbCrLf & "#fromdate#$none$Date From$1" & vbCrLf & "#todate#$none$Date To$1" & vbCrLf & "#textname1#$#CusGroup#$Customer Group$1" & vbCrLf & "#textname2#$#Customer#$Customer name$1" & vbCrLf & "#textname3#$#ProductGroup#$Product Group$1" & vbCrLf & "#textname4#$#Product#$Product Name$1" & vbCrLf & "#textname5#$#BatchNo#$Batch No$1" & vbCrLf & "#textname6#$#Vnoseries#Voucher seriesr$1" & vbCrLf & "#textname7#$#Username#$Username$1" & vbCrLf & "#textname8#$#Salesman#$Salesman$0" & vbCrLf & "#textname9#$#Message#$Message$1"
+        MAINFORM.Tempsales.AccessibleName = "#quick#$none$Quick$1" & vbCrLf & "#fromdate#$none$Date From$1" & vbCrLf & "#todate#$none$Date To$1" & vbCrLf & "#textname1#$#CusGroup#$Customer Group$1" & vbCrLf & "#textname2#$#Customer#$Customer name$1" & vbCrLf & "#textname3#$#ProductGroup#$Product Group$1" & vbCrLf & "#textname4#$#Product#$Product Name$1" & vbCrLf & "#textname5#$#BatchNo#$Batch No$1" & vbCrLf & "#textname6#$#Vnoseries#$Voucher seriesr$1" & vbCrLf & "#textname7#$#Username#$Username$1" & vbCrLf & "#textname8#$#Salesman#$Salesman$0" & vbCrLf & "#textname9#$#Message#$Message$1"
         Dim j As Integer
         j = 0
         Dim Caption As String = MAINFORM.Tempsales.Caption
@@ -314,7 +317,7 @@ Partial Public Class MASTER_AGENCY_SALES
                     End If
                 End If
                 If TInvoice.Tag <> "" Then
-                    FILTERNO = " AND VNO LIKE '" & TInvoice.Tag & "%'"
+                    FILTERNO = " AND VNO LIKE '" & Replace(CStr(TInvoice.Tag), "'", "''") & "%'"
                 Else
                     If TInvoice.Tag.Contains("SI") = True Then
                         FILTERNO = " AND VNO LIKE 'SI%'"
@@ -339,7 +342,7 @@ Partial Public Class MASTER_AGENCY_SALES
             ' configured, the user's own bills.
             SEARCH.AccessibleDescription = (" AND DATE='" & Format(DateValue, "MM/dd/yyyy") & "' " & FILTERNO & USERWISE)
             If SEARCH.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Dim BILLTYPE As New frmSearchdialog
+                Using BILLTYPE As New frmSearchdialog
                 BILLTYPE.Tag = ("Bill")
                 If BILLTYPE.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Try
@@ -359,6 +362,7 @@ Partial Public Class MASTER_AGENCY_SALES
 
                     Call Set_PrintInfo("SALES_1", SEARCHMAIN, True, BILLTYPE.SEARCHTXT.Text, BILLTYPE.SEARCHTXT.Tag, "print")
                 End If
+                End Using
             End If
         End Using
     End Sub

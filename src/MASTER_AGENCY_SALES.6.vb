@@ -83,7 +83,7 @@ Partial Public Class MASTER_AGENCY_SALES
 
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class

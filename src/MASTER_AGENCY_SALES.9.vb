@@ -35,14 +35,14 @@ Partial Public Class MASTER_AGENCY_SALES
             End If
             ' The table name is TABLE plus "_HEADER", so "SALES" updates SALES_HEADER. SCharges
             ' goes through Val, so non-numeric text is stored as 0. Shipping takes LName.Text, not
-            ' the Shipping field. Any failure is swallowed and the caller is not told.
-            Cmd_Execute("Update " & TABLE & "_HEADER Set SName='" & SqlQuote(SName) & "', SAddress1='" & SqlQuote(SAddress1) & "', SAddress2='" & SqlQuote(SAddress2) & "', SCity='" & SqlQuote(SCity) & "', SPin='" & SqlQuote(SPin) & "', SPhone='" & _
+            ' the Shipping field. Any failure is shown to the user in a message.
+            If Not Cmd_Execute("Update " & TABLE & "_HEADER Set SName='" & SqlQuote(SName) & "', SAddress1='" & SqlQuote(SAddress1) & "', SAddress2='" & SqlQuote(SAddress2) & "', SCity='" & SqlQuote(SCity) & "', SPin='" & SqlQuote(SPin) & "', SPhone='" & _
                         SqlQuote(SPhone) & "', SVehicle='" & SqlQuote(SVehicle) & "', SCharges='" & Val(SCharges) & "', SDeliveryDetails='" & _
                         SqlQuote(SDeliveryDetails) & "', DeliveryBoy=" & LDeliveryboy_Tag & ",Shipping='" & SqlQuote(LName.Text) & "',SVerify='" & SqlQuote(SVerifiedBy) & "',SOtherreferrence='" & SqlQuote(SOtherreferrence) & _
                         "' ,IRNCode='" & SqlQuote(IRNCode.Text) & "' ,AckNo='" & SqlQuote(AckNotxt.Text) & "' ,Ewaybillno='" & SqlQuote(EWayBilltxt.Text) & "',Transin='" & SqlQuote(Transin) & "',Transporter='" & SqlQuote(Transporter) & "' ,Distance='" & SqlQuote(Distance) & "' ,TransMode='" & SqlQuote(TransMode) & "' ,VehType='" & SqlQuote(VehType) & "' ,TransDocNo='" & SqlQuote(TransDocNo) & "' ,TransDocDate='" & SqlQuote(TransDocDate) & "' ,EWayBDate='" & SqlQuote(EWayBDate) & _
-                        "',SignedInvoice='" & SqlQuote(SignedInvoice) & "' ,SignedQR='" & SqlQuote(SignedQR) & "' ,AckDate='" & SqlQuote(AckDate) & "' Where VNo='" & SqlQuote(V_No) & "'")
+                        "',SignedInvoice='" & SqlQuote(SignedInvoice) & "' ,SignedQR='" & SqlQuote(SignedQR) & "' ,AckDate='" & SqlQuote(AckDate) & "' Where VNo='" & SqlQuote(V_No) & "'") Then MsgBox(V_No & " Shipping details can't be stored!")
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -62,7 +62,9 @@ Partial Public Class MASTER_AGENCY_SALES
                     End If
                 End If
             End If
-        Catch : End Try
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     ''' <summary>
@@ -87,14 +89,14 @@ Partial Public Class MASTER_AGENCY_SALES
         For i As Integer = 0 To PGrid.ColumnCount - 1
             If SingleInteger("Select Count(*) From GridAdjustment Where Field='" & SqlQuote(Me.PGrid.Columns(i).Name) & "' And GridName='" & SqlQuote(Salestype.Text) & "'", False) = 0 Then
                 Save = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)" & _
-                                   "Values('" & SqlQuote(Salestype.Text) & "','" & SqlQuote(Me.PGrid.Columns(i).Name) & "','" & Me.PGrid.Columns(i).Width & "','" & SqlQuote(Me.PGrid.Columns(i).HeaderText) & "','" & Me.PGrid.Columns(i).Visible & "','" & Me.PGrid.Columns(i).DisplayIndex & "')")
+                                   "Values('" & SqlQuote(Salestype.Text) & "','" & SqlQuote(Me.PGrid.Columns(i).Name) & "','" & Me.PGrid.Columns(i).Width & "','" & SqlQuote(Me.PGrid.Columns(i).HeaderText) & "','" & Me.PGrid.Columns(i).Visible & "','" & Me.PGrid.Columns(i).DisplayIndex & "')") AndAlso (i = 0 OrElse Save)
             Else
                 ' An existing row only has its Width refreshed, not its label, visibility or
                 ' order.
-                Save = Cmd_Execute("Update GridAdjustment Set Width='" & Me.PGrid.Columns(i).Width & "' Where Field='" & SqlQuote(Me.PGrid.Columns(i).Name) & "' And GridName='" & SqlQuote(Salestype.Text) & "'")
+                Save = Cmd_Execute("Update GridAdjustment Set Width='" & Me.PGrid.Columns(i).Width & "' Where Field='" & SqlQuote(Me.PGrid.Columns(i).Name) & "' And GridName='" & SqlQuote(Salestype.Text) & "'") AndAlso (i = 0 OrElse Save)
             End If
         Next
-        ' Save holds only the last column's result. With no columns it stays False and the failure
+        ' Save is True only when every column was written. With no columns it stays False and the failure
         ' message shows.
         If Save = True Then MsgBox("Template Saved") Else MsgBox("Try Again! Failed")
     End Sub

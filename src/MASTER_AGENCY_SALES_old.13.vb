@@ -60,6 +60,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
             End If
 
         Catch ex As Exception
+            Lstatus.Text = ex.Message
         End Try
 
         Mode = "NEW"
@@ -130,15 +131,19 @@ Partial Public Class MASTER_AGENCY_SALES_old
     End Sub
     Public Sub Change_Company()
         If VNoId = 0 And Me.AccessibleName <> "ESTIMATED" Then
+            Dim sOldCaption As String = MAINFORM.CompanyName.Caption
+            Dim oOldCompanyTag As Object = MAINFORM.CompanyName.Tag
+            Dim oOldPrefix As Object = TInvoice.Tag
             Try
                 Dim s As String = ""
                 Dim i As Integer
-                ' This picks the first listed company that differs from the current one. With one
-                ' company, nothing changes.
+                ' This picks the first company after the current one in the list that differs,
+                ' wrapping round. With one company, nothing changes.
+                Dim StartIndex As Integer = CList.IndexOf(MAINFORM.CompanyName.Caption) + 1
                 For i = 0 To CList.Count - 1
                     s = MAINFORM.CompanyName.Caption
-                    If s <> CList(i) Then
-                        MAINFORM.CompanyName.Caption = CList(i)
+                    If s <> CList((StartIndex + i) Mod CList.Count) Then
+                        MAINFORM.CompanyName.Caption = CList((StartIndex + i) Mod CList.Count)
                         s = MAINFORM.CompanyName.Caption
                         Exit For
                     End If
@@ -149,6 +154,10 @@ Partial Public Class MASTER_AGENCY_SALES_old
                 TInvoice.Tag = SingleString("select Defaultprefix from settings_voucherprefix Where formname='" & Salestype.Text.Replace("'", "''") & "'")
                 TInvoice.Text = InvoiceID(Salestype.Text, TABLE & "_Header", Val(MAINFORM.Username.Tag), "", CInt(Val(TAccount.Tag)), Format(DateValue, "dd/MM/yy"), TInvoice.Tag)
             Catch ex As Exception
+                MAINFORM.CompanyName.Caption = sOldCaption
+                MAINFORM.CompanyName.Tag = oOldCompanyTag
+                TInvoice.Tag = oOldPrefix
+                Lstatus.Text = ex.Message
             End Try
         End If
     End Sub

@@ -48,6 +48,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     CGrid.Visible = True
                     CGrid.DataSource = Get_Datatable("SELECT Top(10) (SELECT Convert(NVarchar(20),Date,3) FROM Purchase_Header  WHERE SH.VNo =VNo ) AS Date,Convert(Decimal(15,2),Netamount/Quantity) as Rate,Convert(Decimal(15,2),Quantity) as Qty   FROM Purchase_body SH Where  product='" & Val(PGrid.CurrentRow.Cells(Product.Name).Tag) & "' order by (SELECT Date FROM Purchase_Header  WHERE SH.VNo =VNo ) Desc")
                 Catch ex As Exception
+                    CGrid.Visible = False
                 End Try
             End If
             If e.KeyCode = Keys.D5 Then
@@ -162,28 +163,29 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     For K As Integer = 0 To PGrid.RowCount - 2
                         Try
                             Dim F8_Profit As String = CStr(MAINFORM.GENERAL_OPTIONS_1("F8_Profit_In_Sales"))
-                            Dim ROW_QTY As Decimal = Val(PGrid.CurrentRow.Cells(Quantity.Name).Value)
+                            Dim ROW_QTY As Decimal = Val(PGrid.Rows(K).Cells(Quantity.Name).Value)
                             Dim Profit_perrow As Decimal = 0.0
                             If F8_Profit = "COSTRATE ALL ITEMS OF ROW" Or F8_Profit = "COSTRATE SINGLE ITEMS OF ROW" Or F8_Profit Is Nothing Then
-                                Profit_perrow = Val(PGrid.CurrentRow.Cells(SP_Rate.Name).Value)
+                                Profit_perrow = Val(PGrid.Rows(K).Cells(SP_Rate.Name).Value)
                                 If Profit_perrow >= 0 Then
                                     Profit_Cal_Bystring += Profit_perrow
                                 End If
                             ElseIf F8_Profit = "PROFIT SINGLE ITEMS OF ROW" Or F8_Profit = "PROFT ALL ITEMS OF ROW" Then
-                                Profit_perrow = Val(PGrid.CurrentRow.Cells(NetAmount.Name).Value) - Val(PGrid.CurrentRow.Cells(SP_Rate.Name).Value)
+                                Profit_perrow = Val(PGrid.Rows(K).Cells(NetAmount.Name).Value) - Val(PGrid.Rows(K).Cells(SP_Rate.Name).Value)
                                 If Profit_perrow >= 0 Then
                                     Profit_Cal_Bystring += Profit_perrow
                                 End If
                             ElseIf F8_Profit = "PROFIT RATE SINGLE ITEMS OF ROW" Or F8_Profit = "PROFT RATE ALL ITEMS OF ROW" Then
 
-                                Total_Sp_ALL_Item += Val(PGrid.CurrentRow.Cells(NetAmount.Name).Value)
-                                Total_Cost_All_Item += Val(PGrid.CurrentRow.Cells(SP_Rate.Name).Value)
+                                Total_Sp_ALL_Item += Val(PGrid.Rows(K).Cells(NetAmount.Name).Value)
+                                Total_Cost_All_Item += Val(PGrid.Rows(K).Cells(SP_Rate.Name).Value)
                                 If K = PGrid.RowCount - 2 Then
                                     Profit_perrow = (((Total_Sp_ALL_Item - Total_Cost_All_Item) / Total_Cost_All_Item) * 100)
+                                    Profit_Cal_Bystring += Profit_perrow
                                 End If
 
                             ElseIf F8_Profit = "ALL" Then
-                                Dim Quantity_i As Integer = 0, Cost_rate_i As Integer = 0, Profit_per_rate_i As Integer = 0
+                                Dim Quantity_i As Integer = 0, Cost_rate_i As Integer = 0, Profit_per_rate_i As Decimal = 0
 
                                 Total_Sp_ALL_Item += Val(PGrid.Rows(K).Cells(NetAmount.Name).Value)
                                 Total_Cost_All_Item += Val(PGrid.Rows(K).Cells(SP_Rate.Name).Value)
@@ -203,7 +205,8 @@ Partial Public Class MASTER_AGENCY_SALES_old
 
                             End If
                         Catch ex As Exception
-
+                            Cus_Msg_Box(MAINFORM.CompanyName.Caption, ex.Message, False, "", "OK")
+                            Exit Select
                         End Try
                     Next
                     Cus_Msg_Box(MAINFORM.CompanyName.Caption, Math.Round(Profit_Cal_Bystring, 2) & vbNewLine, False, "", "OK")
@@ -255,7 +258,8 @@ Partial Public Class MASTER_AGENCY_SALES_old
                         ROW_NUM = PGrid.CurrentRow.Index
 
                     Catch ex As Exception
-
+                        Cus_Msg_Box(MAINFORM.CompanyName.Caption, ex.Message, False, "", "OK")
+                        Exit Select
                     End Try
 
                     Cus_Msg_Box(MAINFORM.CompanyName.Caption, Math.Round(PROFIT_TOTAL, 2) & vbNewLine, False, "", "OK")
@@ -278,7 +282,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
                         Exit Sub
                     End If
                 End If
-                Dim Additional_Per As Integer = Val(Cus_Msg_Box("Additional Sales % ", "Additional?", True, Val(LAdditional.Text), "OK"))
+                Dim Additional_Per As Decimal = Val(Cus_Msg_Box("Additional Sales % ", "Additional?", True, Val(LAdditional.Text), "OK"))
                 If Additional_Per >= 0 Then
                     LAdditional.Text = Additional_Per
                 End If

@@ -13,7 +13,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
         If TABLE.ToLower = "salesreturn" Then
             Dim CurrentDate As String = "", SalesReturnVNo As String = ""
             ' Accounts whose AccountType is 1 skip the return adjustment entirely.
-            If General_Class.SingleInteger("Select AccountType from Master_Account Where Name='" & Convert.ToString(TAccount.Tag).Replace("'", "''") & "'", False) = 1 Then Return ""
+            If General_Class.SingleInteger("Select AccountType from Master_Account Where Id='" & Val(TAccount.Tag) & "'", False) = 1 Then Return ""
             Using SalesReturn As New MASTER_RETURNADJUSTMENTS
                 SalesReturn.TVNo.Text = VNO
                 SalesReturn.TBILLAMOUNT.Text = AMOUNT
@@ -94,7 +94,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
 
     Private Sub BTNChangeuser_Click(sender As Object, e As EventArgs)
         Try
-            Dim S As New frmSEARCH
+            Using S As New frmSEARCH
             S.Query = "Select Id,Name from Master_User Where Name Like '#values#%'"
             If S.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' This changes the Username stored on the product master record of the current
@@ -103,6 +103,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     MsgBox("Updated Successfully")
                 End If
             End If
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -222,7 +223,9 @@ Partial Public Class MASTER_AGENCY_SALES_old
             Dim Companyid As Integer = 0
             If SEARCH.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Companyid = Val(SEARCH.SEARCHTXT.Tag)
+                SEARCH.Dispose()
             Else
+                SEARCH.Dispose()
                 Exit Sub
             End If
             Dim AVNO As String = ""
@@ -247,9 +250,10 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     ' always targets Sales_Header and Sales_Body, whatever TABLE holds.
                     If Status = "True" Then
                         Try
-                            General_Class.Cmd_Execute("Update Sales_Header Set Company='" & Companyid & "' Where VNo='" & NVNO.Replace("'", "''") & "'")
-                            General_Class.Cmd_Execute("Update Sales_Body Set Company='" & Companyid & "' Where VNo='" & NVNO.Replace("'", "''") & "'")
+                            If Not (General_Class.Cmd_Execute("Update Sales_Header Set Company='" & Companyid & "' Where VNo='" & NVNO.Replace("'", "''") & "'") AndAlso
+                                    General_Class.Cmd_Execute("Update Sales_Body Set Company='" & Companyid & "' Where VNo='" & NVNO.Replace("'", "''") & "'")) Then MsgBox("Company Update Failed For " & NVNO)
                         Catch ex As Exception
+                            MsgBox(ex.Message)
                         End Try
                         BTNNew_Click(sender, e)
                     Else
@@ -340,11 +344,11 @@ Partial Public Class MASTER_AGENCY_SALES_old
 
     Private Sub BTN_Sales_Order_Click(sender As Object, e As EventArgs)
         Try
-            If PGrid.Rows.Count < 1 Then
+            If PGrid.Rows.Count <> 1 Then
                 Lstatus.Text = "Please Save/Clear Data..."
                 Exit Sub
             End If
-            Dim OrderWindow As New Online_Salesorder
+            Using OrderWindow As New Online_Salesorder
             If OrderWindow.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim Dt As New DataTable
                 BTN_Sales_Order.Tag = Val(OrderWindow.Text)
@@ -380,7 +384,9 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     End If
                 Next
             End If
+            End Using
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

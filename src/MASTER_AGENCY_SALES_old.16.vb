@@ -11,8 +11,8 @@ Partial Public Class MASTER_AGENCY_SALES_old
 
     Private Sub BTN_Doctor_consultant_Click(sender As Object, e As EventArgs)
         Try
-            If PGrid.Rows.Count < 1 Then Lstatus.Text = "Please Save/Clear Data..." : Exit Sub
-            Dim SearchFORM As New Doctor_Consultant
+            If PGrid.Rows.Count > 0 AndAlso Not PGrid.Rows(0).IsNewRow Then Lstatus.Text = "Please Save/Clear Data..." : Exit Sub
+            Using SearchFORM As New Doctor_Consultant
             If SearchFORM.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Dim dttableOver As New DataTable
                 BTN_Sales_Order.Tag = SearchFORM.Text
@@ -56,8 +56,9 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     End If
                 Next
             End If
+            End Using
         Catch ex As Exception
-
+            General_Class.Cus_Msg_Box("Error", ex.Message, False, "", "OK")
         End Try
     End Sub
     Private Sub Data_GotFocus(sender As Object, e As EventArgs)
@@ -169,7 +170,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
 
         If TABLE.ToLower = "sales" Then
             Try
-                Dim SearchFORM As New frmCardsales
+                Using SearchFORM As New frmCardsales
                 SearchFORM.TAmount.Text = Val(LCard.Text)
                 DirectCast(SearchFORM.TMode, DevExpress.XtraEditors.TextEdit).Text = GPay
                 SearchFORM.TransactionNo.Text = Transno
@@ -218,8 +219,9 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     GPay = DirectCast(SearchFORM.TMode, DevExpress.XtraEditors.TextEdit).Text
                     Summations("")
                 End If
+                End Using
             Catch ex As Exception
-
+                General_Class.Cus_Msg_Box("Error", ex.Message, False, "", "OK")
             End Try
         End If
     End Sub
@@ -310,9 +312,9 @@ Partial Public Class MASTER_AGENCY_SALES_old
                 ' Batch-tracked rows read the new rate from the batch by its ID. Others read it
                 ' from the unit's price list entry.
                 If Val(PGrid.Rows(J).Tag) = 1 Then
-                    Qry = "select Case When '" & TPricelist.Text & "' = 'STANDARD' then SalesRate When '" & TPricelist.Text & "' = 'PRICE1' then SalesRate1 When '" & TPricelist.Text & "' = 'PRICE2' then SalesRate2 When '" & TPricelist.Text & "' = 'PRICE3' then SalesRate3 When '" & TPricelist.Text & "' = 'PRICE4' then 0 END from master_batchlist WHERE ID='" & Val(PGrid.Rows(J).Cells(BatchNO.Name).Tag) & "'"
+                    Qry = "select Case When '" & TPricelist.Text & "' = 'STANDARD' then SalesRate When '" & TPricelist.Text & "' = 'PRICE1' then SalesRate1 When '" & TPricelist.Text & "' = 'PRICE2' then SalesRate2 When '" & TPricelist.Text & "' = 'PRICE3' then SalesRate3 When '" & TPricelist.Text & "' = 'PRICE4' then SPLINCLRATE END from master_batchlist WHERE ID='" & Val(PGrid.Rows(J).Cells(BatchNO.Name).Tag) & "'"
                 Else
-                    Qry = "select Case When '" & TPricelist.Text & "' = 'STANDARD' then SalesRate When '" & TPricelist.Text & "' = 'PRICE1' then SalesRate1 When '" & TPricelist.Text & "' = 'PRICE2' then SalesRate2 When '" & TPricelist.Text & "' = 'PRICE3' then SalesRate3 When '" & TPricelist.Text & "' = 'PRICE4' then 0 END from master_pricelist WHERE ID='" & Val(PGrid.Rows(J).Cells(Unit.Name).Tag) & "'"
+                    Qry = "select Case When '" & TPricelist.Text & "' = 'STANDARD' then SalesRate When '" & TPricelist.Text & "' = 'PRICE1' then SalesRate1 When '" & TPricelist.Text & "' = 'PRICE2' then SalesRate2 When '" & TPricelist.Text & "' = 'PRICE3' then SalesRate3 When '" & TPricelist.Text & "' = 'PRICE4' then SPLINCLRATE END from master_pricelist WHERE ID='" & Val(PGrid.Rows(J).Cells(Unit.Name).Tag) & "'"
                 End If
                 Dim DatatableBATCH As New DataTable
                 DatatableBATCH = General_Class.Get_Datatable(Qry)

@@ -58,14 +58,15 @@ Partial Public Class MASTER_AGENCY_SALES_old
                 Dim OLD As Integer = CInt(MAINFORM.CompanyName.Tag)
                 ' Point the main form at the target company only while InvoiceID runs, so the new
                 ' number comes from that company's sequence. The old value is put back right
-                ' after, even when InvoiceID throws, because that exception is caught here.
+                ' after, and when InvoiceID throws it is put back before the exception is passed on.
                 MAINFORM.CompanyName.Tag = CompanyId
                 Try
                     ' The voucher date is passed as two-digit-year text, for example 5 March 2024
                     ' as "05/03/24".
                     ref = InvoiceID("SALESPERFORMARETURN_5", "SALESPERFORMARETURN_Header", Val(MAINFORM.Username.Tag), "", Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), Prefix)
                 Catch ex As Exception
-
+                    MAINFORM.CompanyName.Tag = OLD
+                    Throw
                 End Try
                 MAINFORM.CompanyName.Tag = OLD
                 ' Copy the header with INSERT ... SELECT. Only VNo and Company are replaced, and
@@ -90,7 +91,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     End If
                 End If
             Catch ex As Exception
-
+                MsgBox(ex.Message)
             End Try
         Else
             Try
@@ -125,7 +126,8 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     ' same date and account as the source screen.
                     ref = InvoiceID("SALESPERFORMA_3", "SALESPERFORMA_Header", Val(MAINFORM.Username.Tag), "", Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), Prefix)
                 Catch ex As Exception
-
+                    MAINFORM.CompanyName.Tag = OLD
+                    Throw
                 End Try
                 MAINFORM.CompanyName.Tag = OLD
                 ' Unlike the return header, this list also carries ChitmemberID, ChitCash and
@@ -144,7 +146,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     End If
                 End If
             Catch ex As Exception
-
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub

@@ -12,13 +12,13 @@ Partial Public Class MASTER_AGENCY_SALES_old
         dt = Get_Datatable("Select FullName,Address1,Address2,City,isnull(Pin,'') as PIN,ISNULL(Phone1,'') AS Phone1,Registerno,State from Master_Account Where ID='" & Replace(CStr(TAccount.Tag), "'", "''") & "'")
         If dt.Rows.Count <> 0 Then
             Frmship.TName.Text = dt.Rows(0)("Fullname")
-            Frmship.TAddress1.Text = dt.Rows(0)("Address1")
-            Frmship.TAddress2.Text = dt.Rows(0)("Address2")
-            Frmship.TCity.Text = dt.Rows(0)("City")
+            Frmship.TAddress1.Text = dt.Rows(0)("Address1").ToString
+            Frmship.TAddress2.Text = dt.Rows(0)("Address2").ToString
+            Frmship.TCity.Text = dt.Rows(0)("City").ToString
             Frmship.TPin.Text = dt.Rows(0)("Pin")
             Frmship.TPhone.Text = dt.Rows(0)("Phone1")
-            Frmship.TGST.Text = dt.Rows(0)("Registerno")
-            Frmship.TState.Text = dt.Rows(0)("State")
+            Frmship.TGST.Text = dt.Rows(0)("Registerno").ToString
+            Frmship.TState.Text = dt.Rows(0)("State").ToString
             Try
                 ' The state code is the first two characters of the GST number. A number shorter
                 ' than two characters throws, and the error is ignored, leaving the code blank.
@@ -122,9 +122,6 @@ Partial Public Class MASTER_AGENCY_SALES_old
             Dim SearchStr As String = ""
             FRM_search.AccessibleName = "Top"
             If FRM_search.ShowDialog = Windows.Forms.DialogResult.OK Then
-                ' An unknown voucher number exits without changes, but Mode stays "EDIT" from the
-                ' line above.
-                If SingleInteger("Select Count(*) from " & Invtype & "_Header where VNo='" & Replace(FRM_search.SEARCHTXT.Text, "'", "''") & "'", False) = 0 Then Exit Sub
                 ' Text made only of spaces and dots clears the form instead of loading an invoice.
                 If FRM_search.SEARCHTXT.Text.Replace(" ", "").Replace(".", "") = "" Then
                     Try
@@ -133,6 +130,9 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     End Try
                     Exit Sub
                 End If
+                ' An unknown voucher number exits without changes, but Mode stays "EDIT" as set
+                ' above.
+                If SingleInteger("Select Count(*) from " & Invtype & "_Header where VNo='" & Replace(FRM_search.SEARCHTXT.Text, "'", "''") & "'", False) = 0 Then Exit Sub
 
                 ' Bills whose TaxType is CANCELSALES cannot be turned into a credit note.
                 If SingleString("Select TaxType from " & Invtype & "_Header Where VNo='" & Replace(FRM_search.SEARCHTXT.Text, "'", "''") & "'") = "CANCELSALES" Then
@@ -145,19 +145,20 @@ Partial Public Class MASTER_AGENCY_SALES_old
                 Mode = "NEW"
                 Me.AccessibleDescription = FRM_search.SEARCHTXT.Text
                 TInvoice.Text = FRM_search.SEARCHTXT.Text
+                Dim Ty As String = TABLE
                 Try
                     ' TABLE is switched to the original invoice type only while ViewDataInfo loads
                     ' it, and StopCreditNote is True only for that load; both go back to their
                     ' earlier values right after, because the new number below is made for the
                     ' return table.
-                    Dim Ty As String = TABLE
                     TABLE = Invtype
                     StopCreditNote = True
                     ViewDataInfo()
-                    StopCreditNote = False
-                    TABLE = Ty
                 Catch ex As Exception
 
+                Finally
+                    StopCreditNote = False
+                    TABLE = Ty
                 End Try
                 ' The loaded invoice number is kept in LTowards_VNo as the reference before
                 ' TInvoice is overwritten with a fresh number from InvoiceID. Swapping these two
@@ -197,8 +198,10 @@ Partial Public Class MASTER_AGENCY_SALES_old
     Private Sub BTN_TempSalesreport_Click(sender As System.Object, e As System.EventArgs)
         Dim path As String = Application.StartupPath & "\TEMPSALES.TXT"
         Dim Reportname As String = ""
-        Dim tr As New StreamReader(path)
-        Dim lineinfo = tr.ReadToEnd
+        Dim lineinfo As String
+        Using tr As New StreamReader(path)
+            lineinfo = tr.ReadToEnd
+        End Using
         ' TEMPSALES.TXT holds backtick-separated fields. Only the first two are used, and a file
         ' with fewer fields leaves the remaining value unchanged.
         Dim arr() As String = lineinfo.Split("`"c)
@@ -211,7 +214,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
         MAINFORM.Tempsales.Description = "#textname1# #textname2# #textname3# #textname4#" & " " & "Sales Bill Detailed Summary from" & " " & "#fromdate#" & " " & "To" & " " & "#todate#"
         ' Each line describes one report filter as "$"-separated fields, and the lines are joined
         ' with new lines.
-        MAINFORM.Tempsales.AccessibleName = "#quick#$none$Quick$1" & ControlChars.NewLine & "#fromdate#$none$Date From$1" & ControlChars.NewLine & "#todate#$none$Date To$1" & ControlChars.NewLine & "#textname1#$#CusGroup#$Customer Group$1" & ControlChars.NewLine & "#textname2#$#Customer#$Customer name$1" & ControlChars.NewLine & "#textname3#$#ProductGroup#$Product Group$1" & ControlChars.NewLine & "#textname4#$#Product#$Product Name$1" & ControlChars.NewLine & "#textname5#$#BatchNo#$Batch No$1" & ControlChars.NewLine & "#textname6#$#Vnoseries#Voucher seriesr$1" & ControlChars.NewLine & "#textname7#$#Username#$Username$1" & ControlChars.NewLine & "#textname8#$#Salesman#$Salesman$0" & ControlChars.NewLine & "#textname9#$#Message#$Message$1"
+        MAINFORM.Tempsales.AccessibleName = "#quick#$none$Quick$1" & ControlChars.NewLine & "#fromdate#$none$Date From$1" & ControlChars.NewLine & "#todate#$none$Date To$1" & ControlChars.NewLine & "#textname1#$#CusGroup#$Customer Group$1" & ControlChars.NewLine & "#textname2#$#Customer#$Customer name$1" & ControlChars.NewLine & "#textname3#$#ProductGroup#$Product Group$1" & ControlChars.NewLine & "#textname4#$#Product#$Product Name$1" & ControlChars.NewLine & "#textname5#$#BatchNo#$Batch No$1" & ControlChars.NewLine & "#textname6#$#Vnoseries#$Voucher seriesr$1" & ControlChars.NewLine & "#textname7#$#Username#$Username$1" & ControlChars.NewLine & "#textname8#$#Salesman#$Salesman$0" & ControlChars.NewLine & "#textname9#$#Message#$Message$1"
         Dim k As Integer = 0
         Dim ActualCaption As String = MAINFORM.Tempsales.Caption
         Dim FormName = MAINFORM.Tempsales.Name
@@ -273,7 +276,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     If TInvoice.Text.Contains("SP") Then TInvoice.Tag = "SP"
                 End If
                 If TInvoice.Tag <> "" Then
-                    SearchStr = " AND VNO LIKE '" & TInvoice.Tag & "%'"
+                    SearchStr = " AND VNO LIKE '" & Replace(CStr(TInvoice.Tag), "'", "''") & "%'"
                 ElseIf TInvoice.Tag.Contains("SI") = True Then
                     SearchStr = " AND VNO LIKE 'SI%'"
                 ElseIf TInvoice.Tag.Contains("VI") = True Then
@@ -296,7 +299,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
             ' first (MM/dd/yyyy) for the SQL literal.
             frmString.AccessibleDescription = " AND DATE='" & Format(DateValue, "MM/dd/yyyy") & "' " & SearchStr & Cond
             If frmString.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Dim FFRA As New frmSearchdialog
+                Using FFRA As New frmSearchdialog
                 FFRA.Tag = "Bill"
                 ' A second dialog picks the print layout after the bill is chosen. Cancelling
                 ' either dialog prints nothing.
@@ -316,6 +319,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     Dim VNo As String = frmString.SEARCHTXT.Text
                     Call Set_PrintInfo("SALES_1", VNo, True, FFRA.SEARCHTXT.Text, FFRA.SEARCHTXT.Tag, "print")
                 End If
+                End Using
             End If
         End Using
     End Sub

@@ -14,7 +14,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
     ''' handed to the grid.
     ''' </summary>
     Public Function PRODUCTSEARCH(ByVal BarcodeText As String, ByVal INDEXFROM As String) As Boolean
-        Dim SearchDialog = New frmSearchdialog
+        Using SearchDialog = New frmSearchdialog
         SearchDialog.Tag = "PRODUCT"
         If LOCATION_WISE_STOCK_MAINTAIN = 1 Then
             SearchDialog.LocationID = Val(LLocation.Tag)
@@ -25,19 +25,21 @@ Partial Public Class MASTER_AGENCY_SALES_old
             If SearchDialog.SEARCHTXT.Text.Replace(" ", "") = "" Then Exit Function
 
             SearchDialog.SEARCHTXT.Text = SearchDialog.SEARCHTXT.Text.Replace("#", "")
-            ' Text that matches no account and carries no ID opens the product editor with it. The
+            ' Text that matches no product and carries no ID opens the product editor with it. The
             ' name returned there is then looked up again.
-            If SingleInteger("Select ID From Master_Account Where Name='" & SearchDialog.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 And Val(SearchDialog.SEARCHTXT.Tag) = 0 Then
+            If SingleInteger("Select ID From Master_Product Where Name='" & SearchDialog.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 And Val(SearchDialog.SEARCHTXT.Tag) = 0 Then
                 Dim Str_Text As String = EDIT_PRODUCT(0, SearchDialog.SEARCHTXT.Text)
                 If Str_Text = "" Then Exit Function
                 SearchDialog.SEARCHTXT.Text = Str_Text
                 SearchDialog.SEARCHTXT.Tag = SingleInteger("Select Id from Master_product where name='" & SearchDialog.SEARCHTXT.Text.Replace("'", "''") & "'", False)
-                ' A name that still has no product ID returns True without adding a row.
-                If Val(SearchDialog.SEARCHTXT.Tag) = 0 Then Return True
+                ' A name that still has no product ID returns False without adding a row.
+                If Val(SearchDialog.SEARCHTXT.Tag) = 0 Then Return False
             End If
+            ' A typed name of an existing product, with no row picked, takes that product's ID.
+            If Val(SearchDialog.SEARCHTXT.Tag) = 0 Then SearchDialog.SEARCHTXT.Tag = SingleInteger("Select Id from Master_product where name='" & SearchDialog.SEARCHTXT.Text.Replace("'", "''") & "'", False)
             Dim I As Integer
             I = SearchDialog.SEARCHTXT.Tag
-            Dim BATCHINFO As New MASTER_BATCH
+            Using BATCHINFO As New MASTER_BATCH
             BATCHINFO.VNo = TInvoice.Text
             BATCHINFO.GridName = "MASTERBATCH_SALES"
             BATCHINFO.AccessibleDescription = "NEW"
@@ -62,9 +64,11 @@ Partial Public Class MASTER_AGENCY_SALES_old
             Else
                 Grid_Row_Product_Only(PGrid.CurrentRow.Index, INDEXFROM, I, 0)
             End If
+            End Using
         Else
             Return False
         End If
+        End Using
         Return True
     End Function
     Public Function SEARCHBATCH_INFO(ByVal Str_Name As String) As Integer
@@ -274,7 +278,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
             ' Several or zero open batches need the picker, and only batch-tracked products reach
             ' it.
             If SingleInteger("Select count(*) From Master_Product Where Batch=1 and ID='" & ProductID & "'", False) = 0 Then Return False
-            Dim BATCHINFO As New MASTER_BATCH
+            Using BATCHINFO As New MASTER_BATCH
             BATCHINFO.VNo = TInvoice.Text
             BATCHINFO.GridName = "MASTERBATCH_SALES"
             BATCHINFO.AccessibleDescription = AccessDesc
@@ -287,6 +291,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
             Else
                 Return False
             End If
+            End Using
         End If
         Try
             If SingleInteger("Select Count(*) From Master_BatchList Where ID='" & BatchID & "'", False) = 0 Then Return False

@@ -73,6 +73,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
                 End If
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class

@@ -23,6 +23,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
         Clear_Un_Releted_GridValue(e.RowIndex, e.ColumnIndex, "E")
         Select Case PGrid.Columns(e.ColumnIndex).Name
             Case "BENEFIT"
+                If CGrid.CurrentRow Is Nothing Then Exit Sub
                 PGrid.CurrentRow.Cells("BENEFIT").Tag = CGrid.CurrentRow.Cells("ID").Value
                 PGrid.CurrentRow.Cells("BENEFIT").Value = CGrid.CurrentRow.Cells("Name").Value
             Case "Barcode"
@@ -326,6 +327,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
             If bbrand.ShowDialog = Windows.Forms.DialogResult.OK Then
 
             End If
+            bbrand.Dispose()
             PGrid.Focus()
         Catch ex As Exception
 

@@ -55,6 +55,7 @@ Partial Public Class MASTER_AGENCY_SALES
             ' The dialog result is ignored; focus returns to the grid either way.
             If COMMISSION.ShowDialog = DialogResult.OK Then
             End If
+            COMMISSION.Dispose()
             PGrid.Focus()
         Catch ex As Exception
 
@@ -564,7 +565,7 @@ Partial Public Class MASTER_AGENCY_SALES
                             ' phone only when the invoice value is 5000 or more. Without a "#" the
                             ' index throws, the Catch swallows it and the phone check is skipped.
                             Dim TT = Sales_User_Compulsory.Split("#")(1)
-                            If TT <= Val(LInvoicevalue.Text) Then
+                            If Val(TT) <= Val(LInvoicevalue.Text) Then
                                 ' Val gives 0 for an empty or non-numeric phone, so either counts
                                 ' as missing.
                                 If Val(SPhone) = 0 Then
@@ -606,6 +607,7 @@ Partial Public Class MASTER_AGENCY_SALES
                     If item.ShowDialog = DialogResult.OK Then
                         OrderLocation = item.SEARCHTXT.Tag
                     End If
+                    item.Dispose()
                 End If
 
             End If

@@ -29,9 +29,8 @@ Partial Public Class MASTER_BATCH
                 Try
                     Dim IP, PT, PRate As Decimal
                     IP = Val(DGV.CurrentRow.Cells(InclPurchase.Name).Value)
-                    ' An empty tax cell throws on ToString, so nothing is written. The % sign is
-                    ' stripped so "18%" reads as 18.
-                    PT = Val(DGV.CurrentRow.Cells(BPTax.Name).Value.ToString.Replace("%", ""))
+                    ' An empty tax cell reads as 0. The % sign is stripped so "18%" reads as 18.
+                    PT = Val(Convert.ToString(DGV.CurrentRow.Cells(BPTax.Name).Value).Replace("%", ""))
                     ' Backs tax out of the inclusive cost. 118 at 18% gives 100.
                     PRate = (IP) / ((PT * 0.01) + 1)
                     DGV.CurrentRow.Cells(BPurchaserate.Name).Value = Math.Round(PRate, 3)
@@ -59,8 +58,8 @@ TEXTILESCAL:
                         PR = Val(DGV.CurrentRow.Cells(BPurchaserate.Name).Value)
                         SM = Val(DGV.CurrentRow.Cells(Margin.Name).Value)
                         CM = Val(DGV.CurrentRow.Cells(S1Margin.Name).Value)
-                        CG = Val(DGV.CurrentRow.Cells(ExpenseRate.Name).Value) * 0.01
-                        CT = Val(DGV.CurrentRow.Cells(BPTax.Name).Value.ToString.Replace("%", ""))
+                        CG = Val(DGV.CurrentRow.Cells(ExpenseRate.Name).Value)
+                        CT = Val(Convert.ToString(DGV.CurrentRow.Cells(BPTax.Name).Value).Replace("%", ""))
                         AMT1 = PR + ((PR * (CT / 100)))
                         ' Rounding before the margins makes the sales rate follow the inclusive
                         ' cost as shown in the grid.
@@ -79,7 +78,7 @@ TEXTILESCAL:
                         SM = Val(DGV.CurrentRow.Cells(Margin.Name).Value)
                         CM = Val(DGV.CurrentRow.Cells(S1Margin.Name).Value)
                         CG = Val(DGV.CurrentRow.Cells(ExpenseRate.Name).Value) * 0.01
-                        CT = Val(DGV.CurrentRow.Cells(BPTax.Name).Value.ToString.Replace("%", ""))
+                        CT = Val(Convert.ToString(DGV.CurrentRow.Cells(BPTax.Name).Value).Replace("%", ""))
                         DGV.CurrentRow.Cells(InclPurchase.Name).Value = (PR + (PR * (CT / 100)))
                         AMT3 = PR + (PR * (SM / 100))
                         AMT1 = AMT3 + (AMT3 * (CT / 100))
@@ -90,8 +89,8 @@ TEXTILESCAL:
                         Dim PR, SM, CM, CG, CT, AMT1, AMT2, AMT3 As Decimal
                         PR = Val(DGV.CurrentRow.Cells(BPurchaserate.Name).Value)
                         SM = Val(DGV.CurrentRow.Cells(Margin.Name).Value)
-                        CG = Val(DGV.CurrentRow.Cells(ExpenseRate.Name).Value) * 0.01
-                        CT = Val(DGV.CurrentRow.Cells(BPTax.Name).Value.ToString.Replace("%", ""))
+                        CG = Val(DGV.CurrentRow.Cells(ExpenseRate.Name).Value)
+                        CT = Val(Convert.ToString(DGV.CurrentRow.Cells(BPTax.Name).Value).Replace("%", ""))
                         AMT1 = PR + ((PR * (CT / 100)))
                         AMT1 = Math.Round(AMT1, 2)
                         DGV.CurrentRow.Cells(InclPurchase.Name).Value = AMT1
@@ -108,7 +107,7 @@ TEXTILESCAL:
                         Dim PR, SM, CM, CG, CT, AMT1, AMT2, AMT3 As Decimal
                         PR = Val(DGV.CurrentRow.Cells(BPurchaserate.Name).Value)
                         CM = Val(DGV.CurrentRow.Cells(S1Margin.Name).Value)
-                        CT = Val(DGV.CurrentRow.Cells(BPTax.Name).Value.ToString.Replace("%", ""))
+                        CT = Val(Convert.ToString(DGV.CurrentRow.Cells(BPTax.Name).Value).Replace("%", ""))
                         ' Unlike the Margin path, this cost is not rounded and no expense is
                         ' added. The two paths can give different BSalesrate1 values.
                         AMT1 = PR + ((PR * (CT / 100)))
@@ -120,7 +119,7 @@ TEXTILESCAL:
                         ' S1 margin and expense add as percentages before tax. PR 100, S1 10,
                         ' expense 5, tax 18 gives 115, then 135.7.
                         CM = Val(DGV.CurrentRow.Cells(S1Margin.Name).Value) + Val(DGV.CurrentRow.Cells(ExpenseRate.Name).Value)
-                        CT = Val(DGV.CurrentRow.Cells(BPTax.Name).Value.ToString.Replace("%", ""))
+                        CT = Val(Convert.ToString(DGV.CurrentRow.Cells(BPTax.Name).Value).Replace("%", ""))
                         AMT1 = PR + (PR * (CM / 100))
                         AMT1 = AMT1 + (AMT1 * (CT / 100))
                         DGV.CurrentRow.Cells(BSalesrate1.Name).Value = Math.Round(AMT1, 2)
@@ -158,6 +157,7 @@ TEXTILESCAL:
                         Dim SALESRATE As Decimal = PUR + (PUR * (PROFIT / 100))
                         DGV.CurrentRow.Cells("BSalesRate").Value = SALESRATE
                         DGV.CurrentRow.Cells("BComment1").Value = SALESRATE - (SALESRATE * (DIS / 100))
+                        DGV.CurrentRow.Cells("Discountamount").Value = Math.Round(SALESRATE * (DIS / 100), 2)
                     End If
                 End If
                 Select Case DGV.Columns(e.ColumnIndex).Name
@@ -165,6 +165,7 @@ TEXTILESCAL:
                         Dim PROFIT As Decimal = Val(DGV.CurrentRow.Cells("BPROFIT").Value)
                         If PROFIT > 0 Then
                             Dim AMT, AMT2, AMT3, AMT4 As Decimal
+                            If DGV.Columns(e.ColumnIndex).Name = "DiscountAmount" Then DGV.CurrentRow.Cells("BComment1").Value = Val(DGV.CurrentRow.Cells("BSalesRate").Value) - Val(DGV.CurrentRow.Cells("Discountamount").Value)
                             AMT = Val(DGV.CurrentRow.Cells("BComment1").Value)
                             AMT3 = Val(DGV.CurrentRow.Cells("BSalesRate").Value)
                             AMT2 = AMT3 - AMT
@@ -177,7 +178,7 @@ TEXTILESCAL:
                             Dim AMT, AMT2 As Decimal
                             AMT = Val(DGV.CurrentRow.Cells(BSalesrate.Name).Value)
                             AMT2 = Val(DGV.CurrentRow.Cells("Discountamount").Value)
-                            DGV.CurrentRow.Cells("BComment1").Value = Math.Round(AMT - ((AMT * AMT2) / 100), 2)
+                            DGV.CurrentRow.Cells("BComment1").Value = Math.Round(AMT - AMT2, 2)
                         ElseIf DGV.Columns(e.ColumnIndex).Name = "BCOMMENT1" Then
                             Dim AMT, AMT2, AMT3, AMT4 As Decimal
                             AMT = Val(DGV.CurrentRow.Cells("BComment1").Value)

@@ -129,6 +129,7 @@ Partial Public Class MASTER_BATCH
 
                 End If
             Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub
@@ -144,11 +145,15 @@ Partial Public Class MASTER_BATCH
     Private Sub BTNStopsales_Click(sender As Object, e As EventArgs) Handles BTNStopsales.Click
         Try
             Dim BID As Integer = Val(DGV.CurrentRow.Tag)
-            ' Stopsales is stored as '1'. The row turns red only when Cmd_Execute returns True.
+            ' Stopsales is stored as '1'. The row turns red only when Cmd_Execute returns True;
+            ' otherwise a message says sales were not stopped.
             If Cmd_Execute("Update Master_BatchList Set Stopsales='1'  Where ID='" & BID & "'") Then
                 DGV.CurrentRow.DefaultCellStyle.ForeColor = Color.Red
+            Else
+                MsgBox("Sales could not be stopped for this batch.")
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class

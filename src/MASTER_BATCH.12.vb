@@ -6,9 +6,11 @@ Partial Public Class MASTER_BATCH
             Dim id As Integer = Val(DGV.CurrentRow.Tag)
             If Cmd_Execute("Update Master_BatchList Set Stopsales='0'  Where ID='" & id & "'") = True Then
                 DGV.CurrentRow.DefaultCellStyle.ForeColor = Color.Black
+            Else
+                MsgBox("Sales could not be started for this batch.")
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -49,9 +51,12 @@ Partial Public Class MASTER_BATCH
                 Dim CODE As Integer = Val(DGV.CurrentRow.Tag)
                 If General_Class.Cmd_Execute("Update Master_BatchList Set BatchNo='" & Aobject.Replace("'", "''") & "' Where ID=" & CODE) = True Then
                     DGV.CurrentRow.Cells(BatchNo.Name).Value = Aobject
+                Else
+                    MsgBox("Barcode could not be changed.")
                 End If
             End If
         Catch ex As Exception
+            General_Class.Error_Update(ex.Message)
         End Try
     End Sub
 
@@ -71,6 +76,7 @@ Partial Public Class MASTER_BATCH
                 End If
             End If
         Catch ex As Exception
+            General_Class.Error_Update(ex.Message)
         End Try
     End Sub
 
@@ -105,12 +111,13 @@ Partial Public Class MASTER_BATCH
 
 
     Private Sub additional_Barcode_Click(ByVal sender As Object, ByVal e As EventArgs) Handles additional_Barcode.Click
-        Dim frm As New Master_Batch_Barcode
-        frm.Productnametxt.Text = LPRODUCT.Text
-        frm.Batchtxt.Text = DGV.CurrentRow.Cells(BatchNo.Name).Value
-        frm.Batchtxt.Tag = Val(DGV.CurrentRow.Tag)
-        If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-        End If
+        Using frm As New Master_Batch_Barcode
+            frm.Productnametxt.Text = LPRODUCT.Text
+            frm.Batchtxt.Text = DGV.CurrentRow.Cells(BatchNo.Name).Value
+            frm.Batchtxt.Tag = Val(DGV.CurrentRow.Tag)
+            If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+            End If
+        End Using
     End Sub
 
     Private Sub GToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GToolStripMenuItem.Click
@@ -135,14 +142,15 @@ Partial Public Class MASTER_BATCH
             DGV.Rows(DGV.CurrentRow.Index).Cells(BatchNo.Name).Value = ""
             Dim STRINGADD As String = strarray(0)
 
-            If STRINGADD.Substring(0, 1) = "" Then STRINGADD = STRINGADD.Substring(1)
+            If STRINGADD.StartsWith(" ") Then STRINGADD = STRINGADD.Substring(1)
             STRINGADD = STRINGADD.Replace(ValueStr, "").Replace(Chr(13) + Chr(10), "")
             DGV.Rows(DGV.CurrentRow.Index).Cells(BatchNo.Name).Value = STRINGADD
             Dim J As Integer = 0
+            Dim R As Integer = DGV.CurrentRow.Index
             For I = DGV.CurrentRow.Index To DGV.CurrentRow.Index + strarray.Count - 2
                 Me.replicatework = True
-                DGV.Rows.Add()
                 STRINGADD = strarray(J + 1)
+                If STRINGADD.Trim(" "c, ChrW(10), ChrW(13)) = "" Then GoTo NEXTRECORD
                 If STRINGADD.Substring(0, 1) = " " Then STRINGADD = STRINGADD.Substring(1)
                 STRINGADD = STRINGADD.Replace(ValueStr, "")
                 STRINGADD = STRINGADD.Replace(Chr(13) + Chr(10), "")
@@ -161,14 +169,16 @@ Partial Public Class MASTER_BATCH
                     GoTo NEXTRECORD
                 End If
 
-                DGV.Rows(I + 1).Cells(BatchNo.Name).Value = (STRINGADD.ToString.Replace(ValueStr, ""))
-                If DGV.Rows(I + 1).Cells(BatchNo.Name).Value = "" Then GoTo NEXTRECORD
+                DGV.Rows.Insert(R + 1, 1)
+                DGV.Rows(R + 1).Cells(BatchNo.Name).Value = (STRINGADD.ToString.Replace(ValueStr, ""))
+                If DGV.Rows(R + 1).Cells(BatchNo.Name).Value = "" Then GoTo NEXTRECORD
                 For c = 1 To DGV.Columns.Count - 1
-                    DGV.Rows(I + 1).Cells(c).Value = DGV.Rows(I).Cells(c).Value
-                    DGV.Rows(I + 1).Cells(c).Tag = DGV.Rows(I).Cells(c).Tag
+                    DGV.Rows(R + 1).Cells(c).Value = DGV.Rows(R).Cells(c).Value
+                    DGV.Rows(R + 1).Cells(c).Tag = DGV.Rows(R).Cells(c).Tag
                 Next
-                J = J + 1
+                R = R + 1
 NEXTRECORD:
+                J = J + 1
             Next
             Me.replicatework = False
 
@@ -179,15 +189,16 @@ NEXTRECORD:
 
     Private Sub AddBatchToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AddBatchToolStripMenuItem.Click
         Try
-            Dim f As New Message_Box
-            f.TxtBOX.Text = ""
-            f.TxtBOX.Visible = True
-            f.Tag = "INPUTOKCANCEL"
-            f.Label1.Text = "Enter Batchno"
-            If f.ShowDialog = Windows.Forms.DialogResult.OK Then
-                DGV.Rows.Add()
-                DGV.Rows(DGV.Rows.Count - 1).Cells(BatchNo.Name).Value = f.TxtBOX.Text
-            End If
+            Using f As New Message_Box
+                f.TxtBOX.Text = ""
+                f.TxtBOX.Visible = True
+                f.Tag = "INPUTOKCANCEL"
+                f.Label1.Text = "Enter Batchno"
+                If f.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    DGV.Rows.Add()
+                    DGV.Rows(DGV.Rows.Count - 1).Cells(BatchNo.Name).Value = f.TxtBOX.Text
+                End If
+            End Using
         Catch ex As Exception
         End Try
     End Sub

@@ -57,7 +57,7 @@ Partial Public Class MASTER_BATCH
             Dim BMRP As Decimal = Val(DGV.Rows(0).Cells("BMrp").Value)
             Dim dt As New ArrayList
             ' Row 0 is the template. A zero last size or zero jump leaves the grid untouched.
-            If LSIZE = 0 Or JUMP = 0 Then Exit Sub
+            If LSIZE = 0 Or JUMP = 0 Then Exit Try
             ' Sizes run from BFSIZE to BLSIZE in steps of BJUMP, so 6 to 12 step 2 gives 6, 8, 10
             ' and 12. If BFSIZE is already past BLSIZE, no sizes are listed and the template row
             ' is kept.
@@ -158,7 +158,7 @@ Partial Public Class MASTER_BATCH
             ' MASTER_manufacturer with Root and Parent set to TableName, and the new ID is read
             ' back into the tag. Quotes are doubled for the SQL literals.
             If Val(frmSearchdialog.SEARCHTXT.Tag) = 0 Then General_Class.Cmd_Execute("INSERT INTO MASTER_manufacturer(Name,Root,Parent,Child,IsGroup,Shortname,Description1,Description2,Description3,Description4,Description5,Description6,Description7,Description8,Description9,Description10) " & _
-                  "VALUES(N'" & frmSearchdialog.SEARCHTXT.Text.Replace("'", "''") & "',N'" & TableName & "',N'" & TableName & "',N'" & frmSearchdialog.SEARCHTXT.Text.Replace("'", "''") & "',N'0',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'')") : frmSearchdialog.SEARCHTXT.Tag = General_Class.SingleInteger("Select ID From MASTER_manufacturer Where Name='" & frmSearchdialog.SEARCHTXT.Text.Replace("'", "''") & "'", False)
+                  "VALUES(N'" & frmSearchdialog.SEARCHTXT.Text.Replace("'", "''") & "',N'" & TableName & "',N'" & TableName & "',N'" & frmSearchdialog.SEARCHTXT.Text.Replace("'", "''") & "',N'0',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'')") : frmSearchdialog.SEARCHTXT.Tag = General_Class.SingleInteger("Select ID From MASTER_manufacturer Where Name=N'" & frmSearchdialog.SEARCHTXT.Text.Replace("'", "''") & "' And Root=N'" & TableName & "'", False)
 
             DGV.Rows(I).Cells(J).Tag = frmSearchdialog.SEARCHTXT.Tag
             DGV.Rows(I).Cells(J).Value = frmSearchdialog.SEARCHTXT.Text

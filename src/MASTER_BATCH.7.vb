@@ -87,12 +87,15 @@ Partial Public Class MASTER_BATCH
         Dim decrement As Integer = 0
         If AccessibleDescription = "EDIT" Then
             Dim chg As Boolean = False
+            Dim anyEdited As Boolean = False
+            Dim allOk As Boolean = True
             For i = 0 To DGV.Rows.Count - 1
                 ' An orange row header marks an edited row, and only those rows are written back.
                 If DGV.Rows(i).HeaderCell.Style.BackColor <> Color.Orange Then
                     decrement = 1
                 Else
                     decrement = 0
+                    anyEdited = True
                     AssignInfo(i)
                     ' The row Tag holds the batch ID used in the WHERE clause, so a row without
                     ' one cannot be updated.
@@ -113,20 +116,22 @@ Partial Public Class MASTER_BATCH
                     ' style, free product and cess are joined unquoted. Each must already be SQL
                     ' text, such as a number, a quoted value or Null.
                     SQL = "UPDATE Master_BatchList SET WSQty='" & Val(DGV.Rows(i).Cells(WSQty.Name).Value) & "',PackQty='" & Val(DGV.Rows(i).Cells(PackQty.Name).Value) & "',FreeManualQty='" & Val(DGV.Rows(i).Cells(FreeManualQty.Name).Value) & "',BDescription='" & SqlText(DGV.Rows(i).Cells("BDescription").Value) & "',PACKAGE='" & SqlText(DGV.Rows(i).Cells("BPACKAGE").Value) & "',SALESRATE='" & SqlText(DGV.Rows(i).Cells("BSALESRATE").Value) & "',SALESRATE1='" & SqlText(DGV.Rows(i).Cells("BSALESRATE1").Value) & "',SALESRATE2='" & SqlText(DGV.Rows(i).Cells("BSALESRATE2").Value) & "',SALESRATE3='" & SqlText(DGV.Rows(i).Cells("BSALESRATE3").Value) & "',PURCHASERATE='" & SqlText(DGV.Rows(i).Cells("BPURCHASERATE").Value) & "',MRP='" & SqlText(DGV.Rows(i).Cells("BMRP").Value) & "',EXPIRYDATE=" & DGV.Rows(i).Cells("BEXPIRYDATE").Tag & ",STAX=" & DGV.Rows(i).Cells("BSTAX").Tag & ",PTAX=" & DGV.Rows(i).Cells("BPTAX").Tag & ",DISCOUNT='" & Val(DGV.Rows(i).Cells("BDISCOUNT").Value) & "',MANUFACTURER=" & DGV.Rows(i).Cells("BManufacturer").Tag & ",SIZE=" & DGV.Rows(i).Cells("BSize").Tag & ",COLOR=" & DGV.Rows(i).Cells("BColor").Tag & ",PATTERN=" & DGV.Rows(i).Cells("BPattern").Tag & ",STYLE=" & DGV.Rows(i).Cells("BStyle").Tag & ",FREEPRODUCT=" & DGV.Rows(i).Cells("BFREEPRODUCT").Tag & ",FREEPRODUCTQTY=" & Val(DGV.Rows(i).Cells("BFREEPRODUCTQTY").Value) & ",COMMENT1='" & SqlText(DGV.Rows(i).Cells("BCOMMENT1").Value) & "',COMMENT2='" & SqlText(DGV.Rows(i).Cells("BCOMMENT2").Value) & "',COMMENT3='" & SqlText(DGV.Rows(i).Cells("BCOMMENT3").Value) & "',BWeight='" & SqlText(DGV.Rows(i).Cells("BWeight").Value) & "',Alternatebarcode='" & SqlText(DGV.Rows(i).Cells("Alternatebarcode").Value) & "',Freedescriptions='" & SqlText(DGV.Rows(i).Cells(Freedescriptions.Name).Value) & "',Cess=" & DGV.Rows(i).Cells(Cess.Name).Tag & ",GMonth=" & Val(DGV.Rows(i).Cells(GMonth.Name).Value) & ",DMonth=" & Val(DGV.Rows(i).Cells(DMonth.Name).Value) & ",SMonth=" & Val(DGV.Rows(i).Cells(SMonth.Name).Value) & ",WarrantyDetails='" & yrStr & "',BasicRate=" & Val(DGV.Rows(i).Cells(BasicRate.Name).Value) & ",Charges=" & Val(DGV.Rows(i).Cells(Charges.Name).Value) & ",ExpenseRate=" & Val(DGV.Rows(i).Cells(ExpenseRate.Name).Value) & ",Comment4='" & SqlText(DGV.Rows(i).Cells(BComment4.Name).Value) & "',Comment5='" & SqlText(DGV.Rows(i).Cells(BComment5.Name).Value) & "',Comment6='" & SqlText(DGV.Rows(i).Cells(BComment6.Name).Value) & "',Comment7='" & SqlText(DGV.Rows(i).Cells(BComment7.Name).Value) & "',Comment8='" & SqlText(DGV.Rows(i).Cells(BComment8.Name).Value) & "',Comment9='" & SqlText(DGV.Rows(i).Cells(BComment9.Name).Value) & "' ,SMARGIN='" & SqlText(DGV.Rows(i).Cells(Margin.Name).Value) & "' ,S1MARGIN='" & SqlText(DGV.Rows(i).Cells(S1Margin.Name).Value) & "',QtyDiscount='" & SqlText(DGV.Rows(i).Cells(QtyDiscount.Name).Value) & "'   WHERE ID='" & Val(DGV.Rows(i).Tag) & "'"
-                    ' Only the result of the last UPDATE decides the success message.
+                    ' The success message needs every UPDATE to succeed.
                     chg = General_Class.Cmd_Execute(SQL)
+                    If chg = False Then allOk = False
                 End If
             Next
-            If chg = True Then
+            If chg = True And allOk Then
                 MsgBox("Update Successfully")
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             End If
-            If decrement = 1 Then
+            If decrement = 1 And Not anyEdited Then
                 MsgBox("No Chages Made..")
                 Me.DialogResult = Windows.Forms.DialogResult.Cancel
             End If
         ElseIf AccessibleDescription = "NEW" Then
             Dim insertBatch As Boolean = False
+            Dim insertFailed As Boolean = False
             For i = 0 To DGV.Rows.Count - 1
                 Try
                     Dim purchaserate As Decimal = Val(DGV.Rows(i).Cells("BPurchaserate").Value)
@@ -186,6 +191,7 @@ Partial Public Class MASTER_BATCH
                 Else
                     SQL = "INSERT INTO Master_BatchList(WSQty,BATCHNO,PRODUCT,PACKAGE,BDescription,SALESRATE,SALESRATE1,SALESRATE2,SALESRATE3,PURCHASERATE,MRP,EXPIRYDATE,STAX,PTAX,DISCOUNT,MANUFACTURER,SIZE,COLOR,PATTERN,STYLE,FREEPRODUCT,FREEPRODUCTQTY,COMMENT1,COMMENT2,COMMENT3,CompanyName,UserName,VNo,BWeight,Alternatebarcode,Freedescriptions,BatchDate,FreeManualQty,SPLInclRate,Cess,GMonth,DMonth,SMonth,WarrantyDetails,Location,PackQty,BasicRate,Charges,ExpenseRate,COMMENT4,COMMENT5,COMMENT6,COMMENT7,COMMENT8,COMMENT9,SMARGIN,S1MARGIN,QtyDiscount)VALUES('" & Val(DGV.Rows(i).Cells(WSQty.Name).Value) & "','" & SqlText(DGV.Rows(i).Cells("BATCHNO").Value) & "','" & Val(LID.Text) & "','" & SqlText(DGV.Rows(i).Cells("BPACKAGE").Value) & "','" & SqlText(DGV.Rows(i).Cells("BDescription").Value) & "','" & SqlText(DGV.Rows(i).Cells("BSALESRATE").Value) & "','" & SqlText(DGV.Rows(i).Cells("BSALESRATE1").Value) & "','" & SqlText(DGV.Rows(i).Cells("BSALESRATE2").Value) & "','" & SqlText(DGV.Rows(i).Cells("BSALESRATE3").Value) & "','" & SqlText(DGV.Rows(i).Cells("BPURCHASERATE").Value) & "','" & SqlText(DGV.Rows(i).Cells("BMRP").Value) & "'," & DGV.Rows(i).Cells("BEXPIRYDATE").Tag & "," & DGV.Rows(i).Cells("BSTAX").Tag & "," & DGV.Rows(i).Cells("BPTAX").Tag & ",'" & Val(DGV.Rows(i).Cells("BDISCOUNT").Value) & "'," & DGV.Rows(i).Cells("BManufacturer").Tag & "," & DGV.Rows(i).Cells("BSize").Tag & "," & DGV.Rows(i).Cells("BColor").Tag & "," & DGV.Rows(i).Cells("BPattern").Tag & "," & DGV.Rows(i).Cells("BStyle").Tag & "," & DGV.Rows(i).Cells("BFREEPRODUCT").Tag & "," & Val(DGV.Rows(i).Cells("BFREEPRODUCTQTY").Value) & ",'" & SqlText(DGV.Rows(i).Cells("BCOMMENT1").Value) & "','" & SqlText(DGV.Rows(i).Cells("BCOMMENT2").Value) & "','" & SqlText(DGV.Rows(i).Cells("BCOMMENT3").Value) & "'," & CompanyID & "," & UserID & ",'" & VNo & "','" & SqlText(DGV.Rows(i).Cells("BWeight").Value) & "','" & SqlText(DGV.Rows(i).Cells("Alternatebarcode").Value) & "',N'" & SqlText(DGV.Rows(i).Cells(Freedescriptions.Name).Value) & "',Convert(Date,Getdate()),'" & Val(DGV.Rows(i).Cells(FreeManualQty.Name).Value) & "','" & Val(DGV.Rows(i).Cells(InclPurchase.Name).Value) & "'," & DGV.Rows(i).Cells(Cess.Name).Tag & "," & Val(DGV.Rows(i).Cells(GMonth.Name).Value) & "," & Val(DGV.Rows(i).Cells(DMonth.Name).Value) & "," & Val(DGV.Rows(i).Cells(SMonth.Name).Value) & ",'" & yrStr & "'," & DGV.Rows(i).Cells(BLocation.Name).Tag & "," & Val(DGV.Rows(i).Cells(PackQty.Name).Value) & "," & Val(DGV.Rows(i).Cells(BasicRate.Name).Value) & "," & Val(DGV.Rows(i).Cells(Charges.Name).Value) & "," & Val(DGV.Rows(i).Cells(ExpenseRate.Name).Value) & ",'" & SqlText(DGV.Rows(i).Cells(BComment4.Name).Value) & "','" & SqlText(DGV.Rows(i).Cells(BComment5.Name).Value) & "','" & SqlText(DGV.Rows(i).Cells(BComment6.Name).Value) & "','" & SqlText(DGV.Rows(i).Cells(BComment7.Name).Value) & "','" & SqlText(DGV.Rows(i).Cells(BComment8.Name).Value) & "','" & SqlText(DGV.Rows(i).Cells(BComment9.Name).Value) & "','" & Val(DGV.Rows(i).Cells(Margin.Name).Value) & "','" & Val(DGV.Rows(i).Cells(S1Margin.Name).Value) & "','" & SqlText(DGV.Rows(i).Cells(QtyDiscount.Name).Value) & "')"
                     insertBatch = General_Class.Cmd_Execute(SQL)
+                    If insertBatch = False Then insertFailed = True
                     If insertBatch = True Then
                         ' The ID is read back by batch number, which relies on the duplicate check
                         ' above.
@@ -196,9 +202,9 @@ Partial Public Class MASTER_BATCH
                         ' Collects the new IDs as a comma-separated list, for example "12,13,".
                         BATCHTXT.AccessibleName += Val(DGV.Rows(i).Tag).ToString + ","
                         GridSearch = False
-                        ' Every product whose batchid is null gets this batch, not just the
-                        ' product in LID.
-                        Cmd_Execute("update master_product set batchid='" & Val(DGV.Rows(i).Tag) & "' where batchid is null")
+                        ' Only the product in LID gets this batch, and only while its batchid is
+                        ' null.
+                        Cmd_Execute("update master_product set batchid='" & Val(DGV.Rows(i).Tag) & "' where batchid is null and ID='" & Val(LID.Text) & "'")
                     End If
                 End If
             Next
@@ -210,8 +216,8 @@ Partial Public Class MASTER_BATCH
 
             End Try
             ' Holds the result of the last INSERT attempted. A duplicate row skipped later leaves
-            ' it unchanged.
-            If insertBatch = True Then
+            ' it unchanged. The success message also needs every INSERT to have succeeded.
+            If insertBatch = True And Not insertFailed Then
                 MsgBox("Stored Successfully")
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             End If

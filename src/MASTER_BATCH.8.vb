@@ -159,14 +159,14 @@ Partial Public Class MASTER_BATCH
         For i As Integer = 0 To DGV.ColumnCount - 1
             ' Quotes are doubled so names and headers stay inside their SQL literals.
             If SingleInteger("Select Count(*) From GridAdjustment Where Field='" & Replace(DGV.Columns(i).Name, "'", "''") & "' And GridName='" & Replace(GridName, "'", "''") & "'", False) = 0 Then
-                updated = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & Replace(GridName, "'", "''") & "','" & Replace(DGV.Columns(i).Name, "'", "''") & "','" & DGV.Columns(i).Width & "','" & Replace(DGV.Columns(i).HeaderText, "'", "''") & "','" & DGV.Columns(i).Visible & "','" & DGV.Columns(i).DisplayIndex & "')")
+                updated = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & Replace(GridName, "'", "''") & "','" & Replace(DGV.Columns(i).Name, "'", "''") & "','" & DGV.Columns(i).Width & "','" & Replace(DGV.Columns(i).HeaderText, "'", "''") & "','" & DGV.Columns(i).Visible & "','" & DGV.Columns(i).DisplayIndex & "')") AndAlso (i = 0 OrElse updated)
             Else
                 ' Existing rows get only their width updated. Visibility, header text and position
                 ' are written only when the row is first inserted.
-                updated = Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & Replace(DGV.Columns(i).Name, "'", "''") & "' And GridName='" & Replace(GridName, "'", "''") & "'")
+                updated = Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & Replace(DGV.Columns(i).Name, "'", "''") & "' And GridName='" & Replace(GridName, "'", "''") & "'") AndAlso (i = 0 OrElse updated)
             End If
         Next
-        ' This reflects the result for the last column only.
+        ' This is True only when every column was stored.
         If updated = True Then
             MsgBox("Stored successfully")
         Else
@@ -246,7 +246,7 @@ Partial Public Class MASTER_BATCH
             If e.KeyCode = Keys.O Then BTN_Select_Click(sender, e)
             ' Ctrl+Delete works only in EDIT mode. The row's Tag is used as the batch ID.
             If BTN_INFO.Text = "EDIT" Then
-                If e.KeyCode = Keys.Delete Then
+                If e.KeyCode = Keys.Delete AndAlso DGV.CurrentRow IsNot Nothing Then
                     If MsgBox("Confirm to delete it?" & (DGV.CurrentRow.Cells("BatchNo").Value), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then DeleteInfo(DGV.CurrentRow.Tag)
                 End If
             End If

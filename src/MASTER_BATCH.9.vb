@@ -19,7 +19,7 @@ Partial Public Class MASTER_BATCH
             Dim Purchase_Rate As Decimal = 0
             Dim Basic_Rate As Decimal = 0
             Basic_Rate = DGV.CurrentRow.Cells(BPurchaserate.Name).Value
-            Dim Batch_Unit As String = DGV.CurrentRow.Cells(Unit.Name).Value
+            Dim Batch_Unit As String = Convert.ToString(DGV.CurrentRow.Cells(Unit.Name).Value)
             Dim P_kgweight As Decimal = 0
 
 
@@ -40,7 +40,7 @@ Partial Public Class MASTER_BATCH
             ''Purchase Inclusive cal
             Dim PI_PurchaseRate As Decimal = Val(DGV.CurrentRow.Cells(BPurchaserate.Name).Value)
             ' Strips a "%" sign so that "5%" reads as 5.
-            Dim BATCHPTax As Decimal = Val(DGV.CurrentRow.Cells(BPTax.Name).Value.ToString.Replace("%", ""))
+            Dim BATCHPTax As Decimal = Val(Convert.ToString(DGV.CurrentRow.Cells(BPTax.Name).Value).Replace("%", ""))
            
             Dim Purchase_Inclusive As Decimal = (PI_PurchaseRate * (BATCHPTax / 100)) + PI_PurchaseRate
             DGV.CurrentRow.Cells(InclPurchase.Name).Value = System.Math.Round(Purchase_Inclusive, 2)

@@ -65,7 +65,7 @@ Partial Public Class MASTER_BATCH1
                         sSQL += " Select AlternateBarCode from Master_BatchList Where IsNull(AlternateBarcode ,'')<>'' And IsNumeric(AlternateBarcode )=1 And Len(AlternateBarcode) Between LEN(" & ST_NUM & ") And Len(" & END_NUM & ") And AlternateBarcode Not In ('.','a') And AlternateBarcode Not Like '%.%' And AlternateBarcode Not Like '%a%' "
                         sSQL += " )T)K "
                         sSQL += " Where Convert(Decimal,BatchNo) Between " & ST_NUM & " And  " & END_NUM
-                        NEXTBATCH = SingleInteger(sSQL, False) + 1
+                        NEXTBATCH = Math.Max(SingleInteger(sSQL, False) + 1, ST_NUM)
                         ' When the highest number used equals END_NUM the range is full, so both
                         ' ends move up by 100, are saved to General_Settings and MAINFORM, and the
                         ' loop runs again. The next pass re-reads them at the top. Example:

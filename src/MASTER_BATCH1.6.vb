@@ -21,15 +21,15 @@ Partial Public Class MASTER_BATCH1
         Dim SQL, Erromsg As String
         Erromsg = ""
         Dim k, i As Integer
-        Dim Sok As Boolean
+        Dim Sok, SaveFailed As Boolean
         ' Any error from CheckError stops the save before anything is written. The message shows
-        ' the first row's ErrorText and the accepted date formats.
+        ' every row's ErrorText and the accepted date formats.
         If CheckError() = True Then
             For k = 0 To DGV.Rows.Count - 1
                 Erromsg = Erromsg + DGV.Rows(k).ErrorText
-                MsgBox(Erromsg + vbNewLine + "Dateformat:(dd/MM/yyyy) or (MM/yyyy) or (MM/yy)")
-                Exit Sub
             Next
+            MsgBox(Erromsg + vbNewLine + "Dateformat:(dd/MM/yyyy) or (MM/yyyy) or (MM/yy)")
+            Exit Sub
         End If
 
         ' An exception inside this loop ends the checks for the remaining rows, and saving still
@@ -82,11 +82,11 @@ Partial Public Class MASTER_BATCH1
         If Me.AccessibleDescription = "EDIT" Then
 
             Sok = False
+            Chk = 1
 
             For i = 0 To DGV.Rows.Count - 1
                 ' Only rows whose header cell is orange are updated.
                 If DGV.Rows(i).HeaderCell.Style.BackColor <> Color.Orange Then
-                    Chk = 1
                     Continue For
                 Else
                     Chk = 0
@@ -100,11 +100,13 @@ Partial Public Class MASTER_BATCH1
                 ' The Tag values are placed unquoted, so each must already be a number, a SQL
                 ' literal or Null.
                 SQL = "UPDATE Master_BatchList SET WSQty='" & Val(DGV.Rows(i).Cells(WSQty.Name).Value) & "',Unit=" & DGV.Rows(i).Cells(Unit.Name).Tag & ",UnitQty='" & Val(DGV.Rows(i).Cells(UnitQty.Name).Value) & "',FreeManualQty='" & Val(DGV.Rows(i).Cells(FreeManualQty.Name).Value) & "',BDescription='" & SqlText(DGV.Rows(i).Cells("BDescription").Value) & "',PACKAGE='" & SqlText(DGV.Rows(i).Cells("BPACKAGE").Value) & "',SALESRATE='" & SqlText(DGV.Rows(i).Cells("BSALESRATE").Value) & "',SALESRATE1='" & SqlText(DGV.Rows(i).Cells("BSALESRATE1").Value) & "',SALESRATE2='" & SqlText(DGV.Rows(i).Cells("BSALESRATE2").Value) & "',SALESRATE3='" & SqlText(DGV.Rows(i).Cells("BSALESRATE3").Value) & "',PURCHASERATE='" & SqlText(DGV.Rows(i).Cells("BPURCHASERATE").Value) & "',MRP='" & SqlText(DGV.Rows(i).Cells("BMRP").Value) & "',EXPIRYDATE=" & DGV.Rows(i).Cells("BEXPIRYDATE").Tag & ",STAX=" & DGV.Rows(i).Cells("BSTAX").Tag & ",PTAX=" & DGV.Rows(i).Cells("BPTAX").Tag & ",DISCOUNT='" & Val(DGV.Rows(i).Cells("BDISCOUNT").Value) & "',MANUFACTURER=" & DGV.Rows(i).Cells("BManufacturer").Tag & ",SIZE=" & DGV.Rows(i).Cells("BSize").Tag & ",COLOR=" & DGV.Rows(i).Cells("BColor").Tag & ",PATTERN=" & DGV.Rows(i).Cells("BPattern").Tag & ",STYLE=" & DGV.Rows(i).Cells("BStyle").Tag & ",FREEPRODUCT=" & DGV.Rows(i).Cells("BFREEPRODUCT").Tag & ",FREEPRODUCTQTY=" & Val(DGV.Rows(i).Cells("BFREEPRODUCTQTY").Value) & ",COMMENT1='" & SqlText(DGV.Rows(i).Cells("BCOMMENT1").Value) & "',COMMENT2='" & SqlText(DGV.Rows(i).Cells("BCOMMENT2").Value) & "',COMMENT3='" & SqlText(DGV.Rows(i).Cells("BCOMMENT3").Value) & "',BWeight='" & SqlText(DGV.Rows(i).Cells("BWeight").Value) & "',Alternatebarcode='" & SqlText(DGV.Rows(i).Cells("Alternatebarcode").Value) & "',Freedescriptions='" & SqlText(DGV.Rows(i).Cells(Freedescriptions.Name).Value) & "'   WHERE ID='" & Val(DGV.Rows(i).Tag) & "'"
-                ' Sok keeps only the result of the last update.
+                ' Sok keeps only the result of the last update, and SaveFailed records any failed
+                ' update.
                 Sok = General_Class.Cmd_Execute(SQL)
+                If Sok = False Then SaveFailed = True
 
             Next
-            If Sok = True Then
+            If Sok = True And SaveFailed = False Then
                 MsgBox("Update Successfully")
                 DialogResult = DialogResult.OK
             End If
@@ -168,6 +170,7 @@ Partial Public Class MASTER_BATCH1
                 SQL = "INSERT INTO Master_BatchList(WSQty,Unit,UnitQty,BATCHNO,PRODUCT,PACKAGE,BDescription,SALESRATE,SALESRATE1,SALESRATE2,SALESRATE3,PURCHASERATE,MRP,EXPIRYDATE,STAX,PTAX,DISCOUNT,MANUFACTURER,SIZE,COLOR,PATTERN,STYLE,FREEPRODUCT,FREEPRODUCTQTY,COMMENT1,COMMENT2,COMMENT3,CompanyName,UserName,VNo,BWeight,Alternatebarcode,Freedescriptions,BatchDate,FreeManualQty,SPLInclRate)" & _
                       "VALUES('" & Val(DGV.Rows(i).Cells(WSQty.Name).Value) & "'," & DGV.Rows(i).Cells("Unit").Tag & ",'" & Val(DGV.Rows(i).Cells(UnitQty.Name).Value) & "','" & SqlText(DGV.Rows(i).Cells("BATCHNO").Value) & "','" & Val(LID.Text) & "','" & SqlText(DGV.Rows(i).Cells("BPACKAGE").Value) & "','" & SqlText(DGV.Rows(i).Cells("BDescription").Value) & "','" & SqlText(DGV.Rows(i).Cells("BSALESRATE").Value) & "','" & SqlText(DGV.Rows(i).Cells("BSALESRATE1").Value) & "','" & SqlText(DGV.Rows(i).Cells("BSALESRATE2").Value) & "','" & SqlText(DGV.Rows(i).Cells("BSALESRATE3").Value) & "','" & SqlText(DGV.Rows(i).Cells("BPURCHASERATE").Value) & "','" & SqlText(DGV.Rows(i).Cells("BMRP").Value) & "'," & DGV.Rows(i).Cells("BEXPIRYDATE").Tag & "," & DGV.Rows(i).Cells("BSTAX").Tag & "," & DGV.Rows(i).Cells("BPTAX").Tag & ",'" & Val(DGV.Rows(i).Cells("BDISCOUNT").Value) & "'," & DGV.Rows(i).Cells("BManufacturer").Tag & "," & DGV.Rows(i).Cells("BSize").Tag & "," & DGV.Rows(i).Cells("BColor").Tag & "," & DGV.Rows(i).Cells("BPattern").Tag & "," & DGV.Rows(i).Cells("BStyle").Tag & "," & DGV.Rows(i).Cells("BFREEPRODUCT").Tag & "," & Val(DGV.Rows(i).Cells("BFREEPRODUCTQTY").Value) & ",'" & SqlText(DGV.Rows(i).Cells("BCOMMENT1").Value) & "','" & SqlText(DGV.Rows(i).Cells("BCOMMENT2").Value) & "','" & SqlText(DGV.Rows(i).Cells("BCOMMENT3").Value) & "'," & CompanyID & "," & UserID & ",'" & SqlText(VNo) & "','" & SqlText(DGV.Rows(i).Cells("BWeight").Value) & "','" & SqlText(DGV.Rows(i).Cells("Alternatebarcode").Value) & "',N'" & SqlText(DGV.Rows(i).Cells(Freedescriptions.Name).Value) & "',Convert(Date,Getdate()),'" & Val(DGV.Rows(i).Cells(FreeManualQty.Name).Value) & "','" & Val(DGV.Rows(i).Cells(InclPurchase.Name).Value) & "')"
                 Sok = General_Class.Cmd_Execute(SQL)
+                If Sok = False Then SaveFailed = True
                 If Sok = True Then
                     ' The new ID is read back by batch code, which relies on the duplicate check
                     ' above.
@@ -178,9 +181,9 @@ Partial Public Class MASTER_BATCH1
                     ' The new IDs build up as a list, such as "12,13,".
                     BATCHTXT.AccessibleName += Val(DGV.Rows(i).Tag).ToString + ","
                     GridSearch = False
-                    ' Every product with no batch gets this ID. Because this runs after each
-                    ' insert, the first batch saved takes all of them.
-                    General_Class.Cmd_Execute("update master_product set batchid='" & Val(DGV.Rows(i).Tag) & "' where batchid is null")
+                    ' This product, if it has no batch, gets this ID. Because this runs after each
+                    ' insert, the first batch saved takes it.
+                    General_Class.Cmd_Execute("update master_product set batchid='" & Val(DGV.Rows(i).Tag) & "' where id='" & Val(LID.Text) & "' and batchid is null")
 
                 End If
 
@@ -193,8 +196,8 @@ Partial Public Class MASTER_BATCH1
             Catch ex As Exception
 
             End Try
-            ' Sok reflects only the last insert.
-            If Sok = True Then
+            ' Sok reflects only the last insert, and SaveFailed records any failed insert.
+            If Sok = True And SaveFailed = False Then
                 MsgBox("Stored Successfully")
                 DialogResult = System.Windows.Forms.DialogResult.OK
             End If

@@ -30,9 +30,9 @@ Partial Public Class MASTER_BATCH1
                     Dim Tax As Decimal
                     Dim InclPrate As Decimal
                     PrCost = Val(DGV.CurrentRow.Cells(BPurchaserate.Name).Value)
-                    ' The tax cell may include a "%" sign. An empty cell throws on ToString, so
-                    ' the inclusive cost is not updated. For example, 100 at 12% gives 112.
-                    Tax = Val(DGV.CurrentRow.Cells(BPTax.Name).Value.ToString.Replace("%", ""))
+                    ' The tax cell may include a "%" sign. An empty cell reads as 0. For example,
+                    ' 100 at 12% gives 112.
+                    Tax = Val(Convert.ToString(DGV.CurrentRow.Cells(BPTax.Name).Value).Replace("%", ""))
                     InclPrate = (PrCost * (Tax / 100)) + PrCost
                     DGV.CurrentRow.Cells(InclPurchase.Name).Value = InclPrate
                 Catch ex As Exception
@@ -49,7 +49,7 @@ Partial Public Class MASTER_BATCH1
                     Dim Expenses As Decimal
                     SRate = Val(DGV.CurrentRow.Cells(BPurchaserate.Name).Value)
                     MarginValue = Val(DGV.CurrentRow.Cells(Margin.Name).Value)
-                    Tax = Val(DGV.CurrentRow.Cells(BPTax.Name).Value.ToString.Replace("%", ""))
+                    Tax = Val(Convert.ToString(DGV.CurrentRow.Cells(BPTax.Name).Value).Replace("%", ""))
                     PurchRatePlusTax = (SRate * (Tax / 100)) + SRate
                     ' Margin is applied on the tax-inclusive cost, e.g. 100 at 12% tax with 25%
                     ' margin gives 112 + 28 = 140.00.
@@ -91,16 +91,19 @@ Partial Public Class MASTER_BATCH1
                         Dim SR As Decimal = Pr + Pr * (BPROFIT / 100)
                         DGV.CurrentRow.Cells("BSalesRate").Value = SR
                         DGV.CurrentRow.Cells("BComment1").Value = SR - (SR * (Discount / 100))
+                        DGV.CurrentRow.Cells("Discountamount").Value = Decimal.Round(SR * (Discount / 100), 2)
                     End If
                 End If
 
                 Select Case DGV.Columns(e.ColumnIndex).Name
                     Case "BCOMMENT1", "DiscountAmount"
                         ' With a profit set, the sales rate is kept and only the discount is
-                        ' rederived, e.g. sales 120, BComment1 108 gives 10% and 12. A zero sales
-                        ' rate throws, and the outer Catch then skips the pack-rate block.
+                        ' rederived, e.g. sales 120, BComment1 108 gives 10% and 12. A typed
+                        ' discount amount first sets BComment1 to sales less that amount. A zero
+                        ' sales rate throws, and the outer Catch then skips the pack-rate block.
                         Dim BPROFIT As Decimal = Val(DGV.CurrentRow.Cells("BPROFIT").Value)
                         If BPROFIT > 0 Then
+                            If DGV.Columns(e.ColumnIndex).Name = "DiscountAmount" Then DGV.CurrentRow.Cells("BComment1").Value = Val(DGV.CurrentRow.Cells("BSalesRate").Value) - Val(DGV.CurrentRow.Cells("Discountamount").Value)
                             Dim SrateComm As Decimal = Val(DGV.CurrentRow.Cells("BComment1").Value)
                             Dim SrateSalesRate As Decimal = Val(DGV.CurrentRow.Cells("BSalesRate").Value)
                             Dim TotaldiscountRs As Decimal = SrateSalesRate - SrateComm

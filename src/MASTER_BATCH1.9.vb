@@ -162,6 +162,7 @@ Partial Public Class MASTER_BATCH1
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -184,9 +185,11 @@ Partial Public Class MASTER_BATCH1
                 ' The row turns red only when the update reports success, so the list colour
                 ' follows the stored flag.
                 DGV.CurrentRow.DefaultCellStyle.ForeColor = Color.Red
+            Else
+                MsgBox("Sales could not be stopped for this batch.")
             End If
         Catch ex As Exception
-
+            MsgBox("Sales could not be stopped: " & ex.Message)
         End Try
     End Sub
 End Class

@@ -94,8 +94,8 @@ Public Class MASTER_BULK_PRODUCT
         End If
     End Sub
     Private Sub BTN_SAVE_Click(sender As System.Object, e As System.EventArgs) Handles BTN_SAVE.Click
-        ' SQLCE holds only the result of the last UPDATE run. An empty grid, or all Tags at 0,
-        ' leaves it False and shows the failure message.
+        ' SQLCE holds the result of the last UPDATE run; the loop stops at the first failed one.
+        ' An empty grid, or all Tags at 0, leaves it False and shows the failure message.
         Dim SQLCE As Boolean = False
         Dim i As Integer
         For i = 0 To PGrid.RowCount - 1
@@ -103,6 +103,7 @@ Public Class MASTER_BULK_PRODUCT
                 ' DefaultQty and LineSNo go through Val, so "12abc" is stored as 12 and "abc" as
                 ' 0. The N prefix keeps Unicode short names.
                 SQLCE = General_Class.Cmd_Execute("UPDATE Master_Product SET DefaultQty='" & Val(PGrid.Rows(i).Cells("DefaultQty").Value) & "',ShortName=N'" & SqlText(PGrid.Rows(i).Cells("ShortName").Value) & "',LineSNo='" & Val(PGrid.Rows(i).Cells("LineSNo").Value) & "' Where ID='" & SqlText(PGrid.Rows(i).Cells("ID").Value) & "' ")
+                If SQLCE = False Then Exit For
             End If
 
         Next
@@ -223,23 +224,22 @@ Public Class MASTER_BULK_PRODUCT
     ''' column already saved gets only its width updated.
     ''' </summary>
     Private Sub BTN_TEMPLATE_Click(sender As System.Object, e As System.EventArgs) Handles BTN_TEMPLATE.Click
-        Dim Stin As Boolean = False
+        Dim Stin As Boolean = True
         Dim I As Integer
         For I = 0 To PGrid.ColumnCount - 1
             ' BTN_TYPE.Text is the template key; Load sets it to "BULK PRODUCT".
             If General_Class.SingleInteger("Select Count(*) From GridAdjustment Where GridName='" & SqlText(BTN_TYPE.Text) & "' And Field='" & SqlText(PGrid.Columns(I).Name) & "'", False) = 0 Then
-                Stin = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & SqlText(BTN_TYPE.Text) & "','" & SqlText(PGrid.Columns(I).Name) & "','" & PGrid.Columns(I).Width & "','" & SqlText(PGrid.Columns(I).HeaderText) & "','" & PGrid.Columns(I).Visible & "','" & PGrid.Columns(I).DisplayIndex & "')")
+                Stin = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & SqlText(BTN_TYPE.Text) & "','" & SqlText(PGrid.Columns(I).Name) & "','" & PGrid.Columns(I).Width & "','" & SqlText(PGrid.Columns(I).HeaderText) & "','" & PGrid.Columns(I).Visible & "','" & PGrid.Columns(I).DisplayIndex & "')") And Stin
             Else
-                Stin = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(I).Width & "' Where Field='" & SqlText(PGrid.Columns(I).Name) & "' And GridName='" & SqlText(BTN_TYPE.Text) & "'")
+                Stin = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(I).Width & "' Where Field='" & SqlText(PGrid.Columns(I).Name) & "' And GridName='" & SqlText(BTN_TYPE.Text) & "'") And Stin
             End If
         Next
-        ' Stin holds only the result for the last column. If that one fails, no message appears.
+        ' Stin is True only when every column's statement succeeded; otherwise the failure message
+        ' appears.
         If Stin = True Then
-            If Stin = True Then
-                MsgBox("Template Saved")
-            Else
-                MsgBox("Try Again! Failed")
-            End If
+            MsgBox("Template Saved")
+        Else
+            MsgBox("Try Again! Failed")
         End If
     End Sub
     ''' <summary>

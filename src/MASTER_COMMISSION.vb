@@ -12,15 +12,15 @@ Public Class MASTER_COMMISSION
     Sub AssignQuery()
         ' A non-empty ToolTipText marks a column as searchable; the cell event handlers test for
         ' it.
-        Product.ToolTipText = "Select ID,Name From Master_Group Where  Name Like '%*%'"
+        Product.ToolTipText = "Select ID,Name From Master_Group Where  Name Like '%*%' And Name Like '%'+@P0+'%'"
     End Sub
     Sub Search(ByVal TXT As String)
         Try
             Dim DT As New DataTable
-            ' This query has neither placeholder, so the typed text does not change the lookup
-            ' result.
+            ' The typed text goes to the query as @P0, so the lookup lists the starred groups
+            ' whose name holds it.
             Dim STR As String = dgv.Columns(dgv.CurrentCell.ColumnIndex).ToolTipText.Replace("#values#", TXT).Replace("#field0#", dgv.CurrentRow.Cells(0).Tag)
-            DT = Get_Datatable(STR)
+            DT = Sql_Table(STR, TXT)
             dgvsearch.DataSource = DT
 
             Dim HE As Int32 = 0
@@ -114,6 +114,8 @@ Public Class MASTER_COMMISSION
                     HE = A(0)
                     WI = A(1)
                 Catch ex As Exception
+                    HE = dgv.CurrentCell.ColumnIndex
+                    WI = dgv.CurrentCell.RowIndex
                 End Try
                 dgv.Rows(WI).Cells(HE).Tag = dgvsearch.CurrentRow.Cells(0).Value
                 dgv.Rows(WI).Cells(HE).Value = dgvsearch.CurrentRow.Cells(1).Value

@@ -100,6 +100,7 @@ Public Class MASTER_Kotproduct
     Dim ID As Integer = 0
     Private Sub DGV_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DGV.MouseClick
         Try
+            If DGV.CurrentCell Is Nothing Then Exit Sub
             If DGV.Columns(DGV.CurrentCell.ColumnIndex).Name = EditItem.Name Then
                 ID = Val(DGV.CurrentRow.Tag)
                 If ID <> Nothing Then
@@ -107,6 +108,7 @@ Public Class MASTER_Kotproduct
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub DGV_RowsAdded(sender As Object, e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles DGV.RowsAdded

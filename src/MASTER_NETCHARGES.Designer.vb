@@ -374,7 +374,7 @@ Partial Class MASTER_NETCHARGES
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.CancelButton = Me.OK_Button
+        Me.CancelButton = Me.Cancel_Button
         Me.ClientSize = New System.Drawing.Size(646, 409)
         Me.Controls.Add(Me.dgvsearch)
         Me.Controls.Add(Me.SearchTXT)

@@ -18,14 +18,14 @@ Public Class MASTER_NETCHARGES
         Dim GridName As String = Me.Tag.ToString.ToUpper & "_NETCHARGES"
         For i = 0 To DGV.ColumnCount - 1
             If SingleInteger("Select Count(*) From GridAdjustment Where Field='" & DGV.Columns(i).Name & "' And GridName='" & GridName & "'", False) = 0 Then
-                bol = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & GridName & "','" & DGV.Columns(i).Name & "','" & DGV.Columns(i).Width & "','" & DGV.Columns.Item(i).HeaderText.Replace("'", "''") & "','" & DGV.Columns(i).Visible & "','" & DGV.Columns(i).DisplayIndex & "')")
+                bol = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & GridName & "','" & DGV.Columns(i).Name & "','" & DGV.Columns(i).Width & "','" & DGV.Columns.Item(i).HeaderText.Replace("'", "''") & "','" & DGV.Columns(i).Visible & "','" & DGV.Columns(i).DisplayIndex & "')") And (i = 0 OrElse bol)
             Else
                 ' For existing columns only Width changes; the header, visibility and order are
                 ' kept.
-                bol = Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & DGV.Columns(i).Name & "' And GridName='" & GridName & "'")
+                bol = Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & DGV.Columns(i).Name & "' And GridName='" & GridName & "'") And (i = 0 OrElse bol)
             End If
         Next
-        ' bol reflects only the last column's statement.
+        ' bol is true only when every column's statement succeeded.
         If bol Then
             MsgBox("Stored successfully")
         Else
@@ -45,7 +45,7 @@ Public Class MASTER_NETCHARGES
         Dim FRM_SEARCHDIALOG As New SEARCHDIALOG
         FRM_SEARCHDIALOG.Tag = TableName
         FRM_SEARCHDIALOG.AccessibleDescription = " and AccountType IN (9,10)"
-        Me.DGV.Rows(I).Cells(J).Value = "" : Dim TAGV = DGV.Rows(I).Cells(J).Tag : Dim VALV = DGV.Rows(I).Cells(J).Value
+        Dim TAGV = DGV.Rows(I).Cells(J).Tag : Dim VALV = DGV.Rows(I).Cells(J).Value : Me.DGV.Rows(I).Cells(J).Value = ""
         If FRM_SEARCHDIALOG.ShowDialog = Windows.Forms.DialogResult.OK Then
             Me.DGV.Rows(I).Cells(J).Tag = FRM_SEARCHDIALOG.SEARCHTXT.Tag
             Me.DGV.Rows(I).Cells(J).Value = FRM_SEARCHDIALOG.SEARCHTXT.Text
@@ -61,7 +61,7 @@ Public Class MASTER_NETCHARGES
             For i As Integer = 0 To DGV.RowCount - 2
                 ' Any Type other than "add" is subtracted. With ADD 100 and LESS 30 the label
                 ' shows 70.
-                If DGV.Rows(i).Cells("type").Value.ToString.ToLower = "add" Then
+                If Convert.ToString(DGV.Rows(i).Cells("type").Value).ToLower = "add" Then
                     ' Val reads the leading number, and a blank amount counts as 0.
                     Total += Val(DGV.Rows(i).Cells("amount").Value)
                 Else
@@ -206,6 +206,7 @@ Public Class MASTER_NETCHARGES
     End Sub
     Private Sub dgvInvoice_CellBeginEdit(sender As Object, e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DGV.CellBeginEdit
         If DGV.Columns(DGV.CurrentCell.ColumnIndex).ToolTipText <> "" Then
+            dgvsearch.Tag = e.ColumnIndex & "," & e.RowIndex
             dgvsearch.Visible = True
         End If
     End Sub

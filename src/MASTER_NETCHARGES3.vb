@@ -7,6 +7,7 @@ Public Class MASTER_NETCHARGES3
     Public Const HTCaption As Integer = &H2
     Dim al As New ArrayList
     Dim h As Integer = 0
+    Dim editStartValue As Object
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -20,7 +21,7 @@ Public Class MASTER_NETCHARGES3
 
     Private Sub Btn_updatetemplate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btn_updatetemplate.Click
         Dim gridlayout As Boolean
-        gridlayout = False
+        gridlayout = True
         Dim GridName As String = ""
         ' Me.Tag must be set by the caller, or ToString throws. It is stored upper-cased, while
         ' Template and Grid Adjust use Me.Tag as it stands.
@@ -32,13 +33,13 @@ Public Class MASTER_NETCHARGES3
                 gridlayout = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)" + _
                                         "Values('" & GridName.Replace("'", "''") & "','" & Me.DGV.Columns(i).Name.Replace("'", "''") & "','" & Me.DGV.Columns(i).Width & _
                                                   "','" & Me.DGV.Columns(i).HeaderText.Replace("'", "''") & "','" & Me.DGV.Columns(i).Visible & _
-                                                  "','" & Me.DGV.Columns(i).DisplayIndex & "')")
+                                                  "','" & Me.DGV.Columns(i).DisplayIndex & "')") And gridlayout
             Else
-                gridlayout = Cmd_Execute("Update GridAdjustment Set Width='" & Me.DGV.Columns(i).Width & "' Where Field='" & Me.DGV.Columns(i).Name.Replace("'", "''") & "' And GridName='" & GridName.Replace("'", "''") & "'")
+                gridlayout = Cmd_Execute("Update GridAdjustment Set Width='" & Me.DGV.Columns(i).Width & "' Where Field='" & Me.DGV.Columns(i).Name.Replace("'", "''") & "' And GridName='" & GridName.Replace("'", "''") & "'") And gridlayout
             End If
 
         Next
-        ' Reports only the result of the last column's statement.
+        ' Reports failure if any column's statement failed.
         If gridlayout Then
             MsgBox("Stored successfully")
         Else
@@ -59,9 +60,9 @@ Public Class MASTER_NETCHARGES3
         OBJ.Tag = TableName
         ' Limits the dialog to account types 9 and 10.
         OBJ.AccessibleDescription = " and AccountType IN (9,10)"
-        DGV.Rows(I).Cells(J).Value = ""
         Dim cellTag = DGV.Rows(I).Cells(J).Tag
         Dim value = DGV.Rows(I).Cells(J).Value
+        DGV.Rows(I).Cells(J).Value = ""
         If OBJ.ShowDialog() = Windows.Forms.DialogResult.OK Then
             DGV.Rows(I).Cells(J).Tag = OBJ.SEARCHTXT.Tag
             DGV.Rows(I).Cells(J).Value = OBJ.SEARCHTXT.Text
@@ -281,6 +282,7 @@ Public Class MASTER_NETCHARGES3
         Next
     End Sub
     Private Sub dgvInvoice_CellBeginEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DGV.CellBeginEdit
+        editStartValue = Me.DGV.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
         If Me.DGV.Columns(Me.DGV.CurrentCell.ColumnIndex).ToolTipText <> "" Then
             dgvsearch.Visible = True
         End If
@@ -341,11 +343,11 @@ Public Class MASTER_NETCHARGES3
             ' Index 2 is Amount by designer order; DisplayIndex changes from Template do not
             ' change Index.
             If e.ColumnIndex = 2 Then
-                If Me.DGV.Rows(e.RowIndex).Cells(Account.Name).Value.ToString.Contains("%") = True Then
+                If Me.DGV.Rows(e.RowIndex).Cells(Account.Name).Value.ToString.Contains("%") = True AndAlso Not Object.Equals(editStartValue, Me.DGV.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) Then
                     ' An account whose name contains "%" takes the typed amount as a rate.
                     ' Remarks1 keeps the rate and Amount becomes rate × 0.01 × net amount, so 5 on
-                    ' a net of 2000 gives Remarks1 5 and Amount 100. Each edit converts whatever
-                    ' is typed again.
+                    ' a net of 2000 gives Remarks1 5 and Amount 100. Each edit that changes the
+                    ' value converts it again.
                     Dim finalValue As Decimal = Val(Me.DGV.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) * 0.01 * Val(LNetamount.Text)
                     Me.DGV.Rows(e.RowIndex).Cells(Remarks1.Name).Value = Val(Math.Round(Val(Me.DGV.Rows(e.RowIndex).Cells(Amount.Name).Value), 2))
                     Me.DGV.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Val(Math.Round(finalValue, 2))

@@ -22,6 +22,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
         Qty = Val(PGrid.CurrentRow.Cells(Quantity.Name).Value)
         Str = PGrid.Columns(e.ColumnIndex).Name
         If Str = "BENEFIT" Then
+            If CGrid.RowCount = 0 OrElse CGrid.CurrentRow Is Nothing Then Exit Sub
             PGrid.CurrentRow.Cells("BENEFIT").Tag = CGrid.CurrentRow.Cells("ID").Value
             PGrid.CurrentRow.Cells("BENEFIT").Value = CGrid.CurrentRow.Cells("Name").Value
         ElseIf Str = "Barcode" Then

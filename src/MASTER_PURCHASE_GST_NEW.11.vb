@@ -135,7 +135,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
         If PGridProductColumnIndex <= PGridBatchColumnIndex Then
             PGrid.CurrentCell = PGrid.Rows(0).Cells("Product")
         Else
-            PGrid.CurrentCell = PGrid.Rows(0).Cells("Batch")
+            PGrid.CurrentCell = PGrid.Rows(0).Cells("BatchNO")
         End If
         PGrid.CurrentCell.Style.SelectionBackColor = Color.Goldenrod
     End Sub

@@ -18,11 +18,15 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
             Exit Sub
         End If
         If MsgBox("Confirm To Delete This " & TInvoice.Text & " Voucher?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            t = Cmd_Execute("Delete From " & TABLE & "_Body Where VNo='" & SqlText(TInvoice.Text) & "'")
-            t = Cmd_Execute("Delete From " & TABLE & "_Header Where VNo='" & SqlText(TInvoice.Text) & "'")
-            t = Cmd_Execute("Delete from Netcharges_Body Where VNo='" & SqlText(TInvoice.Text) & "'")
-            MsgBox("Deleted Successfully")
-            NewSales_Click(sender, e, True, False)
+            t = Cmd_Execute("Set XACT_ABORT ON; Begin Tran; Delete From " & TABLE & "_Body Where VNo='" & SqlText(TInvoice.Text) & "'; " & _
+                "Delete From " & TABLE & "_Header Where VNo='" & SqlText(TInvoice.Text) & "'; " & _
+                "Delete from Netcharges_Body Where VNo='" & SqlText(TInvoice.Text) & "'; Commit Tran; Set XACT_ABORT OFF")
+            If t Then
+                MsgBox("Deleted Successfully")
+                NewSales_Click(sender, e, True, False)
+            Else
+                MsgBox("Can't Delete It")
+            End If
         End If
     End Sub
 

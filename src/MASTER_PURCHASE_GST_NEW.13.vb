@@ -17,7 +17,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
             Dim returnstring As String = ""
 
             ' "xxx" is returned for this account type, and the adjustment dialog is not shown.
-            If General_Class.SingleInteger("Select AccountType from Master_Account Where Name='" & TAccount.Tag & "'", False) = 1 Then Return "xxx"
+            If General_Class.SingleInteger("Select AccountType from Master_Account Where id='" & TAccount.Tag & "'", False) = 1 Then Return "xxx"
             Using SFORM As New MASTER_RETURNADJUSTMENTS
                 SFORM.TVNo.Text = VNO
                 SFORM.TBILLAMOUNT.Text = AMOUNT
@@ -353,13 +353,14 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
             Try
 
                 Dim CName As String = ""
-                ' The first company whose name differs from the current one is chosen. With A, B
-                ' and C, A moves to B and B moves back to A, so C is never reached from A or B.
+                ' The first company after the current one in the list whose name differs is chosen,
+                ' wrapping round, so with A, B and C the order is A, B, C, A.
+                Dim startIndex As Integer = CList.IndexOf(MAINFORM.CompanyName.Caption) + 1
                 For index As Integer = 0 To CList.Count - 1
                     CName = MAINFORM.CompanyName.Caption
-                    If CName <> CList.Item(index) Then
+                    If CName <> CList.Item((startIndex + index) Mod CList.Count) Then
 
-                        MAINFORM.CompanyName.Caption = CList.Item(index)
+                        MAINFORM.CompanyName.Caption = CList.Item((startIndex + index) Mod CList.Count)
                         CName = MAINFORM.CompanyName.Caption
                         Exit For
                     End If

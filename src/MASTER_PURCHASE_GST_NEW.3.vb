@@ -12,7 +12,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
     ''' product cannot be found again by name and no row is added.
     ''' </summary>
     Function PRODUCTSEARCH(ByVal BARCODE As String, ByVal INDEXFROM As String) As Boolean
-        Dim FRM As New frmSearchdialog
+        Using FRM As New frmSearchdialog
         FRM.Tag = "PRODUCT" : FRM.AccessibleDescription = "STOPENTER"
         FRM.Text = "PRODUCT NAME"
         If FRM.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -37,7 +37,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
             End If
 AFTERNEW:
             Dim PID As Integer = FRM.SEARCHTXT.Tag
-            Dim OBJ As New MASTER_BATCH
+            Using OBJ As New MASTER_BATCH
             OBJ.CompanyID = Val(BTN_Local_CompanyID.Tag)
             OBJ.UserID = Val(BTN_Local_UserID.Tag)
             OBJ.VNo = TInvoice.Text
@@ -65,9 +65,11 @@ AFTERNEW:
                 ' PGrid must have a current row here.
                 Grid_Row_Product_Only(PGrid.CurrentRow.Index, INDEXFROM, PID)
             End If
+            End Using
         Else
             Exit Function
         End If
+        End Using
 ENDSEARCH:
         Return True
     End Function

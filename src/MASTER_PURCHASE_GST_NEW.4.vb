@@ -254,6 +254,8 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
             Return False
         Catch ex As Exception
             Return False
+        Finally
+            BatchDialog.Dispose()
         End Try
     End Function
 

@@ -182,7 +182,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
                 PGrid.Rows(RN).Cells("CessAmount").Value = CST
                 PGrid.Rows(RN).Cells("Taxable").Value = taxableamount
                 PGrid.Rows(RN).Cells("TAXAmount").Value = CGT
-                PGrid.Rows(RN).Cells("NetAmount").Value = netamount + gridcostamount1
+                PGrid.Rows(RN).Cells("NetAmount").Value = netamount + gridcostamount1 - gridcostamount
                 ' Decimal division by a zero quantity throws. The cells above are already written,
                 ' so both inclusive rates keep their previous values.
                 PGrid.Rows(RN).Cells(Inclrate.Name).Value = netamount / PQty
@@ -283,9 +283,12 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
                     TOTALTAXABLE = TOTALTAXABLE + Val(PGrid.Rows(i).Cells("GROSS").Tag)
                     TOTALDISCOUNT2 = TOTALDISCOUNT2 + Val(PGrid.Rows(i).Cells("deductionamount2").Value)
                     If PURCHASE_SUPPLIER_ESTIMATE_CASH_BANK = 1 Then
-                        ' This uses the entered quantity, not the weighted quantity that
-                        ' RowSummations used for this charge.
-                        TOTALEstNetamount += (Val(PGrid.Rows(i).Cells(othercostamount2.Name).Value) * Val(PGrid.Rows(i).Cells(Quantity.Name).Value))
+                        ' This uses the weighted quantity, as RowSummations did for this charge.
+                        Dim estqty As Decimal = Val(PGrid.Rows(i).Cells(Quantity.Name).Value)
+                        If Val(PGrid.Rows(i).Cells("Weightscale").Tag) = 1 Then
+                            estqty = Val(PGrid.Rows(i).Cells("weight").Value) * General_Class.SingleWeightscale(PGrid.Rows(i).Cells("Weightscale").Value) * estqty
+                        End If
+                        TOTALEstNetamount += (Val(PGrid.Rows(i).Cells(othercostamount2.Name).Value) * estqty)
                     End If
                 Catch ex As Exception
                 End Try
@@ -316,9 +319,8 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
             End If
 
             NetAmountLBL.Text = Val(finaltotal)
-            ' Math.Round with no mode rounds a midpoint to the even number, so 1234.5 becomes
-            ' 1234.
-            LInvoiceamount.Text = Math.Round(Val(finaltotal + Val(LTcs.Text)))
+            ' A midpoint is rounded away from zero, so 1234.5 becomes 1235.
+            LInvoiceamount.Text = Math.Round(Val(finaltotal + Val(LTcs.Text)), 0, MidpointRounding.AwayFromZero)
             Dim tcstotal = Val(LInvoiceamount.Text)
             LInvoicevalue.Text = Math.Round(Val(tcstotal), 0, MidpointRounding.AwayFromZero)
 

@@ -111,7 +111,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
         ' An exception while reading Tax leaves the Tax ErrorText and the row error unchanged by
         ' this check.
         Try
-            If (Val(PGrid.Rows(RowIndex).Cells("Tax").Tag) = 0) Or (PGrid.Rows(RowIndex).Cells("Tax").Value = "") Then
+            If (Val(PGrid.Rows(RowIndex).Cells("Tax").Tag) = 0) Or (Convert.ToString(PGrid.Rows(RowIndex).Cells("Tax").Value) = "") Then
                 PGrid.Rows(RowIndex).Cells("Tax").ErrorText = "Invalid Tax"
                 errwhat = errwhat & "Tax;"
                 err = True

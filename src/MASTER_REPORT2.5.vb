@@ -11,7 +11,7 @@ Partial Public Class MASTER_REPORT2
     ''' </summary>
     Function GetString(str As Object) As String
         GetString = ""
-        For i As Integer = 0 To str.ToString.Length
+        For i As Integer = 0 To str.ToString.Length - 1
 
             If IsNumeric(str(i)) = False Then
                 GetString = GetString & str(i)
@@ -187,8 +187,8 @@ Partial Public Class MASTER_REPORT2
             GridView1.IndicatorWidth = 50
             QueryStr = Tag
             ' AccessibleDescription needs at least five "~"-separated parts: from, to, grid
-            ' description, "Sort..." and "Filter...". With fewer, Split indexing throws, the empty
-            ' Catch swallows it, and the report does not run.
+            ' description, "Sort..." and "Filter...". With fewer, Split indexing throws, the Catch
+            ' logs and shows the error, and the report does not run.
             FromVal = AccessibleDescription.Split("~")(0)
             ToVal = AccessibleDescription.Split("~")(1)
             DGV.AccessibleDescription = AccessibleDescription.Split("~")(2)
@@ -225,7 +225,8 @@ Partial Public Class MASTER_REPORT2
             RefQuery = QueryStr & "$@$" & FromVal & "$@$" & ToVal & "$@$" & SubTitle & "$@$" & SortVal & "$@$" & FilterVal
             RefDTT = dtt
         Catch ex As Exception
-
+            Error_Update("Report_Click Error: " & ex.Message)
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -337,23 +338,28 @@ ToolStripMenuItem1.Click, Salesprint.Click, AccountEntry.Click, EditBatchToolStr
         Dim TYPE As String
         ' The export format is chosen by the clicked item's Name.
         TYPE = e.Item.Name
+        If TYPE = BTN_ExpPDF.Name Then
+            chos_Type.Filter = "PDF Document | *.pdf"
+            chos_Type.DefaultExt = "pdf"
+        ElseIf TYPE = BTN_ExpExcel.Name Then
+            chos_Type.Filter = "Excel Work Book | *.xls"
+            chos_Type.DefaultExt = "xls"
+        ElseIf TYPE = Btn_ExpExcelX.Name Then
+            chos_Type.Filter = "Excel Work Book | *.xlsx"
+            chos_Type.DefaultExt = "xlsx"
+        ElseIf TYPE = BTN_ExpToText.Name Then
+            chos_Type.Filter = "Text File| *.txt"
+            chos_Type.DefaultExt = "txt"
+        End If
         If chos_Type.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If TYPE = BTN_ExpPDF.Name Then
-                chos_Type.Filter = "PDF Document | *.pdf"
-                chos_Type.DefaultExt = "pdf"
-                DGV.ExportToPdf(chos_Type.FileName & ".pdf")
+                DGV.ExportToPdf(chos_Type.FileName)
             ElseIf TYPE = BTN_ExpExcel.Name Then
-                chos_Type.Filter = "Excel Work Book | *.xls"
-                chos_Type.DefaultExt = "xls"
-                DGV.ExportToXls(chos_Type.FileName & ".xls")
+                DGV.ExportToXls(chos_Type.FileName)
             ElseIf TYPE = Btn_ExpExcelX.Name Then
-                chos_Type.Filter = "Excel Work Book | *.xlsx"
-                chos_Type.DefaultExt = "xlsx"
-                DGV.ExportToXlsx(chos_Type.FileName & ".xlsx")
+                DGV.ExportToXlsx(chos_Type.FileName)
             ElseIf TYPE = BTN_ExpToText.Name Then
-                chos_Type.Filter = "Text File| *.txt"
-                chos_Type.DefaultExt = "txt"
-                DGV.ExportToText(chos_Type.FileName & ".txt")
+                DGV.ExportToText(chos_Type.FileName)
             End If
 
         End If

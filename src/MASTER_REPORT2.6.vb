@@ -31,12 +31,13 @@ Partial Public Class MASTER_REPORT2
             Dim itme As Boolean = False ' when no needs for dialog
             For i As Integer = 0 To st.Length - 1
                 st_dia = st(i).ToString.Split("$")
+                If st_dia.Length < 4 Then Continue For
 
                 c_type = General_Class.Set_removechar(st_dia(0))
 
                 ' Val gives 0 for a zero or non-numeric fourth field, which hides that panel.
                 If Val(st_dia(3)) = 0 Then
-                    List.Item("P" + c_type).visible = False
+                    If List.Contains("P" + c_type) Then List.Item("P" + c_type).visible = False
                 ElseIf List.Contains("P" + c_type) Then
                     List.Item("P" + c_type).visible = True
                     List.Item("L" + c_type).text = (st_dia(2))

@@ -42,7 +42,7 @@ Partial Public Class MASTER_REPORT2
                     Dim Vno As String
                     Dim MSGStatus As String
                     Columnname = GridView1.FocusedColumn.Name
-                    Focusedgridrow = GridView1.GetFocusedDataSourceRowIndex
+                    Focusedgridrow = GridView1.FocusedRowHandle
                     Vno = GridView1.GetRowCellValue(Focusedgridrow, GridView1.Columns("VNo"))
                     MSGStatus = GridView1.GetRowCellValue(Focusedgridrow, GridView1.Columns("MsgStatus"))
                     If Columnname = "colPhone" Then
@@ -50,7 +50,7 @@ Partial Public Class MASTER_REPORT2
                         setString = Cus_Msg_Box("Enter Phone", "Phone", True, "", "OK")
                         Dim ValueofSTR As Double
                         ValueofSTR = Val(setString)
-                        If ValueofSTR.ToString.Length = 10 Then
+                        If Regex.IsMatch(setString & "", "^[0-9]{10}\z") Then
                             Cmd_Execute("Update Sales_Header Set SPhone='" & Replace(setString, "'", "''") & "' Where VNo='" & Replace(Vno, "'", "''") & "'")
                             GridView1.SetRowCellValue(Focusedgridrow, GridView1.Columns("Phone"), setString)
                         Else
@@ -81,7 +81,11 @@ Partial Public Class MASTER_REPORT2
                         SenderFullname = GridView1.GetRowCellValue(Focusedgridrow, GridView1.Columns("Name"))
                         MessageWriten = APIMessage.Replace("#receiver#", SenderMobile).Replace("#name#", SenderFullname).Replace("#vbn#", Chr(13) & Chr(10))
                         Dim internetAvailable As Boolean
-                        internetAvailable = My.Computer.Network.Ping("www.google.com")
+                        Try
+                            internetAvailable = My.Computer.Network.Ping("www.google.com")
+                        Catch ex As Exception
+                            internetAvailable = False
+                        End Try
                         If internetAvailable = True Then
                             Try
                                 Dim Sentsuccess As Boolean
@@ -98,6 +102,8 @@ Partial Public Class MASTER_REPORT2
                         End If
                     End If
                 Catch ex As Exception
+                    Error_Update(ex.Message)
+                    Cus_Msg_Box("Error", ex.Message, False, "", "OK")
                 End Try
             End If
             If Reportbutton.Name = "AC_DEBTOR_SUMMARY" Then
@@ -108,8 +114,8 @@ Partial Public Class MASTER_REPORT2
                     Dim colName As String = GroupTitle & " " & Reportbutton.Description
                     Report_Dialog.Visible = False
                     Reportbutton.Tag = "Select Name ,(Select Convert(Decimal(15,2),Sum(debit)-sum(Credit)) from S_AccountLedger where  " + Companyname + "   M.id=Accountid) as [Current Balance] ,Phone1 as Phone,(Select Convert(Decimal(15,2),Sum(debit)-sum(Credit)) from S_AccountLedger where  " + Companyname + "  M.id=Accountid And Date<'#fromdate#') as [Opening Balance],(Select Convert(Decimal(15,2),Sum(debit)) from S_AccountLedger where   " + Companyname + " M.id=Accountid And Date Between '#fromdate#' And '#todate#') as [Debit],(Select Convert(Decimal(15,2),Sum(Credit )) from S_AccountLedger where  " + Companyname + "   M.id=Accountid And Date Between '#fromdate#' And '#todate#') as [Credit] ,(Select Convert(Decimal(15,2),Sum(debit)-Sum(Credit)) from S_AccountLedger where   " + Companyname + " M.id=Accountid And Date< ='#todate#') as [Closing Balance] from Master_Account M Where Accounttype in (3,4) and (Select Sum(debit)-Sum(Credit) from S_AccountLedger where  " + Companyname + "  M.id=Accountid And Date< ='#todate#')>0.0 And (Parent='" & Replace(GroupTitle, "'", "''") & "') And (Name='#textname2#' Or '#textname2#'='')"
-                    Reportname.AccessibleDescription = ",1,3,4,5,6,7,~,1,3,4,5,6,7,~Portrait~Sort1~Filter1"
-                    Reportname.Description = "#textname1# #textname2# #textname3# #textname4# Debtors Summary from #fromdate# To #todate#"
+                    Reportbutton.AccessibleDescription = ",1,3,4,5,6,7,~,1,3,4,5,6,7,~Portrait~Sort1~Filter1"
+                    Reportbutton.Description = "#textname1# #textname2# #textname3# #textname4# Debtors Summary from #fromdate# To #todate#"
                     Reportbutton.AccessibleName = "#quick#$none$Quick$1" & vbCrLf & "#fromdate#$none$Date$1" & vbCrLf & "#todate#$none$Date$1" & vbCrLf & "#textname1#$#CusGroup#$CusGroup$1" & vbCrLf & "#textname2#$#Customer#$Customer$1" & vbCrLf & "#textname3#$#Product#$Product$0" & vbCrLf & "#textname4#$#POSCustomer#$POS Customer$0" & vbCrLf & "#textname5#$$$0" & vbCrLf & "#textname6#$$$0" & vbCrLf & "#textname7#$$$0" & vbCrLf & "#textname8#$$$0" & vbCrLf & "#textname9#$$$0"
                     Reportbutton.Name = "AC_DEBTOR_SUMMARY_DETAILED"
                     Report_Click(sender, e, Reportbutton.Tag, Reportbutton.AccessibleDescription, Reportbutton.Description, Reportbutton.AccessibleName, Reportbutton.Name, "Option", Nothing)
@@ -125,8 +131,8 @@ Partial Public Class MASTER_REPORT2
                     Report_Dialog.Visible = False
                     Reportbutton.Tag = "Select Name,(Select Convert(Decimal(15,2),Sum(debit)-sum(Credit)) from S_AccountLedger where  " + Companyname + "   M.id=Accountid) as [Current Balance] ,Phone1 as Phone,(Select Convert(Decimal(15,2),Sum(debit)-sum(Credit)) from S_AccountLedger where  " + Companyname + "  M.id=Accountid And Date<'#fromdate#') as [Opening Balance],(Select Convert(Decimal(15,2),Sum(debit)) from S_AccountLedger where   " + Companyname + " M.id=Accountid And Date Between '#fromdate#' And '#todate#') as [Debit],(Select Convert(Decimal(15,2),Sum(Credit )) from S_AccountLedger where  " + Companyname + "   M.id=Accountid And Date Between '#fromdate#' And '#todate#') as [Credit] ,(Select Convert(Decimal(15,2),ABS(Sum(debit)-Sum(Credit))) from S_AccountLedger where   " + Companyname + " M.id=Accountid And Date< ='#todate#') as [Closing Balance] from Master_Account M Where Accounttype in (3,4) and (Select Sum(debit)-Sum(Credit) from S_AccountLedger where  " + Companyname + "  M.id=Accountid And Date< ='#todate#')<0.0 And (Parent='" & Replace(GroupTitle, "'", "''") & "') And (Name='#textname2#' Or '#textname2#'='')"
 
-                    Reportname.AccessibleDescription = ",1,3,4,5,6,7,~,1,3,4,5,6,7,~Portrait~Sort1~Filter1"
-                    Reportname.Description = "#textname1# #textname2# #textname3# #textname4# Creditors Summary from #fromdate# To #todate#"
+                    Reportbutton.AccessibleDescription = ",1,3,4,5,6,7,~,1,3,4,5,6,7,~Portrait~Sort1~Filter1"
+                    Reportbutton.Description = "#textname1# #textname2# #textname3# #textname4# Creditors Summary from #fromdate# To #todate#"
                     Reportbutton.AccessibleName = "#quick#$none$Quick$1" & vbCrLf & "#fromdate#$none$Date$1" & vbCrLf & "#todate#$none$Date$1" & vbCrLf & "#textname1#$#CusGroup#$CusGroup$1" & vbCrLf & "#textname2#$#Customer#$Customer$1" & vbCrLf & "#textname3#$#Product#$Product$0" & vbCrLf & "#textname4#$#POSCustomer#$POS Customer$0" & vbCrLf & "#textname5#$$$0" & vbCrLf & "#textname6#$$$0" & vbCrLf & "#textname7#$$$0" & vbCrLf & "#textname8#$$$0" & vbCrLf & "#textname9#$$$0"
                     Reportbutton.Name = "AC_CREDITOR_SUMMARY_DETAILED"
                     Report_Click(sender, e, Reportbutton.Tag, Reportbutton.AccessibleDescription, Reportbutton.Description, Reportbutton.AccessibleName, Reportbutton.Name, "Option", Nothing)

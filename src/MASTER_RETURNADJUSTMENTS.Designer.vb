@@ -315,7 +315,7 @@ Partial Class MASTER_RETURNADJUSTMENTS
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.CancelButton = Me.OK_Button
+        Me.CancelButton = Me.Cancel_Button
         Me.ClientSize = New System.Drawing.Size(701, 494)
         Me.Controls.Add(Me.PGrid)
         Me.Controls.Add(Me.Panel1)

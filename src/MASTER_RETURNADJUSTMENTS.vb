@@ -15,7 +15,9 @@ Public Class MASTER_RETURNADJUSTMENTS
                 Exit Sub
             End If
         Catch ex As Exception
-
+            ' No current row (an empty list) means no bill is chosen, so the result is Cancel.
+            Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+            Exit Sub
         End Try
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -67,6 +69,7 @@ Public Class MASTER_RETURNADJUSTMENTS
                 PGrid.Rows(Cnt).Cells(Amount.Name).Value = Val(dt.Rows(Cnt)("InV"))
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

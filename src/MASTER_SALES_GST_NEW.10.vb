@@ -18,8 +18,8 @@ Partial Public Class MASTER_SALES_GST_NEW
     Private Sub BTN_Doctor_consultant_Click(sender As System.Object, e As System.EventArgs)
 
         Try
-            ' Loading stops here when the grid reports no rows at all.
-            If PGrid.Rows.Count < 1 Then
+            ' Loading stops here when the grid already holds rows besides the new row.
+            If PGrid.Rows.Count > If(PGrid.AllowUserToAddRows, 1, 0) Then
                 Lstatus.Text = "Please Save/Clear Data..."
                 Exit Sub
             End If
@@ -66,6 +66,7 @@ Partial Public Class MASTER_SALES_GST_NEW
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub Data_GotFocus(sender As Object, e As System.EventArgs)
@@ -329,6 +330,7 @@ Partial Public Class MASTER_SALES_GST_NEW
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class

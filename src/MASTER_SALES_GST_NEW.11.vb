@@ -14,17 +14,18 @@ Partial Public Class MASTER_SALES_GST_NEW
     Private Sub Lship_Click(sender As Object, e As EventArgs)
         Dim ShipForm As New frmShipping
         Dim Dt1 As New DataTable
-        ' Only Pin is null-guarded in the query. The other columns are assigned directly.
+        ' Only Pin is null-guarded in the query. A null second address, phone, GST number or
+        ' state is shown as empty text.
         Dt1 = General_Class.Get_Datatable("Select FullName,Address1,Address2,City,isnull(Pin,'') as PIN,Phone1,Registerno,State from Master_Account Where ID='" & TAccount.Tag & "'")
         If Dt1.Rows.Count <> 0 Then
             ShipForm.TName.Text = Dt1.Rows(0)("Fullname")
             ShipForm.TAddress1.Text = Dt1.Rows(0)("Address1")
-            ShipForm.TAddress2.Text = Dt1.Rows(0)("Address2")
+            ShipForm.TAddress2.Text = Dt1.Rows(0)("Address2").ToString
             ShipForm.TCity.Text = Dt1.Rows(0)("City")
             ShipForm.TPin.Text = Dt1.Rows(0)("Pin")
-            ShipForm.TPhone.Text = Dt1.Rows(0)("Phone1")
-            ShipForm.TGST.Text = Dt1.Rows(0)("Registerno")
-            ShipForm.TState.Text = Dt1.Rows(0)("State")
+            ShipForm.TPhone.Text = Dt1.Rows(0)("Phone1").ToString
+            ShipForm.TGST.Text = Dt1.Rows(0)("Registerno").ToString
+            ShipForm.TState.Text = Dt1.Rows(0)("State").ToString
             Try
                 ' The state code is the first two characters of the GST registration, so "27…"
                 ' gives "27". Numbers shorter than two characters throw, and the code is left as
@@ -69,12 +70,12 @@ Partial Public Class MASTER_SALES_GST_NEW
         ShipForm.CMB_Shipping.text = LName.Text
         ' Values are copied back only on OK. Cancelling keeps the earlier shipping details.
         If ShipForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            SName = ShipForm.TName.Text
-            SAddress1 = ShipForm.TAddress1.Text
-            SAddress2 = ShipForm.TAddress2.Text
-            SCity = ShipForm.TCity.Text
+            SName = ShipForm.SName.Text
+            SAddress1 = ShipForm.SAddress1.Text
+            SAddress2 = ShipForm.SAddress2.Text
+            SCity = ShipForm.SCity.Text
             SPin = ShipForm.SPin.Text
-            SPhone = ShipForm.TPhone.Text
+            SPhone = ShipForm.SPhone.Text
             SVehicle = ShipForm.TVehicle.Text
             SCharges = ShipForm.TCharges.Text
             SDeliveryDetails = ShipForm.TDeliveryDetails.Text
@@ -154,7 +155,7 @@ Partial Public Class MASTER_SALES_GST_NEW
                 Mode = "NEW"
                 Me.AccessibleDescription = Dialog.SEARCHTXT.Text
                 TInvoice.Text = Dialog.SEARCHTXT.Text
-                Dim Oldtable As String
+                Dim Oldtable As String = TABLE
                 Try
                     ' TABLE is switched to the sales table so that ViewDataInfo reads the original
                     ' invoice. StopCreditNote is held True during that load, and both are put back
@@ -163,10 +164,11 @@ Partial Public Class MASTER_SALES_GST_NEW
                     TABLE = Trans
                     StopCreditNote = True
                     ViewDataInfo()
-                    StopCreditNote = False
-                    TABLE = Oldtable
                 Catch ex As Exception
 
+                Finally
+                    StopCreditNote = False
+                    TABLE = Oldtable
                 End Try
                 ' The source invoice number must be copied here, before TInvoice is overwritten
                 ' with the new number on the next line.

@@ -49,7 +49,8 @@ Partial Public Class MASTER_SALES_GST_NEW
                         Dim DblTotalAfterDisc As Decimal = Val(DT.Rows(I)("TNetamount"))
                         Dim DblDiscount As Decimal = Val(DT.Rows(I)("Discount1"))
 
-                        Dim NewDiscount As Decimal = (100 * DblDiscount) / Val(DblTotalAfterDisc)
+                        Dim NewDiscount As Decimal = 0
+                        If DblTotalAfterDisc <> 0 Then NewDiscount = (100 * DblDiscount) / Val(DblTotalAfterDisc)
                         LDiscount_II.Tag = NewDiscount
                         LDiscount_II.Text = DblDiscount
                         TMessage.Text = DT.Rows(I)("Message")
@@ -172,7 +173,7 @@ Partial Public Class MASTER_SALES_GST_NEW
                 End Try
 
                 Try
-                    If IsDBNull(DT.Rows(I)("BatchID")) = True Then
+                    If Val(DT.Rows(I)("BatchID").ToString) <> 0 Then
                         PGrid.Rows(I).Cells("BSize").Value = DT.Rows(I)("BSize")
                         PGrid.Rows(I).Cells("Company").Tag = SingleString("Select Companyname From Master_BatchList where ID='" & DT.Rows(I)("BatchID") & "'")
                         PGrid.Rows(I).Cells("Company").Value = SingleString("Select Name From Master_Company where ID='" & Val(PGrid.Rows(I).Cells("Company").Tag) & "'")
@@ -198,6 +199,8 @@ Partial Public Class MASTER_SALES_GST_NEW
             Next
 
         Catch ex As Exception
+            PGrid.Rows.Clear()
+            MsgBox(ex.Message)
         End Try
         LoadShipping(TInvoice.Text)
         Summations("View")

@@ -270,7 +270,7 @@ Loopview:
                         & Val(PGrid.Rows(r).Cells("Weight").Value) & "','" _
                         & Val(PGrid.Rows(r).Cells("inclrate").Value) & "','" _
                         & Val(MAINFORM.CompanyName.Tag) & "','" _
-                        & Val(MAINFORM.Systemname.Caption) & "','" _
+                        & SqlText(MAINFORM.Systemname.Caption) & "','" _
                         & Val(MAINFORM.Username.Tag) & "','" _
                         & SqlText(PGrid.Rows(r).Cells("Remarks1").Value) & "','" _
                         & Val(PGrid.Rows(r).Cells("deductionrate1").Value) & "','" _
@@ -328,10 +328,10 @@ Loopview:
                                 Dim GEN_AMOUNT As Double = Val(MAINFORM.GENERAL_OPTIONS_2("POINTS"))
                                 Dim GEN_POINTS As Double = Val(MAINFORM.GENERAL_OPTIONS_3("POINTS"))
                                 Deduction = Convert.ToDouble(General_Class.SingleDecimal("Select SUM(Invoicevalue) from Sales_Header  where PointsCustomer ='" & SqlText(Pointscustomer.Tag) & "'")) / GEN_AMOUNT * GEN_POINTS
+                                General_Class.Cmd_Execute("update master_account set pointscredit=" & Val(Deduction) & " Where Id='" & Val(Pointscustomer.Tag) & "'")
 
                             Catch ex As Exception
                             End Try
-                            General_Class.Cmd_Execute("update master_account set pointscredit=" & Val(Deduction) & " Where Id='" & Val(Pointscustomer.Tag) & "'")
 
                         End If
                     Catch ex As Exception

@@ -39,18 +39,18 @@ Partial Public Class MASTER_SALES_GST_NEW
             End If
 
             ' TABLE selects the header table, for example SALES gives SALES_HEADER. SCharges goes
-            ' through Val, so non-numeric text is saved as 0. Any exception is caught and
-            ' discarded, so the caller gets no result either way.
-            Cmd_Execute("Update " + TABLE + "_HEADER Set SName='" + Replace(SName, "'", "''") + "', SAddress1='" + Replace(SAddress1, "'", "''") + "', " & _
+            ' through Val, so non-numeric text is saved as 0. A failed update or any exception
+            ' is reported with a message.
+            If Not Cmd_Execute("Update " + TABLE + "_HEADER Set SName='" + Replace(SName, "'", "''") + "', SAddress1='" + Replace(SAddress1, "'", "''") + "', " & _
                         "SAddress2='" + Replace(SAddress2, "'", "''") + "', SCity='" + Replace(SCity, "'", "''") + "', SPin='" + Replace(SPin, "'", "''") + "', SPhone='" + Replace(SPhone, "'", "''") + "', " & _
                         "SVehicle='" + Replace(SVehicle, "'", "''") + "', SCharges='" & Val(SCharges) & "', SDeliveryDetails='" + Replace(SDeliveryDetails, "'", "''") & "', " & _
                         "DeliveryBoy=" + LDeliveryboy_Tag + ",Shipping='" & Replace(LName.Text, "'", "''") & "',SVerify='" & Replace(SVerifiedBy, "'", "''") & "',SOtherreferrence='" & Replace(SOtherreferrence, "'", "''") & "' " & _
                         ",IRNCode='" & Replace(IRNCode.Text, "'", "''") & "' ,AckNo='" & Replace(AckNotxt.Text, "'", "''") & "' ,Ewaybillno='" & Replace(EWayBilltxt.Text, "'", "''") & "',Transin='" & Replace(Transin, "'", "''") & "'" & _
                         ",Transporter='" & Replace(Transporter, "'", "''") & "' ,Distance='" & Replace(Distance, "'", "''") & "' ,TransMode='" & Replace(TransMode, "'", "''") & "' ,VehType='" & Replace(VehType, "'", "''") & "' " & _
                         ",TransDocNo='" & Replace(TransDocNo, "'", "''") & "' ,TransDocDate='" & Replace(TransDocDate, "'", "''") & "' ,EWayBDate='" & Replace(EWayBDate, "'", "''") & "',SignedInvoice='" & Replace(SignedInvoice, "'", "''") & "' " & _
-                        ",SignedQR='" & Replace(SignedQR, "'", "''") & "' ,AckDate='" & Replace(AckDate, "'", "''") & "' Where VNo='" + Replace(V_No, "'", "''") + "'")
+                        ",SignedQR='" & Replace(SignedQR, "'", "''") & "' ,AckDate='" & Replace(AckDate, "'", "''") & "' Where VNo='" + Replace(V_No, "'", "''") + "'") Then MsgBox("Shipping details could not be saved.")
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -65,14 +65,14 @@ Partial Public Class MASTER_SALES_GST_NEW
 
                         ' Body rows are deleted before the header so no body row is left for a
                         ' removed header.
-                        Cmd_Execute("Delete From Salesorder_Body Where VNo='" + Replace(vno, "'", "''") + "'")
-                        Cmd_Execute("Delete From Salesorder_Header Where VNo='" + Replace(vno, "'", "''") + "'")
+                        If Not Cmd_Execute("Delete From Salesorder_Body Where VNo='" + Replace(vno, "'", "''") + "'") OrElse _
+                           Not Cmd_Execute("Delete From Salesorder_Header Where VNo='" + Replace(vno, "'", "''") + "'") Then MsgBox("Sales order could not be deleted.")
                     End If
                 End If
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -99,15 +99,15 @@ Partial Public Class MASTER_SALES_GST_NEW
             If SingleInteger("Select Count(*) From GridAdjustment Where Field='" + Replace(PGrid.Columns(i).Name, "'", "''") + "' And GridName='" + Replace(Salestype.Text, "'", "''") + "'", False) = 0 Then
                 ' Visible is stored as True or False text, and the column's DisplayIndex is stored
                 ' as Display_at.
-                F = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" + Replace(Salestype.Text, "'", "''") + "','" + Replace(PGrid.Columns(i).Name, "'", "''") + "','" & PGrid.Columns(i).Width & "','" + Replace(PGrid.Columns(i).HeaderText, "'", "''") + "','" & PGrid.Columns(i).Visible & "','" & PGrid.Columns(i).DisplayIndex & "')")
+                F = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" + Replace(Salestype.Text, "'", "''") + "','" + Replace(PGrid.Columns(i).Name, "'", "''") + "','" & PGrid.Columns(i).Width & "','" + Replace(PGrid.Columns(i).HeaderText, "'", "''") + "','" & PGrid.Columns(i).Visible & "','" & PGrid.Columns(i).DisplayIndex & "')") AndAlso (i = 0 OrElse F)
 
             Else
-                F = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(i).Width & "' Where Field='" + Replace(PGrid.Columns(i).Name, "'", "''") + "' And GridName='" + Replace(Salestype.Text, "'", "''") + "'")
+                F = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(i).Width & "' Where Field='" + Replace(PGrid.Columns(i).Name, "'", "''") + "' And GridName='" + Replace(Salestype.Text, "'", "''") + "'") AndAlso (i = 0 OrElse F)
 
             End If
         Next
 
-        ' F holds only the last column's result. With no columns, F stays False and the failure
+        ' F is True only if every column's write succeeded. With no columns, F stays False and the failure
         ' message shows.
         If F = True Then MsgBox("Template Saved") Else MsgBox("Try Again! Failed")
 

@@ -46,7 +46,7 @@ Partial Public Class MASTER_SALES_GST_NEW
             Dim OVNO As String = ""
             Dim NVNO As String = ""
 
-            If SingleInteger("Select AccountType from Master_Account Where Name='" & SqlText(TAccount.Tag) & "'", False) <> 1 Then
+            If SingleInteger("Select AccountType from Master_Account Where Id='" & Val(TAccount.Tag) & "'", False) <> 1 Then
                 Using Mrv As New MASTER_RETURNADJUSTMENTS
                     Mrv.TVNo.Text = VNO
                     Mrv.TBILLAMOUNT.Text = CType(AMOUNT, String)
@@ -115,7 +115,7 @@ Partial Public Class MASTER_SALES_GST_NEW
     End Sub
     Private Sub BTNChangeuser_Click(sender As Object, e As EventArgs)
         Try
-            Dim SS As New frmSEARCH
+            Using SS As New frmSEARCH
             SS.Query = "Select Id,Name from Master_User Where Name Like '#values#%'"
             If SS.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' Writes the chosen user's ID onto the product master record of the current line.
@@ -123,6 +123,7 @@ Partial Public Class MASTER_SALES_GST_NEW
                     MsgBox("Updated Successfully")
                 End If
             End If
+            End Using
         Catch ex As Exception
 
         End Try
@@ -156,8 +157,10 @@ Partial Public Class MASTER_SALES_GST_NEW
                     ' hyphen separates prefix from number.
                     If IsNumeric(Prefix) = False And Prefix <> "" And Prefix.Contains("-") = False Then
                         Dim InsertVNO As Integer = Val(InputBox("Enter VNo " & Prefix & "-", "BILL"))
-                        TInvoice.Text = Prefix & "-" & InsertVNO
-                        TInvoice.AccessibleDescription = "Insert"
+                        If InsertVNO <> 0 Then
+                            TInvoice.Text = Prefix & "-" & InsertVNO
+                            TInvoice.AccessibleDescription = "Insert"
+                        End If
                     End If
                 End If
             End If
@@ -246,7 +249,7 @@ Partial Public Class MASTER_SALES_GST_NEW
     Private Sub BTN_ChangeVNo_Click(sender As Object, e As EventArgs)
         Try
             Dim Change_VNo As String = My.Settings.ChangeVNo
-            Dim Search As New frmSearchdialog
+            Using Search As New frmSearchdialog
             Search.TABLENAME = "Company"
             Search.Tag = "Company"
             ' The current company is left out of the list.
@@ -301,6 +304,7 @@ Start:
             Else
                 Exit Sub
             End If
+            End Using
         Catch ex As Exception
 
         End Try
@@ -366,12 +370,12 @@ Start:
 
     Private Sub BTN_Sales_Order_Click(sender As Object, e As EventArgs)
         Try
-            If PGrid.Rows.Count < 1 Then
+            If PGrid.Rows.Count <> 1 Then
                 Lstatus.Text = "Please Save/Clear Data..."
                 Exit Sub
             End If
 
-            Dim SEARCH As New Online_Salesorder
+            Using SEARCH As New Online_Salesorder
             If SEARCH.ShowDialog = DialogResult.OK Then
                 Dim DT As New DataTable
                 ' Val keeps only leading digits, so an order number that starts with text is
@@ -409,6 +413,7 @@ Start:
                     End If
                 Next
             End If
+            End Using
 
         Catch ex As Exception
 

@@ -255,10 +255,10 @@ Partial Public Class MASTER_SALES_SUPERMART
                 LAcccountinformation.Text = SingleString("Select FullName from Master_Account Where ID='" & TAccount.Tag & "'") & vbCrLf
                 LAcccountinformation.Text &= SingleString("Select Address1 from Master_Account Where ID='" & TAccount.Tag & "'") & vbCrLf
                 LAcccountinformation.Text &= SingleString("Select City from Master_Account Where ID='" & TAccount.Tag & "'")
-                ' These append to what is already there. PRICELIST_DISCOUNT then checks the price
+                ' These replace what was there before. PRICELIST_DISCOUNT then checks the price
                 ' list with Contains.
-                TAccount.AccessibleName &= SingleString("Select PRICELIST from Master_Account Where ID='" & TAccount.Tag & "'")
-                TAccount.AccessibleDescription &= SingleString("Select DISCOUNT from Master_Account Where ID='" & TAccount.Tag & "'")
+                TAccount.AccessibleName = SingleString("Select PRICELIST from Master_Account Where ID='" & TAccount.Tag & "'")
+                TAccount.AccessibleDescription = SingleString("Select DISCOUNT from Master_Account Where ID='" & TAccount.Tag & "'")
                 Customer_accountType = SingleInteger("Select AccountType from Master_Account Where ID='" & TAccount.Tag & "'", False)
 
                 PRICELIST_DISCOUNT()

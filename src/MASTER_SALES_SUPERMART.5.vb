@@ -218,7 +218,7 @@ E1:
         End Try
     End Function
     Public Function BATCHSEARCH(ByVal AccessDesc As String, ByVal ProductID As Integer, ByVal Indexfrom As String) As Boolean
-        Dim BATCH As New MASTER_BATCH
+        Using BATCH As New MASTER_BATCH
         BATCH.Panel_Search_V = False
         BATCH.AccessibleDescription = AccessDesc
         BATCH.GridName = "MASTERBATCH_SALES"
@@ -249,6 +249,7 @@ E1:
         Catch ex As Exception
             Return False
         End Try
+        End Using
     End Function
     Public Function NEGATIVESTOCK(ByVal TABLEs As String, ByVal STOCKID As Integer, Optional ByVal qty As Decimal = 0) As Boolean
         Dim PSTOCK As Decimal = 0

@@ -86,7 +86,7 @@ Partial Public Class MASTER_SALES_SUPERMART
                 PGrid.Rows(RN).Cells("SalesRate").Value = PGrid.Rows(RN).Cells("Salesrate").Tag
             End If
             TSP_Rate = Val(PGrid.Rows(RN).Cells("SalesRate").Value)
-            PGrid.Rows(RN).Cells("UnitQty").Value = PGrid.Rows(RN).Cells("Quantity").Value * PGrid.Rows(RN).Cells("UnitQty").Tag
+            PGrid.Rows(RN).Cells("UnitQty").Value = Val(PGrid.Rows(RN).Cells("Quantity").Value) * Val(PGrid.Rows(RN).Cells("UnitQty").Tag)
             UnitQuantity = Val(PGrid.Rows(RN).Cells("UnitQty").Value)
             ' Rows tagged 1 are priced on the unit quantity, which is quantity times the pack
             ' factor held in the UnitQty tag.
@@ -149,7 +149,7 @@ Partial Public Class MASTER_SALES_SUPERMART
 
             ' Per-unit price including tax after discount. For example, a net of 236 over 2 units
             ' gives 118.
-            PGrid.Rows(RN).Cells("Inclrate").Value = TotalAmount / Totalquantity
+            If Totalquantity <> 0 Then PGrid.Rows(RN).Cells("Inclrate").Value = TotalAmount / Totalquantity Else PGrid.Rows(RN).Cells("Inclrate").Value = 0
 
         Catch ex As Exception
 

@@ -68,7 +68,7 @@ ENTERTAMILNAME:
                 ' name.
                 If Manual_Tamil_Product.Replace(" ", "") = "" Then GoTo ENTERTAMILNAME
 ENTERTAMILRATE:
-                Manual_Tamil_Rate = InputBox("Enter " & Manual_Tamil_Product & " Rate?", "Own Salesrate")
+                Manual_Tamil_Rate = Val(InputBox("Enter " & Manual_Tamil_Product & " Rate?", "Own Salesrate"))
                 ' A zero or non-numeric rate repeats the prompt.
                 If Val(Manual_Tamil_Rate) = 0 Then GoTo ENTERTAMILRATE
 

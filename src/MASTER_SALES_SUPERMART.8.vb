@@ -162,6 +162,7 @@ Partial Public Class MASTER_SALES_SUPERMART
                         End Try
 
                     End If
+                    frmsearch.Dispose()
                 End If
             End If
 

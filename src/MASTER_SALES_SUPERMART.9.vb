@@ -268,7 +268,7 @@ Label222:
                 End If
                 If My.Computer.Keyboard.CtrlKeyDown And e.KeyCode = Keys.K Then
                     Try
-                        Dim BDF As New frmdiscount
+                        Using BDF As New frmdiscount
                         BDF.TopMost = True
                         BDF.Nametxt.Text = PGrid.CurrentRow.Cells(DiscountRate.Name).Value & "%"
                         If BDF.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -278,6 +278,7 @@ Label222:
                             Summations("")
                         End If
                         BDF.Close()
+                        End Using
                     Catch ex As Exception
                     End Try
                 End If

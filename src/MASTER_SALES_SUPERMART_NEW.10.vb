@@ -222,7 +222,7 @@ LINE_1:
             End Try
         End If
         'SALES SRILANKA END
-        If SENDER_NAME = "TBatchNo" Or SENDER_NAME = "TQuantity" Or SENDER_NAME = "TRate" Or SENDER_NAME = "TDiscount" Or SENDER_NAME = "TMRP" Then
+        If SENDER_NAME = "TBatchNo" Or SENDER_NAME = "TQuantity" Or SENDER_NAME = "TRate" Or SENDER_NAME = "TDiscount" Or SENDER_NAME = "TMrp" Then
             If Not PGrid.Rows.Count = 0 Then
                 Try
                     ' With no current row, start from the first row so Up and Down have a
@@ -360,7 +360,7 @@ LINE_1:
                     ' If SALES_DISABLE_OPTIONS is Nothing, Contains throws, the Catch below
                     ' swallows it, and no dialog opens.
                     If SALES_DISABLE_OPTIONS.Contains("ProductDiscount") Then Exit Sub
-                    Dim SMALLER As New frmdiscount
+                    Using SMALLER As New frmdiscount
                     SMALLER.TopMost = True
                     ' The current rate is shown with a trailing "%". Val on the returned text
                     ' ignores that sign, so "10%" gives 10.
@@ -373,6 +373,7 @@ LINE_1:
                         Summations("")
                     End If
                     SMALLER.Close()
+                    End Using
                 Catch ex As Exception
                 End Try
             End If

@@ -136,13 +136,11 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
         i = 0
         ' TF holds only the result of the last column's command, so the message reflects that
         ' column alone.
-        If TF = True Then
-            If TF Then
-                MsgBox("Template Saved")
-            Else
-                MsgBox("Try Again! Failed")
+        If TF Then
+            MsgBox("Template Saved")
+        Else
+            MsgBox("Try Again! Failed")
 
-            End If
         End If
     End Sub
     Private Sub TBatchNo_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TBatchNo.KeyPress
@@ -307,7 +305,7 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
             LPointsCustomer.Tag = pc
             PLPhone.Text = SingleString("Select Phone1 from Master_Account Where ID='" & pc & "'")
             PLPlace.Text = SingleString("Select City  from Master_Account Where ID='" & pc & "'")
-            LPointscustomerdetails.Tag &= SingleString("Select PRICELIST from Master_Account Where ID='" & pc & "'")
+            LPointscustomerdetails.Tag = SingleString("Select PRICELIST from Master_Account Where ID='" & pc & "'")
             LPointsCustomer.AccessibleName = SingleString("Select PRICELIST from Master_Account Where ID='" & pc & "'")
             LPointsCustomer.AccessibleDescription = SingleDecimal("Select DISCOUNT from Master_Account Where ID='" & pc & "'")
             ' The balance is debits minus credits across the whole points ledger, and it is 0 when

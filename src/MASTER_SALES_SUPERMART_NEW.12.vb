@@ -94,7 +94,7 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
             End If
         End If
 
-        Dim dr As DataTable = General_Class.Get_Datatable("Select Name,FullName,Address1 ,IsNull(Address2,'') as Address2,isnull(Phone1,'') as Phone1,City from Master_Account Where ID='" & ID & "'")
+        Dim dr As DataTable = General_Class.Get_Datatable("Select Name,IsNull(FullName,'') as FullName,IsNull(Address1,'') as Address1 ,IsNull(Address2,'') as Address2,isnull(Phone1,'') as Phone1,IsNull(City,'') as City from Master_Account Where ID='" & ID & "'")
         Dim ACFULLNAME As String = ""
         Dim ACADDRESS1 As String = ""
         Dim ACADDRESS2 As String = ""
@@ -103,8 +103,7 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
 
         Try
 
-            ' An empty result, or a DBNull in Fullname, Address1 or City, throws here. That field
-            ' and the ones after it stay empty, and the load carries on.
+            ' An empty result throws here. The fields stay empty, and the load carries on.
             TAccount.Text = dr.Rows(0).Item("Name")
             ACFULLNAME = dr.Rows(0).Item("Fullname")
             ACADDRESS1 = dr.Rows(0).Item("Address1")
@@ -120,10 +119,10 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
         LPhone.Text = ACMOBIlE
         LPlace.Text = ACPLACE
         LAcccountinformation.Text &= ACPLACE
-        ' These are appended, not replaced. PRICELIST_DISCOUNT reads them as the customer's price
+        ' These replace the earlier values. PRICELIST_DISCOUNT reads them as the customer's price
         ' list and discount.
-        TAccount.AccessibleName &= General_Class.SingleString("Select PRICELIST from Master_Account Where ID='" & ID & "'")
-        TAccount.AccessibleDescription &= General_Class.SingleString("Select DISCOUNT from Master_Account Where ID='" & ID & "'")
+        TAccount.AccessibleName = General_Class.SingleString("Select PRICELIST from Master_Account Where ID='" & ID & "'")
+        TAccount.AccessibleDescription = General_Class.SingleString("Select DISCOUNT from Master_Account Where ID='" & ID & "'")
 
         Customer_accountType = General_Class.SingleInteger("Select AccountType from Master_Account Where ID='" & ID & "'", False)
         Try

@@ -101,12 +101,13 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
 
   Private Sub LPrinter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TPrinter.Click, LPrinter.Click
     Try
-      Dim Search As frmSearchdialog = New frmSearchdialog
-      ' The printer list is scoped to the current sales type.
-      Search.Tag = "BILL@" & Salestype.Text
-      If Search.ShowDialog() = DialogResult.OK Then
-        TPrinter.Text = Search.SEARCHTXT.Text
-      End If
+      Using Search As frmSearchdialog = New frmSearchdialog
+        ' The printer list is scoped to the current sales type.
+        Search.Tag = "BILL@" & Salestype.Text
+        If Search.ShowDialog() = DialogResult.OK Then
+          TPrinter.Text = Search.SEARCHTXT.Text
+        End If
+      End Using
     Catch ex As Exception
 
     End Try

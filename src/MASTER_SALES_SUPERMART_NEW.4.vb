@@ -36,8 +36,13 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         SyncLock Q
             Do While Q.Count > 0
-                ' Every queued reading overwrites the last, so only the newest weight is kept.
-                W_S_Value = CDec(Q.Dequeue())
+                ' Every queued reading overwrites the last, so only the newest weight is kept. A line
+                ' that is not a number (a partial line, or one with units) is skipped.
+                Dim reading As String = Q.Dequeue()
+                Try
+                    W_S_Value = CDec(reading)
+                Catch ex As Exception
+                End Try
             Loop
         End SyncLock
     End Sub

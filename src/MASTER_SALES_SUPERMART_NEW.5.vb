@@ -72,7 +72,7 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
                 Return True
             End If
         ElseIf BARCODESEARCHMODE = "BATCH/PRODUCT" Then
-            Dim BATCHID As Integer = SingleInteger("SELECT ID FROM MASTER_BATCHLIST WHERE  (ID In (Select BatchID from Master_Batchlist_Barcode Where Barcode='" & TBatchNo.Text.Replace("'", "''") & "') Or ( (BATCHNO='" & BARCODEVALUE.Replace("'", "''") & "' or Alternatebarcode='" & BARCODEVALUE.Replace("'", "''") & "') ))  AND ISNULL(StopSales,0)=0", False)
+            Dim BATCHID As Integer = SingleInteger("SELECT ID FROM MASTER_BATCHLIST WHERE  (ID In (Select BatchID from Master_Batchlist_Barcode Where Barcode='" & BARCODEVALUE.Replace("'", "''") & "') Or ( (BATCHNO='" & BARCODEVALUE.Replace("'", "''") & "' or Alternatebarcode='" & BARCODEVALUE.Replace("'", "''") & "') ))  AND ISNULL(StopSales,0)=0", False)
             If BATCHID <> 0 Then
                 Dim COUNTBATCH As Integer = SingleInteger("Select Count(*) From Master_BatchList Where ID='" & BATCHID & "'", False)
                 If COUNTBATCH = 0 Then
@@ -254,6 +254,7 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
         BatchDialog.AccessibleName = SingleString("SELECT NAME FROM MASTER_PRODUCT WHERE ID='" & ProductID & "'")
         If SingleInteger("Select Count(*) From Master_BatchList Where Product='" & ProductID & "'", False) = 0 Then
 
+            BatchDialog.Dispose()
             Return False
 
         End If
@@ -282,7 +283,10 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
                 Return False
             End If
         Catch EX As Exception
+            MsgBox(EX.Message)
             Return False
+        Finally
+            BatchDialog.Dispose()
         End Try
     End Function
     Public Function NEGATIVESTOCK(TABLEs As String, STOCKID As Integer, Optional qty As Decimal = 0) As Boolean

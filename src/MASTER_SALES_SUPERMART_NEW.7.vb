@@ -123,10 +123,10 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
 
             PGrid.Rows(Index).Cells("BALANCEQTY").Value = StockQty
 
-            ' When location-wise, ExistingQty holds only the result of the location stock check
-            ' above. If NEGATIVE_STOCK allows negatives, that check does not run and the value is
-            ' still 0.
+            ' When location-wise, the balance is the stock of the batch at the selected
+            ' location.
             If LOCATION_WISE_STOCK_MAINTAIN = 1 Then
+                ExistingQty = General_Class.SingleDecimal("Select IsNull(Sum(Receipt),0)-IsNull(Sum(Issued),0) from StockLedger Where " & LOCSTR & " BatchNo='" & DT.Rows(0)("BatchID") & "' ")
                 PGrid.Rows(Index).Cells("BALANCEQTY").Value = Val(ExistingQty)
             Else
                 ' Without location-wise stock, the balance is summed across all locations for the

@@ -117,9 +117,11 @@ NEXT_STEP:
                 End If
             End If
         Catch ex As Exception
+            ERROR_MESSAGE = ERROR_MESSAGE & "Check" & ";"
+            ERROR_COUNT = True
         End Try
         ' The row text lists each failed field followed by ";", e.g. "Error: Qty;Unit;". If any
-        ' step above throws, the row text still shows the checks done so far.
+        ' step above throws, the row is marked in error and the text shows the checks done so far.
         If ERROR_COUNT = True Then
             PGrid.Rows(RowIndex).ErrorText = "Error: " & ERROR_MESSAGE
         Else
@@ -205,18 +207,18 @@ NEXT_STEP:
     End Sub
 
     Private Sub MASTER_SALES_SUPERMART_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Try
-            ' The port and timer are stopped before the row check. If closing is then cancelled,
-            ' they stay stopped.
-            SerialPort1.Close()
-            Timer1.Stop()
-        Catch ex As Exception
-        End Try
         ' Closing is refused while the grid still holds any row, and the status label shows how
         ' many.
         If PGrid.RowCount <> 0 Then
             e.Cancel = True
             LStatus.Text = PGrid.RowCount & " Records,Can't Close"
+            Exit Sub
         End If
+        Try
+            ' The port and timer are stopped only after the row check, once closing goes ahead.
+            SerialPort1.Close()
+            Timer1.Stop()
+        Catch ex As Exception
+        End Try
     End Sub
 End Class

@@ -13,7 +13,7 @@ Public Class MASTER_SUBPRODUCT
         ' becomes the typed text and #field0# the Tag of the row's first cell.
         Product.ToolTipText = "Select ID,Name,Parent as Groupname From Master_Product Where NAME LIKE '%#values#%' "
         Batch.ToolTipText = "Select ID,BatchNo From Master_Batchlist Where BatchNo LIKE '%#values#%' and product='#field0#'"
-        Unit.ToolTipText = "Select Unit as ID,(select name from master_unit where mp.unit) as Name  From Master_Pricelist mp Where BatchNo LIKE '%#values#%' and product='#field0#'"
+        Unit.ToolTipText = "Select Unit as ID,(select name from master_unit where id=mp.unit) as Name  From Master_Pricelist mp Where BatchNo LIKE '%#values#%' and product='#field0#'"
     End Sub
     Public Sub Search(ByVal TXT As String)
         Try
@@ -119,11 +119,11 @@ Public Class MASTER_SUBPRODUCT
     Private Sub DGV1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvsearch.KeyDown
         If e.KeyCode = Keys.Enter Then
             Try
-                Dim p As Integer = 0
-                Dim Q As Integer = 0
+                Dim p As Integer = dgv.CurrentCell.ColumnIndex
+                Dim Q As Integer = dgv.CurrentCell.RowIndex
                 Try
-                    ' If Tag is unset or malformed, p and Q stay 0, and the pick goes into row 0,
-                    ' column 0.
+                    ' If Tag is unset or malformed, p and Q keep the grid's current cell, and the
+                    ' pick goes there.
                     Dim ArrText As String() = dgvsearch.Tag.ToString.Split(",")
                     p = ArrText(0)
                     Q = ArrText(1)
@@ -182,7 +182,7 @@ Public Class MASTER_SUBPRODUCT
     End Sub
 
     Public Function Save()
-        Dim f As Boolean = False
+        Dim f As Boolean = True
         ' The old list is deleted before the rows are inserted, so the saved rows replace it
         ' completely.
         Cmd_Execute("Delete from Master_Sub_Product Where product='" & Val(PRODUCTLBL.Tag) & "'")
@@ -191,7 +191,7 @@ Public Class MASTER_SUBPRODUCT
         ' The last grid row is skipped because it is taken to be the empty new-entry row.
         For i As Integer = 0 To dgv.Rows.Count - 2
 
-            f = Cmd_Execute("Insert Into Master_Sub_Product(Product,Subproduct,Qty,Remarks,Production,Salesmargin,Salesmargin1,Salesmargin2,Salesmargin3,MRPMargin,ExpiryMonth)Values('" & _
+            f = f And Cmd_Execute("Insert Into Master_Sub_Product(Product,Subproduct,Qty,Remarks,Production,Salesmargin,Salesmargin1,Salesmargin2,Salesmargin3,MRPMargin,ExpiryMonth)Values('" & _
                             Val(PRODUCTLBL.Tag) & "','" & _
                             Val(dgv.Rows(i).Cells("product").Tag) & "','" & _
                             Val(dgv.Rows(i).Cells("qty").Value) & "','" & _
@@ -205,8 +205,8 @@ Public Class MASTER_SUBPRODUCT
             Val(dgv.Rows(i).Cells(ExpMonth.Name).Value) & "')")
 
         Next
-        ' f holds only the last insert's result. With no rows it stays False, so saving an empty
-        ' list returns False after the delete has already run.
+        ' f is True only when every insert succeeded. With no rows it stays True, so saving an
+        ' empty list returns True after the delete has run.
         If f = True Then Return True Else Return False
 
     End Function
@@ -216,7 +216,7 @@ Public Class MASTER_SUBPRODUCT
 
             dgv.Rows.Clear()
             ' PRODUCTLBL.Tag must be set before Load. A non-numeric Tag becomes 0 through Val.
-            Dim dt As DataTable = Get_Datatable("Select subproduct,(select name from master_product where id=mp.subproduct) as subproductname,(select name from master_unit where id=mp.unit) as unitname,unit,batch,(select BatchNO from master_batchlist where id=mp.unit) as batchname,qty,remarks,Production,Salesmargin,Salesmargin1,Salesmargin2,Salesmargin3,MRPMargin,ExpiryMonth from Master_Sub_Product mp where product='" & Val(PRODUCTLBL.Tag) & "' ")
+            Dim dt As DataTable = Get_Datatable("Select subproduct,(select name from master_product where id=mp.subproduct) as subproductname,(select name from master_unit where id=mp.unit) as unitname,unit,batch,(select BatchNO from master_batchlist where id=mp.batch) as batchname,qty,remarks,Production,Salesmargin,Salesmargin1,Salesmargin2,Salesmargin3,MRPMargin,ExpiryMonth from Master_Sub_Product mp where product='" & Val(PRODUCTLBL.Tag) & "' ")
 
             For i As Integer = 0 To dt.Rows.Count - 1
                 dgv.Rows.Add()

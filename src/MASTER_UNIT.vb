@@ -21,14 +21,15 @@ Public Class MASTER_UNIT
         End If
         Dim Lower As String = "abcdefghijklmnopqrstuvwxyzSLHRN"
 
-        ' Keys outside this set are typed normally and remembered as LastTChar, so the next mapped
-        ' key replaces only that one character.
+        ' Keys outside this set are typed normally and end the current syllable, so the next
+        ' mapped key starts a new one after that character.
         If Lower.Contains(e.KeyChar) Then
             Original += e.KeyChar
             KeyChar = e.KeyChar
             e.KeyChar = CChar("")
         Else
             LastTChar = e.KeyChar
+            Original = ""
             Exit Sub
         End If
 

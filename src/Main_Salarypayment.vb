@@ -11,19 +11,21 @@ Public Class Main_Salarypayment
 
     Private Sub BTNNEw_Click(sender As Object, e As EventArgs) Handles BTNNEw.Click
         Dim mtxt As String
-        Dim frm As New frmSearchdialog
+        Using frm As New frmSearchdialog
         frm.Tag = "PendingSalary"
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             mtxt = frm.SEARCHTXT.Text
-            Dim F As New frmSalarycredits
+            Using F As New frmSalarycredits
             F.TDate.Tag = LDate.Tag
             F.TDate.Text = LDate.Text
             F.LSalaryinfo.Text = frm.SEARCHTXT.Text
             If F.ShowDialog = Windows.Forms.DialogResult.OK Then
                 LoadData(frm.SEARCHTXT.Text)
             End If
+            End Using
 
         End If
+        End Using
 
     End Sub
 
@@ -95,6 +97,7 @@ Public Class Main_Salarypayment
             Next
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub PGrid_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles GV.CellClick

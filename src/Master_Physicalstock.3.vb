@@ -100,7 +100,7 @@ Partial Public Class Master_Physicalstock
                 PGrid.Rows(RWS).Cells("SalesRate").Value = Decimal.Round(DT.Rows(RWS).Item("SalesRate"), 2)
                 PGrid.Rows(RWS).Cells("Tax").Tag = DT.Rows(RWS).Item("Tax")
                 PGrid.Rows(RWS).Cells("inclrate").Value = DT.Rows(RWS).Item("inclrate")
-                PGrid.Rows(RWS).Cells("inclrate").ToolTipText = DT.Rows(RWS).Item("inclrate")
+                PGrid.Rows(RWS).Cells("inclrate").ToolTipText = Convert.ToString(DT.Rows(RWS).Item("inclrate"))
                 PGrid.Rows(RWS).Cells("Tax").Value = SingleString("Select Name From Master_Account Where ID='" & DT.Rows(RWS).Item("Tax") & "'")
                 PGrid.Rows(RWS).Cells("Gross").Value = DT.Rows(RWS).Item("Gross")
                 PGrid.Rows(RWS).Cells("TaxAmount").Value = DT.Rows(RWS).Item("TaxAmount")
@@ -108,7 +108,7 @@ Partial Public Class Master_Physicalstock
                 PGrid.Rows(RWS).Cells("Quantity").Value = Decimal.Round(DT.Rows(RWS).Item("Quantity"), 3)
                 PGrid.Rows(RWS).Cells("Pricelist").Value = DT.Rows(RWS).Item("BPricelist")
                 If TableName.ToLower.Contains("salesorder") Or TableName.ToLower.Contains("deliverynote") Then
-                    Dim Qty As Decimal = SingleInteger("Select Quantity From Sales_OrderReceipt Where VNo='" & Replace(VNo, "'", "''") & "' And Product='" & DT.Rows(RWS).Item("PRODUCT") & "' And BatchNo='" & PGrid.Rows(RWS).Cells("BatchNO").Tag & "' ", False)
+                    Dim Qty As Decimal = SingleDecimal("Select Quantity From Sales_OrderReceipt Where VNo='" & Replace(VNo, "'", "''") & "' And Product='" & DT.Rows(RWS).Item("PRODUCT") & "' And BatchNo='" & PGrid.Rows(RWS).Cells("BatchNO").Tag & "' ")
                     PGrid.Rows(RWS).Cells("Quantity").Value = Qty
                     PGrid.Rows(RWS).Cells("OrderDeliveryVNo").Value = VNo
                     TInvoice.Text = InvoiceID(Salestype.Text, TABLE & "_Header", "", "", 0, "", "")
@@ -166,6 +166,7 @@ Partial Public Class Master_Physicalstock
                 Roundof_info(RWS, 2)
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class

@@ -54,7 +54,7 @@ Partial Public Class Master_Physicalstock
             CalRate = Val(PGrid.Rows(RN).Cells("PurchaseRate").Value)
             ' UnitQty is always rebuilt from Quantity times the factor held in the cell Tag, so a
             ' typed UnitQty is overwritten.
-            PGrid.Rows(RN).Cells("UnitQty").Value = PGrid.Rows(RN).Cells("Quantity").Value * PGrid.Rows(RN).Cells("UnitQty").Tag
+            PGrid.Rows(RN).Cells("UnitQty").Value = Val(PGrid.Rows(RN).Cells("Quantity").Value) * Val(PGrid.Rows(RN).Cells("UnitQty").Tag)
             value_ = Val(PGrid.Rows(RN).Cells("UnitQty").Value)
             Extraamt = Val(PGrid.Rows(RN).Cells("FreeProductQty").Value)
             GrossAmount = Val(PGrid.Rows(RN).Cells("Quantity").Value)
@@ -192,7 +192,7 @@ Partial Public Class Master_Physicalstock
         End If
         ' Rows tagged 1 must carry a valid batch. Every other row has its batch forced to "BASE".
         If Val(PGrid.Rows(RowIndex).Tag) = 1 Then
-            If PGrid.Rows(RowIndex).Cells("BatchNO").Value.ToString = "" Or Val(PGrid.Rows(RowIndex).Cells("BatchNO").Tag) = 0 Then
+            If Convert.ToString(PGrid.Rows(RowIndex).Cells("BatchNO").Value) = "" Or Val(PGrid.Rows(RowIndex).Cells("BatchNO").Tag) = 0 Then
                 PGrid.Rows(RowIndex).Cells("BatchNO").ErrorText = "Invalid BatchNO"
                 errortext += "BatchNO;"
                 iserror = True

@@ -24,6 +24,7 @@ Partial Public Class Master_Physicalstock
                 BTN_Local_UserID.Text = OBJ.SEARCHTXT.Text
                 BTN_Local_UserID.Tag = SingleInteger("select id from Master_User where name='" & Replace(OBJ.SEARCHTXT.Text, "'", "''") & "'", False)
             End If
+            OBJ.Dispose()
         End If
         If e.KeyCode = Keys.K And CtrlKeyDown = True Then
             Dim OBJ As New Logon_Search
@@ -32,6 +33,7 @@ Partial Public Class Master_Physicalstock
                 BTN_Local_CompanyID.Text = OBJ.SEARCHTXT.Text
                 BTN_Local_CompanyID.Tag = SingleInteger("select id from Master_Company where name='" & Replace(OBJ.SEARCHTXT.Text, "'", "''") & "'", False)
             End If
+            OBJ.Dispose()
         End If
 
  
@@ -78,8 +80,8 @@ Partial Public Class Master_Physicalstock
 
     ''' <summary>
     ''' Each field is followed by a backtick and each row by a tilde. For example, two rows of nine
-    ''' columns give 18 backticks and 2 tildes. No rows gives "". An error returns whatever text was
-    ''' built up to that point.
+    ''' columns give 18 backticks and 2 tildes. No rows gives "". An error is passed on to the
+    ''' caller.
     ''' </summary>
     Public Function Load_Netcharges() As String
         Dim ITEMS As String = ""
@@ -95,6 +97,7 @@ Partial Public Class Master_Physicalstock
                 ITEMS = ITEMS & "~"
             Next
         Catch ex As Exception
+            Throw
         Finally
         End Try
         Return ITEMS
@@ -235,6 +238,7 @@ Partial Public Class Master_Physicalstock
         OBJ.BTN_SHOW_Click(sender, e)
         If OBJ.ShowDialog = Windows.Forms.DialogResult.OK Then
         End If
+        OBJ.Dispose()
     End Sub
 
 

@@ -29,7 +29,7 @@ Partial Public Class Master_Physicalstock2
     ''' first goes through the batch dialog. Returns False on cancel or blank input.
     ''' </summary>
     Public Function PRODUCTSEARCH(ByVal BARCODE As String, ByVal INDEXFROM As String) As Boolean
-        Dim frmSearch As New SEARCHDIALOG
+        Using frmSearch As New SEARCHDIALOG
         frmSearch.Tag = "PRODUCT"
         frmSearch.AccessibleDescription = "STOPENTER"
         frmSearch.TITLELabel.Text = "PRODUCT NAME"
@@ -39,10 +39,10 @@ Partial Public Class Master_Physicalstock2
             If frmSearch.SEARCHTXT.Text.Replace(" ", "") = "" Then Exit Function
             frmSearch.SEARCHTXT.Text = frmSearch.SEARCHTXT.Text.Replace("#", "")
             Dim A1 As Integer
-            ' If the text matches no account name and the dialog set no ID in the tag, the product
-            ' editor opens so a new product can be created from the typed name.
-            If General_Class.SingleInteger("Select ID From Master_Account Where Name='" & frmSearch.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 And
-                Val(frmSearch.SEARCHTXT.Tag) = 0 Then
+            ' If the dialog set no ID in the tag, the product of the typed name is taken. If there
+            ' is none, the product editor opens so a new product can be created from the typed name.
+            If Val(frmSearch.SEARCHTXT.Tag) = 0 Then frmSearch.SEARCHTXT.Tag = General_Class.SingleInteger("Select ID From Master_Product Where Name='" & frmSearch.SEARCHTXT.Text.Replace("'", "''") & "'", False)
+            If Val(frmSearch.SEARCHTXT.Tag) = 0 Then
                 nam = General_Class.EDIT_PRODUCT(0, frmSearch.SEARCHTXT.Text)
                 If nam = "" Then Exit Function
                 frmSearch.SEARCHTXT.Text = nam
@@ -54,7 +54,7 @@ Partial Public Class Master_Physicalstock2
 JUMP:
             End If
             A1 = frmSearch.SEARCHTXT.Tag
-            Dim BD As New MASTER_BATCH
+            Using BD As New MASTER_BATCH
             BD.CompanyID = Val(BTN_Local_CompanyID.Tag)
             BD.UserID = Val(BTN_Local_UserID.Tag)
             BD.VNo = TInvoice.Text
@@ -81,11 +81,13 @@ JUMP:
                 ' row 0.
                 Grid_Row_Product_Only(PGrid.CurrentRow.Index, INDEXFROM, A1)
             End If
+            End Using
 
 
         Else
             Return False
         End If
+        End Using
 
         Return True
     End Function
@@ -96,7 +98,7 @@ JUMP:
     Public Function ALTERNATEBARCODE_PRODUCTSEARCH(ByVal SearchPID As String, ByVal Barcode As String, ByVal INDEXFROM As String) As Boolean
         Dim str As String
         str = General_Class.SingleString("Select Name from master_product where id='" & Replace(SearchPID, "'", "''") & "'")
-        Dim BD As New MASTER_BATCH
+        Using BD As New MASTER_BATCH
         BD.CompanyID = Val(BTN_Local_CompanyID.Tag)
         BD.UserID = Val(BTN_Local_UserID.Tag)
         BD.VNo = TInvoice.Text
@@ -121,6 +123,7 @@ JUMP:
                 Return False
             End If
         End If
+        End Using
         Return True
     End Function
 
@@ -214,6 +217,7 @@ JUMP:
                         PGrid.CurrentRow.Cells(Barcode.Name).Value = Str
                         PGrid.Focus()
                     Catch ex As Exception
+                        MsgBox(ex.Message)
                     End Try
                 End If
             End If

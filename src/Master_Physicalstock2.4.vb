@@ -121,7 +121,7 @@ Partial Public Class Master_Physicalstock2
                 PGrid.Rows(BatI).Cells("SalesRate").Value = Decimal.Round(CDec(DT.Rows(BatI).Item("SalesRate")), 2)
                 PGrid.Rows(BatI).Cells("Tax").Tag = DT.Rows(BatI).Item("Tax")
                 PGrid.Rows(BatI).Cells("inclrate").Value = DT.Rows(BatI).Item("inclrate")
-                PGrid.Rows(BatI).Cells("inclrate").ToolTipText = DT.Rows(BatI).Item("inclrate")
+                PGrid.Rows(BatI).Cells("inclrate").ToolTipText = Convert.ToString(DT.Rows(BatI).Item("inclrate"))
                 PGrid.Rows(BatI).Cells("Tax").Value = SingleString("Select Name From Master_Account Where ID='" & SqlText(DT.Rows(BatI).Item("Tax")) & "'")
                 PGrid.Rows(BatI).Cells("Gross").Value = DT.Rows(BatI).Item("Gross")
                 PGrid.Rows(BatI).Cells("TaxAmount").Value = DT.Rows(BatI).Item("TaxAmount")
@@ -135,7 +135,7 @@ Partial Public Class Master_Physicalstock2
                 ' pending quantity in Sales_OrderReceipt. The row is then linked back to this
                 ' voucher number.
                 If TableName.ToLower.Contains("salesorder") Or TableName.ToLower.Contains("deliverynote") Then
-                    Dim Bakiqty As Decimal = SingleInteger("Select Quantity From Sales_OrderReceipt Where VNo='" & Replace(VNo, "'", "''") & "' And Product='" & SqlText(DT.Rows(BatI).Item("PRODUCT")) & "' And BatchNo='" & SqlText(PGrid.Rows(BatI).Cells("BatchNO").Tag) & "' ", False)
+                    Dim Bakiqty As Decimal = SingleDecimal("Select Quantity From Sales_OrderReceipt Where VNo='" & Replace(VNo, "'", "''") & "' And Product='" & SqlText(DT.Rows(BatI).Item("PRODUCT")) & "' And BatchNo='" & SqlText(PGrid.Rows(BatI).Cells("BatchNO").Tag) & "' ")
                     PGrid.Rows(BatI).Cells("Quantity").Value = Bakiqty
                     PGrid.Rows(BatI).Cells("OrderDeliveryVNo").Value = VNo
                     TInvoice.Text = InvoiceID(Salestype.Text, TABLE + "_Header", "", "", 0, "", "")
@@ -206,6 +206,7 @@ Partial Public Class Master_Physicalstock2
                 Roundof_info(BatI, 2)
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
         End Try
     End Sub

@@ -23,7 +23,7 @@ Partial Public Class Master_Physicalstock2
         CashAcc = "" : cashamt = 0
         CashReceiptStatus = False : m1 = ""
         Dim InvoiceDate As String = Format(DateValue, "MM/dd/yyyy")
-        Dim InvoiceTime As String = Format(Now, "hh:mm:ss")
+        Dim InvoiceTime As String = Format(Now, "HH:mm:ss")
         Dim chqdate As String = ""
         Dim BankName As String = ""
         Dim InvoiceAmt As Decimal = Math.Round(Val(InvoiceValueLBL.Text), 0)
@@ -50,7 +50,7 @@ Partial Public Class Master_Physicalstock2
                     & "" & TAccount.Tag & " ," _
                     & "" & Salestype.Tag & "," _
                     & "'STANDARD','" & InvoiceDate & "' ,'" & InvoiceTime & "' ," _
-                    & "'" & SqlString(QuantityLBL.Text) & "','" & 0 & "','" & PGrid.RowCount - 1 & "','" & 0 & "','" & 0 & "','0','" & 0 & "','" & SqlString(MAINFORM.SERVERNAME.Caption.Split("\")(0)) & "','" & Val(MAINFORM.CompanyName.Tag) & "',1," _
+                    & "'" & SqlString(QuantityLBL.Text) & "','" & 0 & "','" & PGrid.RowCount - 1 & "','" & 0 & "','" & 0 & "','0','" & Val(InvoiceValueLBL.Text) & "','" & SqlString(MAINFORM.SERVERNAME.Caption.Split("\")(0)) & "','" & Val(MAINFORM.Username.Tag) & "',1," _
                     & "" & CashAcc & ",'" & cashamt & "','" & RoundedAmt & "','" & InvoiceAmt & "','',Null,'" & Val(0) & "','" & Val(0) & "','" & Val(MAINFORM.CompanyName.Tag) & "','',Null,N'" & TMessage.Text.Replace("'", "''") & "','')"
 
             CashReceiptStatus = Cmd_Execute(query)
@@ -71,7 +71,7 @@ Partial Public Class Master_Physicalstock2
                     & "Quantity='" & SqlString(QuantityLBL.Text) & "',FreeProductQty='0',TotalItems='" & PGrid.RowCount - 1 & "',Tax='0',Discount='0',Discount1='0'," _
                     & "NetAmount='" & Val(InvoiceValueLBL.Text) & "',Systemname='" & SqlString(MAINFORM.SERVERNAME.Caption.Split("\")(0)) & "',Status=0,TowardsVNo=''," _
                     & "DiscountID=" & lastid & ",Gross='0',Netcharges='0',InvoiceValue='" & InvoiceAmt & "',RoundedPaise='" & RoundedAmt & "',CashAccount=" & CashAcc & "," _
-                    & "CashReceipt='" & cashamt & "',Message=N'" & TMessage.Text.Replace("'", "''") & "',RefVNO=''  Where VNo='" & SqlString(TInvoice.Text) & "'"
+                    & "CashReceipt='" & cashamt & "',Message=N'" & TMessage.Text.Replace("'", "''") & "',RefVNO=''" & str & "  Where VNo='" & SqlString(TInvoice.Text) & "'"
             CashReceiptStatus = Cmd_Execute(query)
             If CashReceiptStatus = True Then
                 Cmd_Execute("Delete from " & Table & "_body where vno='" & SqlString(TInvoice.Text) & "'")
@@ -120,9 +120,10 @@ Partial Public Class Master_Physicalstock2
 
                 End Try
 
+                Dim unitQty As Object = PGrid.Rows(i).Cells("UnitQty").Value
                 Try
                     If MAINFORM.GENERAL_OPTIONS_1.Item("MEDICAL") = 1 Or MAINFORM.GENERAL_OPTIONS_1.Item("PACKQTY") = 1 Then
-                        PGrid.Rows(i).Cells("UnitQty").Value = Val(PGrid.Rows(i).Cells("UnitQty").Value) - Val(PGrid.Rows(i).Cells("FreeProductQty").Value)
+                        unitQty = Val(PGrid.Rows(i).Cells("UnitQty").Value) - Val(PGrid.Rows(i).Cells("FreeProductQty").Value)
                     End If
                 Catch ex As Exception
 
@@ -139,7 +140,7 @@ Partial Public Class Master_Physicalstock2
                             & "'" & SqlString(TInvoice.Text) & "','" & SqlString(PGrid.Rows(i).Cells("Product").Tag) & "','" & SqlString(PGrid.Rows(i).Cells("Package").Value) & "'," _
                             & "" & PGrid.Rows(i).Cells("BatchNO").Tag & ",'" & SqlString(PGrid.Rows(i).Cells("Salesrate").Value) & "','" & SqlString(PGrid.Rows(i).Cells("MRPRate").Value) & "' ," _
                             & "'" & SqlString(PGrid.Rows(i).Cells("Purchaserate").Value) & "','" & SqlString(PGrid.Rows(i).Cells("Gross").Value) & "','" & SqlString(PGrid.Rows(i).Cells("Quantity").Value) & "'," _
-                            & "'" & SqlString(PGrid.Rows(i).Cells("Pricelist").Value) & "','" & SqlString(PGrid.Rows(i).Cells("UnitQty").Value) & "','" & SqlString(PGrid.Rows(i).Cells("Unit").Tag) & "'," _
+                            & "'" & SqlString(PGrid.Rows(i).Cells("Pricelist").Value) & "','" & SqlString(unitQty) & "','" & SqlString(PGrid.Rows(i).Cells("Unit").Tag) & "'," _
                             & "" & PGrid.Rows(i).Cells("FreeProduct").Tag & ",'" & Val(PGrid.Rows(i).Cells("FreeProductQty").Value) & "','" & Val(PGrid.Rows(i).Cells("DiscountRate").Value) & "'," _
                             & "'" & Val(PGrid.Rows(i).Cells("DiscountAmount").Value) & "'," & PGrid.Rows(i).Cells("Tax").Tag & ",'" & SqlString(PGrid.Rows(i).Cells("TaxAmount").Value) & "'," _
                             & "'" & SqlString(PGrid.Rows(i).Cells("NetAmount").Value) & "'," & OrderDeliveryVNo & " '" & Val(PGrid.Rows(i).Cells("Variance").Value) & "'," _
@@ -154,7 +155,7 @@ Partial Public Class Master_Physicalstock2
                     Return False
                 End If
                 Try
-                    If Val(PGrid.Rows(i).Cells("BatchNO").Tag) = 1 Then
+                    If Val(PGrid.Rows(i).Cells("BatchNO").Tag) <> 0 Then
                         Cmd_Execute("Update Master_Batchlist Set SPLInclRate='" & Val(PGrid.Rows(i).Cells("splInclrate").Value) & "' Where ID='" & Val(PGrid.Rows(i).Cells("BatchNO").Tag) & "'")
                     End If
                 Catch ex As Exception

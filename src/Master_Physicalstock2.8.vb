@@ -16,20 +16,22 @@ Partial Public Class Master_Physicalstock2
         Dim CTRLDOWN As Boolean = False
         CTRLDOWN = My.Computer.Keyboard.CtrlKeyDown
         If e.KeyCode = Keys.U And CTRLDOWN = True Then
-            Dim FORM As New Logon_Search
-            FORM.Tag = "Username"
-            If FORM.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                BTN_Local_UserID.Text = FORM.SEARCHTXT.Text
-                BTN_Local_UserID.Tag = General_Class.SingleInteger("select id from Master_User where name='" & Replace(FORM.SEARCHTXT.Text, "'", "''") & "'", False)
-            End If
+            Using FORM As New Logon_Search
+                FORM.Tag = "Username"
+                If FORM.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    BTN_Local_UserID.Text = FORM.SEARCHTXT.Text
+                    BTN_Local_UserID.Tag = General_Class.SingleInteger("select id from Master_User where name='" & Replace(FORM.SEARCHTXT.Text, "'", "''") & "'", False)
+                End If
+            End Using
         End If
         If e.KeyCode = Keys.K And CTRLDOWN = True Then
-            Dim FORM As New Logon_Search
-            FORM.Tag = "Companyname"
-            If FORM.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                BTN_Local_CompanyID.Text = FORM.SEARCHTXT.Text
-                BTN_Local_CompanyID.Tag = General_Class.SingleInteger("select id from Master_Company where name='" & Replace(FORM.SEARCHTXT.Text, "'", "''") & "'", False)
-            End If
+            Using FORM As New Logon_Search
+                FORM.Tag = "Companyname"
+                If FORM.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    BTN_Local_CompanyID.Text = FORM.SEARCHTXT.Text
+                    BTN_Local_CompanyID.Tag = General_Class.SingleInteger("select id from Master_Company where name='" & Replace(FORM.SEARCHTXT.Text, "'", "''") & "'", False)
+                End If
+            End Using
         End If
         If e.KeyCode = Keys.S And CTRLDOWN = True Then
             ' The sender is renamed so that BTNSave_Click runs as if the save label had been
@@ -81,8 +83,8 @@ Partial Public Class Master_Physicalstock2
         Try
             Dim DTNETCHARGE_Body As New DataTable
             ' Each field is followed by a backtick, including the last one, and each row ends with
-            ' "~". Two rows of nine fields give 18 backticks and 2 tildes. On any error, the text
-            ' built so far is returned, which may be empty.
+            ' "~". Two rows of nine fields give 18 backticks and 2 tildes. An error is passed on
+            ' to the caller.
             DTNETCHARGE_Body = General_Class.Get_Datatable("Select Type,Account,Amount,Remarks1,Remarks2,Remarks3,Remarks4,Remarks5,Remarks6 From Netcharges_Body Where Vno='" & Replace(TInvoice.Text, "'", "''") & "'")
             For q As Integer = 0 To DTNETCHARGE_Body.Rows.Count - 1
                 For j As Integer = 0 To DTNETCHARGE_Body.Columns.Count - 1
@@ -91,7 +93,7 @@ Partial Public Class Master_Physicalstock2
                 LineString += "~"
             Next
         Catch ex As Exception
-
+            Throw
         End Try
 
         Return LineString
@@ -218,15 +220,16 @@ Partial Public Class Master_Physicalstock2
     End Sub
 
     Private Sub GridAdjustToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GridAdjustToolStripMenuItem.Click
-        Dim FRM As New Rep_Gridadjust
-        FRM.GridName.Text = String.Concat(Salestype.Text, "")
-        FRM.Rep_Type = "Rep_Grid."
-        FRM.Tag = "grid"
-        FRM.USER_RIGHTS_Load(sender, e)
-        FRM.BTN_SHOW_Click(sender, e)
-        If FRM.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        Using FRM As New Rep_Gridadjust
+            FRM.GridName.Text = String.Concat(Salestype.Text, "")
+            FRM.Rep_Type = "Rep_Grid."
+            FRM.Tag = "grid"
+            FRM.USER_RIGHTS_Load(sender, e)
+            FRM.BTN_SHOW_Click(sender, e)
+            If FRM.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-        End If
+            End If
+        End Using
 
     End Sub
 

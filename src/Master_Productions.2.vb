@@ -107,9 +107,9 @@ Partial Public Class Master_Productions
                             ' Any failure in the balance query is swallowed, and the balance cell
                             ' keeps whatever value it had.
                             Try
-                                ' The balance is held as an Integer, so a fractional result is
-                                ' rounded by VB conversion, e.g. 2.5 becomes 2 and 3.5 becomes 4.
-                                Dim balsqty As Integer = 0
+                                ' The balance is held as a Decimal, so a fractional result is
+                                ' kept as it is, e.g. 2.5 stays 2.5.
+                                Dim balsqty As Decimal = 0
                                 If LOCATION_WISE_STOCK_MAINTAIN = 1 Then
                                     ' Balance is receipts minus issues for this batch at the
                                     ' chosen location; IsNull makes a batch with no ledger rows

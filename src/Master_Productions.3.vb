@@ -18,7 +18,7 @@ Partial Public Class Master_Productions
             If Val(RGrid.Rows(RN).Cells("RUnitQty").Tag) = 0 Then RGrid.Rows(RN).Cells("RUnitQty").Tag = 1
             ' The Tag holds units per quantity. For example, quantity 3 with Tag 12 gives a unit
             ' quantity of 36.
-            RGrid.Rows(RN).Cells("rUnitQty").Value = RGrid.Rows(RN).Cells("rQuantity").Value * Val(RGrid.Rows(RN).Cells("rUnitQty").Tag)
+            RGrid.Rows(RN).Cells("rUnitQty").Value = Val(RGrid.Rows(RN).Cells("rQuantity").Value) * Val(RGrid.Rows(RN).Cells("rUnitQty").Tag)
             RUnitQty = Val(RGrid.Rows(RN).Cells("rUnitQty").Value)
             ' A row Tag of 1 prices the row by unit quantity; any other Tag prices it by the
             ' entered quantity. With quantity 3, Tag 12 and rate 2, the amount is 72 or 6.
@@ -68,9 +68,9 @@ Partial Public Class Master_Productions
                             SF.AccessibleDescription = "STOPENTER" : SF.Text = PGrid.Rows(RN).Cells("pBarcode").Value
                             ' The dialog's table depends on whether the row carries a batch id.
                             If Val(PGrid.CurrentRow.Cells(PBatchNO.Name).Tag) = 0 Then
-                                SF.AccessibleName = PGrid.CurrentRow.Cells(PBatchNO.Name).Tag : SF.Tag = "Location_Batch2" : SF.TABLENAME = "Location_Batch2"
-                            Else
                                 SF.AccessibleName = PGrid.CurrentRow.Cells(PProduct.Name).Tag : SF.Tag = "Location" : SF.TABLENAME = "Location"
+                            Else
+                                SF.AccessibleName = PGrid.CurrentRow.Cells(PBatchNO.Name).Tag : SF.Tag = "Location_Batch2" : SF.TABLENAME = "Location_Batch2"
                             End If
                             If SF.ShowDialog = Windows.Forms.DialogResult.OK Then
                                 PGrid.Rows(RN).Cells(PLOCATION.Name).Tag = Val(SF.SEARCHTXT.Tag)
@@ -325,10 +325,12 @@ Ex1:
         S.Text = "PRODUCT NAME"
         If S.ShowDialog = Windows.Forms.DialogResult.OK Then
             S.SEARCHTXT.Text = S.SEARCHTXT.Text.Replace("#", "")
-            ' If nothing was picked (Tag 0) and the text matches no Master_Account name, the text
-            ' is passed to EDIT_PRODUCT and the id is looked up again by the returned name. If
-            ' that id is still 0, the method returns True and the row is left unchanged.
-            If General_Class.SingleInteger("Select ID From Master_Account Where Name='" & S.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 And Val(S.SEARCHTXT.Tag) = 0 Then
+            ' If nothing was picked (Tag 0), the Master_Product of the typed name is taken. If there
+            ' is none, the text is passed to EDIT_PRODUCT and the id is looked up again by the
+            ' returned name. If that id is still 0, the method returns True and the row is left
+            ' unchanged.
+            If Val(S.SEARCHTXT.Tag) = 0 Then S.SEARCHTXT.Tag = General_Class.SingleInteger("Select ID From Master_Product Where Name='" & S.SEARCHTXT.Text.Replace("'", "''") & "'", False)
+            If Val(S.SEARCHTXT.Tag) = 0 Then
                 Dim S1 As String
                 S1 = General_Class.EDIT_PRODUCT(0, S.SEARCHTXT.Text)
                 S.SEARCHTXT.Text = S1
@@ -370,7 +372,8 @@ Ex1:
             S.SEARCHTXT.Text = S.SEARCHTXT.Text.Replace("#", "")
             ' Same rule as in rPRODUCTSEARCH: an unresolved name returns True with the row
             ' unchanged.
-            If General_Class.SingleInteger("Select ID From Master_Account Where Name='" & S.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 And Val(S.SEARCHTXT.Tag) = 0 Then
+            If Val(S.SEARCHTXT.Tag) = 0 Then S.SEARCHTXT.Tag = General_Class.SingleInteger("Select ID From Master_Product Where Name='" & S.SEARCHTXT.Text.Replace("'", "''") & "'", False)
+            If Val(S.SEARCHTXT.Tag) = 0 Then
                 Dim S1 As String
                 S1 = General_Class.EDIT_PRODUCT(0, S.SEARCHTXT.Text)
                 S.SEARCHTXT.Text = S1

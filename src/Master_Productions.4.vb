@@ -54,12 +54,14 @@ Partial Public Class Master_Productions
     End Sub
     Private Sub TEMPLATEToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TEMPLATEToolStripMenuItem.Click
         Dim ReturnValue As Boolean = False
+        Dim AllSaved As Boolean = True
         ' All saved rows for this grid are removed first, so the table then holds exactly one row
         ' per current column. Single quotes in names and headers are doubled to keep the SQL
         ' literals whole.
         Cmd_Execute("Delete From GridAdjustment Where GridName='RAWMATERIAL'")
         For i = 0 To RGrid.ColumnCount - 1
             ReturnValue = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Display_at,Visiblity)Values('RAWMATERIAL','" & Replace(RGrid.Columns(i).Name, "'", "''") & "','" & RGrid.Columns(i).Width & "','" & Replace(RGrid.Columns(i).HeaderText, "'", "''") & "','" & RGrid.Columns(i).DisplayIndex & "','" & RGrid.Columns(i).Visible & "')")
+            AllSaved = AllSaved And ReturnValue
         Next
 
         Dim repon As String = ""
@@ -74,15 +76,14 @@ Partial Public Class Master_Productions
         Cmd_Execute("Delete From GridAdjustment Where GridName='PRODUCTION'")
         For i = 0 To PGrid.ColumnCount - 1
             ReturnValue = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Display_at,Visiblity)Values('PRODUCTION','" & Replace(PGrid.Columns(i).Name, "'", "''") & "','" & PGrid.Columns(i).Width & "','" & Replace(PGrid.Columns(i).HeaderText, "'", "''") & "','" & PGrid.Columns(i).DisplayIndex & "','" & PGrid.Columns(i).Visible & "')")
+            AllSaved = AllSaved And ReturnValue
         Next
 
-        ' The saved message depends only on the last production insert.
-        If ReturnValue = True Then
-            If ReturnValue = True Then
-                MsgBox(repon & "Template Saved")
-            Else
-                MsgBox("Try Again! Failed")
-            End If
+        ' The saved message depends on every insert in both loops.
+        If ReturnValue = True And AllSaved Then
+            MsgBox(repon & "Template Saved")
+        Else
+            MsgBox("Try Again! Failed")
         End If
     End Sub
     Private Sub PGrid_UserDeletingRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowCancelEventArgs) Handles PGrid.UserDeletingRow
@@ -98,10 +99,9 @@ Partial Public Class Master_Productions
         Dim QRY As String = ""
         ' A DBNull tag is set to 0 first so that the Val test and the query text see a number.
         If IsDBNull(PGrid.Rows(e.Row.Index).Cells(PBatchNO.Name).Tag) Then PGrid.Rows(e.Row.Index).Cells(PBatchNO.Name).Tag = 0
-        ' The batch filter is added only when the batch is 0, and then it matches BatchNo values
-        ' that are NULL or 0. For a non-zero batch the lookup uses only voucher, product and
-        ' location.
-        If Val(PGrid.Rows(e.Row.Index).Cells(PBatchNO.Name).Tag) = 0 Then QRY = "  And isnull(BatchNo,0)=" & Val(PGrid.Rows(e.Row.Index).Cells(PBatchNO.Name).Tag)
+        ' The batch filter treats a NULL BatchNo as 0, so batch 0 matches BatchNo values that
+        ' are NULL or 0.
+        QRY = "  And isnull(BatchNo,0)=" & Val(PGrid.Rows(e.Row.Index).Cells(PBatchNO.Name).Tag)
         ' A non-zero Idv means the row is already stored for this voucher, so its ID is kept in
         ' PGrid_UP_Deleted. Unsaved rows give 0 and are not recorded.
         Dim n As Integer = SingleInteger("Select Idv from PRODUCTION_body where vno='" & Replace(TInvoice.Text, "'", "''") & "' and Product='" & PGrid.Rows(e.Row.Index).Cells(PProduct.Name).Tag & "' " & QRY & " And Location=" & PGrid.Rows(e.Row.Index).Cells(PLOCATION.Name).Tag & "", False)
@@ -118,16 +118,16 @@ Partial Public Class Master_Productions
         End If
         Dim QRY As String = ""
         If IsDBNull(RGrid.Rows(e.Row.Index).Cells(RBatchNO.Name).Tag) Then RGrid.Rows(e.Row.Index).Cells(RBatchNO.Name).Tag = 0
-        ' Same rule as the production grid: a batch filter is added only when the batch is 0.
-        If Val(RGrid.Rows(e.Row.Index).Cells(RBatchNO.Name).Tag) = 0 Then QRY = "  And isNull(BatchNo,0)=" & Val(RGrid.Rows(e.Row.Index).Cells(RBatchNO.Name).Tag) & ""
+        ' Same rule as the production grid: the batch filter treats a NULL BatchNo as 0.
+        QRY = "  And isNull(BatchNo,0)=" & Val(RGrid.Rows(e.Row.Index).Cells(RBatchNO.Name).Tag) & ""
         ' Only rows already stored for this voucher give a non-zero Idv to record.
         Dim n As Integer = SingleInteger("Select Idv from rawmaterial_Body where vno='" & Replace(TInvoice.Text, "'", "''") & "' and Product='" & RGrid.Rows(e.Row.Index).Cells(RProduct.Name).Tag & "' " & QRY & " And Location=" & RGrid.Rows(e.Row.Index).Cells(RLOCATION.Name).Tag & "", False)
         If n <> 0 Then RGrid_UP_Deleted.Add(n)
     End Sub
     Private Sub Master_Sales_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing goes ahead when either grid has rows. It is cancelled only when both grids are
-        ' empty.
-        If PGrid.RowCount <> 0 Or RGrid.RowCount <> 0 Then Exit Sub
+        ' Closing goes ahead only when neither grid holds a data row; the uncommitted new row
+        ' does not count.
+        If (PGrid.RowCount = 0 Or PGrid.NewRowIndex = 0) And (RGrid.RowCount = 0 Or RGrid.NewRowIndex = 0) Then Exit Sub
         e.Cancel = True
         MsgBox("Please data not cleared in " & Text)
         PGrid.Focus()
@@ -190,6 +190,7 @@ Partial Public Class Master_Productions
         MSG.BTN_SHOW_Click(sender, e)
         If MSG.ShowDialog() = Windows.Forms.DialogResult.OK Then
         End If
+        MSG.Dispose()
     End Sub
     Private Sub Label1_Click(sender As Object, e As EventArgs) Handles Label1.Click
         Dim Product As Integer = 0
@@ -210,6 +211,7 @@ Partial Public Class Master_Productions
                     If SearchLocation.ShowDialog = Windows.Forms.DialogResult.OK Then
                         Location = Val(SearchLocation.SEARCHTXT.Tag)
                     End If
+                    SearchLocation.Dispose()
                 End If
                 Dim frmProductionItems As New frmProductionItems
                 Product = Val(Search.SEARCHTXT.Tag)
@@ -282,6 +284,7 @@ Partial Public Class Master_Productions
 
                     End If
                 End If
+                frmProductionItems.Dispose()
 
             End If
         Finally

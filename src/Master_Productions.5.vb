@@ -24,7 +24,7 @@ Partial Public Class Master_Productions
         Try
             ' Only "P" selects PGrid; any other GridName, including none, acts on RGrid.
             If (GridName = "P") Then
-                Dim form As New frmSearchdialog
+                Using form As New frmSearchdialog
                 form.Tag = "Location"
                 ' Doubling single quotes keeps a quote in the product code inside the filter's
                 ' string literal.
@@ -43,8 +43,9 @@ Partial Public Class Master_Productions
                     ' Re-check the grid only after the new balance is in the row.
                     ErrorCheck("p", 0, 0)
                 End If
+                End Using
             Else
-                Dim form As New frmSearchdialog
+                Using form As New frmSearchdialog
                 form.Tag = "Location"
                 form.AccessibleName = "'" & Replace(CStr(RGrid.CurrentRow.Cells(RProduct.Name).Tag), "'", "''") & "' And Company='" & Val(MAINFORM.CompanyName.Tag) & "'"
 
@@ -56,9 +57,10 @@ Partial Public Class Master_Productions
                     RGrid.CurrentRow.Cells(RBALANCEQTY.Name).Value = Val(arr)
                     ErrorCheck("r", 0, 0)
                 End If
+                End Using
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 End Class

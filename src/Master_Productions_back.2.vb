@@ -215,9 +215,10 @@ Partial Public Class Master_Productions_back
         rPRODUCT.Text = "PRODUCT NAME"
         If rPRODUCT.ShowDialog = Windows.Forms.DialogResult.OK Then
             rPRODUCT.SEARCHTXT.Text = rPRODUCT.SEARCHTXT.Text.Replace("#", "")
-            ' A product is created only when the typed name matches no Master_Account row and the
-            ' dialog returned no ID in its Tag.
-            If SingleInteger("Select ID From Master_Account Where Name='" & Replace(rPRODUCT.SEARCHTXT.Text, "'", "''") & "'", False) = 0 And Val(rPRODUCT.SEARCHTXT.Tag) = 0 Then
+            ' When the dialog returned no ID in its Tag, the Master_Product row of the typed name is
+            ' taken; a product is created only when there is none.
+            If Val(rPRODUCT.SEARCHTXT.Tag) = 0 Then rPRODUCT.SEARCHTXT.Tag = SingleInteger("Select ID From Master_Product Where Name='" & Replace(rPRODUCT.SEARCHTXT.Text, "'", "''") & "'", False)
+            If Val(rPRODUCT.SEARCHTXT.Tag) = 0 Then
                 Dim Name As String = EDIT_PRODUCT(0, rPRODUCT.SEARCHTXT.Text)
                 rPRODUCT.SEARCHTXT.Text = Name
                 rPRODUCT.SEARCHTXT.Tag = SingleInteger("Select Id from Master_product where name='" & Replace(rPRODUCT.SEARCHTXT.Text, "'", "''") & "'", False)
@@ -258,9 +259,10 @@ SKIP:
         pPRODUCT.Text = "PRODUCT NAME"
         If pPRODUCT.ShowDialog = Windows.Forms.DialogResult.OK Then
             pPRODUCT.SEARCHTXT.Text = pPRODUCT.SEARCHTXT.Text.Replace("#", "")
-            ' A product is created only when the typed name matches no Master_Account row and the
-            ' dialog returned no ID in its Tag.
-            If SingleInteger("Select ID From Master_Account Where Name='" & Replace(pPRODUCT.SEARCHTXT.Text, "'", "''") & "'", False) = 0 And Val(pPRODUCT.SEARCHTXT.Tag) = 0 Then
+            ' When the dialog returned no ID in its Tag, the Master_Product row of the typed name is
+            ' taken; a product is created only when there is none.
+            If Val(pPRODUCT.SEARCHTXT.Tag) = 0 Then pPRODUCT.SEARCHTXT.Tag = SingleInteger("Select ID From Master_Product Where Name='" & Replace(pPRODUCT.SEARCHTXT.Text, "'", "''") & "'", False)
+            If Val(pPRODUCT.SEARCHTXT.Tag) = 0 Then
                 Dim Name As String = EDIT_PRODUCT(0, pPRODUCT.SEARCHTXT.Text)
                 pPRODUCT.SEARCHTXT.Text = Name
                 pPRODUCT.SEARCHTXT.Tag = SingleInteger("Select Id from Master_product where name='" & Replace(pPRODUCT.SEARCHTXT.Text, "'", "''") & "'", False)

@@ -78,7 +78,7 @@ Partial Public Class Master_Productions_back
                 End If
                 PGrid.Rows(h).Cells(PBALANCEQTY.Name).Value = BatchQTY
             Catch ex As Exception
-
+                PGrid.Rows(h).Cells(PBALANCEQTY.Name).Value = Nothing
             End Try
 
             Try
@@ -209,7 +209,7 @@ Partial Public Class Master_Productions_back
             If Val(PGrid.Rows(RN).Cells("PUnitQty").Tag) = 0 Then
                 PGrid.Rows(RN).Cells("PUnitQty").Tag = 1
             End If
-            PGrid.Rows(RN).Cells("PUnitQty").Value = PGrid.Rows(RN).Cells("PQuantity").Value * PGrid.Rows(RN).Cells("PUnitQty").Tag
+            PGrid.Rows(RN).Cells("PUnitQty").Value = Val(PGrid.Rows(RN).Cells("PQuantity").Value) * Val(PGrid.Rows(RN).Cells("PUnitQty").Tag)
 
             UnitQty = Val(PGrid.Rows(RN).Cells("PUnitQty").Value)
             If PGrid.Rows(RN).Tag = 1 Then

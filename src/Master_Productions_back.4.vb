@@ -29,6 +29,7 @@ Partial Public Class Master_Productions_back
                         If Val(RGrid.Rows(IK).Cells(RBALANCEQTY.Name).Value) + Val(RGrid.Rows(IK).Cells(RBALANCEQTY.Name).Tag) < Val(RGrid.Rows(IK).Cells(RQuantity.Name).Value) Then RGrid.Rows(IK).Cells(RQuantity.Name).ErrorText = "Negative Stock" Else RGrid.Rows(IK).Cells(RQuantity.Name).ErrorText = ""
                     End If
                     RGrid.Rows(IK).ErrorText = RGrid.Rows(IK).Cells("rproduct").ErrorText + _
+                                               RGrid.Rows(IK).Cells("rbatchno").ErrorText + _
                                                RGrid.Rows(IK).Cells("runit").ErrorText + _
                                                RGrid.Rows(IK).Cells("rnetamount").ErrorText + _
                                                RGrid.Rows(IK).Cells(RQuantity.Name).ErrorText
@@ -58,8 +59,10 @@ Partial Public Class Master_Productions_back
                     If Val(PGrid.Rows(IK).Cells("pnetamount").Value) = 0 Then PGrid.Rows(IK).Cells("pnetamount").ErrorText = "Invalid " & PGrid.Columns("pnetamount").Name
                     If Val(PGrid.Rows(IK).Cells("PQuantity").Value) = 0 Then PGrid.Rows(IK).Cells("PQuantity").ErrorText = "Invalid " & PGrid.Columns("PQuantity").Name
                     PGrid.Rows(IK).ErrorText = PGrid.Rows(IK).Cells("pproduct").ErrorText + _
+                                               PGrid.Rows(IK).Cells("pbatchno").ErrorText + _
                                                PGrid.Rows(IK).Cells("punit").ErrorText + _
-                                               PGrid.Rows(IK).Cells("pnetamount").ErrorText
+                                               PGrid.Rows(IK).Cells("pnetamount").ErrorText + _
+                                               PGrid.Rows(IK).Cells("PQuantity").ErrorText
                     If PGrid.Rows(IK).ErrorText <> "" Then PGrid.Focus() : Return PGrid.Rows(IK).ErrorText
                 Catch ex As Exception
                 End Try
@@ -87,7 +90,7 @@ Partial Public Class Master_Productions_back
             Dim Updatemsg As String = ""
             SUCCESS = General_Class.Cmd_Execute("UPDATE PRODUCTION_Header SET Date='" & DueDate & "',BillTime='" & BillTime & "',Message='" & LMessage.Text.Replace("'", "''") & "',Type='" & "Production" & "',Company='" & Val(MAINFORM.CompanyName.Tag) & "' Where VNo='" & TInvoice.Text & "'")
 
-            If SUCCESS = False Then
+            If SUCCESS = True Then
                 General_Class.Cmd_Execute("delete from Rawmaterial_body where vno='" & TInvoice.Text & "'")
                 General_Class.Cmd_Execute("delete from Production_body where vno='" & TInvoice.Text & "'")
             End If

@@ -87,7 +87,7 @@ Public Class SEARCHDIALOG
         End If
 
         If Me.Tag = "USERRIGHTS" Then
-            FIELDS = " 0 AS ID,DISTINCT([USERTYPE])"
+            FIELDS = " DISTINCT 0 AS ID,[USERTYPE]"
             SELECTION = " USER_RIGHTS "
             CLAUSE = "(USERTYPE Like '%#VALUES#%') " & Me.AccessibleDescription & " ORDER BY USERTYPE"
         End If
@@ -143,7 +143,7 @@ Public Class SEARCHDIALOG
         If Me.Tag = "DAYCASH" Then
             FIELDS = " Top(50) ID,VNO,DATE ,BALANCE,TODAYCASH"
             SELECTION = " Daycash_clear "
-            CLAUSE = "(VNO Like '%#VALUES#%') AND (Convert(Varchar(20),Date,103) Like '%#VALUES#%')"
+            CLAUSE = "(VNO Like '%#VALUES#%') OR (Convert(Varchar(20),Date,103) Like '%#VALUES#%')"
         End If
         If Me.Tag = "INVOICE" Then
             Dim USERFILTER As String = ""

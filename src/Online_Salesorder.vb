@@ -30,6 +30,7 @@ Public Class Online_Salesorder
                 cno += 1
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -47,8 +48,9 @@ Public Class Online_Salesorder
                     ' Setting RefVNo to CANCEL is what drops this order from the LoadData query.
                     General_Class.Cmd_Execute("Update Onlinesales_order Set RefVNo='CANCEL' Where VNo='" & Val(REPORTGRID.Rows(e.RowIndex).Cells(VNo.Name).Value) & "'")
                 End If
-                ' The form closes with OK whether or not the cancel was confirmed.
-                Me.DialogResult = System.Windows.Forms.DialogResult.OK
+                ' The form closes with Cancel whether or not the cancel was confirmed, so the
+                ' caller reads no order number.
+                Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
             End If
         Catch ex As Exception
 

@@ -144,6 +144,16 @@ Public Class AdminTests
         End Try
         Session.Login("ADMIN", "admin")
         Assert.Equal(BarItemVisibility.Never, M.BTNShortcut.Visibility)
+        ' The sales-delete switch, whose OK button is named after its check box, is stored under its option's name.
+        For Each OnOff In {True, False}
+            Assert.Contains("Stored Successfully", Open(Of LanvaTec.Agency_GENERALOPTION)(M.Menu_GeneralOption,
+                Sub(G)
+                    Reveal(G.BTN_CHK_UNSET_SALES_DELETE)
+                    G.CHK_UNSET_SALES_DELETE.Checked = OnOff
+                    G.BTN_CHK_UNSET_SALES_DELETE.PerformClick()
+                End Sub))
+            Assert.Equal(If(OnOff, "1", "0"), CStr(Scalar("SELECT Value1 FROM General_Settings WHERE Description='UNSET_SALES_DELETE'")))
+        Next
     End Sub
 
     ' J07–J09: a wrong admin password opens none of the guarded settings screens.

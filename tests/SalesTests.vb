@@ -263,9 +263,17 @@ Public Class SalesTests
         Finally
             Sales.CloseSales(F)
         End Try
-        Dim Day As String = "", Closing As String = "", SalesShown As Decimal = 0
+        Dim Day As String = "", Closing As String = "", SalesShown As Decimal = 0, Listed As New List(Of String)
         Sales.SalesShown.Clear()
         Program.Answering(Sub(D)
+                              ' Search on the day-cash screen lists the stored day by its number as typed.
+                              Dim S = TryCast(D, LanvaTec.SEARCHDIALOG)
+                              If S IsNot Nothing Then
+                                  S.SEARCHTXT.Text = Day
+                                  Listed.AddRange(S.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("VNO").Value)))
+                                  S.Close()
+                                  Exit Sub
+                              End If
                               Dim C = TryCast(D, LanvaTec.DAYCASH)
                               If C Is Nothing Then Sales.SalesReply(D) : Exit Sub
                               SalesShown = Val(C.csales.Text)
@@ -275,8 +283,10 @@ Public Class SalesTests
                               Closing = C.cclosingcash.Text
                               Session.ClickOn(C.OK_Button)
                               Day = C.vno.Text
+                              Session.ClickOn(C.Cancel_Button)
                               C.Close()
                           End Sub, Sub() Session.Click(Program.MainForm().SI_DAY_CASH_CLEAR))
+        Assert.Contains(Day, Listed)
         Assert.True(SalesShown >= 20D)
         Assert.Equal(300D, CDec(Closing))
         Assert.Contains("Stored successfully", Sales.SalesShown)

@@ -175,7 +175,7 @@ Partial Module General_Class
                 TransId = "null"
             End If
             If Not TransName.Replace(" ", "") = "" Then
-                TransName = "~" & TransName & "~"
+                TransName = "~" & TransName.Replace("\", "\\").Replace("""", "\""").Replace("~", "\u007e") & "~"
             Else
                 TransName = "null"
             End If

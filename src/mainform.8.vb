@@ -547,9 +547,10 @@ Partial Public Class MAINFORM
                 End Using
             ElseIf IDstring = Menu_Voucher_Settings.Caption Then
 
-                Dim G11 As New VOUCHERPREFIX
-                G11.Text = IDstring
-                G11.ShowDialog()
+                Using G11 As New VOUCHERPREFIX
+                    G11.Text = IDstring
+                    G11.ShowDialog()
+                End Using
 
             ElseIf IDstring = Menu_SMS_Settings.Caption Then
                 Dim sms As New frmSENDSms

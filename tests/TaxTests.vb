@@ -58,10 +58,11 @@ Public Class TaxTests
     End Sub
 
     ' J44: Generate IRN registers the bill with the API and stores the IRN on it; a second Generate is refused; Cancel
-    ' marks the bill cancelled.
+    ' marks the bill cancelled. A buyer's name and a product's name that hold a quote or a tilde reach the API as typed.
     <Fact>
     Public Sub EInvoiceIsGeneratedOnceStoredOnTheBillAndCancelled()
         Dim Bill = TaxArea.LocalSale(2D)
+        Dim Quoted = PrintArea.SaveSale("TAX ""STAR"" BUYER~2", "33BBBBB1111B1Z6", 1D, 100D, "TAX PIPE 1/2""", "TAXS")
         Dim F = PrintArea.OpenChild(Of E_invoice_Generate)(Program.MainForm().SI_TAX_E_INVOICE)
         Try
             TaxArea.Pick(F.DGV, Bill)
@@ -76,6 +77,10 @@ Public Class TaxTests
             Assert.Equal({"Cancel the IRN of the selected bill(s)?", Bill & ": Done"}, Shown.ToArray)
             Assert.Equal("Yes", CStr(Sql_Scalar(SqlOnError.Raise, "SELECT EInvCancel FROM Sales_Header WHERE VNo=@p0", Bill)))
             Assert.Equal(Irn, CStr(Sql_Scalar(SqlOnError.Raise, "SELECT IRNCode FROM Sales_Header WHERE VNo=@p0", Bill)))
+            TaxArea.Pick(F.DGV, Quoted)
+            Assert.Equal({Quoted & ": Done"}, PrintArea.Messages(Sub() F.BTN_Generate.PerformClick()).ToArray)
+            Dim Sent = JObject.Parse(Text.Encoding.UTF8.GetString(Convert.FromBase64String(CStr(Sql_Scalar(SqlOnError.Raise, "SELECT SignedInvoice FROM Sales_Header WHERE VNo=@p0", Quoted)))))
+            Assert.Equal({"TAX ""STAR"" BUYER~2", "TAX PIPE 1/2"""}, {CStr(Sent("BuyerDtls")("LglNm")), CStr(Sent("ItemList")(0)("PrdDesc"))})
         Finally
             PrintArea.CloseAll()
         End Try

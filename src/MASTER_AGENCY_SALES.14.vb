@@ -74,12 +74,13 @@ Partial Public Class MASTER_AGENCY_SALES
             If e.KeyCode = Keys.Q Then
                 Try
                     ' The grid is made visible before the query runs. If the query fails, for
-                    ' example with no current row, it stays shown with its old data.
+                    ' example with no current row, it is hidden again.
                     CGrid.Visible = True
                     ' Shows the last 10 purchases of the current row's product, newest first. Rate
                     ' is per unit, for example net 500 over quantity 4 gives 125.00.
                     CGrid.DataSource = Get_Datatable("SELECT Top(10) (SELECT Convert(NVarchar(20),Date,3) FROM Purchase_Header  WHERE SH.VNo =VNo ) AS Date,Convert(Decimal(15,2),Netamount/Quantity) as Rate,Convert(Decimal(15,2),Quantity) as Qty   FROM Purchase_body SH Where  product='" & Val(PGrid.CurrentRow.Cells(Product.Name).Tag) & "' order by (SELECT Date FROM Purchase_Header  WHERE SH.VNo =VNo ) Desc")
                 Catch ex As Exception
+                    CGrid.Visible = False
                 End Try
             End If
             If e.KeyCode = Keys.D5 Then
@@ -186,12 +187,12 @@ Partial Public Class MASTER_AGENCY_SALES
                 If e.KeyCode = Keys.F8 And My.Computer.Keyboard.CtrlKeyDown Then
 
                     Dim Total_Rate As Decimal = 0, Net As Decimal = 0, PVALUE As Decimal = 0
-                    ' The last grid row is left out of the totals. A row that throws is skipped
-                    ' silently.
+                    ' The last grid row is left out of the totals. A row that throws shows the
+                    ' error instead of a total.
                     For K As Integer = 0 To PGrid.RowCount - 2
                         Try
                             Dim F8_Profit_Show_Option As String = MAINFORM.GENERAL_OPTIONS_1.Item("F8_Profit_In_Sales")
-                            Dim Qty As Decimal = Val(PGrid.CurrentRow.Cells(Quantity.Name).Value)
+                            Dim Qty As Decimal = Val(PGrid.Rows(K).Cells(Quantity.Name).Value)
                             Dim ProfitValue As Decimal = 0
                             ' When the option is unset, it is treated as a cost total.
                             If F8_Profit_Show_Option = "COSTRATE ALL ITEMS OF ROW" Or F8_Profit_Show_Option = "COSTRATE SINGLE ITEMS OF ROW" Or F8_Profit_Show_Option Is Nothing Then
@@ -212,20 +213,20 @@ Partial Public Class MASTER_AGENCY_SALES
                                     ' The rate is worked out only on the last counted row, from
                                     ' the running sums.
                                     ProfitValue = ((Net - PVALUE) / PVALUE) * 100
+                                    Total_Rate = Total_Rate + ProfitValue
                                 End If
 
                             ElseIf F8_Profit_Show_Option = "ALL" Then
 
-                                Dim Net_all As Integer = 0, PVALUE_all As Integer = 0, Profit_percentage As Integer = 0
+                                Dim Net_all As Integer = 0, PVALUE_all As Integer = 0, Profit_percentage As Decimal = 0
 
                                 Net = Net + Val(PGrid.Rows(K).Cells(NetAmount.Name).Value)
                                 PVALUE = PVALUE + Val(PGrid.Rows(K).Cells(SP_Rate.Name).Value)
                                 If (PGrid.RowCount - 2) = K Then
                                     Dim MSGS As String = ""
-                                    ' The percentage is held as an Integer, so it shows as a whole
-                                    ' number. For example, net 1,150 over cost 1,000 gives 15. If
-                                    ' the cost sum is zero, the Decimal division throws, the catch
-                                    ' swallows it, and the plain total box is shown instead.
+                                    ' For example, net 1,150 over cost 1,005 gives 14.43. If the
+                                    ' cost sum is zero, the Decimal division throws and the catch
+                                    ' shows the error.
                                     Profit_percentage = ((Net - PVALUE) / PVALUE) * 100
                                     MSGS = MSGS & "Cost:" & Math.Round(PVALUE, 2) & vbCrLf & vbCrLf
                                     MSGS = MSGS & "Profit Value:" & Math.Round(Net - PVALUE, 2) & vbCrLf & vbCrLf
@@ -237,7 +238,8 @@ Partial Public Class MASTER_AGENCY_SALES
                                 End If
                             End If
                         Catch ex As Exception
-
+                            Cus_Msg_Box(MAINFORM.CompanyName.Caption, ex.Message, False, "", "OK")
+                            Exit Select
                         End Try
 
                     Next
@@ -259,8 +261,8 @@ Partial Public Class MASTER_AGENCY_SALES
                         ElseIf F8_Profit_Show_Option = "COSTRATE ALL ITEMS OF ROW" Or F8_Profit_Show_Option Is Nothing Then
                             Actual_Cost = Val(PGrid.CurrentRow.Cells(SP_Rate.Name).Value)
                         ElseIf F8_Profit_Show_Option = "PROFIT SINGLE ITEMS OF ROW" Then
-                            ' A zero quantity makes this division throw. The catch then leaves the
-                            ' value at 0 for the box below.
+                            ' A zero quantity makes this division throw. The catch then shows the
+                            ' error instead of the box below.
                             Net_amount = Val(PGrid.CurrentRow.Cells(NetAmount.Name).Value) / Qty
                             Actual_Cost = Net_amount - Val(PGrid.CurrentRow.Cells(SP_Rate.Name).Tag)
                         ElseIf F8_Profit_Show_Option = "PROFT ALL ITEMS OF ROW" Then
@@ -304,7 +306,8 @@ Partial Public Class MASTER_AGENCY_SALES
                         GridRowIndex = PGrid.CurrentRow.Index
 
                     Catch ex As Exception
-
+                        Cus_Msg_Box(MAINFORM.CompanyName.Caption, ex.Message, False, "", "OK")
+                        Exit Select
                     End Try
                     Cus_Msg_Box(MAINFORM.CompanyName.Caption, Math.Round(ProfitValue, 2) & vbCrLf, False, "", "OK")
                     Exit Select
@@ -321,9 +324,8 @@ Partial Public Class MASTER_AGENCY_SALES
                 If PGrid.RowCount <> 0 Then
                     If Cus_Msg_Box("Additional Sales", "Already Some product added! " & vbCrLf & "If you change Additional Rate  " & vbCrLf & "then Price will change all existing product " & vbCrLf & "Do you want update?", False, "", "YESNO") <> "YES" Then Exit Sub
                 End If
-                ' The percentage is read as an Integer, so fractions are rounded. An empty or
-                ' cancelled entry gives 0.
-                Dim Value As Integer = Val(Cus_Msg_Box("Additional Sales % ", "Additional?", True, Val(LAdditional.Text), "OK"))
+                ' An empty or cancelled entry gives 0.
+                Dim Value As Decimal = Val(Cus_Msg_Box("Additional Sales % ", "Additional?", True, Val(LAdditional.Text), "OK"))
                 If Value >= 0 Then
                     LAdditional.Text = Value
                 End If

@@ -455,9 +455,9 @@ SERVICECHECK:
                 ' Batch-tracked rows read the new rate from the batch by its ID. Others read it
                 ' from the unit's price list entry.
                 If Val(PGrid.Rows(J).Tag) = 1 Then
-                    Qry = "select Case When '" & TPricelist.Text & "' = 'STANDARD' then SalesRate When '" & TPricelist.Text & "' = 'PRICE1' then SalesRate1 When '" & TPricelist.Text & "' = 'PRICE2' then SalesRate2 When '" & TPricelist.Text & "' = 'PRICE3' then SalesRate3 When '" & TPricelist.Text & "' = 'PRICE4' then 0 END from master_batchlist WHERE ID='" & Val(PGrid.Rows(J).Cells(BatchNO.Name).Tag) & "'"
+                    Qry = "select Case When '" & TPricelist.Text & "' = 'STANDARD' then SalesRate When '" & TPricelist.Text & "' = 'PRICE1' then SalesRate1 When '" & TPricelist.Text & "' = 'PRICE2' then SalesRate2 When '" & TPricelist.Text & "' = 'PRICE3' then SalesRate3 When '" & TPricelist.Text & "' = 'PRICE4' then SPLINCLRATE END from master_batchlist WHERE ID='" & Val(PGrid.Rows(J).Cells(BatchNO.Name).Tag) & "'"
                 Else
-                    Qry = "select Case When '" & TPricelist.Text & "' = 'STANDARD' then SalesRate When '" & TPricelist.Text & "' = 'PRICE1' then SalesRate1 When '" & TPricelist.Text & "' = 'PRICE2' then SalesRate2 When '" & TPricelist.Text & "' = 'PRICE3' then SalesRate3 When '" & TPricelist.Text & "' = 'PRICE4' then 0 END from master_pricelist WHERE ID='" & Val(PGrid.Rows(J).Cells(Unit.Name).Tag) & "'"
+                    Qry = "select Case When '" & TPricelist.Text & "' = 'STANDARD' then SalesRate When '" & TPricelist.Text & "' = 'PRICE1' then SalesRate1 When '" & TPricelist.Text & "' = 'PRICE2' then SalesRate2 When '" & TPricelist.Text & "' = 'PRICE3' then SalesRate3 When '" & TPricelist.Text & "' = 'PRICE4' then SPLINCLRATE END from master_pricelist WHERE ID='" & Val(PGrid.Rows(J).Cells(Unit.Name).Tag) & "'"
                 End If
                 Dim DatatableBATCH As New DataTable
                 DatatableBATCH = General_Class.Get_Datatable(Qry)
@@ -484,7 +484,7 @@ SERVICECHECK:
 
         If TABLE.ToLower = "sales" Then
             Try
-                Dim SearchFORM As New frmCardsales
+                Using SearchFORM As New frmCardsales
                 SearchFORM.TAmount.Text = Val(LCard.Text)
                 DirectCast(SearchFORM.TMode, DevExpress.XtraEditors.TextEdit).Text = GPay
                 SearchFORM.TransactionNo.Text = Transno
@@ -533,8 +533,9 @@ SERVICECHECK:
                     GPay = DirectCast(SearchFORM.TMode, DevExpress.XtraEditors.TextEdit).Text
                     Summations("")
                 End If
+                End Using
             Catch ex As Exception
-
+                General_Class.Cus_Msg_Box("Error", ex.Message, False, "", "OK")
             End Try
         End If
     End Sub
@@ -1762,6 +1763,7 @@ NEXT_STEP:
         Clear_Un_Releted_GridValue(e.RowIndex, e.ColumnIndex, "E")
         Select Case PGrid.Columns(e.ColumnIndex).Name
             Case "BENEFIT"
+                If CGrid.CurrentRow Is Nothing Then Exit Sub
                 PGrid.CurrentRow.Cells("BENEFIT").Tag = CGrid.CurrentRow.Cells("ID").Value
                 PGrid.CurrentRow.Cells("BENEFIT").Value = CGrid.CurrentRow.Cells("Name").Value
             Case "Barcode"
@@ -2166,7 +2168,7 @@ NEXT_STEP:
             ' Several or zero open batches need the picker, and only batch-tracked products reach
             ' it.
             If SingleInteger("Select count(*) From Master_Product Where Batch=1 and ID='" & ProductID & "'", False) = 0 Then Return False
-            Dim BATCHINFO As New MASTER_BATCH
+            Using BATCHINFO As New MASTER_BATCH
             BATCHINFO.VNo = TInvoice.Text
             BATCHINFO.GridName = "MASTERBATCH_SALES"
             BATCHINFO.AccessibleDescription = AccessDesc
@@ -2179,6 +2181,7 @@ NEXT_STEP:
             Else
                 Return False
             End If
+            End Using
         End If
         Try
             If SingleInteger("Select Count(*) From Master_BatchList Where ID='" & BatchID & "'", False) = 0 Then Return False
@@ -2252,7 +2255,7 @@ NEXT_STEP:
 
 
     Public Function PRODUCTSEARCH(ByVal BarcodeText As String, ByVal INDEXFROM As String) As Boolean
-        Dim SearchDialog = New frmSearchdialog
+        Using SearchDialog = New frmSearchdialog
         SearchDialog.Tag = "PRODUCT"
         If LOCATION_WISE_STOCK_MAINTAIN = 1 Then
             SearchDialog.LocationID = Val(LLocation.Tag)
@@ -2263,19 +2266,21 @@ NEXT_STEP:
             If SearchDialog.SEARCHTXT.Text.Replace(" ", "") = "" Then Exit Function
 
             SearchDialog.SEARCHTXT.Text = SearchDialog.SEARCHTXT.Text.Replace("#", "")
-            ' Text that matches no account and carries no ID opens the product editor with it. The
+            ' Text that matches no product and carries no ID opens the product editor with it. The
             ' name returned there is then looked up again.
-            If SingleInteger("Select ID From Master_Account Where Name='" & SearchDialog.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 And Val(SearchDialog.SEARCHTXT.Tag) = 0 Then
+            If SingleInteger("Select ID From Master_Product Where Name='" & SearchDialog.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 And Val(SearchDialog.SEARCHTXT.Tag) = 0 Then
                 Dim Str_Text As String = EDIT_PRODUCT(0, SearchDialog.SEARCHTXT.Text)
                 If Str_Text = "" Then Exit Function
                 SearchDialog.SEARCHTXT.Text = Str_Text
                 SearchDialog.SEARCHTXT.Tag = SingleInteger("Select Id from Master_product where name='" & SearchDialog.SEARCHTXT.Text.Replace("'", "''") & "'", False)
-                ' A name that still has no product ID returns True without adding a row.
-                If Val(SearchDialog.SEARCHTXT.Tag) = 0 Then Return True
+                ' A name that still has no product ID returns False without adding a row.
+                If Val(SearchDialog.SEARCHTXT.Tag) = 0 Then Return False
             End If
+            ' A typed name of an existing product, with no row picked, takes that product's ID.
+            If Val(SearchDialog.SEARCHTXT.Tag) = 0 Then SearchDialog.SEARCHTXT.Tag = SingleInteger("Select Id from Master_product where name='" & SearchDialog.SEARCHTXT.Text.Replace("'", "''") & "'", False)
             Dim I As Integer
             I = SearchDialog.SEARCHTXT.Tag
-            Dim BATCHINFO As New MASTER_BATCH
+            Using BATCHINFO As New MASTER_BATCH
             BATCHINFO.VNo = TInvoice.Text
             BATCHINFO.GridName = "MASTERBATCH_SALES"
             BATCHINFO.AccessibleDescription = "NEW"
@@ -2300,9 +2305,11 @@ NEXT_STEP:
             Else
                 Grid_Row_Product_Only(PGrid.CurrentRow.Index, INDEXFROM, I, 0)
             End If
+            End Using
         Else
             Return False
         End If
+        End Using
         Return True
     End Function
 
@@ -2419,11 +2426,11 @@ NEXT_STEP:
 
     Private Sub BTN_Sales_Order_Click(sender As Object, e As EventArgs) Handles BTN_Sales_Order.Click
         Try
-            If PGrid.Rows.Count < 1 Then
+            If PGrid.Rows.Count > 0 AndAlso Not PGrid.Rows(0).IsNewRow Then
                 Lstatus.Text = "Please Save/Clear Data..."
                 Exit Sub
             End If
-            Dim OrderWindow As New Online_Salesorder
+            Using OrderWindow As New Online_Salesorder
             If OrderWindow.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim Dt As New DataTable
                 BTN_Sales_Order.Tag = Val(OrderWindow.Text)
@@ -2459,15 +2466,17 @@ NEXT_STEP:
                     End If
                 Next
             End If
+            End Using
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
 
     Private Sub BTN_Doctor_consultant_Click(sender As Object, e As EventArgs) Handles BTN_Doctor_Consultant.Click
         Try
-            If PGrid.Rows.Count < 1 Then Lstatus.Text = "Please Save/Clear Data..." : Exit Sub
-            Dim SearchFORM As New Doctor_Consultant
+            If PGrid.Rows.Count > 0 AndAlso Not PGrid.Rows(0).IsNewRow Then Lstatus.Text = "Please Save/Clear Data..." : Exit Sub
+            Using SearchFORM As New Doctor_Consultant
             If SearchFORM.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Dim dttableOver As New DataTable
                 BTN_Sales_Order.Tag = SearchFORM.Text
@@ -2511,8 +2520,9 @@ NEXT_STEP:
                     End If
                 Next
             End If
+            End Using
         Catch ex As Exception
-
+            General_Class.Cus_Msg_Box("Error", ex.Message, False, "", "OK")
         End Try
     End Sub
 
@@ -2564,14 +2574,15 @@ NEXT_STEP:
                 Dim OLD As Integer = CInt(MAINFORM.CompanyName.Tag)
                 ' Point the main form at the target company only while InvoiceID runs, so the new
                 ' number comes from that company's sequence. The old value is put back right
-                ' after, even when InvoiceID throws, because that exception is caught here.
+                ' after, and when InvoiceID throws it is put back before the exception is passed on.
                 MAINFORM.CompanyName.Tag = CompanyId
                 Try
                     ' The voucher date is passed as two-digit-year text, for example 5 March 2024
                     ' as "05/03/24".
                     ref = InvoiceID("SALESPERFORMARETURN_5", "SALESPERFORMARETURN_Header", Val(MAINFORM.Username.Tag), "", Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), Prefix)
                 Catch ex As Exception
-
+                    MAINFORM.CompanyName.Tag = OLD
+                    Throw
                 End Try
                 MAINFORM.CompanyName.Tag = OLD
                 ' Copy the header with INSERT ... SELECT. Only VNo and Company are replaced, and
@@ -2596,7 +2607,7 @@ NEXT_STEP:
                     End If
                 End If
             Catch ex As Exception
-
+                MsgBox(ex.Message)
             End Try
         Else
             Try
@@ -2631,7 +2642,8 @@ NEXT_STEP:
                     ' same date and account as the source screen.
                     ref = InvoiceID("SALESPERFORMA_3", "SALESPERFORMA_Header", Val(MAINFORM.Username.Tag), "", Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), Prefix)
                 Catch ex As Exception
-
+                    MAINFORM.CompanyName.Tag = OLD
+                    Throw
                 End Try
                 MAINFORM.CompanyName.Tag = OLD
                 ' Unlike the return header, this list also carries ChitmemberID, ChitCash and
@@ -2650,7 +2662,7 @@ NEXT_STEP:
                     End If
                 End If
             Catch ex As Exception
-
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub

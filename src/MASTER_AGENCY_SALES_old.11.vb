@@ -32,9 +32,10 @@ Partial Public Class MASTER_AGENCY_SALES_old
             End If
 
             ' SCharges goes through Val, so non-numeric text is stored as 0. Every row whose VNo
-            ' equals V_No is updated, and any exception is caught here without being reported.
-            Call General_Class.Cmd_Execute("Update " & TABLE & "_HEADER Set SName='" & EscapeSqlText(SName) & "', SAddress1='" & EscapeSqlText(SAddress1) & "', SAddress2='" & EscapeSqlText(SAddress2) & "', SCity='" & EscapeSqlText(SCity) & "', SPin='" & EscapeSqlText(SPin) & "', SPhone='" & EscapeSqlText(SPhone) & "', SVehicle='" & EscapeSqlText(SVehicle) & "', SCharges='" & Val(SCharges) & "', SDeliveryDetails='" & EscapeSqlText(SDeliveryDetails) & "', DeliveryBoy=" & LDeliveryboy_Tag & ",Shipping='" & EscapeSqlText(LName.Text) & "',SVerify='" & EscapeSqlText(SVerifiedBy) & "',SOtherreferrence='" & EscapeSqlText(SOtherreferrence) & "' ,IRNCode='" & EscapeSqlText(IRNCode.Text) & "' ,AckNo='" & EscapeSqlText(AckNotxt.Text) & "' ,Ewaybillno='" & EscapeSqlText(EWayBilltxt.Text) & "',Transin='" & EscapeSqlText(Transin) & "',Transporter='" & EscapeSqlText(Transporter) & "' ,Distance='" & EscapeSqlText(Distance) & "' ,TransMode='" & EscapeSqlText(TransMode) & "' ,VehType='" & EscapeSqlText(VehType) & "' ,TransDocNo='" & EscapeSqlText(TransDocNo) & "' ,TransDocDate='" & EscapeSqlText(TransDocDate) & "' ,EWayBDate='" & EscapeSqlText(EWayBDate) & "',SignedInvoice='" & EscapeSqlText(SignedInvoice) & "' ,SignedQR='" & EscapeSqlText(SignedQR) & "' ,AckDate='" & EscapeSqlText(AckDate) & "' Where VNo='" & EscapeSqlText(V_No) & "'")
+            ' equals V_No is updated, and any failure is shown to the user in a message.
+            If Not General_Class.Cmd_Execute("Update " & TABLE & "_HEADER Set SName='" & EscapeSqlText(SName) & "', SAddress1='" & EscapeSqlText(SAddress1) & "', SAddress2='" & EscapeSqlText(SAddress2) & "', SCity='" & EscapeSqlText(SCity) & "', SPin='" & EscapeSqlText(SPin) & "', SPhone='" & EscapeSqlText(SPhone) & "', SVehicle='" & EscapeSqlText(SVehicle) & "', SCharges='" & Val(SCharges) & "', SDeliveryDetails='" & EscapeSqlText(SDeliveryDetails) & "', DeliveryBoy=" & LDeliveryboy_Tag & ",Shipping='" & EscapeSqlText(LName.Text) & "',SVerify='" & EscapeSqlText(SVerifiedBy) & "',SOtherreferrence='" & EscapeSqlText(SOtherreferrence) & "' ,IRNCode='" & EscapeSqlText(IRNCode.Text) & "' ,AckNo='" & EscapeSqlText(AckNotxt.Text) & "' ,Ewaybillno='" & EscapeSqlText(EWayBilltxt.Text) & "',Transin='" & EscapeSqlText(Transin) & "',Transporter='" & EscapeSqlText(Transporter) & "' ,Distance='" & EscapeSqlText(Distance) & "' ,TransMode='" & EscapeSqlText(TransMode) & "' ,VehType='" & EscapeSqlText(VehType) & "' ,TransDocNo='" & EscapeSqlText(TransDocNo) & "' ,TransDocDate='" & EscapeSqlText(TransDocDate) & "' ,EWayBDate='" & EscapeSqlText(EWayBDate) & "',SignedInvoice='" & EscapeSqlText(SignedInvoice) & "' ,SignedQR='" & EscapeSqlText(SignedQR) & "' ,AckDate='" & EscapeSqlText(AckDate) & "' Where VNo='" & EscapeSqlText(V_No) & "'") Then MsgBox(V_No & " Shipping details can't be stored!")
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -54,6 +55,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Sub Footerclear()
@@ -78,12 +80,12 @@ Partial Public Class MASTER_AGENCY_SALES_old
             If General_Class.SingleInteger("Select Count(*) From GridAdjustment Where Field='" & EscapeSqlText(PGrid.Columns(I).Name) & "' And GridName='" & EscapeSqlText(Salestype.Text) & "'", False) = 0 Then
                 ' Visibility is stored as its text form, and the column's DisplayIndex goes into
                 ' Display_at.
-                flag = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & EscapeSqlText(Salestype.Text) & "','" & EscapeSqlText(PGrid.Columns(I).Name) & "','" & PGrid.Columns(I).Width & "','" & EscapeSqlText(PGrid.Columns(I).HeaderText) & "','" & PGrid.Columns(I).Visible & "','" & PGrid.Columns(I).DisplayIndex & "')")
+                flag = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & EscapeSqlText(Salestype.Text) & "','" & EscapeSqlText(PGrid.Columns(I).Name) & "','" & PGrid.Columns(I).Width & "','" & EscapeSqlText(PGrid.Columns(I).HeaderText) & "','" & PGrid.Columns(I).Visible & "','" & PGrid.Columns(I).DisplayIndex & "')") AndAlso (I = 0 OrElse flag)
             Else
-                flag = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(I).Width & "' Where Field='" & EscapeSqlText(PGrid.Columns(I).Name) & "' And GridName='" & EscapeSqlText(Salestype.Text) & "'")
+                flag = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(I).Width & "' Where Field='" & EscapeSqlText(PGrid.Columns(I).Name) & "' And GridName='" & EscapeSqlText(Salestype.Text) & "'") AndAlso (I = 0 OrElse flag)
             End If
         Next
-        ' flag holds only the last column's result. A grid with no columns leaves it False.
+        ' flag is True only when every column was written. A grid with no columns leaves it False.
         If flag = True Then
             MsgBox("Template Saved")
         Else

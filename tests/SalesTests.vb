@@ -93,6 +93,53 @@ Public Class SalesTests
         End Try
     End Sub
 
+    ' With the phone made compulsory above a bill value ("sphone#10" followed by another keyword), saving a cash
+    ' bill over that value asks for the phone, which is stored with the bill.
+    <Fact>
+    Public Sub ACompulsoryPhoneIsAskedAndStoredWithTheBill()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Program.MainForm().GENERAL_OPTIONS_1("Sales_User_Compulsory") = "sphone#10,orderlocation"
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Sales.SalesControl(Of Control)(F, "TCashreceipt").Text = "20"
+            Dim VNo = F.TInvoice.Text
+            Program.Answering(Sub(D)
+                                  Dim B = TryCast(D, LanvaTec.Message_Box)
+                                  If B IsNot Nothing AndAlso B.Label1.Text = "Phone Number" Then B.TxtBOX.Text = "9000000001"
+                                  Sales.SalesReply(D)
+                              End Sub, Sub() Sales.PressSales(F, "BTNSave"))
+            Assert.Equal("9000000001", CStr(Sales.SalesScalar("Select SPhone From Sales_Header Where VNo=@P0", VNo)))
+        Finally
+            Program.MainForm().GENERAL_OPTIONS_1("Sales_User_Compulsory") = ""
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' With four price lists, F6 steps the bill's price list up to PRICE4; the lines on the bill then take the
+    ' fourth price (the unit's SPLINCLRATE, as a line entered under PRICE4 does).
+    <Fact>
+    Public Sub TheFourthPriceListRepricesTheBillsLines()
+        Session.Login("ADMIN", "admin")
+        Dim Fourth = Sales.SalesProduct("SALES FOURTH", "SAL041", 20)
+        Sales.SalesExec("Update Master_Pricelist Set SPLINCLRATE=17 Where ProductName=@P0", Fourth)
+        Program.MainForm().GENERAL_OPTIONS_1("PRICELIST_COUNT") = "4"
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL041")
+            Assert.Equal(20D, CDec(F.PGrid.Rows(0).Cells("SalesRate").Value))
+            For Key As Integer = 1 To 4
+                Program.Answering(AddressOf Sales.SalesReply, Sub() AccKey(F, Keys.F6))
+            Next
+            Assert.Equal("PRICE4", Sales.SalesText(F, "TPricelist"))
+            Assert.Equal(17D, CDec(F.PGrid.Rows(0).Cells("SalesRate").Value))
+        Finally
+            Program.MainForm().GENERAL_OPTIONS_1("PRICELIST_COUNT") = "0"
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
     ' A batch product bought in a purchase is sold on a second line by the batch picked from the batch list
     ' (Enter twice: the first one only arms the list). The batch line (no location is picked on it) is
     ' stored at its product's location, not at the first line's.

@@ -155,7 +155,7 @@ Partial Public Class MASTER_BATCH1
                 ' Single quotes are doubled so names such as O'Neil fit in the string literal.
                 Dim SafeName As String = SEARCHDIALOG.SEARCHTXT.Text.Replace("'", "''")
                 Cmd_Execute("INSERT INTO MASTER_manufacturer(Name,Root,Parent,Child,IsGroup,Shortname,Description1,Description2,Description3,Description4,Description5,Description6,Description7,Description8,Description9,Description10) VALUES(N'" & SafeName & "',N'" & TableName & "',N'" & TableName & "',N'" & SafeName & "',N'0',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'',N'')")
-                SEARCHDIALOG.SEARCHTXT.Tag = SingleInteger("Select ID From MASTER_manufacturer Where Name='" & SafeName & "'", False)
+                SEARCHDIALOG.SEARCHTXT.Tag = SingleInteger("Select ID From MASTER_manufacturer Where Name=N'" & SafeName & "' And Root=N'" & TableName & "'", False)
             End If
             DGV.Rows(I).Cells(J).Tag = SEARCHDIALOG.SEARCHTXT.Tag
             DGV.Rows(I).Cells(J).Value = SEARCHDIALOG.SEARCHTXT.Text

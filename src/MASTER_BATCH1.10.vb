@@ -7,9 +7,11 @@ Partial Public Class MASTER_BATCH1
             Dim id As Integer = Val(DGV.CurrentRow.Tag)
             If Cmd_Execute("Update Master_BatchList Set Stopsales='0'  Where ID='" & id & "'") = True Then
                 DGV.CurrentRow.DefaultCellStyle.ForeColor = Color.Black
+            Else
+                MsgBox("Sales could not be started for this batch.")
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -50,6 +52,8 @@ Partial Public Class MASTER_BATCH1
                 Dim CODE As Integer = Val(DGV.CurrentRow.Tag)
                 If General_Class.Cmd_Execute("Update Master_BatchList Set BatchNo='" & Aobject.Replace("'", "''") & "' Where ID=" & CODE) = True Then
                     DGV.CurrentRow.Cells(BatchNo.Name).Value = Aobject
+                Else
+                    MsgBox("Barcode could not be changed.")
                 End If
             End If
         Catch ex As Exception
@@ -106,12 +110,13 @@ Partial Public Class MASTER_BATCH1
 
 
     Private Sub additional_Barcode_Click(ByVal sender As Object, ByVal e As EventArgs) Handles additional_Barcode.Click
-        Dim frm As New Master_Batch_Barcode
-        frm.Productnametxt.Text = LPRODUCT.Text
-        frm.Batchtxt.Text = DGV.CurrentRow.Cells(BatchNo.Name).Value
-        frm.Batchtxt.Tag = Val(DGV.CurrentRow.Tag)
-        If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-        End If
+        Using frm As New Master_Batch_Barcode
+            frm.Productnametxt.Text = LPRODUCT.Text
+            frm.Batchtxt.Text = DGV.CurrentRow.Cells(BatchNo.Name).Value
+            frm.Batchtxt.Tag = Val(DGV.CurrentRow.Tag)
+            If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+            End If
+        End Using
     End Sub
 
     Private Sub BTN_GridAdjust_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BTN_GridAdjust.Click

@@ -283,7 +283,8 @@ Public Class PurchaseTests
     End Sub
 
     ' J48 net charges: a freight charge added in the net charges dialog counts in the bill's total, is kept with the
-    ' bill (Netcharges_Body) and is owed to the supplier with the goods.
+    ' bill (Netcharges_Body) and is owed to the supplier with the goods. A charge typed and left with Escape is not
+    ' taken.
     <Fact>
     Public Sub NetChargesAreSavedWithTheBillAndCountInItsTotal()
         Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE)
@@ -294,6 +295,14 @@ Public Class PurchaseTests
             Dim Freight = SingleInteger("Select ID From Master_Account Where Name='PUR FREIGHT'", False)
             PurPickSupplier(M)
             PurScan(M, PurNewBatchNo())
+            Program.Answering(Sub(D)
+                                  Dim N = CType(D, LanvaTec.MASTER_NETCHARGES)
+                                  N.DGV.Rows.Add()
+                                  PurEditCell(N.DGV, "Type", "add")
+                                  PurEditCell(N.DGV, "Amount", "7")
+                                  GetType(Form).GetMethod("ProcessDialogKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(N, {Keys.Escape})
+                              End Sub, Sub() Session.ClickOn(PurCtl(M, "NetchargeLBL")))
+            Assert.Equal(10D, CDec(Val(PurCtl(M, "NetAmountLBL").Text)))
             Program.Answering(Sub(D)
                                   Dim N = CType(D, LanvaTec.MASTER_NETCHARGES)
                                   N.DGV.Rows.Add()

@@ -164,15 +164,18 @@ Public Class StockTests
     End Sub
 
     ' J57 with a batch-kept product made: having no batch yet, it gets its first batch made in the batch dialog
-    ' (MASTER_BATCH in NEW mode), and the production saves with it.
+    ' (MASTER_BATCH in NEW mode), and the production saves with it. The new batch becomes that product's batch
+    ' and no other product's.
     <Fact>
     Public Sub AProductionMakesTheFirstBatchOfABatchProduct()
-        StockSteps.StkProduct("STK SYRUP BASE", 30, 35)
+        Dim Raw = StockSteps.StkProduct("STK SYRUP BASE", 30, 35)
         Dim Made = StockSteps.StkProduct("STK SYRUP", 60, 80, "", True)
         Dim Shown As New List(Of String)
         Dim VNo = StockSteps.StkProduce("STK SYRUP BASE", 2, "STK SYRUP", 3, Shown)
         Assert.Equal({"Production" & vbCrLf & "Job " & VNo & " Created"}, Shown.ToArray())
         Assert.Equal("3", StockSteps.StkValue("Select Convert(Int,Sum(Receipt)) From StockLedger Where VNo='" & VNo & "' And BatchNo=(Select Max(ID) From Master_BatchList Where Product=" & Made & ")"))
+        Assert.Equal(StockSteps.StkValue("Select Max(ID) From Master_BatchList Where Product=" & Made), StockSteps.StkValue("Select BatchID From Master_Product Where ID=" & Made))
+        Assert.Equal("", StockSteps.StkValue("Select BatchID From Master_Product Where ID=" & Raw))
     End Sub
 
     ' J57 from a sub-product recipe (the Raw Material label): a product kept without batches is issued as itself and its

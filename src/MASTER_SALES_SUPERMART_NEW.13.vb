@@ -23,8 +23,8 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
             f1.TAddress2.Text = dt.Rows(0)("Address2")
             f1.TCity.Text = dt.Rows(0)("City")
             f1.TPin.Text = dt.Rows(0)("Pin")
-            f1.TPhone.Text = dt.Rows(0)("Phone1")
-            f1.TGST.Text = dt.Rows(0)("Registerno")
+            f1.TPhone.Text = dt.Rows(0)("Phone1").ToString
+            f1.TGST.Text = dt.Rows(0)("Registerno").ToString
             f1.TState.Text = dt.Rows(0)("State")
             ' The state code is the first two characters of the GST registration number. Shorter
             ' text throws, and the state code is left as it was.
@@ -331,8 +331,10 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
                     ' splits into exactly one prefix and one number.
                     If IsNumeric(TEMPvnos) = False And TEMPvnos <> "" And TEMPvnos.Contains("-") = False Then
                         Dim VNOS As Integer = Val(InputBox("Enter VNo " & TEMPvnos & "-", "BILL", ""))
-                        TInvoice.Text = TEMPvnos & "-" & VNOS
-                        TInvoice.AccessibleDescription = "Insert"
+                        If VNOS <> 0 Then
+                            TInvoice.Text = TEMPvnos & "-" & VNOS
+                            TInvoice.AccessibleDescription = "Insert"
+                        End If
                     End If
                 End If
             End If

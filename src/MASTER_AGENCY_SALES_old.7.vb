@@ -111,7 +111,8 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     Try
                         Dim Amount As Decimal = Val(DT.Rows(i)("TNetamount"))
                         Dim Dis As Decimal = Val(DT.Rows(i)("Discount1"))
-                        Dim netper As Decimal = (100 * Dis) / Val(Amount)
+                        Dim netper As Decimal = 0
+                        If Amount <> 0 Then netper = (100 * Dis) / Val(Amount)
                         LDiscount_II.Tag = netper
                         LDiscount_II.Text = Dis
                         TMessage.Text = DT.Rows(i)("Message")
@@ -292,7 +293,7 @@ SERVICECHECK:
                 Catch ex As Exception
                 End Try
                 Try
-                    If IsDBNull(DT.Rows(i)("BatchID")) = True Then
+                    If Val(DT.Rows(i)("BatchID").ToString) <> 0 Then
                         PGrid.Rows(i).Cells("BSize").Value = DT.Rows(i)("BSize")
 
                         PGrid.Rows(i).Cells("Company").Tag = SingleString("Select Companyname From Master_BatchList where ID='" & DT.Rows(i)("BatchID") & "'")

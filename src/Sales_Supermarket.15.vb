@@ -191,7 +191,7 @@ Partial Public Class Sales_Supermarket
                 PGrid.Rows(RowCount).Cells("FreeProductQty").Value = Val(Decimal.Round(DT.Rows(RowCount)("FreeProductQty"), 4))
                 PGrid.Rows(RowCount).Cells("NetAmount").Value = Val(Decimal.Round(DT.Rows(RowCount)("NetAmount"), 4))
                 Try
-                    If IsDBNull(DT.Rows(RowCount)("BatchID")) Then
+                    If Val(DT.Rows(RowCount)("BatchID").ToString) <> 0 Then
                         PGrid.Rows(RowCount).Cells("BSize").Value = DT.Rows(RowCount)("BSize")
                         PGrid.Rows(RowCount).Cells("Company").Tag = SingleString("Select Companyname From Master_BatchList where ID='" & DT.Rows(RowCount)("BatchID") & "'")
                         PGrid.Rows(RowCount).Cells("Company").Value = SingleString("Select Name From Master_Company where ID='" & Val(PGrid.Rows(RowCount).Cells("Company").Tag) & "'")

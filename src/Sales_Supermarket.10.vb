@@ -68,9 +68,9 @@ NEW_DUMMY:
                 ' than spaces is entered.
                 If OWNPRD.Replace(" ", "") = "" Then GoTo NEW_DUMMY
 NEW_SALES_RATE:
-                ' The prompt repeats while the rate reads as zero. An empty or non-numeric reply
-                ' throws on conversion to Decimal, and the outer Catch ends the add silently.
-                PRICEE = InputBox("Enter " & OWNPRD & " Rate?", "Own Salesrate", "")
+                ' The prompt repeats while the rate reads as zero, as an empty or non-numeric reply
+                ' does.
+                PRICEE = Val(InputBox("Enter " & OWNPRD & " Rate?", "Own Salesrate", ""))
                 If Val(PRICEE) = 0 Then GoTo NEW_SALES_RATE
             End If
             ' RowNo 10001, whether returned by BATCHEXIST or forced above, means append a row and

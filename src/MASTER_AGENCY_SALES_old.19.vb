@@ -139,7 +139,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
             If CNT1 = 1 Then PGrid.Rows(RN).Cells("SalesRate").Value = PGrid.Rows(RN).Cells("Salesrate").Tag
             Rate = Val(PGrid.Rows(RN).Cells("SalesRate").Value)
 
-            PGrid.Rows(RN).Cells("UnitQty").Value = PGrid.Rows(RN).Cells("Quantity").Value * PGrid.Rows(RN).Cells("UnitQty").Tag
+            PGrid.Rows(RN).Cells("UnitQty").Value = Val(PGrid.Rows(RN).Cells("Quantity").Value) * Val(PGrid.Rows(RN).Cells("UnitQty").Tag)
             ActQty = Val(PGrid.Rows(RN).Cells("UnitQty").Value)
 
             ' A row tag of 1 prices the line by unit quantity; otherwise by pack quantity.
@@ -152,7 +152,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
             ' from dividing by zero.
             If Qty = 0 Then Qty = 1
             ' For weighed items the quantity is scaled by weight. A zero weight makes Qty zero,
-            ' and the per-unit rate is then left as it was.
+            ' and the per-unit rate is then 0.
             If Val(PGrid.Rows(RN).Cells("Weightscale").Tag) = 1 Then
                 WBT = Val(PGrid.Rows(RN).Cells("weight").Value)
                 Qty = WBT * Qty
@@ -206,7 +206,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
             PGrid.Rows(RN).Cells("GROSS").Value = Total_SF
             PGrid.Rows(RN).Cells("GROSS").Tag = Total
             PGrid.Rows(RN).Cells("NetAmount").Value = Math.Round(Total, 2)
-            PGrid.Rows(RN).Cells("Inclrate").Value = Total / Qty
+            If Qty <> 0 Then PGrid.Rows(RN).Cells("Inclrate").Value = Total / Qty Else PGrid.Rows(RN).Cells("Inclrate").Value = 0
         Catch ex As Exception
         Finally
         End Try

@@ -289,7 +289,7 @@ J3:         Next
                 PGrid.Rows(RN).Cells("SalesRate").Value = PGrid.Rows(RN).Cells("Salesrate").Tag
             End If
             Rate = Val(PGrid.Rows(RN).Cells("SalesRate").Value)
-            PGrid.Rows(RN).Cells("UnitQty").Value = PGrid.Rows(RN).Cells("Quantity").Value * PGrid.Rows(RN).Cells("UnitQty").Tag
+            PGrid.Rows(RN).Cells("UnitQty").Value = Val(PGrid.Rows(RN).Cells("Quantity").Value) * Val(PGrid.Rows(RN).Cells("UnitQty").Tag)
             TQty = Val(PGrid.Rows(RN).Cells("UnitQty").Value)
             ' Rows tagged 1 are priced per base unit (UnitQty). Other rows are priced per entered
             ' Quantity.
@@ -335,7 +335,7 @@ J3:         Next
             PGrid.Rows(RN).Cells("GROSS").Tag = GrossAmount
             PGrid.Rows(RN).Cells("NetAmount").Value = Math.Round(TAXA, 2)
             ' This is the net per unit, left unrounded. For example, 95 over 2 gives 47.5.
-            PGrid.Rows(RN).Cells("Inclrate").Value = TAXA / Rate1
+            If Rate1 <> 0 Then PGrid.Rows(RN).Cells("Inclrate").Value = TAXA / Rate1 Else PGrid.Rows(RN).Cells("Inclrate").Value = 0
         Catch ex As Exception
         Finally
         End Try

@@ -46,7 +46,7 @@ Partial Public Class Master_Physicalstock2
             PurchaseRate = Val(PGrid.Rows(RN).Cells("PurchaseRate").Value)
             ' The UnitQty cell's Tag holds the units per quantity. UnitQty is always recomputed
             ' from Quantity and never taken as typed.
-            PGrid.Rows(RN).Cells("UnitQty").Value = PGrid.Rows(RN).Cells("Quantity").Value * PGrid.Rows(RN).Cells("UnitQty").Tag
+            PGrid.Rows(RN).Cells("UnitQty").Value = Val(PGrid.Rows(RN).Cells("Quantity").Value) * Val(PGrid.Rows(RN).Cells("UnitQty").Tag)
             UnitQty = Val(PGrid.Rows(RN).Cells("UnitQty").Value)
             FreeProductQty = Val(PGrid.Rows(RN).Cells("FreeProductQty").Value)
             Quantity = Val(PGrid.Rows(RN).Cells("Quantity").Value)

@@ -157,7 +157,7 @@ J3:         Next
     ''' chosen batch ID comes back in FRM.BATCHTXT.Tag.
     ''' </summary>
     Function BATCHSEARCH(ByVal AccessDesc As String, ByVal ProductID As Integer, ByVal Indexfrom As String) As Boolean
-        Dim FRM As New MASTER_BATCH
+        Using FRM As New MASTER_BATCH
         FRM.Panel_Search_V = False
         FRM.AccessibleDescription = AccessDesc
         FRM.GridName = "MASTERBATCH_SALES"
@@ -195,6 +195,7 @@ J3:         Next
         Catch ex As Exception
             Return False
         End Try
+        End Using
     End Function
     ''' <summary>
     ''' The check runs only for a new sales document with negative stock set to NOT ALLOW. Every

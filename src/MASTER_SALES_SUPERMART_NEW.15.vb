@@ -1154,6 +1154,7 @@ End Try
                         End Try
 
                     End If
+                    frmsearch.Dispose()
                 End If
             End If
 

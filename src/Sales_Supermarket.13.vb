@@ -148,6 +148,7 @@ Partial Public Class Sales_Supermarket
                         Catch ex As Exception
                         End Try
                     End If
+                    FRM.Dispose()
                 End If
 
             End If

@@ -416,7 +416,7 @@ Partial Public Class Sales_Supermarket
                 End If
                 If My.Computer.Keyboard.CtrlKeyDown And e.KeyCode = Keys.K Then
                     Try
-                        Dim FRM As New frmdiscount
+                        Using FRM As New frmdiscount
                         FRM.TopMost = True
                         FRM.Nametxt.Text = PGrid.CurrentRow.Cells(DiscountRate.Name).Value & "%"
                         If FRM.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -426,6 +426,7 @@ Partial Public Class Sales_Supermarket
                             Call Summations("")
                         End If
                         FRM.Close()
+                        End Using
                     Catch ex As Exception
 
                     End Try

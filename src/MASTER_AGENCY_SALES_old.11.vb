@@ -48,8 +48,8 @@ Partial Public Class MASTER_AGENCY_SALES_old
                 If DELETE_SALES_ORDER_AFTER_SALES = 1 Then
                     If TABLE = "SALES" Then
                         ' Body rows are removed before the header rows for the same VNo.
-                        Call General_Class.Cmd_Execute("Delete From Salesorder_Body Where VNo='" & EscapeSqlText(vno) & "'")
-                        Call General_Class.Cmd_Execute("Delete From Salesorder_Header Where VNo='" & EscapeSqlText(vno) & "'")
+                        If Not General_Class.Cmd_Execute("Delete From Salesorder_Body Where VNo='" & EscapeSqlText(vno) & "'") OrElse _
+                           Not General_Class.Cmd_Execute("Delete From Salesorder_Header Where VNo='" & EscapeSqlText(vno) & "'") Then MsgBox("Sales order could not be deleted.")
                     End If
                 End If
 

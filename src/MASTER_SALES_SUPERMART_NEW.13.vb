@@ -155,10 +155,11 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
             End If
 
             ' SCharges goes through Val, so non-numeric text is saved as 0. Distance is saved as
-            ' text. The row is matched on VNo alone within the TABLE_HEADER table.
-            Cmd_Execute("Update " & TABLE & "_HEADER Set SName='" & SqlText(SName) & "', SAddress1='" & SqlText(SAddress1) & "', SAddress2='" & SqlText(SAddress2) & "', SCity='" & SqlText(SCity_Text) & "', SPin='" & SqlText(SPin) & "', SPhone='" & SqlText(SPhone) & "', SVehicle='" & SqlText(SVehicle) & "', SCharges='" & Val(SCharges) & "', SDeliveryDetails='" & SqlText(SDeliveryDetails) & "', DeliveryBoy=" & LDeliveryboy_Tag & ",Shipping='" & SqlText(LName.Text) & "',SVerify='" & SqlText(SVerifiedBy) & "',SOtherreferrence='" & SqlText(SOtherreferrence) & "' ,IRNCode='" & SqlText(IRNCode_Text) & "' ,AckNo='" & SqlText(AckNotxt_Text) & "' ,Ewaybillno='" & SqlText(EWayBilltxt_Text) & "',Transin='" & SqlText(Transin) & "',Transporter='" & SqlText(Transporter) & "' ,Distance='" & SqlText(Distance) & "' ,TransMode='" & SqlText(TransMode) & "' ,VehType='" & SqlText(VehType) & "' ,TransDocNo='" & SqlText(TransDocNo) & "' ,TransDocDate='" & SqlText(TransDocDate) & "' ,EWayBDate='" & SqlText(EWayBDate) & "',SignedInvoice='" & SqlText(SignedInvoice) & "' ,SignedQR='" & SqlText(SignedQR) & "' ,AckDate='" & SqlText(AckDate) & "' Where VNo='" & SqlText(V_No) & "'")
+            ' text. The row is matched on VNo alone within the TABLE_HEADER table. A failed update
+            ' or any exception is reported with a message.
+            If Not Cmd_Execute("Update " & TABLE & "_HEADER Set SName='" & SqlText(SName) & "', SAddress1='" & SqlText(SAddress1) & "', SAddress2='" & SqlText(SAddress2) & "', SCity='" & SqlText(SCity_Text) & "', SPin='" & SqlText(SPin) & "', SPhone='" & SqlText(SPhone) & "', SVehicle='" & SqlText(SVehicle) & "', SCharges='" & Val(SCharges) & "', SDeliveryDetails='" & SqlText(SDeliveryDetails) & "', DeliveryBoy=" & LDeliveryboy_Tag & ",Shipping='" & SqlText(LName.Text) & "',SVerify='" & SqlText(SVerifiedBy) & "',SOtherreferrence='" & SqlText(SOtherreferrence) & "' ,IRNCode='" & SqlText(IRNCode_Text) & "' ,AckNo='" & SqlText(AckNotxt_Text) & "' ,Ewaybillno='" & SqlText(EWayBilltxt_Text) & "',Transin='" & SqlText(Transin) & "',Transporter='" & SqlText(Transporter) & "' ,Distance='" & SqlText(Distance) & "' ,TransMode='" & SqlText(TransMode) & "' ,VehType='" & SqlText(VehType) & "' ,TransDocNo='" & SqlText(TransDocNo) & "' ,TransDocDate='" & SqlText(TransDocDate) & "' ,EWayBDate='" & SqlText(EWayBDate) & "',SignedInvoice='" & SqlText(SignedInvoice) & "' ,SignedQR='" & SqlText(SignedQR) & "' ,AckDate='" & SqlText(AckDate) & "' Where VNo='" & SqlText(V_No) & "'") Then MsgBox("Shipping details could not be saved.")
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -23,6 +23,8 @@ Public Class SalesTests
             Assert.Equal(3D, CDec(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0 And Product=@P1", VNo, Tea)))
             Assert.Equal(1D, CDec(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0 And Product=@P1", VNo, Sugar)))
             Assert.Equal(215D, CDec(Sales.SalesScalar("Select InvoiceValue From S_AccountLedger Where VNo=@P0 And AccountID=37", VNo)))
+            ' The lines carry the system name the bill's header carries.
+            Assert.Equal(CStr(Sales.SalesScalar("Select Systemname From Sales_Header Where VNo=@P0", VNo)), CStr(Sales.SalesScalar("Select Max(Systemname) From Sales_Body Where VNo=@P0", VNo)))
         Finally
             Sales.CloseSales(F)
         End Try
@@ -473,6 +475,35 @@ Public Class SalesTests
             Assert.Equal(120D, CDec(Sales.SalesScalar("Select InvoiceValue From Salesorder_Header Where VNo=@P0", VNo)))
             Assert.Null(Sales.SalesScalar("Select Sum(Issued) From StockLedger Where VNo=@P0", VNo))
             Sales.SearchBill(F, VNo)
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' Tools > Sales Order loads an online order into a bill with no lines; a bill with a line keeps it and is asked
+    ' to be saved or cleared first.
+    <Fact>
+    Public Sub AnOnlineOrderLoadsOnlyIntoABillWithNoLines()
+        Session.Login("ADMIN", "admin")
+        Dim Tea = Sales.SalesProduct("SALES TEA", "SAL001", 50)
+        Dim Sugar = Sales.SalesProduct("SALES SUGAR", "SAL002", 80)
+        Sales.SalesExec("Insert Into Onlinesales_order(VNo,AccountID,ProductID,Quantity,Rate) Values('9001',37,@P0,2,80)", Sugar)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Dim PickOrder As Action(Of Form) = Sub(D)
+                                               If Not TypeOf D Is LanvaTec.Online_Salesorder Then Sales.SalesReply(D) : Exit Sub
+                                               D.Text = "9001"
+                                               D.DialogResult = DialogResult.OK
+                                           End Sub
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL001")
+            Program.Answering(PickOrder, Sub() F.BTN_Sales_Order.PerformClick())
+            Assert.Equal(2, F.PGrid.RowCount)
+            Assert.Equal(CStr(Tea), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
+            Assert.Equal("Please Save/Clear Data...", Sales.SalesText(F, "Lstatus"))
+            Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNNew"))
+            Program.Answering(PickOrder, Sub() F.BTN_Sales_Order.PerformClick())
+            Assert.Equal(CStr(Sugar), CStr(F.PGrid.Rows(0).Cells("Product").Tag))
+            Assert.Equal(2D, CDec(F.PGrid.Rows(0).Cells("Quantity").Value))
         Finally
             Sales.CloseSales(F)
         End Try

@@ -203,6 +203,30 @@ Public Class StockTests
         Assert.Equal("-2", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where VNo='" & VNo & "' And Product=" & Sack))
         Assert.Equal("5", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where VNo='" & VNo & "' And Product=" & Packet))
         Assert.Equal("0", StockSteps.StkValue("Select Count(*) From Master_BatchList Where Product=" & Packet))
+
+        ' The recipe emptied on the product card's Sub Items and saved: the list closes with OK and the product keeps
+        ' no sub-product.
+        Dim Master = StockSteps.StkProductMaster()
+        Dim Listed = 0
+        Dim Saved = DialogResult.None
+        StockSteps.StkAnswering(Sub(D)
+                                    If StockSteps.StkMessage(D, New List(Of String)) Then Exit Sub
+                                    If TypeOf D Is frmSearchdialog Then
+                                        StockSteps.StkPick(CType(D, frmSearchdialog), "STK RICE SACK")
+                                    ElseIf TypeOf D Is frm_Product_Inventory Then
+                                        StockSteps.StkPress(CType(D, frm_Product_Inventory).LabelControl1)
+                                    ElseIf TypeOf D Is MASTER_SUBPRODUCT Then
+                                        Dim S = CType(D, MASTER_SUBPRODUCT)
+                                        Listed = S.dgv.Rows.Count - 1
+                                        S.dgv.Rows.RemoveAt(0)
+                                        StockSteps.StkPress(S.btnOk)
+                                        Saved = S.DialogResult
+                                    End If
+                                End Sub, Sub() Master.BTN_Searchproduct.PerformClick())
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() Master.Close())
+        Assert.Equal(1, Listed)
+        Assert.Equal(DialogResult.OK, Saved)
+        Assert.Equal("0", StockSteps.StkValue("Select Count(*) From Master_Sub_Product Where Product=" & Sack))
     End Sub
 
     ' A product the stock ledger names is not deleted ("Could Not Deleted!"); one no entry names is.

@@ -301,6 +301,29 @@ Public Class SupermartTests
             Supermart.MartClose(F)
         End Try
     End Sub
+    ' With the customer's discount (option SM_DISCOUNT at CUSTOMER), a second customer picked on the same bill gives
+    ' the bill that customer's discount alone.
+    <Fact>
+    Public Sub SupermartCustomersDiscountIsTheLastPickedCustomers()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Dim Option1 = Program.MainForm().GENERAL_OPTIONS_1("SM_DISCOUNT")
+        Program.MainForm().GENERAL_OPTIONS_1("SM_DISCOUNT") = "CUSTOMER"
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            For Each C In {"MART TEN CUSTOMER", "MART FIVE CUSTOMER"}
+                If Sales.SalesScalar("Select ID From Master_Account Where Name=@P0", C) Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status,Address1,City,Discount) Values(@P0,@P0,@P0,3,0,'SUNDRY DEBTORS','SUNDRY DEBTORS',@P0,1,'MAIN ROAD','TOWN',@P1)", C, If(C = "MART TEN CUSTOMER", 10, 5))
+            Next
+            Supermart.MartCustomer(F, "MART TEN CUSTOMER")
+            Supermart.MartCustomer(F, "MART FIVE CUSTOMER")
+            Supermart.MartScan(F, "MRT003")
+            F.TQuantity.Text = "5"
+            Assert.Equal(5D, CDec(Val(Sales.SalesText(F, "LDiscount_II"))))
+            Assert.Equal(95D, CDec(Val(Sales.SalesText(F, "LInvoicevalue"))))
+        Finally
+            Program.MainForm().GENERAL_OPTIONS_1("SM_DISCOUNT") = Option1
+            Supermart.MartClose(F)
+        End Try
+    End Sub
     ' Ctrl+B: the delivery dialog (frmDeliverydetails) names the bill's delivery boy, and the bill keeps him.
     <Fact>
     Public Sub SupermartBillKeepsItsDeliveryBoy()

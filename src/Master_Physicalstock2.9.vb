@@ -417,10 +417,14 @@ Partial Public Class Master_Physicalstock2
 
                     ' Body lines are deleted before the header row of the same voucher.
                     Deleted = Cmd_Execute("Delete From " & TABLE & "_Body Where VNo='" + SqlText(TInvoice.Text) & "'")
-                    Deleted = Cmd_Execute("Delete From " & TABLE & "_Header Where VNo='" + SqlText(TInvoice.Text) & "'")
+                    If Deleted Then Deleted = Cmd_Execute("Delete From " & TABLE & "_Header Where VNo='" + SqlText(TInvoice.Text) & "'")
 
-                    MsgBox("Deleted Successfully")
-                    NewSales_Click(sender, e, True, False)
+                    If Deleted Then
+                        MsgBox("Deleted Successfully")
+                        NewSales_Click(sender, e, True, False)
+                    Else
+                        MsgBox("Try Again! Failed")
+                    End If
                 End If
             Else
                 MsgBox("Wrong Password! Can't Delete It")
@@ -440,7 +444,7 @@ Partial Public Class Master_Physicalstock2
     ''' gets only its width updated, so header text, visibility and display order are written once.
     ''' </summary>
     Private Sub SaveTemplate_Click(sender As Object, e As EventArgs) Handles BTNSaveTemplate.Click
-        Dim Success As Boolean = False
+        Dim Success As Boolean = True
         Dim W As Integer = 0
         For i As Integer = 0 To PGrid.Columns.Count - 1
             If SingleInteger("Select Count(*) From GridAdjustment Where Field='" & SqlText(PGrid.Columns(i).Name) & "' And GridName='" & SqlText(Salestype.Text) & "'", False) = 0 Then
@@ -453,7 +457,7 @@ Partial Public Class Master_Physicalstock2
 
                 Success = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)" & _
                                         "Values('" & SqlText(Salestype.Text) & "','" & SqlText(PGrid.Columns(i).Name) & "','" & W & "','" & _
-                                        SqlText(PGrid.Columns(i).HeaderText) & "','" & PGrid.Columns(i).Visible & "','" & PGrid.Columns(i).DisplayIndex & "')")
+                                        SqlText(PGrid.Columns(i).HeaderText) & "','" & PGrid.Columns(i).Visible & "','" & PGrid.Columns(i).DisplayIndex & "')") And Success
 
             Else
                 Try
@@ -461,8 +465,8 @@ Partial Public Class Master_Physicalstock2
                 Catch ex As Exception
                     W = 0
                 End Try
-                Success = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(i).Width & "'" & _
-                                       " Where Field='" & SqlText(PGrid.Columns(i).Name) & "' And GridName='" & SqlText(Salestype.Text) & "'")
+                Success = Cmd_Execute("Update GridAdjustment Set Width='" & W & "'" & _
+                                       " Where Field='" & SqlText(PGrid.Columns(i).Name) & "' And GridName='" & SqlText(Salestype.Text) & "'") And Success
             End If
         Next
         If Success = True Then

@@ -20,7 +20,7 @@ Partial Public Class frmPurchaseinfo
         CashRecipt = 0
         SaveHeader = False
         Strdate = (Format(DateValue, "yyyy-MM-dd"))
-        Strtime = (Format(Now, "hh:mm:ss"))
+        Strtime = (Format(Now, "HH:mm:ss"))
         TDiscountID = ""
         TDiscountID1 = ""
         Dim NetAmount As Decimal

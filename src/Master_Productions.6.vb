@@ -632,6 +632,7 @@ Partial Public Class Master_Productions
                         If Val(RGrid.Rows(IK).Cells(RBALANCEQTY.Name).Value) + Val(RGrid.Rows(IK).Cells(RBALANCEQTY.Name).Tag) < Val(RGrid.Rows(IK).Cells(RQuantity.Name).Value) Then RGrid.Rows(IK).Cells(RQuantity.Name).ErrorText = "Negative Stock" Else RGrid.Rows(IK).Cells(RQuantity.Name).ErrorText = ""
                     End If
                     RGrid.Rows(IK).ErrorText = RGrid.Rows(IK).Cells("rproduct").ErrorText + _
+                                               RGrid.Rows(IK).Cells("rbatchno").ErrorText + _
                                                RGrid.Rows(IK).Cells("runit").ErrorText + _
                                                RGrid.Rows(IK).Cells("rnetamount").ErrorText + _
                                                RGrid.Rows(IK).Cells(RQuantity.Name).ErrorText
@@ -661,8 +662,10 @@ Partial Public Class Master_Productions
                     If Val(PGrid.Rows(IK).Cells("pnetamount").Value) = 0 Then PGrid.Rows(IK).Cells("pnetamount").ErrorText = "Invalid " & PGrid.Columns("pnetamount").Name
                     If Val(PGrid.Rows(IK).Cells("PQuantity").Value) = 0 Then PGrid.Rows(IK).Cells("PQuantity").ErrorText = "Invalid " & PGrid.Columns("PQuantity").Name
                     PGrid.Rows(IK).ErrorText = PGrid.Rows(IK).Cells("pproduct").ErrorText + _
+                                               PGrid.Rows(IK).Cells("pbatchno").ErrorText + _
                                                PGrid.Rows(IK).Cells("punit").ErrorText + _
-                                               PGrid.Rows(IK).Cells("pnetamount").ErrorText
+                                               PGrid.Rows(IK).Cells("pnetamount").ErrorText + _
+                                               PGrid.Rows(IK).Cells("PQuantity").ErrorText
                     If PGrid.Rows(IK).ErrorText <> "" Then PGrid.Focus() : Return PGrid.Rows(IK).ErrorText
                 Catch ex As Exception
                 End Try
@@ -692,7 +695,7 @@ Partial Public Class Master_Productions
             If Val(PGrid.Rows(RN).Cells("PUnitQty").Tag) = 0 Then
                 PGrid.Rows(RN).Cells("PUnitQty").Tag = 1
             End If
-            PGrid.Rows(RN).Cells("PUnitQty").Value = PGrid.Rows(RN).Cells("PQuantity").Value * PGrid.Rows(RN).Cells("PUnitQty").Tag
+            PGrid.Rows(RN).Cells("PUnitQty").Value = Val(PGrid.Rows(RN).Cells("PQuantity").Value) * Val(PGrid.Rows(RN).Cells("PUnitQty").Tag)
 
             UnitQty = Val(PGrid.Rows(RN).Cells("PUnitQty").Value)
             If PGrid.Rows(RN).Tag = 1 Then

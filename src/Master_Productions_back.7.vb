@@ -14,7 +14,7 @@ Partial Public Class Master_Productions_back
         If lstatus.Text = "READ MODE" Then e.Cancel = True
     End Sub
     Private Sub Master_Sales_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If PGrid.RowCount <> 0 = True Or RGrid.RowCount <> 0 = True Then
+        If (PGrid.RowCount = 0 Or PGrid.NewRowIndex = 0) And (RGrid.RowCount = 0 Or RGrid.NewRowIndex = 0) Then
         Else
             e.Cancel = True
             MsgBox("Please data not cleared in " & Me.Text)

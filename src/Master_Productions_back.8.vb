@@ -240,7 +240,7 @@ Partial Public Class Master_Productions_back
             If Val(RGrid.Rows(RN).Cells("RUnitQty").Tag) = 0 Then RGrid.Rows(RN).Cells("RUnitQty").Tag = 1
             ' The Tag holds units per quantity. For example, quantity 3 with Tag 12 gives a unit
             ' quantity of 36.
-            RGrid.Rows(RN).Cells("rUnitQty").Value = RGrid.Rows(RN).Cells("rQuantity").Value * Val(RGrid.Rows(RN).Cells("rUnitQty").Tag)
+            RGrid.Rows(RN).Cells("rUnitQty").Value = Val(RGrid.Rows(RN).Cells("rQuantity").Value) * Val(RGrid.Rows(RN).Cells("rUnitQty").Tag)
             RUnitQty = Val(RGrid.Rows(RN).Cells("rUnitQty").Value)
             ' A row Tag of 1 prices the row by unit quantity; any other Tag prices it by the
             ' entered quantity. With quantity 3, Tag 12 and rate 2, the amount is 72 or 6.

@@ -128,19 +128,20 @@ Public Class DialogTests
         Session.Login("ADMIN", "admin")
         Session.Click(M.PR_PHYSICAL_STOCK)
         Dim P = M.MdiChildren.OfType(Of LanvaTec.Master_Physicalstock2).Single()
-        Dim Moved As DataGridViewCell = Nothing
+        Dim MovedRow As Integer = -1, MovedColumn As String = Nothing
         Program.Answering(Sub(F)
                               Dim G = TryCast(F, LanvaTec.Rep_Gridadjust)
                               If G Is Nothing Then AdminScreens.Answer(F, "OK") : Exit Sub
                               G.DGV.Focus()
                               G.DGV.CurrentCell = G.DGV.Rows(0).Cells(G.LabelName.Index)
                               AdminScreens.Key(G.DGV, Keys.Enter)
-                              Moved = G.DGV.CurrentCell
+                              ' Read while the dialog is open: it is disposed once it closes.
+                              MovedRow = G.DGV.CurrentCell.RowIndex : MovedColumn = G.DGV.CurrentCell.OwningColumn.Name
                               G.Cancel_Button.PerformClick()
                           End Sub, Sub() P.GridAdjustToolStripMenuItem.PerformClick())
         Program.Answering(Sub(F) AdminScreens.Answer(F, "Yes"), Sub() P.Close())
-        Assert.Equal(0, Moved.RowIndex)
-        Assert.Equal("FieldWidth", Moved.OwningColumn.Name)
+        Assert.Equal(0, MovedRow)
+        Assert.Equal("FieldWidth", MovedColumn)
     End Sub
 
     ' Message_Box (Cus_Msg_Box YESNO): deleting a general account asks first; No keeps it, Yes deletes it.

@@ -179,7 +179,8 @@ Public Class StockTests
     End Sub
 
     ' J57 from a sub-product recipe (the Raw Material label): a product kept without batches is issued as itself and its
-    ' sub-product received as itself at its own rate, with no batch made.
+    ' sub-product received as itself at its own rate, with no batch made. Closing the screen before saving is refused
+    ' ("Please data not cleared"), so the lines are kept; once saved, it closes.
     <Fact>
     Public Sub AProductionFromARecipeWithoutBatchesIssuesAndReceivesTheProducts()
         Dim Sack = StockSteps.StkStockAt("STK RICE SACK", "STK STORE S", 10)
@@ -196,9 +197,13 @@ Public Class StockTests
                                     Session.ClickOn(Items.BTN_OK)
                                 End Sub, Sub() Session.ClickOn(P.Label1))
         Dim VNo = P.TInvoice.Text
+        Dim Refused As New List(Of String)
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Refused), Sub() P.Close())
+        Assert.Equal({"Please data not cleared in " & P.Text}, Refused.ToArray())
         Dim Shown As New List(Of String)
         StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() StockSteps.StkPress(P.BTNSave))
         StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() P.Close())
+        Assert.True(P.IsDisposed)
         Assert.Equal({"Production" & vbCrLf & "Job " & VNo & " Created"}, Shown.ToArray())
         Assert.Equal("-2", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where VNo='" & VNo & "' And Product=" & Sack))
         Assert.Equal("5", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where VNo='" & VNo & "' And Product=" & Packet))
@@ -378,6 +383,8 @@ Public Class StockTests
         StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, Shown), Sub() P.Close())
         Assert.Empty(Shown)
         Assert.Equal("3", StockSteps.StkValue("Select Convert(Int,Sum(Receipt-Issued)) From StockLedger Where Type='PHYSICALSTOCK' And Product=" & Id))
+        ' The count's header keeps its value as the net amount, as an edited count does.
+        Assert.Equal("63.00", StockSteps.StkValue("Select Convert(Decimal(18,2),NetAmount) From PHYSICALSTOCK_Header Where VNo=(Select Max(VNo) From PHYSICALSTOCK_Body Where Product=" & Id & ")"))
     End Sub
 
     ' J60: a batch product's line opens the picker of its batches (MASTER_BATCH SELECT) and takes the batch picked with

@@ -68,18 +68,18 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
         CashAmt = Nothing
         oldcash = False
         Dim TDATE As String = Format(DateValue, "yyyy-MM-dd")
-        Billtime = Format(Now(), "hh:mm:ss")
+        Billtime = Format(Now(), "HH:mm:ss")
         Dim FinalPayment1, CashInHand As String
         Dim Roundoff1 As Decimal
         FinalPayment1 = "" : CashInHand = ""
-        Roundoff1 = Math.Round(CDec(NetAmountLBL.Text), Roundoff)
+        Roundoff1 = Math.Round(CDec(NetAmountLBL.Text), Roundoff, MidpointRounding.AwayFromZero)
         Dim Roundedoff As Decimal
         Roundedoff = (Roundoff1 - CDec(NetAmountLBL.Text))
 
         If IsDBNull(TAccount.Tag) = True Then TAccount.Tag = 1
         If Created = 1 Then
             CashAcc = TAccount.Tag
-            CashAmt = Math.Round(Val(NetAmountLBL.Text))
+            CashAmt = Math.Round(Val(NetAmountLBL.Text), 0, MidpointRounding.AwayFromZero)
         Else
             CashAcc = "Null"
             CashAmt = Nothing

@@ -81,12 +81,13 @@ Partial Public Class MASTER_SALES_GST_NEW
         If VNoId = 0 And AccessibleName <> "ESTIMATED" Then
             Try
                 Name = ""
-                ' Picks the first listed company whose name differs from the current one, so with
-                ' two companies Ctrl+U alternates between them.
+                ' Picks the first company after the current one in the list whose name differs,
+                ' wrapping round, so with A, B and C Ctrl+U goes A, B, C, A.
+                Dim StartIndex As Integer = CList.IndexOf(MAINFORM.CompanyName.Caption) + 1
                 For Index = 0 To CList.Count - 1
                     Name = MAINFORM.CompanyName.Caption
-                    If (Name <> CList(Index)) Then
-                        MAINFORM.CompanyName.Caption = CList(Index)
+                    If (Name <> CList((StartIndex + Index) Mod CList.Count)) Then
+                        MAINFORM.CompanyName.Caption = CList((StartIndex + Index) Mod CList.Count)
                         Name = MAINFORM.CompanyName.Caption
                         Exit For
                     End If

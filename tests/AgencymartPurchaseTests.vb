@@ -94,8 +94,28 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
+    ' J48 rounding: a bill whose total ends in exactly .5 (1.25 units at 10) is rounded up, on the screen and on the
+    ' saved bill.
+    <Fact>
+    Public Sub ATotalEndingInAHalfIsRoundedUpOnTheBill()
+        Dim M = AgOpen("PURCHASE")
+        Try
+            PurPickSupplier(M)
+            PurScan(M, PurNewBatchNo())
+            PurEditCell(PurGrid(M), "Quantity", "1.25")
+            Assert.Equal(12.5D, CDec(Val(PurCtl(M, "NetAmountLBL").Text)))
+            Assert.Equal("13", PurCtl(M, "LInvoicevalue").Text)
+            Dim VNo = PurCtl(M, "TInvoice").Text
+            Dim Shown = PurSave(M, "BTNSave")
+            Assert.True(13D = SingleDecimal("Select InvoiceValue From Purchase_Header Where VNo='" & VNo & "'"), String.Join(" // ", Shown))
+        Finally
+            PurClose(M)
+        End Try
+    End Sub
+
     ' J49 return adjustment: saving a purchase return opens the bill adjustment, and the amount set against a purchase
-    ' bill of the supplier is kept (ReturnBillAdjustment_Body) and clears that bill's balance.
+    ' bill of the supplier is kept (ReturnBillAdjustment_Body) and clears that bill's balance. Escape on the bill
+    ' adjustment cancels it: that return is saved with no adjustment.
     <Fact>
     Public Sub PurchaseReturnIsAdjustedAgainstThePurchaseBill()
         Dim M = AgOpen("PURCHASE")
@@ -108,6 +128,19 @@ Public Class AgencymartPurchaseTests
         End Try
         M = AgOpen("PURCHASERETURN", False)
         Try
+            PurPickSupplier(M)
+            PurScan(M, PurNewBatchNo())
+            Dim Escaped = PurCtl(M, "TInvoice").Text
+            Program.Answering(Sub(D)
+                                  If TypeOf D Is LanvaTec.MASTER_RETURNADJUSTMENTS Then
+                                      ' Escape, as the dialog's key handling hands it to the form.
+                                      GetType(Form).GetMethod("ProcessDialogKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(D, {Keys.Escape})
+                                  Else
+                                      PurAnswer(D)
+                                  End If
+                              End Sub, Sub() Session.ClickOn(PurCtl(M, "BTNSave")))
+            Assert.Equal(1, SingleInteger("Select Count(*) From PURCHASERETURN_Header Where VNo='" & Escaped & "'", False))
+            Assert.Equal(0, SingleInteger("Select Count(*) From ReturnBillAdjustment_Body Where VNo='" & Escaped & "'", False))
             PurPickSupplier(M)
             PurScan(M, PurNewBatchNo())
             Dim VNo = PurCtl(M, "TInvoice").Text

@@ -92,7 +92,7 @@ Partial Public Class MASTER_REPORT2
                         If Cmd_Execute("Update Master_Product Set Manufacturer='" & Replace(CStr(search.SEARCHTXT.Tag), "'", "''") & "' Where Name='" & Replace(curvalue, "'", "''") & "'") Then
                             ' The focused row index is taken before the modal message appears, so
                             ' the cell update targets the row that was edited.
-                            Dim ROWINDEX As Integer = GridView1.GetFocusedDataSourceRowIndex
+                            Dim ROWINDEX As Integer = GridView1.FocusedRowHandle
                             Cus_Msg_Box("Updated", "Successfully", False, "", "OK")
                             ' The grid cell is refreshed so no reload is needed. A failure here is
                             ' ignored because the database is already updated.
@@ -124,7 +124,7 @@ Partial Public Class MASTER_REPORT2
                 If search.ShowDialog = Windows.Forms.DialogResult.OK Then
                     If Cus_Msg_Box("Update Group", "Update product Group of " & curvalue & vbCrLf & " to " & search.SEARCHTXT.Text, False, "", "YESNO") = "YES" Then
                         If Cmd_Execute("Update Master_Product Set Manufacturer='" & Replace(CStr(search.SEARCHTXT.Tag), "'", "''") & "' Where Parent='" & Replace(curvalue, "'", "''") & "'") Then
-                            Dim ROWINDEX As Integer = GridView1.GetFocusedDataSourceRowIndex
+                            Dim ROWINDEX As Integer = GridView1.FocusedRowHandle
                             Cus_Msg_Box("Updated", "Successfully", False, "", "OK")
                             ' Only the focused row is refreshed. Other products of the group show
                             ' their old brand until the report is reloaded.

@@ -27,7 +27,7 @@ Partial Public Class Master_Purchase_SUPERMART
         CashAmt = Nothing
         oldcash = False
         Dim TDATE As String = Format(DateValue, "yyyy-MM-dd")
-        Billtime = Format(Now(), "hh:mm:ss")
+        Billtime = Format(Now(), "HH:mm:ss")
         Dim FinalPayment1, CashInHand As String
         Dim Roundoff1 As Decimal
         FinalPayment1 = "" : CashInHand = ""

@@ -34,6 +34,7 @@ Partial Public Class Master_Purchase_SUPERMART
                 Summations("")
             End If
             MST.Close()
+            MST.Dispose()
         Catch ex As Exception
 
         End Try

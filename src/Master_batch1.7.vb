@@ -42,7 +42,7 @@ Partial Public Class MASTER_BATCH1
             If Val(DGV.Rows(I).Cells(COLNAME).Tag) = 0 Then
                 DGV.Rows(I).Cells(COLNAME).Tag = "Null"
             End If
-        Else
+        ElseIf COLNAME <> "BSTAX" Then
             If FLAG Then
                 DGV.Rows(I).Cells(COLNAME).Tag = "Null"
             End If
@@ -205,7 +205,7 @@ Partial Public Class MASTER_BATCH1
     End Sub
 
     Private Sub Btn_updatetemplate_Click(sender As Object, e As EventArgs) Handles BTN_UpTempate.Click
-        Dim _flag As Boolean = False
+        Dim _flag As Boolean = DGV.ColumnCount > 0
         ' An empty GridName falls back to MASTERBATCH, the same default that Template uses.
         If GridName = "" Then GridName = "MASTERBATCH"
         For i As Integer = 0 To DGV.ColumnCount - 1
@@ -213,9 +213,9 @@ Partial Public Class MASTER_BATCH1
             ' A column gets a new row the first time it is saved. Later saves update only its
             ' width, so header text, visibility and position keep their first stored values.
             If SingleInteger("Select Count(*) From GridAdjustment Where Field='" & DGV.Columns(i).Name.Replace("'", "''") & "' And GridName='" & GridName.Replace("'", "''") & "'", False) = 0 Then
-                _flag = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & GridName.Replace("'", "''") & "','" & DGV.Columns(i).Name.Replace("'", "''") & "','" & DGV.Columns(i).Width & "','" & DGV.Columns(i).HeaderText.Replace("'", "''") & "','" & DGV.Columns(i).Visible & "','" & DGV.Columns(i).DisplayIndex & "')")
+                _flag = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & GridName.Replace("'", "''") & "','" & DGV.Columns(i).Name.Replace("'", "''") & "','" & DGV.Columns(i).Width & "','" & DGV.Columns(i).HeaderText.Replace("'", "''") & "','" & DGV.Columns(i).Visible & "','" & DGV.Columns(i).DisplayIndex & "')") And _flag
             Else
-                _flag = Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & DGV.Columns(i).Name.Replace("'", "''") & "' And GridName='" & GridName.Replace("'", "''") & "'")
+                _flag = Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & DGV.Columns(i).Name.Replace("'", "''") & "' And GridName='" & GridName.Replace("'", "''") & "'") And _flag
 
             End If
         Next
@@ -278,7 +278,7 @@ Partial Public Class MASTER_BATCH1
             ' Ctrl+Delete removes the current batch only in EDIT mode, and only after
             ' confirmation.
             If BTN_info = "EDIT" Then
-                If e.KeyCode = Keys.Delete Then
+                If e.KeyCode = Keys.Delete AndAlso Me.DGV.CurrentRow IsNot Nothing Then
                     If MsgBox("Confirm to delete it?" & Me.DGV.CurrentRow.Cells("BatchNo").Value, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         Me.DeleteInfo(Me.DGV.CurrentRow.Tag)
                     End If

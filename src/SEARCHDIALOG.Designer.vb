@@ -258,7 +258,7 @@ Partial Class SEARCHDIALOG
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.CancelButton = Me.BTN_OK
+        Me.CancelButton = Me.BTN_CANCEL
         Me.ClientSize = New System.Drawing.Size(627, 509)
         Me.Controls.Add(Me.Panel12)
         Me.Controls.Add(Me.Panel1)

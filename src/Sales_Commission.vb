@@ -8,7 +8,7 @@ Public Class Sales_Commission
         U_DGV.Rows.Clear()
         Dim dt As New DataTable
         ' Only invoices with no commission (null or 0) for the named customer, oldest first.
-        dt = Get_Datatable("select ID,Account,VNo,Convert(nvarchar(20),Date,3) as BDate,Netamount as Amount,(Select Name+','+City+', ' +Phone1 from Master_account where id=M.Pointscustomer) as Data from sales_header m where isnull(commission,0)=0 And Pointscustomer In (Select id from Master_account where name='" & Replace(ID, "'", "''") & "') Order by Date")
+        dt = Get_Datatable("select ID,Account,VNo,Convert(nvarchar(20),Date,3) as BDate,Netamount as Amount,(Select Name+','+isnull(City,'')+', ' +isnull(Phone1,'') from Master_account where id=M.Pointscustomer) as Data from sales_header m where isnull(commission,0)=0 And Pointscustomer In (Select id from Master_account where name='" & Replace(ID, "'", "''") & "') Order by Date")
         ' Exiting here skips Loaddata, so the old totals stay on screen.
         If dt Is Nothing Then : Exit Sub
         End If

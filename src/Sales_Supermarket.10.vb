@@ -61,6 +61,7 @@ NEW_DUMMY:
                     Dim FFT As New frmTamilproduct
                     If FFT.ShowDialog = System.Windows.Forms.DialogResult.OK Then OWNPRD = FFT.Nametxt.Text
                     FFT.Close()
+                    FFT.Dispose()
                 Else
                     OWNPRD = InputBox("Enter Productname?", "Own Description", "")
                 End If
@@ -120,7 +121,7 @@ NEW_SALES_RATE:
             PGrid.Rows(RowNo).Cells("Package").Tag = DT.Rows(0).Item("Points")
             PGrid.Rows(RowNo).Tag = BAT
             UnitQty = DT.Rows(0).Item("Pl_Qty")
-            Unit = DT.Rows(0).Item("Pl_Unit")
+            If IsDBNull(DT.Rows(0).Item("Pl_Unit")) Then Unit = 0 Else Unit = DT.Rows(0).Item("Pl_Unit")
             UnitName = DT.Rows(0).Item("Pl_UName")
             DefaultUnitID = DT.Rows(0).Item("Pl_DefaultID")
             PGrid.Rows(RowNo).Cells("Unit").Tag = DefaultUnitID : PGrid.Rows(RowNo).Cells("Unit").Value = UnitName

@@ -12,8 +12,9 @@ Partial Public Class Sales_Supermarket
                     If StopVoucher(TInvoice.Text) = True Then Exit Sub
                     If MSG_BOX("YESNO", "Delete", "Confirm To Delete This " & TInvoice.Text & " Voucher?", Windows.Forms.DialogResult.Yes) = Windows.Forms.DialogResult.Yes Then
                         CHECKOK = General_Class.Cmd_Execute("Delete From Netcharges_Body Where VNo='" & TInvoice.Text & "'")
-                        CHECKOK = General_Class.Cmd_Execute("Delete From " & TABLE & "_Body Where VNo='" & TInvoice.Text & "'")
-                        CHECKOK = General_Class.Cmd_Execute("Delete From " & TABLE & "_Header Where VNo='" & TInvoice.Text & "'")
+                        CHECKOK = CHECKOK AndAlso General_Class.Cmd_Execute("Delete From " & TABLE & "_Body Where VNo='" & TInvoice.Text & "'")
+                        CHECKOK = CHECKOK AndAlso General_Class.Cmd_Execute("Delete From " & TABLE & "_Header Where VNo='" & TInvoice.Text & "'")
+                        If CHECKOK = False Then MsgBox("Delete Failed") : Exit Sub
                         MsgBox("Deleted Successfully") : Action = "delete"
                         General_Class.Send_sms(Salestype.Text, Action, TInvoice.Text)
                         New_Click(C_N_New.Name)
@@ -157,6 +158,7 @@ Partial Public Class Sales_Supermarket
             Dim RESCASH As New frmCash
             RESCASH.LInvoicevalue.Text = BALANCEAMT : RESCASH.TCashreceipt.Text = Val(LCash.Text)
             If RESCASH.ShowDialog() = Windows.Forms.DialogResult.OK Then LCash.Text = Val(RESCASH.TCashreceipt.Text)
+            RESCASH.Dispose()
         End If
         If Str = F3_Card.Name Then
             Dim RES5 As New frmCard
@@ -167,7 +169,7 @@ Partial Public Class Sales_Supermarket
                     BALANCEAMT = Val(LCard.Text) + Val(LRefund.Text)
                 End If
             End If
-            If BALANCEAMT = 0 And Val(LCard.Text) = 0 Then Exit Sub
+            If BALANCEAMT = 0 And Val(LCard.Text) = 0 Then RES5.Dispose() : Exit Sub
 
 
             RES5.LInvoicevalue.Text = BALANCEAMT
@@ -176,6 +178,7 @@ Partial Public Class Sales_Supermarket
             If RES5.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 CardBank = RES5.Bankname.Text : CardBankID = RES5.Bankname.Text.Split("~")(1) : CardType = RES5.CardType.Text : LCard.Text = Val(RES5.TAmount.Text)
             End If
+            RES5.Dispose()
         End If
         If Str = F4_Credit.Name Then
             If Val(LCredit.Text) <> 0 Then
@@ -190,6 +193,7 @@ Partial Public Class Sales_Supermarket
             Dim RES4 As New frmCredit
             RES4.LInvoicevalue.Text = BALANCEAMT : RES4.TAmount.Text = Val(LCredit.Text)
             If RES4.ShowDialog() = Windows.Forms.DialogResult.OK Then LCredit.Text = Val(RES4.TAmount.Text)
+            RES4.Dispose()
         End If
         If Str = F6_UPI.Name Then
             If Val(LUPI.Text) <> 0 Then
@@ -207,6 +211,7 @@ Partial Public Class Sales_Supermarket
             If UPI.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 UPI_Bank = UPI.Bankname.Text : UPI_Bankid = UPI.Bankname.Text.Split("~")(1) : UPI_CardType = UPI.CardType.Text : LUPI.Text = Val(UPI.TAmount.Text)
             End If
+            UPI.Dispose()
         End If
         If Str = F7_Cheque.Name Then
             If Val(LCheque.Text) <> 0 Then
@@ -223,6 +228,7 @@ Partial Public Class Sales_Supermarket
             If RES8_1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Cheque_Bank = RES8_1.Bankname.Text : Cheque_BankID = Val(RES8_1.Bankname.Text.Split("~")(1)) : Cheque_No = RES8_1.ChequeNo.Text : Cheque_Date = RES8_1.ChequeDate.EditValue
             End If
+            RES8_1.Dispose()
         End If
         If Str = F9_Wallet.Name Then
             If Val(LVoucher.Text) <> 0 Then
@@ -236,6 +242,7 @@ Partial Public Class Sales_Supermarket
             Dim VOUCHERPAY As New frmWallet
             VOUCHERPAY.LInvoicevalue.Text = BALANCEAMT : VOUCHERPAY.TAmount.Text = Val(LVoucher.Text)
             If VOUCHERPAY.ShowDialog() = Windows.Forms.DialogResult.OK Then LVoucher.Text = Val(VOUCHERPAY.TAmount.Text)
+            VOUCHERPAY.Dispose()
         End If
         If Str = F10_Coupen.Name Then
             Try
@@ -254,6 +261,7 @@ Partial Public Class Sales_Supermarket
                     LCoupenValue.Text = Val(RES9.Amount.Text)
                     LCoupenValue.AccessibleDescription = RES9.AccessibleDescription
                 End If
+                RES9.Dispose()
             Catch ex As Exception
 
             End Try
@@ -271,8 +279,9 @@ Partial Public Class Sales_Supermarket
             Dim RESPOINTSDISCOUNT As New frmPointsdiscount
             RESPOINTSDISCOUNT.LInvoicevalue.Text = BALANCEAMT : RESPOINTSDISCOUNT.TAmount.Text = Val(LPointsDiscount.Text)
             If RESPOINTSDISCOUNT.ShowDialog() = Windows.Forms.DialogResult.OK Then LPointsDiscount.Text = Val(RESPOINTSDISCOUNT.TAmount.Text)
+            RESPOINTSDISCOUNT.Dispose()
         End If
-        LTender.Text = Val(LCash.Text) + Val(LCard.Text) + Val(LCredit.Text) + Val(LCheque.Text) + Val(LUPI.Text) + Val(LPointsDiscount.Text) + Val(LCoupenValue.Text) + Val(LReturnvalue.Text)
+        LTender.Text = Val(LCash.Text) + Val(LCard.Text) + Val(LCredit.Text) + Val(LCheque.Text) + Val(LUPI.Text) + Val(LVoucher.Text) + Val(LPointsDiscount.Text) + Val(LCoupenValue.Text) + Val(LReturnvalue.Text)
         Dim BAL As Decimal = Val(LInvoicevalue.Text) - Val(LTender.Text)
         If BAL > 0 Then BGroup.Text = "Balance" Else BGroup.Text = "Refund"
         LRefund.Text = Math.Abs(BAL)

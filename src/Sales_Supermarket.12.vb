@@ -287,7 +287,10 @@ Partial Public Class Sales_Supermarket
 
             If Val(PGrid.Rows(RowIndex).Tag) = 1 Then
                 If IsDBNull(PGrid.Rows(RowIndex).Cells("BatchNO").Tag) Then
-                ElseIf PGrid.Rows(RowIndex).Cells("BatchNO").Tag = Nothing Then
+                ElseIf PGrid.Rows(RowIndex).Cells("BatchNO").Tag Is Nothing Then
+                    PGrid.Rows(RowIndex).Cells("BatchNO").ErrorText = "Invalid BatchNO"
+                    ErrorString = ErrorString & "BatchNO;"
+                    ErrorFound = True
                 ElseIf PGrid.Rows(RowIndex).Cells("BatchNO").Value.ToString = "" Or Val(PGrid.Rows(RowIndex).Cells("BatchNO").Tag) = 0 Then
                     PGrid.Rows(RowIndex).Cells("BatchNO").ErrorText = "Invalid BatchNO"
                     ErrorString = ErrorString & "BatchNO;"
@@ -372,7 +375,7 @@ Partial Public Class Sales_Supermarket
                     ErrorString = ErrorString & Me.PGrid.Columns("Quantity").HeaderText & ";"
                     PGrid.Rows(RowIndex).Cells("Quantity").ErrorText = "Negative Stock"
                     ErrorFound = True
-                Else
+                ElseIf Not ErrorString.StartsWith("Qty;") Then
 
                     PGrid.Rows(RowIndex).Cells("Quantity").ErrorText = ""
                 End If
@@ -459,7 +462,7 @@ Partial Public Class Sales_Supermarket
 
                 PGrid.CurrentRow.Cells("UnitQty").Value = PGrid.CurrentRow.Cells("Quantity").Value * PGrid.CurrentRow.Cells("UnitQty").Tag
             ElseIf ColumnName = "TAX" Then
-                PGrid.CurrentRow.Cells("TAXAmount").Value = (Val(PGrid.CurrentRow.Cells("TAXAmount").Tag) / 100) * (PGrid.CurrentRow.Cells("SalesRate").Value - (Val(PGrid.CurrentRow.Cells("DiscountRate").Value)))
+                PGrid.CurrentRow.Cells("TAXAmount").Value = (Val(PGrid.CurrentRow.Cells("TAXAmount").Tag) / 100) * (PGrid.CurrentRow.Cells("SalesRate").Value * (1 - (Val(PGrid.CurrentRow.Cells("DiscountRate").Value) / 100)) * Val(PGrid.CurrentRow.Cells("UnitQty").Value))
 
             End If
 

@@ -78,14 +78,14 @@ Partial Public Class Sales_Supermarket
         TBatchNo.Focus()
     End Sub
     Private Sub BTNSaveTemplate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BTNSaveTemplate.Click
-        Dim flag As Boolean = False
+        Dim flag As Boolean = True
         For i As Integer = 0 To PGrid.ColumnCount - 1
             ' Only a column's first save stores header, visibility and display order; later saves
             ' update Width alone.
             If General_Class.SingleInteger("Select Count(*) From GridAdjustment Where Field='" & Replace(PGrid.Columns(i).Name, "'", "''") & "' And GridName='SM_" & Replace(Salestype.Text, "'", "''") & "'", False) = 0 Then
-                flag = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('SM_" & Replace(Salestype.Text, "'", "''") & "','" & Replace(PGrid.Columns(i).Name, "'", "''") & "','" & PGrid.Columns(i).Width & "','" & Replace(PGrid.Columns(i).HeaderText, "'", "''") & "','" & PGrid.Columns(i).Visible & "','" & PGrid.Columns(i).DisplayIndex & "')")
+                flag = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('SM_" & Replace(Salestype.Text, "'", "''") & "','" & Replace(PGrid.Columns(i).Name, "'", "''") & "','" & PGrid.Columns(i).Width & "','" & Replace(PGrid.Columns(i).HeaderText, "'", "''") & "','" & PGrid.Columns(i).Visible & "','" & PGrid.Columns(i).DisplayIndex & "')") And flag
             Else
-                flag = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(i).Width & "' Where Field='" & Replace(PGrid.Columns(i).Name, "'", "''") & "' And GridName='SM_" & Replace(Salestype.Text, "'", "''") & "'")
+                flag = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(i).Width & "' Where Field='" & Replace(PGrid.Columns(i).Name, "'", "''") & "' And GridName='SM_" & Replace(Salestype.Text, "'", "''") & "'") And flag
             End If
         Next
         If (flag = True) Then

@@ -263,7 +263,7 @@ Partial Public Class Sales_Supermarket
 
         ElseIf BARCODE = "BATCH/PRODUCT" Then
             BatchID = SingleInteger("SELECT ID FROM MASTER_BATCHLIST WHERE " & _
-                                    " ID In (Select BatchID from Master_Batchlist_Barcode Where Barcode='" & TBatchNo.Text.Replace("'", "''") & "') Or ( (BATCHNO='" & BARCODEVALUE & "' or Alternatebarcode='" & BARCODEVALUE & "') AND ISNULL(StopSales,0)=0)", False)
+                                    " ID In (Select BatchID from Master_Batchlist_Barcode Where Barcode='" & BARCODEVALUE & "') Or ( (BATCHNO='" & BARCODEVALUE & "' or Alternatebarcode='" & BARCODEVALUE & "') AND ISNULL(StopSales,0)=0)", False)
             Batchcount = SingleInteger("Select Count(*) From Master_BatchList Where ID='" & BatchID & "'", False)
             If Batchcount = 0 Then
                 MsgBox("No Batch Found")

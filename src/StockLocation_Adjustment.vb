@@ -20,29 +20,34 @@ Public Class StockLocation_Adjustment
                 DGV.Rows(i).Cells(StockQty.Name).Tag = Val(DtTemp.Rows(i).Item("Qty"))
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Public Sub SaveData()
         Try
             Dim Trans As Boolean = False
+            Dim Failed As Boolean = False
             For i = 0 To DGV.Rows.Count - 1
                 Dim QtyText As String = DGV.Rows(i).Cells(Qty.Name).Value
                 If QtyText IsNot Nothing Then
                     If QtyText.Replace(" ", "") <> "" Then
                         If SingleInteger("Select Count(*) from Location_Transfer where Location='" & Val(DGV.Rows(i).Cells(Location.Name).Tag) & "' And Product='" & Val(LProductName.Tag) & "'", False) = 0 Then
-                            Trans = Cmd_Execute("Insert Into Location_Transfer(Product,Location,Quantity)Values('" & Val(LProductName.Tag) & "','" & Val(DGV.Rows(i).Cells(Location.Name).Tag) & "','" & Val(DGV.Rows(i).Cells(Qty.Name).Tag) + Val(DGV.Rows(i).Cells(Qty.Name).Value) - Val(DGV.Rows(i).Cells(StockQty.Name).Value) & "')")
+                            If Cmd_Execute("Insert Into Location_Transfer(Product,Location,Quantity)Values('" & Val(LProductName.Tag) & "','" & Val(DGV.Rows(i).Cells(Location.Name).Tag) & "','" & Val(DGV.Rows(i).Cells(Qty.Name).Tag) + Val(DGV.Rows(i).Cells(Qty.Name).Value) - Val(DGV.Rows(i).Cells(StockQty.Name).Value) & "')") Then Trans = True Else Failed = True
                         Else
                             Dim Quan As Decimal = Val(DGV.Rows(i).Cells(Qty.Name).Value) - (Val(DGV.Rows(i).Cells(StockQty.Name).Value) - Val(DGV.Rows(i).Cells(StockQty.Name).Tag))
-                            Trans = Cmd_Execute("Update Location_Transfer Set Quantity='" & Quan & "' where Location='" & Val(DGV.Rows(i).Cells(Location.Name).Tag) & "' And Product='" & Val(LProductName.Tag) & "'")
+                            If Cmd_Execute("Update Location_Transfer Set Quantity='" & Quan & "' where Location='" & Val(DGV.Rows(i).Cells(Location.Name).Tag) & "' And Product='" & Val(LProductName.Tag) & "'") Then Trans = True Else Failed = True
                         End If
                     End If
                 End If
             Next
+            If Failed Then
+                MsgBox("Some location quantities could not be saved.")
+            End If
             If Trans Then
                 Me.DialogResult = System.Windows.Forms.DialogResult.OK
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click

@@ -76,7 +76,7 @@ Public Class TELVIRIX_Short_Report
                         Catch ex As Exception
 
                         End Try
-                        chDate = DGV.Rows(i).Cells(Chequedate.Name).Value
+                        chDate = Convert.ToString(DGV.Rows(i).Cells(Chequedate.Name).Value)
                     End If
                     DGV.Rows(i).Cells(View.Name).Value = "Ok"
                     i = i + 1
@@ -154,9 +154,9 @@ Public Class TELVIRIX_Short_Report
                         chequeForm.LInvoicevalue.Text = DTPC.Rows(i)(0)
                         chequeForm.ChequeDate.EditValue = DTPC.Rows(i)(1)
                         chequeForm.ChequeNo.Text = DTPC.Rows(i)(2)
-                        chequeForm.Bankname.Text = DTPC.Rows(i)(4)
+                        chequeForm.Bankname.Text = Convert.ToString(DTPC.Rows(i)(4))
                         chequeForm.Lstatus.Text = DTPC.Rows(i)(5)
-                        chequeForm.TRemarks.Text = DTPC.Rows(i)(6)
+                        chequeForm.TRemarks.Text = Convert.ToString(DTPC.Rows(i)(6))
                         chequeForm.lvno.Text = voucherNo
                     Next
                     ' Passes OK upward. When this window was opened with ShowDialog, this also

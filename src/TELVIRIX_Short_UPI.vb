@@ -83,7 +83,7 @@ Public Class TELVIRIX_Short_UPI
             bankStr = bankStr & vbTab & bankname & ":" & Value1
             Total.Text = "Total Received:" & Value & "" & bankStr
         Catch ex As Exception
-
+            Cus_Msg_Box(MAINFORM.CompanyName.Caption, ex.Message, False, "", "OK")
         End Try
     End Sub
 
@@ -130,6 +130,7 @@ Public Class TELVIRIX_Short_UPI
                         Me.DialogResult = Windows.Forms.DialogResult.OK
                     End If
                 End If
+                f1.Dispose()
 
             End If
         Catch ex As Exception
@@ -140,9 +141,9 @@ Public Class TELVIRIX_Short_UPI
     Private Sub showhistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearall.Click
         ' DATEVALUE must parse as a date here, and this handler has no Try.
         If Cus_Msg_Box("Confirm to Clear", "Confirm to Clear Upi data " & vbCrLf & "Until " & Format(CDate(DATEVALUE), "dd/MM/yyyy"), False, "", "YESNO") = "YES" Then
-            ' This update has no company, BankReceipt or status filter, so it marks every sales
-            ' row dated up to DATEVALUE.
-            If Cmd_Execute("update Sales_Header set UPIStatus='CLEARED' where DATE<='" & Replace(DATEVALUE, "'", "''") & "'") = True Then
+            ' This update uses the same company, BankReceipt and status filters as the load query,
+            ' so it marks only the listed rows dated up to DATEVALUE.
+            If Cmd_Execute("update Sales_Header set UPIStatus='CLEARED' where isnull(BankReceipt,0)<>0 And IsNull(UPIStatus,'') NOT IN('CLEARED','CANCELLED') " & CompanyStr & " AND DATE<='" & Replace(DATEVALUE, "'", "''") & "'") = True Then
                 Cus_Msg_Box(MAINFORM.CompanyName.Caption, "UPI CLEARD", False, "", "OK")
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             End If

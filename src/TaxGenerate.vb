@@ -13,8 +13,8 @@ Public Class TaxGenerate
             Dim CF As New Sales_GSTR1
             Val1 = False
             CF.Name = "Sales_GSTR1"
-            ' Copied once, when the form is created. A form already in CPanel keeps the values it
-            ' was given then, so a later benefit-mode change does not reach it.
+            ' Copied when the form is created, and again below onto a form already in CPanel, so a
+            ' later benefit-mode change reaches it.
             CF.Invoicevalue = Invoicevalue
             CF.GST_Condition = GST_Condition
             CF.TopLevel = False
@@ -27,6 +27,8 @@ Public Class TaxGenerate
                 CPanel.Controls(X).Hide()
                 If CPanel.Controls(X).Name = "Sales_GSTR1" Then
                     K = CPanel.Controls(X)
+                    K.Invoicevalue = Invoicevalue
+                    K.GST_Condition = GST_Condition
                     My.Settings.Super_DGV = K.DGV
                     My.Settings.Super_ReportTitle = K.SubTitle
                     CPanel.Controls(X).Show()
@@ -52,7 +54,7 @@ Public Class TaxGenerate
     End Sub
     ''' <summary>
     ''' Writes only the visible columns of Super_DGV, with a header row first. Any error is
-    ''' swallowed and no message is shown.
+    ''' shown in a message.
     ''' </summary>
     Public Sub ExportToExcel()
         Try
@@ -114,7 +116,7 @@ Public Class TaxGenerate
                 MsgBox("Exported Cancelled")
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -160,13 +162,16 @@ Public Class TaxGenerate
                 End Try
 
                 ' Runs after the inner Catch, so rows filled before a failure are still saved.
-                ETSheet.SaveAs(S.FileName)
-                MsgBox("Exported")
-                ExcelW.Close()
-                ExcelA.Quit()
-                releaseObject(ExcelA)
-                releaseObject(ExcelW)
-                releaseObject(ETSheet)
+                Try
+                    ETSheet.SaveAs(S.FileName)
+                    MsgBox("Exported")
+                Finally
+                    ExcelW.Close(False)
+                    ExcelA.Quit()
+                    releaseObject(ExcelA)
+                    releaseObject(ExcelW)
+                    releaseObject(ETSheet)
+                End Try
 
 
             End If
@@ -205,7 +210,9 @@ Public Class TaxGenerate
             ' Drops the first earlier preview so that only one "Print" form is kept.
             For X = 0 To CPanel.Controls.Count - 1
                 If CPanel.Controls(X).Name = "Print" Then
+                    Dim OldPreview As Control = CPanel.Controls(X)
                     CPanel.Controls.RemoveAt(X)
+                    OldPreview.Dispose()
                     Exit For
                 End If
             Next

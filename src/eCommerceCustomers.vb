@@ -49,6 +49,7 @@ Public Class eCommerceCustomers
     End Sub
 
     Private Sub REPORTGRID_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles REPORTGRID.CellClick
+        If e.ColumnIndex < 0 Then Exit Sub
         If REPORTGRID.Columns(e.ColumnIndex).Name = "Edit" Then
             Goto_Info("EditAccount", REPORTGRID.CurrentRow.Cells(UAccount.Name).Value, CInt(Val(MAINFORM.Username.Tag)), 0)
             LoadData()

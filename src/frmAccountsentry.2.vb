@@ -126,7 +126,7 @@ Partial Public Class frmAccountsentry
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub frmTENDER_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load

@@ -39,7 +39,7 @@ Partial Public Class frmAddCustomer
                     ElseIf Str = "Customer Only" Then
                         CDTYPE = "3"
                     ElseIf Str = "POSCustomer,Salesman Only" Then
-                        CDTYPE = "3,6"
+                        CDTYPE = "6,14"
                     ElseIf Str = "POSCustomer,Customer,Salesman Only" Then
                         CDTYPE = "3,6,14"
                     ElseIf Str = "POSCustomer,Customer,Salesman,Supplier Only" Then
@@ -58,6 +58,7 @@ Partial Public Class frmAddCustomer
                         ' Val turns a non-numeric tag into 0.
                         TComPerson.Tag = Val(FRMSEARCHACCOUNT.SEARCHTXT.Tag)
                     End If
+                    FRMSEARCHACCOUNT.Dispose()
                 End If
             Catch ex As Exception
 
@@ -97,5 +98,6 @@ Partial Public Class frmAddCustomer
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             End If
         End If
+        FRM.Dispose()
     End Sub
 End Class

@@ -39,11 +39,12 @@ Public Class frmAdvanceBooking
 
     Sub LoadRooms()
 
-        ' Tag keeps a month-first string that is later parsed by CDate, AccessibleDescription
-        ' keeps only the month-first date, and Text shows the day-first value to staff.
-        fromdate.Tag = Format(Now, "MM/dd/yyyy hh:mm ttt")
+        ' Tag keeps the date value that is later read by CDate (the booking form gets it as
+        ' month-first text for its SQL), AccessibleDescription keeps only the month-first date,
+        ' and Text shows the day-first value to staff.
+        fromdate.Tag = Now
         fromdate.AccessibleDescription = Format(Now, "MM/dd/yyyy")
-        todate.Tag = Format(Now.AddDays(1), "MM/dd/yyyy hh:mm ttt")
+        todate.Tag = Now.AddDays(1)
         todate.AccessibleDescription = Format(Now.AddDays(1), "MM/dd/yyyy")
 
         fromdate.Text = Format(Now, "dd/MM/yyyy hh:mm ttt")
@@ -107,14 +108,18 @@ Public Class frmAdvanceBooking
         If RoomID_List.Count = 0 Then Exit Sub
 
         Dim frmNewCheckin = New frmReservationform
-        frmNewCheckin.Text = "TOTAL ROOM:" & RoomNo_List.Count.ToString
+        Dim TotalRooms As Double = 0
+        For Each q In Roomqty_List
+            TotalRooms += Val(q)
+        Next
+        frmNewCheckin.Text = "TOTAL ROOM:" & TotalRooms.ToString
         frmNewCheckin.RoomID_List = RoomID_List
         frmNewCheckin.RoomNo_List = RoomNo_List
         frmNewCheckin.Roomqty_List = Roomqty_List
         frmNewCheckin.LStatus.Text = "BOOKING"
         frmNewCheckin.BTN_UPDATE.Enabled = False
-        frmNewCheckin.PCheckInDate.Tag = fromdate.Tag
-        frmNewCheckin.PCheckoutDate.Tag = todate.Tag
+        frmNewCheckin.PCheckInDate.Tag = Format(fromdate.Tag, "MM/dd/yyyy hh:mm ttt")
+        frmNewCheckin.PCheckoutDate.Tag = Format(todate.Tag, "MM/dd/yyyy hh:mm ttt")
         frmNewCheckin.Check_OUT_Time = CDate(todate.Tag)
         frmNewCheckin.Check_In_Time = CDate(fromdate.Tag)
         frmNewCheckin.BTNSave.Text = "BOOK NOW"
@@ -126,6 +131,7 @@ Public Class frmAdvanceBooking
         If frmNewCheckin.ShowDialog = DialogResult.OK Then
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
         End If
+        frmNewCheckin.Dispose()
     End Sub
 
 

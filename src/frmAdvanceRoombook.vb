@@ -15,7 +15,7 @@ Public Class frmAdvanceRoombook
     Dim RoomNo_List As New ArrayList
     Private Sub frmRoomcheckin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The date label's Tag holds the starting date that Todate_Click hands to the calendar.
-        Fromdate.Tag = Format(Now, "MM/dd/yyyy hh:mm ttt")
+        Fromdate.Tag = Now
         Fromdate.AccessibleDescription = Format(Now, "MM/dd/yyyy")
         Fromdate.Text = Format(Now, "MMMM yyyy")
         MM = Now.Month
@@ -41,7 +41,7 @@ Public Class frmAdvanceRoombook
                 PGrid.Rows(I).HeaderCell.Tag = Val(DT.Rows(I)(0))
                 ' PAlist holds room IDs in grid row order, so IndexOf on a room ID gives its row
                 ' index.
-                PAlist.Add(DT.Rows(I)(0))
+                PAlist.Add(CLng(Val(DT.Rows(I)(0))))
             Next
             ' The month range is built as text with no zero padding, e.g. '2/01/2024' to
             ' '2/29/2024'. day is the check-in day of the month and day2 is the number of whole

@@ -34,9 +34,8 @@ Public Class frmAgencies
                 dataC = dataC & ",~" & CheckedListBox1.CheckedItems(i) & "~"
             Next
             ' This drops the leading comma. For example, checked A and B give "~A~,~B~". With
-            ' nothing checked, Substring(1) throws, the catch returns False and the dialog stays
-            ' open.
-            dataC = dataC.Substring(1)
+            ' nothing checked, the stored value is empty.
+            If dataC.Length > 0 Then dataC = dataC.Substring(1)
 
 
             Dim DESCRIPTION As String = "AUTO_AGENCY_ORDER"
@@ -53,9 +52,11 @@ Public Class frmAgencies
                 batchVal = General_Class.Cmd_Execute("UPDATE General_Settings SET Value1='" & Value1.Replace("'", "''") & "',Value2='" & Value2 & "',Value3='" & Value3 & "',Value4='" & Value4 & "' WHERE DESCRIPTION='" & DESCRIPTION & "'")
                 MAINFORM.GENERAL_OPTIONS_1("AUTO_AGENCY_ORDER") = Value1
             End If
+            If Not batchVal Then MsgBox("Try Again! Failed")
             Return batchVal
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Return False
         End Try
 
     End Function

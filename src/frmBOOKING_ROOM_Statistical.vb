@@ -23,7 +23,7 @@ Public Class frmBOOKING_ROOM_Statistical
 
         ' The first two letters of the upper-cased day name must match an entry in Al, whose order
         ' runs Sunday (0) to Saturday (6).
-        Dim TT As String = Format(Now, "dddd").Substring(0, 2).ToUpper
+        Dim TT As String = New Date(YY, MM, 1).ToString("dddd", System.Globalization.CultureInfo.InvariantCulture).Substring(0, 2).ToUpper
         Dim T_index As String = Al.IndexOf(TT)
 
         LoadChart(Date.DaysInMonth(YY, MM), T_index)
@@ -41,7 +41,7 @@ Public Class frmBOOKING_ROOM_Statistical
             MM = FRMCAL.MCalender.SelectionStart.Month
             YY = FRMCAL.MCalender.SelectionStart.Year
 
-            Dim TT As String = Format(FRMCAL.MCalender.SelectionStart.Date, "dddd").Substring(0, 2).ToUpper
+            Dim TT As String = New Date(YY, MM, 1).ToString("dddd", System.Globalization.CultureInfo.InvariantCulture).Substring(0, 2).ToUpper
             Dim T_index As String = Al.IndexOf(TT)
 
             LoadChart(Date.DaysInMonth(YY, MM), T_index)
@@ -85,31 +85,39 @@ Public Class frmBOOKING_ROOM_Statistical
                 Exit For
             End If
 
-            ' Per room, each booking line counts minus its RoomQty (0 is taken as 1), each block
-            ' counts minus 1, and the room master row counts plus 1, so the sum is the free count.
+            ' Per room, each booking line counts minus its RoomQty (0 is taken as 1), each active
+            ' block counts minus 1, and the room master row counts plus 1, so the sum is the free count.
             ' The checkout day is left out unless check-in and checkout fall on the same day. For
             ' example, in on the 3rd and out on the 5th covers the 3rd and 4th.
             dt = Get_Datatable("Select RoomNo,isnull(sum(Qty),0) as Qty from ( Select (Select RoomNo from Master_room where id=h.RoomNo) as RoomNo,(Select type from Master_room where id=h.RoomNo) as Type,-(case when ROOMQTY=0 then 1 else RoomQty end) AS qty from Hotelroombooking_Body H where vno in (Select id from Hotelbooking_Body where Status IN ('BOOKING','CHECKIN') And '" & MM & "/" & ii & "/" & YY & "' Between convert(date,Checkintime) AND dateadd(day,(case when DATEDIFF (day,convert(date,CheckInTime )," & _
                                "convert(date,CheckoutTime ))<>0 then -1 else 0 end),CONVERT(DATE,CHECKOUTTIME)))  Union All select (Select RooMNo from Master_room where id=h.RoomNo) as RoomNo,(Select type from Master_room where id=h.RoomNo) as Type,-1 as RoomQty from Hotelroomblock_body h where '" & MM & "/" & ii & "/" & YY & "' Between convert(date,StartTime ) AND dateadd(day,(case when DATEDIFF (day,convert(date,Starttime )," & _
-                               "convert(date,Finishtime ))<>0 then -1 else 0 end),CONVERT(DATE,Finishtime)) " & _
+                               "convert(date,Finishtime ))<>0 then -1 else 0 end),CONVERT(DATE,Finishtime)) And Status='Blocked' " & _
                                "Union All Select RoomNo as room,type,1 as Count from Master_Room sh Where RoomType ='ROOM'  )T Group By RoomNo ,Type " & _
                                "Order By RoomNo")
             Dim Qty As Integer
             If dt IsNot Nothing Then
-                ' Result row jj is written to grid row jj. Both queries order by RoomNo, so they
-                ' must return the same rooms in the same order.
+                ' Result row jj is written to the grid row with the same room number; rows for
+                ' rooms not in the grid are skipped.
                 For jj As Integer = 0 To dt.Rows.Count - 1
                     Try
+                        Dim rr As Integer = -1
+                        For r As Integer = 0 To DGV.Rows.Count - 1
+                            If ("" & DGV.Rows(r).Cells(0).Value.ToString) = ("" & dt.Rows(jj).Item(0).ToString) Then
+                                rr = r
+                                Exit For
+                            End If
+                        Next
+                        If rr < 0 Then Continue For
                         Qty = Val(dt.Rows(jj).Item(1))
                         ' Overbooked days go below zero and are shown as 0.
                         If Qty <= 0 Then
                             Qty = 0
                         End If
-                        DGV.Rows(jj).Cells(ii).Value = Qty
+                        DGV.Rows(rr).Cells(ii).Value = Qty
 
 
-                        If Val(DGV.Rows(jj).Cells(ii).Value) = 0 Then
-                            DGV.Rows(jj).Cells(ii).Style.ForeColor = Color.Red
+                        If Val(DGV.Rows(rr).Cells(ii).Value) = 0 Then
+                            DGV.Rows(rr).Cells(ii).Style.ForeColor = Color.Red
                         End If
                     Catch ex As Exception
 
@@ -236,6 +244,11 @@ Public Class frmBOOKING_ROOM_Statistical
             Next
             ' FG stays 0 only on the "Print" pass, when TB was created above.
             If FG = 0 Then
+                Dim OldTB As Control = CPanel.Controls("Print")
+                If OldTB IsNot Nothing Then
+                    CPanel.Controls.Remove(OldTB)
+                    OldTB.Dispose()
+                End If
                 BTN_Print.Text = "Show"
                 CPanel.Controls.Add(TB)
                 TB.Show()

@@ -19,12 +19,12 @@ Public Class frmBOOKING_Type_Statistical
         DGV.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
 
         ' The Tag is the date the month dialog opens on.
-        Fromdate.Tag = Format(Now, "MM/dd/yyyy hh:mm ttt")
+        Fromdate.Tag = Now
         Fromdate.AccessibleDescription = Format(Now, "MM/dd/yyyy")
         Fromdate.Text = Format(Now, "MMMM yyyy")
         MM = Now.Month
         YY = Now.Year
-        Dim SS As String = Format(Now, "dddd").Substring(0, 2).ToUpper
+        Dim SS As String = Format(New Date(YY, MM, 1), "dddd").Substring(0, 2).ToUpper
 
         Dim S As String = Al.IndexOf(SS)
 
@@ -41,7 +41,7 @@ Public Class frmBOOKING_Type_Statistical
             MM = D.MCalender.SelectionStart.Month
             YY = D.MCalender.SelectionStart.Year
 
-            Dim SS As String = Format(D.MCalender.SelectionStart.Date, "dddd").Substring(0, 2).ToUpper
+            Dim SS As String = Format(New Date(YY, MM, 1), "dddd").Substring(0, 2).ToUpper
 
             Dim S As String = Al.IndexOf(SS)
 
@@ -85,9 +85,11 @@ Public Class frmBOOKING_Type_Statistical
             ' June.
             DT = General_Class.Get_Datatable("Select RoomNo,isnull(sum(Qty),0) as Qty from ( Select (Select Shortname from Master_Product where id=(Select type from Master_room where id=h.RoomNo)) as RoomNo,(Select type from Master_room where id=h.RoomNo) as Type,-(case when ROOMQTY=0 then 1 else RoomQty end) AS qty from Hotelroombooking_Body H where vno in (Select id from Hotelbooking_Body where Status IN ('BOOKING','CHECKIN') And '" & MM & "/" & I & "/" & YY & "' Between convert(date,Checkintime) AND dateadd(day,(case when DATEDIFF (day,convert(date,CheckInTime ),convert(date,CheckoutTime ))<>0 then -1 else 0 end),CONVERT(DATE,CHECKOUTTIME)))  Union All select (Select Shortname from Master_Product where id=(Select type from Master_room where id=h.RoomNo)) as RoomNo,(Select type from Master_room where id=h.RoomNo) as Type,-1 as RoomQty from Hotelroomblock_body h where '" & MM & "/" & I & "/" & YY & "' Between convert(date,StartTime ) AND dateadd(day,(case when DATEDIFF (day,convert(date,Starttime ),convert(date,Finishtime ))<>0 then -1 else 0 end),CONVERT(DATE,Finishtime)) Union All Select (Select shortname from Master_Product Where ID=sh.type) as room,type,count(*) from Master_Room sh Where RoomType ='ROOM' Group By Type )T Group By RoomNo ,Type")
             For J = 0 To DT.Rows.Count - 1
-                ' Values are placed by row position, not by name, so they match the room rows only
-                ' when the query returns the same types in the same order as the list at 248.
-                DGV.Rows(J).Cells(I).Value = DT.Rows(J).Item(1)
+                ' Values are placed by matching the type name against the room rows listed at 248,
+                ' so the order of the query rows does not matter.
+                For K = 0 To DGV.Rows.Count - 1
+                    If Convert.ToString(DGV.Rows(K).Cells(0).Value) = DT.Rows(J).Item(0).ToString Then DGV.Rows(K).Cells(I).Value = DT.Rows(J).Item(1)
+                Next
             Next
         Next
         DGV.Columns(0).FillWeight = 300
@@ -184,6 +186,9 @@ Public Class frmBOOKING_Type_Statistical
                 BTN_Print.Text = "Show"
                 CPanel.Controls.Add(Obj)
                 Obj.Show()
+            Else
+                Dim Old As Control = CPanel.Controls("Print")
+                If Old IsNot Nothing Then CPanel.Controls.Remove(Old) : Old.Dispose()
             End If
         Catch ex As Exception
 

@@ -1,5 +1,7 @@
 Public Class frmBULKProductUpdate
 
+    Private WarrantyUpdateFailed As Boolean = False
+
     Private Sub frmBULKProductUpdate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LoadGroup()
     End Sub
@@ -16,6 +18,7 @@ Public Class frmBULKProductUpdate
                 Groupname.Properties.Items.Add(Dt.Rows(i)(0))
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -30,14 +33,16 @@ Public Class frmBULKProductUpdate
                 Productname.Properties.Items.Add(Dt.Rows(i)(0))
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
     Private Sub Btn_Update_Click(sender As Object, e As EventArgs) Handles Btn_Update.Click
         Dim Status As Boolean = False
         Dim ConDin As String = ""
-        ' If any of the three combos is empty, Status stays False and no message is shown.
-        If Groupname.Text <> "" And Productname.Text <> "" And Batch.Text <> "" Then
+        ' If any of the three combos is empty, or the field is not one of the listed columns,
+        ' Status stays False and no message is shown.
+        If Groupname.Text <> "" And Productname.Text <> "" And Batch.Text <> "" And Batch.Properties.Items.Contains(Batch.Text) Then
             ' "All" is the first entry LoadProduct adds and stands for every product in the group.
             If Productname.Text = "All" Then
                 ' Only products whose total Receipt minus total Issued in StockLedger is above
@@ -55,12 +60,17 @@ Public Class frmBULKProductUpdate
                 ' Reusing ConDin rebuilds warranty text for exactly the batches just updated. Only
                 ' the three month fields lead here; Discount never changes WarrantyDetails.
                 Update_DiscountInfo(ConDin)
+                If WarrantyUpdateFailed = True Then
+                    MsgBox("Warranty details were not fully updated.", MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End If
             End If
             Cus_Msg_Box(Batch.Text & "='" & Valuetxt.Text & "'", "Updated Successfully", False, "", "OK")
         End If
     End Sub
 
     Public Sub Update_DiscountInfo(ByVal condi As String)
+        WarrantyUpdateFailed = False
         Try
             Dim ITable As New DataTable
             ' Null month fields read as 0, so a missing field does not stop the total.
@@ -79,9 +89,11 @@ Public Class frmBULKProductUpdate
                     Dim Month As Integer = TotalMonth - (year * 12)
                     MonthYear = year & " Years " & Month & " Months"
                 End If
-                Call Cmd_Execute("Update Master_Batchlist Set WarrantyDetails='" & MonthYear & "' " & "Where ID='" & ITable.Rows(i)("ID") & "' ")
+                If Cmd_Execute("Update Master_Batchlist Set WarrantyDetails='" & MonthYear & "' " & "Where ID='" & ITable.Rows(i)("ID") & "' ") = False Then WarrantyUpdateFailed = True
             Next
         Catch ex As Exception
+            WarrantyUpdateFailed = True
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 

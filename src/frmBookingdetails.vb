@@ -73,7 +73,10 @@ Public Class frmBookingdetails
                 If MsgBox("Confirm to SET This Booking (" & PGrid.CurrentRow.Cells(BNo.Name).Value & ") To NOSHOW", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     ' Updates every row with this booking number, since one booking can fill
                     ' several grid rows.
-                    Cmd_Execute("Update HotelBooking_Body Set STATUS='NOSHOW' WHERE VNO='" & Replace(Convert.ToString(PGrid.CurrentRow.Cells(BNo.Name).Value), "'", "''") & "'")
+                    If Not Cmd_Execute("Update HotelBooking_Body Set STATUS='NOSHOW' WHERE VNO='" & Replace(Convert.ToString(PGrid.CurrentRow.Cells(BNo.Name).Value), "'", "''") & "'") Then
+                        MsgBox("Could not set the booking to NOSHOW", MsgBoxStyle.Critical)
+                        Exit Sub
+                    End If
                     ' In a modal dialog this closes the form, so the grid is not reloaded.
                     Me.DialogResult = Windows.Forms.DialogResult.OK
                 End If

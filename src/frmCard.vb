@@ -62,22 +62,21 @@ Public Class frmCard
 
         Dim _KeyAscii As String = Asc(e.KeyChar)
         Dim Send As Decimal
-        If TAmount.SelectionLength = 0 Then
+        Dim NewText As String = TAmount.Text.Remove(TAmount.SelectionStart, TAmount.SelectionLength).Insert(TAmount.SelectionStart, e.KeyChar.ToString())
             Select Case _KeyAscii
                 ' Backspace always passes, so the amount can be reduced.
                 Case 8
 
                 Case Else
-                    ' Checks the text as it would be with this key added at the end, and drops the
-                    ' key if the amount would then exceed the invoice value. Example: invoice 100,
-                    ' text "10", key "5" gives 105, so the key is rejected.
-                    Send = Val(LInvoicevalue.Text) - Val(TAmount.Text & e.KeyChar)
+                    ' Checks the text as it would be with this key typed at the caret, replacing any
+                    ' selection, and drops the key if the amount would then exceed the invoice value.
+                    ' Example: invoice 100, text "10", key "5" at the end gives 105, so the key is rejected.
+                    Send = Val(LInvoicevalue.Text) - Val(NewText)
                     If Send < 0 Then
                         e.KeyChar = ""
                     End If
 
             End Select
-        End If
 
     End Sub
 

@@ -84,9 +84,11 @@ Public Class frmCardsales
             ' cancel URL and body. Fewer fields throw here, and the catch logs it.
             RegUrl = CARDURL.Split("~")(0)
             RegParam = CARDURL.Split("~")(1)
-            ' The username sits inside the format pattern, so any format letters in it are also
-            ' read as date parts.
-            tv = Format(Now, "ddmyy" & MAINFORM.Username.Tag & "HHmmssfff")
+            Appno = ""
+            TransactionNo.Text = ""
+            ' The username is placed between the date part and the time part.
+            Dim dNow As Date = Now
+            tv = Format(dNow, "ddMyy") & MAINFORM.Username.Tag & Format(dNow, "HHmmssfff")
             Dim Status As String = ""
             RegParam = RegParam.Replace("#vno#", tv)
             ' Val takes only the leading number of the mode name, so a name without leading digits
@@ -101,8 +103,7 @@ Public Class frmCardsales
             Res = General_Class.SendRequest(URLNew, NewData, "application/json", "POST", "")
             Dim dt As DataTable = ConvertJsonToDataTable(Res)
             Apptype = ""
-            ' Appno changes only on APPROVED, so after any other reply the previous Appno is still
-            ' written to TransactionNo.
+            ' Appno is set only on APPROVED, so after any other reply TransactionNo is left empty.
             If dt.Rows.Count <> 0 Then
                 Apptype = dt.Rows(0)("ResponseMessage")
                 If Apptype = "APPROVED" Then
@@ -162,6 +163,7 @@ Public Class frmCardsales
             TransactionNo.Text = Appno
 
             LApproval.Text = Apptype
+            Status.Text = Apptype
             Return Status.Text
         Catch ex As Exception
             Status.Text = ex.Message

@@ -37,7 +37,7 @@ Public Class frmDaybook_Advance
             ' values.
             Receipttxt.Text = "" : Paymenttxt.Text = "" : ParticularTxt.Text = ""
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 

@@ -27,21 +27,20 @@ Public Class frmDeliverdetails
     End Sub
 
     Private Sub Btn_updatetemplate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_updatetemplate.Click
-        Dim bol As Boolean = False
+        Dim bol As Boolean = DGV.ColumnCount > 0
         ' Tag must be set before this menu item is used; a Nothing Tag throws here.
-        Dim GridName As String = Me.Tag.ToString.ToUpper & "_NETCHARGES"
+        Dim GridName As String = Me.Tag.ToString & "_DELIVERY"
         For i As Integer = 0 To DGV.ColumnCount - 1
             ' A stored row is looked up by column name and grid name. Only its first insert writes
             ' the header, visibility and display order; later saves change only Width.
             If General_Class.SingleInteger("Select Count(*) From GridAdjustment Where Field='" & DGV.Columns(i).Name.ToString.Replace("'", "''") & "' And GridName='" & GridName.Replace("'", "''") & "'", False) = 0 Then
 
-                bol = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & GridName.Replace("'", "''") & "','" & DGV.Columns(i).Name.ToString.Replace("'", "''") & "','" & DGV.Columns(i).Width & "','" & DGV.Columns(i).HeaderText.ToString.Replace("'", "''") & "','" & DGV.Columns(i).Visible & "','" & DGV.Columns(i).DisplayIndex & "')")
+                bol = General_Class.Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('" & GridName.Replace("'", "''") & "','" & DGV.Columns(i).Name.ToString.Replace("'", "''") & "','" & DGV.Columns(i).Width & "','" & DGV.Columns(i).HeaderText.ToString.Replace("'", "''") & "','" & DGV.Columns(i).Visible & "','" & DGV.Columns(i).DisplayIndex & "')") And bol
             Else
-                bol = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & DGV.Columns(i).Name.ToString.Replace("'", "''") & "' And GridName='" & GridName.Replace("'", "''") & "'")
+                bol = General_Class.Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & DGV.Columns(i).Name.ToString.Replace("'", "''") & "' And GridName='" & GridName.Replace("'", "''") & "'") And bol
             End If
         Next
-        ' bol is overwritten on each pass, so the message reports only the last column's
-        ' statement.
+        ' bol stays True only if every column's statement succeeded.
         If bol = True Then
             MsgBox("Stored successfully")
         Else
@@ -55,9 +54,9 @@ Public Class frmDeliverdetails
         Dim GET_RECORD As New SEARCHDIALOG
         GET_RECORD.Tag = TableName
         GET_RECORD.AccessibleDescription = " and AccountType IN (9,10)"
-        DGV.Rows(I).Cells(J).Value = ""
         Dim Get_Tag As Object = DGV.Rows(I).Cells(J).Tag
         Dim Get_Value As Object = DGV.Rows(I).Cells(J).Value
+        DGV.Rows(I).Cells(J).Value = ""
         If GET_RECORD.ShowDialog() = Windows.Forms.DialogResult.OK Then
             DGV.Rows(I).Cells(J).Tag = GET_RECORD.SEARCHTXT.Tag
             DGV.Rows(I).Cells(J).Value = GET_RECORD.SEARCHTXT.Text

@@ -1,7 +1,7 @@
 Public Class frmExpenses
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
-        ' Val reads only a leading number, so a blank or non-numeric amount becomes 0 and passes.
-        If LRoomNo.Text = "" Or ParticularTxt.Text = "" Or Val(AmountTXT.Text) < 0 Then
+        ' Val reads only a leading number, so the amount must also be numeric as a whole.
+        If LRoomNo.Text = "" Or ParticularTxt.Text = "" Or Not IsNumeric(AmountTXT.Text) OrElse Val(AmountTXT.Text) < 0 Then
             MsgBox("Invalid Input")
         Else
             Me.DialogResult = System.Windows.Forms.DialogResult.OK

@@ -156,8 +156,8 @@ Partial Public Class frmHOTEL_KOT
             End If
         End If
         TAccount.Text = General_Class.SingleString("Select IsNull(Name,'') +' '+IsNull(Phone1,'')+' '+IsNull(Address1,'')+' '+IsNull(City,'') FullName from Master_Account Where ID='" & TAccount.Tag & "'") + vbNewLine
-        TAccount.AccessibleName += General_Class.SingleString("Select PRICELIST from Master_Account Where ID='" & TAccount.Tag & "'")
-        TAccount.AccessibleDescription += General_Class.SingleString("Select DISCOUNT from Master_Account Where ID='" & TAccount.Tag & "'")
+        TAccount.AccessibleName = General_Class.SingleString("Select PRICELIST from Master_Account Where ID='" & TAccount.Tag & "'")
+        TAccount.AccessibleDescription = General_Class.SingleString("Select DISCOUNT from Master_Account Where ID='" & TAccount.Tag & "'")
         Customer_accountType = SingleInteger("Select AccountType from Master_Account Where ID='" & TAccount.Tag & "'", False)
     End Sub
     Sub RoomNo(Roomno As String)
@@ -175,7 +175,7 @@ Partial Public Class frmHOTEL_KOT
                 LBookingNo.Tag = Dtable.Rows(0).Item(0)
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -98,6 +98,7 @@ Partial Public Class frmHOTEL_KOT
             ' must be updated together.
             TDate.Text = Format(objsearch.MCalender.Value, "dd/MM/yyyy") : TDate.Tag = Format(objsearch.MCalender.Value, "MM/dd/yyyy")
         End If
+        objsearch.Dispose()
     End Sub
 
 End Class

@@ -75,6 +75,7 @@ Partial Public Class frmHOTEL_KOT_Qty
                 LBankName.Text = F.BankName.Text
                 ShowHide()
             End If
+            F.Dispose()
         ElseIf LTerm.Text = "CARD" Then
             If Val(TAccount.Tag) <> 37 Then
                 LTerm.Text = "CREDIT"
@@ -96,6 +97,7 @@ Partial Public Class frmHOTEL_KOT_Qty
             LBankName.Text = F.BankName.Text
             ShowHide()
         End If
+        F.Dispose()
 
 
     End Sub

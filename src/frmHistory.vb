@@ -35,7 +35,7 @@ Public Class frmHistory
                 HDGV.Rows(n).Cells(Remarks.Name).Value = DT.Rows(n).Item("Symptoms")
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

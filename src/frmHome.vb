@@ -220,7 +220,7 @@ Public Class frmHome
         FRM.Text = "15 AGE Balance"
         ' The VNo column carries the age in days, counted to today's date rather than the chosen
         ' day, and the list is sorted oldest first.
-        FRM.Query = "Select  Name as CName,Phone1 as Contact,Datediff(Day,Max(Date),'" & Format(Date.Today, "yyyy-MM-dd") & "') as VNo ,0 as Netamount, Convert(Decimal(15,2),Sum(Balance)) as Balance from (  Select (Select Startdate from Master_Company Where ID=1) as Date,Phone1,Name,(Select SUM(IsNull(Debit,0)-ISNULL(Credit,0)) from S_B_AccountLedger  Where " & CompanyStr1 & "  M.ID=Account) as Balance  from Master_Account M Where AccountType In (3)   Union All   Select Max(date) as Date,(Select Phone1  from Master_Account Where ID=M.Account ) as Phone1,(Select Name from Master_Account Where ID=M.Account ) as Name,0 as Balance from Sales_Header M Where " & CompanyStr1 & "  Account In (Select ID from Master_Account Where   AccountType In (3))  Group By Account  )T  group by Name,Phone1 Having SUM(Balance)>0 And Datediff(Day,Max(Date),'" & TL_Date.Tag & "')>=15 Order BY VNo Desc"
+        FRM.Query = "Select  Name as CName,Phone1 as Contact,Datediff(Day,Max(Date),'" & Format(Date.Today, "yyyy-MM-dd") & "') as VNo ,0 as Netamount, Convert(Decimal(15,2),Sum(Balance)) as Balance from (  Select (Select Startdate from Master_Company Where ID=" & MAINFORM.CompanyName.Tag & ") as Date,Phone1,Name,(Select SUM(IsNull(Debit,0)-ISNULL(Credit,0)) from S_B_AccountLedger  Where " & CompanyStr1 & "  M.ID=Account) as Balance  from Master_Account M Where AccountType In (3)   Union All   Select Max(date) as Date,(Select Phone1  from Master_Account Where ID=M.Account ) as Phone1,(Select Name from Master_Account Where ID=M.Account ) as Name,0 as Balance from Sales_Header M Where " & CompanyStr1 & "  Account In (Select ID from Master_Account Where   AccountType In (3))  Group By Account  )T  group by Name,Phone1 Having SUM(Balance)>0 And Datediff(Day,Max(Date),'" & TL_Date.Tag & "')>=15 Order BY VNo Desc"
         If FRM.ShowDialog = Windows.Forms.DialogResult.OK Then
         End If
     End Sub
@@ -244,6 +244,7 @@ Public Class frmHome
                 End If
             End Using
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub

@@ -87,7 +87,8 @@ Partial Public Class frmInternaltransfer
             ' Totals are recalculated once, after every line is in the grid.
             Call Calcul()
         Catch ex As Exception
-
+            Clear()
+            MessageBox.Show(ex.Message, "Internal Transfer", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>

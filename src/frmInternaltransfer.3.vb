@@ -33,7 +33,7 @@ Partial Public Class frmInternaltransfer
 
             End Try
         End If
-        Dim [Cstr] As String = BCode.Replace("'", "''").Replace(",", "','")
+        Dim [Cstr] As String = BCode.Replace("'", "''")
         Dim slctlocal As String = ""
         Dim slcttotallocal As String = ""
         Dim slctcompny As String = ""

@@ -49,6 +49,8 @@ Public Class frmInternaltransfer_newmodern
             Next
 
         Catch ex As Exception
+            Clear()
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -323,6 +325,8 @@ Public Class frmInternaltransfer_newmodern
 
             Return True
         Catch ex As Exception
+            lstatus.Text = ex.Message
+            Return False
         End Try
 
     End Function

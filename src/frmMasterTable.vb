@@ -42,7 +42,7 @@ Public Class frmMasterTable
     Sub loadgrid()
 
     End Sub
-    Dim QUERY As String = "Select ID,(Case When Parent='TABLE' THEN 1 WHEN Parent='ROOM' THEN 2 ELSE 3 END) AS C_ID,Name,ShortName as Code,Parent,AccountType  from Master_Account m Where Accounttype=17 And Root='TABLE' And IsNull(IsGroup,0)=0  Order By C_ID, Case when isNumeric(shortname)=1 then convert(decimal(15,2),Shortname) else 0 end, Parent,Name"
+    Dim QUERY As String = "Select ID,(Case When Parent='TABLE' THEN 1 WHEN Parent='ROOM' THEN 2 ELSE 3 END) AS C_ID,Name,ShortName as Code,Parent,AccountType  from Master_Account m Where Accounttype=17 And Root='TABLE' And IsNull(IsGroup,0)=0  Order By C_ID, Parent, Case when isNumeric(shortname)=1 then convert(decimal(15,2),Shortname) else 0 end, Name"
     Dim Qry As String = ""
     Dim S_txt_count As Integer = 0
     Dim ID As Integer = 0

@@ -122,6 +122,8 @@ Public Class frmMastercustomer
             Add.AccountType = Accounttype
             Add.Root = Root
             Add.ID = ID
+            ' The group picked above becomes the parent once the form's Load has filled its list.
+            If G <> "" Then AddHandler Add.Load, Sub() Add.Parenttxt.Text = G
             If Root = "EMPLOYEE" Then
                 Add.Salary.PageVisible = True
                 Add.TabPane1.SelectedPage = Add.Account
@@ -184,7 +186,7 @@ Public Class frmMastercustomer
     End Sub
 
     Private Sub BTN_Searchproduct_Click(sender As Object, e As EventArgs) Handles BTN_Searchproduct.Click
-        Dim SIC As New frmSearchdialog
+        Using SIC As New frmSearchdialog
         SIC.Tag = "ACCOUNT"
         ' This filter text is appended by the search dialog. If no account is picked, Val gives 0
         ' and the new-account path is taken.
@@ -192,6 +194,7 @@ Public Class frmMastercustomer
         If SIC.ShowDialog = DialogResult.OK Then
             EDITPRODUCT(Val(SIC.SEARCHTXT.Tag))
         End If
+        End Using
 
 
     End Sub

@@ -109,9 +109,9 @@ Public Class frmMealsAttandance
     ''' </summary>
     Sub UpdateDATA(i As Integer, j As Integer)
         Try
-            ' Only Qty or Rate edits are saved. Narrations is stored with them, but editing it
-            ' alone does not trigger a save.
-            If Me.PGRID.Columns(j).Name = Qty.Name Or Me.PGRID.Columns(j).Name = Rate.Name Then
+            ' Only Qty or Rate edits on item rows (FlatNo Tag holds the product ID) are saved.
+            ' Narrations is stored with them, but editing it alone does not trigger a save.
+            If (Me.PGRID.Columns(j).Name = Qty.Name Or Me.PGRID.Columns(j).Name = Rate.Name) And Val(PGRID.Rows(i).Cells(FlatNo.Name).Tag) <> 0 Then
 
                 ' Example: Qty 2 × Rate 45 gives an Amount of 90.
                 PGRID.Rows(i).Cells(Amount.Name).Value = Val(PGRID.Rows(i).Cells(Qty.Name).Value) * Val(PGRID.Rows(i).Cells(Rate.Name).Value)
@@ -139,12 +139,12 @@ Public Class frmMealsAttandance
         Summations()
     End Sub
     Private Sub ChangeRateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChangeRateToolStripMenuItem.Click
-        Dim NewRate As Decimal = InputBox("Enter Rate", "Rate", Val(PGRID.CurrentRow.Cells(Rate.Name).Value))
+        Dim NewRate As Decimal = Val(InputBox("Enter Rate", "Rate", Val(PGRID.CurrentRow.Cells(Rate.Name).Value)))
         If MsgBox("Confirm To Change " & PGRID.CurrentRow.Cells(Account.Name).Value & ",Rate=" & NewRate, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             PGRID.CurrentRow.Cells(Rate.Name).Value = Val(NewRate)
             ' A zero rate is shown in the grid but never written to the sales records.
             If Val(NewRate) <> 0 Then
-                UpdateDATA(PGRID.CurrentCell.RowIndex, PGRID.CurrentCell.ColumnIndex)
+                UpdateDATA(PGRID.CurrentCell.RowIndex, Rate.Index)
             End If
         End If
     End Sub

@@ -15,7 +15,7 @@ Public Class frmMiscellaneous
         If DateSelect.ShowDialog() = Windows.Forms.DialogResult.OK Then
             TDate.Text = Format(DateSelect.MCalender.SelectionStart.Date, "dddd dd,MMMM,yyyy")
             DateValue = Format(DateSelect.MCalender.SelectionStart.Date, "MM/dd/yyyy")
-            Get_Voucherinfo(0)
+            Calculation()
         End If
     End Sub
     Sub Get_Voucherinfo(ByVal vnoid As String)
@@ -129,7 +129,7 @@ Public Class frmMiscellaneous
         If TAddress.Text = "" Then Str += " Address,"
         If TCity.Text = "" Then Str += " City,"
         For k As Integer = 0 To Me.DGV.Rows.Count - 2
-            If Me.DGV.Rows(k).Cells(Particular.Name).Value.ToString.Replace(" ", "") = "" Then Str += " R-(" & k & ")-Particular,"
+            If Convert.ToString(Me.DGV.Rows(k).Cells(Particular.Name).Value).Replace(" ", "") = "" Then Str += " R-(" & k & ")-Particular,"
             If Val(Me.DGV.Rows(k).Cells(Qty.Name).Value) <= 0 Then Str += " R-(" & k & ")-Qty,"
             If Val(Me.DGV.Rows(k).Cells(Rate.Name).Value) <= 0 Then Str += " R-(" & k & ")-Rate,"
             If Val(Me.DGV.Rows(k).Cells(Amount.Name).Value) <= 0 Then Str += " R-(" & k & ")-Amount,"
@@ -148,15 +148,17 @@ Public Class frmMiscellaneous
         If (Val(LVNo.Tag)) = 0 Then Newvoucher()
         Dim insertQuery As String = ""
         Dim SAVED As Boolean = False
+        Dim Failed As Boolean = False
         For k As Integer = 0 To Me.DGV.Rows.Count - 2
             If (Val(Me.DGV.Rows(k).Tag)) = 0 Then
                 insertQuery = "Insert into HotelMiscellaneous_body (VNo,customer,Event,Remarks,city,mobileno,address,gstno,date,particular,qty,rate,tax,Taxamount,amount,time)Values('" & LVNo.Text & "',N'" & TCustomer.Text.Replace("'", "") & "',N'" & TEvent.Text.Replace("'", "") & "',N'" & TRemarks.Text.Replace("'", "") & "',N'" & TCity.Text.Replace("'", "") & "','" & TMobile.Text.Replace("'", "") & "','" & TAddress.Text.Replace("'", "") & "','','" & DateValue & "',N'" & Me.DGV.Rows(k).Cells(Particular.Name).Value.ToString.Replace("'", "") & "','" & Val(Me.DGV.Rows(k).Cells(Qty.Name).Value) & "','" & Val(Me.DGV.Rows(k).Cells(Rate.Name).Value) & "','" & Val(Me.DGV.Rows(k).Cells(Tax.Name).Value) & "','" & Val(Me.DGV.Rows(k).Cells(TaxAmount.Name).Value) & "','" & Val(Me.DGV.Rows(k).Cells(Amount.Name).Value) & "','" & Format(Now, "hh:mm ttt") & "')"
                 If Cmd_Execute(insertQuery.ToUpper) = True Then
-                    Me.DGV.Rows(k).Tag = SingleInteger("Select Id from HotelMiscellaneous_body Where VNo='" & LVNo.Text & "' And Customer='" & TCustomer.Text.Replace("'", "") & "' And Product=N'" & Me.DGV.Rows(k).Cells(Particular.Name).Value.ToString.Replace("'", "") & "'", False)
+                    Me.DGV.Rows(k).Tag = SingleInteger("Select Id from HotelMiscellaneous_body Where VNo='" & LVNo.Text & "' And Customer='" & TCustomer.Text.Replace("'", "") & "' And Particular=N'" & Me.DGV.Rows(k).Cells(Particular.Name).Value.ToString.Replace("'", "") & "'", False)
                     LVNo.Tag = SingleInteger("Select Id from HotelMiscellaneous_body Where VNo='" & LVNo.Text & "'", False)
                     SAVED = True
                 Else
                     Me.DGV.Rows(k).ErrorText = "Error In " & k
+                    Failed = True
                 End If
             Else
                 insertQuery = "Update HotelMiscellaneous_body Set customer=N'" & TCustomer.Text.Replace("'", "") & "',Event=N'" & TEvent.Text.Replace("'", "") & "',Time='" & Format(Now, "hh:mm ttt") & "',Remarks=N'" & TRemarks.Text.Replace("'", "") & "',mobileno=N'" & TMobile.Text.Replace("'", "") & "',address=N'" & TAddress.Text.Replace("'", "") & "',city=N'" & TCity.Text.Replace("'", "") & "',date='" & DateValue & "',particular=N'" & Me.DGV.Rows(k).Cells(Particular.Name).Value.ToString.Replace("'", "") & "',qty='" & Val(Me.DGV.Rows(k).Cells(Qty.Name).Value) & "',rate='" & Val(Me.DGV.Rows(k).Cells(Rate.Name).Value) & "',Tax='" & Val(Me.DGV.Rows(k).Cells(Tax.Name).Value) & "',Taxamount='" & Val(Me.DGV.Rows(k).Cells(TaxAmount.Name).Value) & "',amount='" & Val(Me.DGV.Rows(k).Cells(Amount.Name).Value) & "' Where id='" & Val(Me.DGV.Rows(k).Tag) & "'"
@@ -164,9 +166,14 @@ Public Class frmMiscellaneous
                     SAVED = True
                 Else
                     Me.DGV.Rows(k).ErrorText = "Error In " & k
+                    Failed = True
                 End If
             End If
         Next
+        If Failed Then
+            MsgBox("Some rows could not be saved. Please check the marked rows.")
+            Exit Sub
+        End If
         If (SAVED = True And Str = "Print") Then
             Set_PrintInfo("Miscellaneous", LVNo.Text, False, "", 0, "")
         End If

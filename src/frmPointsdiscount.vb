@@ -18,9 +18,9 @@ Public Class frmPointsdiscount
             ' Backspace only shrinks the amount, so it is never refused.
             If ASCIINO = 8 Then Exit Sub
             If TAmount.SelectionLength = 0 Then
-                ' With text selected the key replaces it, so appending would misjudge; only
+                ' With text selected the key replaces it, so inserting would misjudge; only
                 ' unselected input is checked.
-                Dim bal As Decimal = Val(LInvoicevalue.Text) - Val(TAmount.Text & e.KeyChar)
+                Dim bal As Decimal = Val(LInvoicevalue.Text) - Val(TAmount.Text.Insert(TAmount.SelectionStart, e.KeyChar.ToString()))
                 If bal < 0 Then
                     ' Chr(0) swallows the key, refusing an amount above the payable.
                     e.KeyChar = Chr(0)

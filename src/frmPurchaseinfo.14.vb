@@ -16,7 +16,7 @@ Partial Public Class frmPurchaseinfo
         Try
             Try
                 Dim dates() As String = RefDate.Text.Split("/"c)
-                I.MCalender.SetDate(CDate(dates(1) & "/" & dates(0) & "/" & dates(2)))
+                I.MCalender.SetDate(New Date(CInt(dates(2)), CInt(dates(1)), CInt(dates(0))))
             Catch ex As Exception
 
             End Try
@@ -57,7 +57,7 @@ Partial Public Class frmPurchaseinfo
 
     Private Sub CashDiscounttxt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CashDiscounttxt.Click
         Try
-            Dim f As New frmdiscount
+            Using f As New frmdiscount
             f.TopMost = True
             f.Nametxt.Text = Val(Me.CashDiscounttxt.Text)
             If f.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -65,6 +65,7 @@ Partial Public Class frmPurchaseinfo
                 Summations("")
             End If
             f.Close()
+            End Using
         Catch ex As Exception
 
         End Try

@@ -8,10 +8,11 @@ Partial Public Class frmPurchaseinfo
 
     ''' <summary>
     ''' Returns False when the search is cancelled or left blank, when product creation gives no
-    ''' name, or when batch entry is cancelled. Otherwise it returns True.
+    ''' name or no ID, or when batch entry is cancelled. Otherwise it returns True.
     ''' </summary>
     Function PRODUCTSEARCH(ByVal BARCODE As String, ByVal INDEXFROM As String) As Boolean
-        Dim S As New frmSearchdialog : S.Tag = "PRODUCT" : S.AccessibleDescription = "STOPENTER" : S.Text = "PRODUCT NAME"
+        Using S As New frmSearchdialog
+        S.Tag = "PRODUCT" : S.AccessibleDescription = "STOPENTER" : S.Text = "PRODUCT NAME"
 
         If S.ShowDialog = Windows.Forms.DialogResult.OK Then
 
@@ -29,14 +30,14 @@ Partial Public Class frmPurchaseinfo
                 ' The name returned by the editor replaces the typed one, and the new ID is read
                 ' back by that name.
                 S.SEARCHTXT.Text = DDD
-                S.SEARCHTXT.Tag = SingleInteger("Select Id from Master_product where name='" & S.SEARCHTXT.Text.Replace("'", "''") & "'", False)
-                If Val(S.SEARCHTXT.Tag) = 0 Then Return True
+                S.SEARCHTXT.Tag = SingleInteger("Select Id from Master_product where name=N'" & S.SEARCHTXT.Text.Replace("'", "''") & "'", False)
+                If Val(S.SEARCHTXT.Tag) = 0 Then Return False
 
             End If
 
             ' For a product found by the search, the ID comes from the search box's Tag.
             Dim V As Integer = S.SEARCHTXT.Tag
-            Dim BS As New MASTER_BATCH
+            Using BS As New MASTER_BATCH
             ' Val turns a non-numeric tag into 0.
             BS.CompanyID = Val(BTN_Local_CompanyID_Tag)
             BS.UserID = Val(BTN_Local_UserID_Tag)
@@ -67,9 +68,11 @@ Partial Public Class frmPurchaseinfo
                 ' This needs PGrid to have a current row, because its index is read directly.
                 Grid_Row_Product_Only(PGrid.CurrentRow.Index, INDEXFROM, V)
             End If
+            End Using
         Else
             Return False
         End If
+        End Using
         Return True
     End Function
 End Class

@@ -32,6 +32,7 @@ Public Class frmPurchaseproducts
             DGV.Columns(1).FillWeight = 40
             DGV.Columns(2).FillWeight = 20
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class

@@ -108,10 +108,10 @@ Partial Public Class frmReservationform
                 LBalanceType.Text = "Refund"
             End If
             ' This runs after the OnlineCost check, so the stored GstBill flag decides the final
-            ' checkbox state.
+            ' checkbox state, unless GST is compulsory.
             If Val(dummy.Rows(I).Item("GstBill")) = 1 Then
                 BTN_GST_Bill_Issued.CheckState = CheckState.Checked
-            Else
+            ElseIf MAINFORM.GENERAL_OPTIONS_1.Item("Hotel_GST_Compulsory") <> 1 Then
                 BTN_GST_Bill_Issued.CheckState = CheckState.Unchecked
             End If
             LBookNo.Text = dummy.Rows(I).Item("BookingNo")
@@ -197,7 +197,7 @@ Partial Public Class frmReservationform
                 If exceedtime = 1 Then
                     PCheckoutDate.Tag = PActualoutDate.Tag
                     PCheckoutDate.Text = PActualoutDate.Text
-                    Check_OUT_Time = PActualoutDate.Tag
+                    Check_OUT_Time = DateTime.ParseExact(PActualoutDate.Tag.ToString(), "MM/dd/yyyy hh:mm ttt", Globalization.CultureInfo.CurrentCulture)
                 End If
             End If
             If exceedtime = 1 Then PCheckoutDate.ForeColor = Color.Red
@@ -214,12 +214,11 @@ Partial Public Class frmReservationform
     ''' before.
     ''' </summary>
     Public Sub Cal(ByVal i As Integer)
-        ' A cell that doesn't convert to a number, or a room count above the Int16 range, throws
-        ' here. The empty Catch then leaves the rest of the row as it was, with ExAmt possibly
-        ' already written.
+        ' A cell value that Val cannot read throws here. The empty Catch then leaves the rest of
+        ' the row as it was, with ExAmt possibly already written.
         Try
             RGrid.Rows(i).Cells(ExAmt.Name).Value = (Val(RGrid.Rows(i).Cells(ExpRate.Name).Value) * Val(RGrid.Rows(i).Cells(ExPer.Name).Value) * Val(RGrid.Rows(i).Cells(TDays.Name).Value))
-            Dim Roomc As Int16 = 0
+            Dim Roomc As Decimal = 0
             If Val(RGrid.Rows(i).Cells(RoomQty.Name).Value) <> 0 Then
                 Roomc = Val(RGrid.Rows(i).Cells(RoomQty.Name).Value)
             Else
@@ -236,7 +235,7 @@ Partial Public Class frmReservationform
                 Gross.Visible = True
                 ' Example: GRate 2000, 2 rooms, 3 days, ExAmt 750 (250 × 1 × 3), Disc 250 gives a
                 ' taxable 12500, GST 1500 and a total of 14000.
-                Dim Taxable As Decimal = ((Val(RGrid.Rows(i).Cells(GRate.Name).Value) * Roomc) * RGrid.Rows(i).Cells(TDays.Name).Value + Val(RGrid.Rows(i).Cells(ExAmt.Name).Value)) - Val(RGrid.Rows(i).Cells(Disc.Name).Value)
+                Dim Taxable As Decimal = ((Val(RGrid.Rows(i).Cells(GRate.Name).Value) * Roomc) * Val(RGrid.Rows(i).Cells(TDays.Name).Value) + Val(RGrid.Rows(i).Cells(ExAmt.Name).Value)) - Val(RGrid.Rows(i).Cells(Disc.Name).Value)
                 RGrid.Rows(i).Cells(Gross.Name).Value = Taxable
                 RGrid.Rows(i).Cells(GstAmount.Name).Value = Math.Round(Taxable * (Val(RGrid.Rows(i).Cells(GST.Name).Value) / 100), 2)
                 RGrid.Rows(i).Cells(TAmount.Name).Value = Taxable + Val(RGrid.Rows(i).Cells(GstAmount.Name).Value)
@@ -245,7 +244,7 @@ Partial Public Class frmReservationform
                 GRate.Visible = False
                 GST.Visible = False
                 Gross.Visible = False
-                RGrid.Rows(i).Cells(TAmount.Name).Value = ((Val(RGrid.Rows(i).Cells(TRate.Name).Value) * Roomc) * RGrid.Rows(i).Cells(TDays.Name).Value + Val(RGrid.Rows(i).Cells(ExAmt.Name).Value)) - Val(RGrid.Rows(i).Cells(Disc.Name).Value)
+                RGrid.Rows(i).Cells(TAmount.Name).Value = ((Val(RGrid.Rows(i).Cells(TRate.Name).Value) * Roomc) * Val(RGrid.Rows(i).Cells(TDays.Name).Value) + Val(RGrid.Rows(i).Cells(ExAmt.Name).Value)) - Val(RGrid.Rows(i).Cells(Disc.Name).Value)
             End If
 
         Catch ex As Exception

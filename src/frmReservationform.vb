@@ -14,8 +14,13 @@ Partial Public Class frmReservationform
             MsgBox("Extra Person Not Allowed")
             Try
                 Dim InputData As String = InputBox("Enter Adult+Child?", "Adult+Child")
-                PAdult.Text = Val(InputData.Split("+")(0))
-                PChild.Text = Val(InputData.Split("+")(1))
+                Dim Parts() As String = InputData.Split("+")
+                If Parts.Length > 1 Then
+                    PAdult.Text = Val(Parts(0))
+                    PChild.Text = Val(Parts(1))
+                Else
+                    MsgBox("Enter Adult+Child")
+                End If
             Catch ex As Exception
             End Try
             Return
@@ -147,7 +152,6 @@ Partial Public Class frmReservationform
                 Dim Result As Boolean = True
                 For Rw As Integer = 0 To RGrid.Rows.Count - 1
                     If Cmd_Execute("Insert Into HotelRoomBooking_Body(VNo,RoomNo,Days,Rate,GRate,GST,Amount,ExPer,ExAmt,Discount,Roomqty,ExpRate)Values('" & VNos & "','" & Val(RGrid.Rows(Rw).Cells(RoomNo.Name).Tag) & "','" & Val(RGrid.Rows(Rw).Cells(TDays.Name).Value) & "' ,'" & Val(RGrid.Rows(Rw).Cells(TRate.Name).Value) & "' ,'" & Val(RGrid.Rows(Rw).Cells(GRate.Name).Value) & "','" & Val(RGrid.Rows(Rw).Cells(GST.Name).Value) & "'  ,'" & Val(RGrid.Rows(Rw).Cells(TAmount.Name).Value) & "' ,'" & Val(RGrid.Rows(Rw).Cells(ExPer.Name).Value) & "' ,'" & Val(RGrid.Rows(Rw).Cells(ExAmt.Name).Value) & "','" & Val(RGrid.Rows(Rw).Cells(Disc.Name).Value) & "','" & Val(RGrid.Rows(Rw).Cells(RoomQty.Name).Value) & "','" & Val(RGrid.Rows(Rw).Cells(ExpRate.Name).Value) & "') ") Then
-                        Result = True
                     Else
                         Result = False
                     End If

@@ -6,8 +6,8 @@ Public Class frmRoomBOOK
 
 
         ' Tag and AccessibleDescription hold month-first text for the SQL queries, and Text holds
-        ' the day-first form shown to staff. After a pick in Todate_Click, Tag holds a Date value
-        ' instead of this string.
+        ' the day-first form shown to staff. A pick in Todate_Click stores Tag in this same
+        ' month-first text form.
         Fromdate.Tag = Format(Now, "MM/dd/yyyy hh:mm ttt") ' Date field tag of value that transfer to Quey to compare
 
         Fromdate.AccessibleDescription = Format(Now, "MM/dd/yyyy") ' Date field tag of value that transfer to Quey to compare
@@ -36,12 +36,20 @@ Public Class frmRoomBOOK
         Floor4.Visible = False
         Floor5.Visible = False
 
-        Floor1.Controls.Clear()
-        Floor2.Controls.Clear()
-        Floor3.Controls.Clear()
-        Floor4.Controls.Clear()
-        Floor5.Controls.Clear()
+        ClearFloor(Floor1)
+        ClearFloor(Floor2)
+        ClearFloor(Floor3)
+        ClearFloor(Floor4)
+        ClearFloor(Floor5)
 
+    End Sub
+    Private Sub ClearFloor(ByVal p As Control)
+        Dim old(p.Controls.Count - 1) As Control
+        p.Controls.CopyTo(old, 0)
+        p.Controls.Clear()
+        For Each c As Control In old
+            If c IsNot Label3 AndAlso c IsNot LL Then c.Dispose()
+        Next
     End Sub
     Sub LoadGroup()
         Try
@@ -52,9 +60,9 @@ Public Class frmRoomBOOK
             HideGroup()
             Dim dt As New DataTable
             ' A floor is shown if it has at least one room with no CHECKIN or BOOKING whose
-            ' check-in or check-out time falls in the range. Only FloorNo 1 to 5 is handled, and
+            ' stay overlaps the range. Only FloorNo 1 to 5 is handled, and
             ' other values are ignored.
-            dt = Get_Datatable("Select Distinct(FloorNo ) from Master_Room  WHERE ID not IN (Select RoomNo from HotelRoomBooking_Body where Vno In (select id  from Hotelbooking_body Where (CheckInTime Between '" & Fromdate.Tag & "' And '" & Todate.Tag & "' or CheckoutTime Between '" & Fromdate.Tag & "' And '" & Todate.Tag & "') And (Status='CHECKIN' or Status='BOOKING'))) and isnull(RoomType,'ROOM')='ROOM' ")
+            dt = Get_Datatable("Select Distinct(FloorNo ) from Master_Room  WHERE ID not IN (Select RoomNo from HotelRoomBooking_Body where Vno In (select id  from Hotelbooking_body Where (CheckInTime Between '" & Fromdate.Tag & "' And '" & Todate.Tag & "' or CheckoutTime Between '" & Fromdate.Tag & "' And '" & Todate.Tag & "' or (CheckInTime <= '" & Fromdate.Tag & "' And CheckoutTime >= '" & Todate.Tag & "')) And (Status='CHECKIN' or Status='BOOKING'))) and isnull(RoomType,'ROOM')='ROOM' ")
             For I As Integer = 0 To dt.Rows.Count - 1
                 If Val(dt.Rows(I)(0)) = 1 Then Floor1.Visible = True
                 If Val(dt.Rows(I)(0)) = 2 Then Floor2.Visible = True
@@ -62,16 +70,16 @@ Public Class frmRoomBOOK
                 If Val(dt.Rows(I)(0)) = 4 Then Floor4.Visible = True
                 If Val(dt.Rows(I)(0)) = 5 Then Floor5.Visible = True
             Next
-            dt = Get_Datatable("Select RoomNo, FloorNo,ID,Block,Clean,(Select Shortname from Master_Product Where ID=M.Type) as RoomType,IsNull(CheckoutClean,0) as CheckoutClean from Master_Room M  WHERE ID not IN (Select RoomNo from HotelRoomBooking_Body where Vno In (select id  from Hotelbooking_body Where (CheckInTime Between '" & Fromdate.Tag & "' And '" & Todate.Tag & "' or CheckoutTime Between '" & Fromdate.Tag & "' And '" & Todate.Tag & "') And (Status='CHECKIN' or Status='BOOKING')))  Order by RoomNo ")
+            dt = Get_Datatable("Select RoomNo, FloorNo,ID,Block,Clean,(Select Shortname from Master_Product Where ID=M.Type) as RoomType,IsNull(CheckoutClean,0) as CheckoutClean from Master_Room M  WHERE ID not IN (Select RoomNo from HotelRoomBooking_Body where Vno In (select id  from Hotelbooking_body Where (CheckInTime Between '" & Fromdate.Tag & "' And '" & Todate.Tag & "' or CheckoutTime Between '" & Fromdate.Tag & "' And '" & Todate.Tag & "' or (CheckInTime <= '" & Fromdate.Tag & "' And CheckoutTime >= '" & Todate.Tag & "')) And (Status='CHECKIN' or Status='BOOKING')))  Order by RoomNo ")
 
             For K As Integer = 0 To dt.Rows.Count - 1
 
                 Dim Cmd As New CheckBox
 
-                If Val(dt.Rows(K)("Block")) = 1 Then Cmd.ForeColor = Color.Maroon
-                If Val(dt.Rows(K)("Block")) = 1 Or Val(dt.Rows(K)("Clean")) = 1 Then Cmd.ForeColor = Color.Violet
-
                 Cmd.ForeColor = LL.ForeColor
+                If Val(dt.Rows(K)("Block").ToString) = 1 Then Cmd.ForeColor = Color.Maroon
+                If Val(dt.Rows(K)("Block").ToString) = 1 Or Val(dt.Rows(K)("Clean").ToString) = 1 Then Cmd.ForeColor = Color.Violet
+
                 Cmd.Font = LL.Font
 
                 Cmd.AutoSize = True
@@ -153,7 +161,7 @@ Public Class frmRoomBOOK
                 End If
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -454,8 +462,8 @@ Line1:  If Not Notclean = "" And Str = "CheckIN" Then
         F.PCheckInDate.Tag = Fromdate.Tag
         F.PCheckoutDate.Tag = Todate.Tag
 
-        F.Check_OUT_Time = Todate.Tag
-        F.Check_In_Time = Fromdate.Tag
+        F.Check_OUT_Time = DateTime.ParseExact(Todate.Tag, "MM/dd/yyyy hh:mm ttt", Globalization.CultureInfo.CurrentCulture)
+        F.Check_In_Time = DateTime.ParseExact(Fromdate.Tag, "MM/dd/yyyy hh:mm ttt", Globalization.CultureInfo.CurrentCulture)
 
         F.BTNSave.Text = "BOOK NOW"
         F.PCheckInDate.Text = Fromdate.Text
@@ -476,22 +484,22 @@ Line1:  If Not Notclean = "" And Str = "CheckIN" Then
     ''' </summary>
     Private Sub Todate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Todate.Click, Fromdate.Click
         Dim F As New frmOneDatesearch
-        F.MCalender.Value = sender.tag
+        F.MCalender.Value = DateTime.ParseExact(sender.tag, "MM/dd/yyyy hh:mm ttt", Globalization.CultureInfo.CurrentCulture)
         If sender.Name = Todate.Name Then
-            F.MCalender.MinDate = Fromdate.Tag
+            F.MCalender.MinDate = DateTime.ParseExact(Fromdate.Tag, "MM/dd/yyyy hh:mm ttt", Globalization.CultureInfo.CurrentCulture)
         Else
             F.MCalender.MinDate = Now.Date
         End If
 
         If F.ShowDialog = Windows.Forms.DialogResult.OK Then
-            sender.tag = F.MCalender.Value
+            sender.tag = Format(F.MCalender.Value, "MM/dd/yyyy hh:mm ttt")
             sender.Text = Format(F.MCalender.Value, "dd/MM/yyyy hh:mm ttt")
             sender.AccessibleDescription = Format(F.MCalender.Value, "MM/dd/yyyy")
 
             ' Picking From resets To to exactly one day later, so the range never ends before it
             ' starts.
             If sender.Name = Fromdate.Name Then
-                Todate.Tag = F.MCalender.Value.AddDays(1)
+                Todate.Tag = Format(F.MCalender.Value.AddDays(1), "MM/dd/yyyy hh:mm ttt")
                 Todate.Text = Format(F.MCalender.Value.AddDays(1), "dd/MM/yyyy hh:mm ttt")
                 Todate.AccessibleDescription = Format(F.MCalender.Value.AddDays(1), "MM/dd/yyyy")
             End If
@@ -530,8 +538,8 @@ Line1:  If Not Notclean = "" And Str = "CheckIN" Then
         F.PCheckInDate.Tag = Fromdate.Tag
         F.PCheckoutDate.Tag = Todate.Tag
 
-        F.Check_OUT_Time = Todate.Tag
-        F.Check_In_Time = Fromdate.Tag
+        F.Check_OUT_Time = DateTime.ParseExact(Todate.Tag, "MM/dd/yyyy hh:mm ttt", Globalization.CultureInfo.CurrentCulture)
+        F.Check_In_Time = DateTime.ParseExact(Fromdate.Tag, "MM/dd/yyyy hh:mm ttt", Globalization.CultureInfo.CurrentCulture)
 
         F.PCheckInDate.Text = Fromdate.Text
         F.PCheckoutDate.Text = Todate.Text

@@ -24,13 +24,13 @@ Public Class frmRoomCheckIN
                 chkLL.Name = Val(dt.Rows(i)("ID"))
                 chkLL.Tag = RoomNo_Listinfo(RoomID_List(Val(chkLL.Name)))
                 chkLL.AccessibleName = Val(dt.Rows(i)("ID"))
-                Dim str As String = "Room No :(" & RoomNo_Listinfo(RoomID_List(CInt(chkLL.Name))) & " )" & vbNewLine & "Book By  :" & dt.Rows(i)("Name") & vbNewLine & "Phone No :" & dt.Rows(i)("Phone") & vbNewLine & "Check Out @ " & Format(dt.Rows(i)("CheckIn"), "dd/MMM-hh:mm ttt")
+                Dim str As String = "Room No :(" & RoomNo_Listinfo(RoomID_List(CInt(chkLL.Name))) & " )" & vbNewLine & "Book By  :" & dt.Rows(i)("Name") & vbNewLine & "Phone No :" & dt.Rows(i)("Phone") & vbNewLine & "Check Out @ " & If(IsDBNull(dt.Rows(i)("CheckIn")), "", Format(dt.Rows(i)("CheckIn"), "dd/MMM-hh:mm ttt"))
                 chkLL.Text = str
 
                 Floor.Controls.Add(chkLL)
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -42,7 +42,7 @@ Public Class frmRoomCheckIN
                 RoomID_List.Add(dt.Rows(i)("RoomID"))
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Function
@@ -90,7 +90,7 @@ Public Class frmRoomCheckIN
         If SelectRoom() = False Then
             Exit Sub
         End If
-        Dim ff As New frmReservationform
+        Using ff As New frmReservationform
         ff.Text = "CHECK IN ROOM " & RoomNo.ToString
         ff.LStatus.Text = "CHECKOUT"
         ff.RoomID_List = Room_ID_List
@@ -108,6 +108,7 @@ Public Class frmRoomCheckIN
         If ff.ShowDialog = Windows.Forms.DialogResult.OK Then
             LoadGroup()
         End If
+        End Using
         Exit Sub
 
     End Sub
@@ -243,6 +244,8 @@ Public Class frmRoomCheckIN
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             fromRoomID = frm.QuotaID
             RoomNo = frm.Quota
+        Else
+            Exit Sub
         End If
 
         Dim k As New frmCheckINRooms
@@ -305,7 +308,7 @@ Public Class frmRoomCheckIN
             Cmd_Execute("Update HotelRoomReceipt_Body Set VNo='" & VNoID & "' Where VNo='" & Xin & "' and RoomNo In (" & Data & ")")
             cccc = SingleInteger("Select Count(*) from Master_Account where Name In (select RoomNo  from Master_Room Where id In (" & Data & ")) and id in (select Doctor  from Sales_Header  Where Remarks5 =(select Vno from hotelbooking_body where id='" & Xin & "'))", False)
             If cccc <> 0 Then
-                Cmd_Execute("update Sales_header set Remarks5='" & str & "' where remarks5 =(select Vno from hotelbooking_body where id='" & Xin & "')")
+                Cmd_Execute("update Sales_header set Remarks5='" & str & "' where remarks5 =(select Vno from hotelbooking_body where id='" & Xin & "') and Doctor In (select id from Master_Account where Name In (select RoomNo  from Master_Room Where id In (" & Data & ")))")
             End If
         End If
         LoadGroup()

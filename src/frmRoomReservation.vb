@@ -13,7 +13,7 @@ Public Class frmRoomReservation
         PGrid.AllowUserToResizeRows = False
         PGrid.RowTemplate.Height = 50
 
-        Fromdate.Tag = Format(Now, "MM/dd/yyyy hh:mm ttt")
+        Fromdate.Tag = Now
         Fromdate.AccessibleDescription = Format(Now, "MM/dd/yyyy")
 
         Fromdate.Text = Format(Now, "MMMM yyyy")
@@ -72,7 +72,7 @@ Public Class frmRoomReservation
                 End If
                 ' Idlist position i matches grid row i, because both are filled in the same order
                 ' from the same table.
-                Idlist.Add(DT.Rows(i).Item(0))
+                Idlist.Add(CLng(Val(DT.Rows(i).Item(1))))
             Next
 
 
@@ -88,9 +88,12 @@ Public Class frmRoomReservation
 
             Dim sman1 As String = ""
             Dim ID As Long = 0
+            ' RoomNo above is the Master_Room ID. A stay is drawn on the heading row of the room's
+            ' type, the first row whose room-type ID Idlist holds.
+            Dim RoomTypes As DataTable = Get_Datatable("Select ID,Type from Master_Room")
             For i As Integer = 0 To DT.Rows.Count - 1
                 Try
-                    ID = Val(DT.Rows(i).Item(0))
+                    ID = Val(RoomTypes.Select("ID=" & Val(DT.Rows(i).Item(0)))(0).Item(1))
                     ' IndexOf gives -1 when the value is not in Idlist. Rows(-1) then throws, and
                     ' the inner Catch skips that stay.
                     R = Idlist.IndexOf(ID)
@@ -159,7 +162,9 @@ Public Class frmRoomReservation
             If SearchR.ShowDialog = Windows.Forms.DialogResult.OK Then
                 SMan_Name = SearchR.Quota
                 SMan = SearchR.QuotaID
+                SearchR.Dispose()
             Else
+                SearchR.Dispose()
                 Exit Sub
             End If
         Else
@@ -175,7 +180,9 @@ Public Class frmRoomReservation
             If SearchR.ShowDialog = Windows.Forms.DialogResult.OK Then
                 SMan1_Name = SearchR.Quota
                 SMan1 = SearchR.QuotaID
+                SearchR.Dispose()
             Else
+                SearchR.Dispose()
                 Exit Sub
             End If
         End If
@@ -190,7 +197,9 @@ Public Class frmRoomReservation
             ' The stored time is month-first; SearchDATE1 is day-first for the confirm box only.
             SearchDATE = Format(Search.MCalender.Value, "MM/dd/yyyy hh:mm ttt")
             SearchDATE1 = Format(Search.MCalender.Value, "dd/MM/yyyy hh:mm ttt")
+            Search.Dispose()
         Else
+            Search.Dispose()
             Exit Sub
         End If
 
@@ -275,6 +284,7 @@ Public Class frmRoomReservation
             YY = Search.MCalender.SelectionStart.Year
             LoadGroup()
         End If
+        Search.Dispose()
     End Sub
 
 

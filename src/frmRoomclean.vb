@@ -29,12 +29,14 @@ Public Class frmRoomclean
 
 
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
 
     Private Sub DGV_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellClick
         Try
+            If e.RowIndex < 0 Then Exit Sub
             If DGV.Columns(e.ColumnIndex).Name = Finishtime.Name Then
                 Dim frmDatesearch As New frmOneDatesearch
                 frmDatesearch.MCalender.MinDate = Now
@@ -114,6 +116,6 @@ Public Class frmRoomclean
     End Sub
 
     Private Sub BTN_TodayCleaned_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_TodayCleaned.Click
-        LoadGroup("FinishTime Is Not Null")
+        LoadGroup("FinishTime Is Not Null And DateDiff(day,FinishTime,Getdate())=0")
     End Sub
 End Class

@@ -13,6 +13,9 @@ Public Class frmRoomsBOOKING
         Try
             ' Clears the tiles first so that a reload after check-in or cancel does not duplicate
             ' them.
+            Do While Floor.Controls.Count > 0
+                Floor.Controls(0).Dispose()
+            Loop
             Floor.Controls.Clear()
             ' datestr is appended after the Status filter, so it must begin with " and ".
             Dim DT As DataTable = General_Class.Get_Datatable("Select ID,(Select Name from Master_Account Where ID=H.AccountID) as Name ,(Select Phone1 from Master_Account Where ID=H.AccountID) as Phone ,CheckInTime as CheckIN from HotelBooking_Body H Where Status='BOOKING' " & datestr & " Order By CheckIn")
@@ -46,6 +49,7 @@ Public Class frmRoomsBOOKING
 
 
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
        
@@ -63,6 +67,7 @@ Public Class frmRoomsBOOKING
                 list.Add(DT.Rows(II)("RoomID"))
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
         Return list
@@ -125,7 +130,7 @@ Public Class frmRoomsBOOKING
     ''' picker. Only the first checked tile is used, and the result is False when none is checked.
     ''' </summary>
     Function SelectRoom(Str As String) As Boolean
-        Dim RoomNo As String = ""
+        RoomNo = ""
 
         If Str = "VIEW" Then
             Room_ID_List.Clear()
@@ -183,7 +188,7 @@ Public Class frmRoomsBOOKING
             ' Both lists are emptied here and then rebuilt from the rooms ticked in the picker.
             Room_ID_List.Clear()
             Room_No_List.Clear()
-            Dim FC As New frmCheckINRooms
+            Using FC As New frmCheckINRooms
             FC.Title.Text = RoomNo
             If FC.ShowDialog = Windows.Forms.DialogResult.OK Then
                 For II As Integer = 0 To FC.PGrid.Rows.Count - 1
@@ -215,6 +220,7 @@ Public Class frmRoomsBOOKING
                     Return True
                 End If
             End If
+            End Using
         End If
         Return False
     End Function
@@ -311,7 +317,7 @@ Public Class frmRoomsBOOKING
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         ' Convert(Date, ...) drops the time part, so every arrival dated today matches whatever
         ' its hour.
-        LoadGroup(" and Convert(Date,Checkintime)='" & Format(Now, "MM/dd/yyyy") & "'")
+        LoadGroup(" and Convert(Date,Checkintime)='" & Format(Now, "yyyyMMdd") & "'")
     End Sub
 
     Private Sub Label1_Click(sender As Object, e As EventArgs) Handles Label1.Click

@@ -11,9 +11,9 @@ Public Class frmRoomsTodayCheckout
     Dim Room_ID_List As ArrayList = New ArrayList()
     Dim Room_No_List As ArrayList = New ArrayList()
     Private Sub frmRoomcheckin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Fromdate.Tag = Format(Now, "MM/dd/yyyy hh:mm ttt")
+        Fromdate.Tag = Now
         Fromdate.AccessibleDescription = Format(Now, "MM/dd/yyyy")
-        Todate.Tag = Format(Now.AddDays(1), "MM/dd/yyyy hh:mm ttt")
+        Todate.Tag = Now.AddDays(1)
         Todate.AccessibleDescription = Format(Now.AddDays(1), "MM/dd/yyyy")
         Fromdate.Text = Format(Now, "dd/MM/yyyy hh:mm ttt")
         Todate.Text = Format(Now.AddDays(1), "dd/MM/yyyy hh:mm ttt")
@@ -71,7 +71,7 @@ Public Class frmRoomsTodayCheckout
                 Floor.Controls.Add(ch)
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Function RoomID_List(bookingID As Integer) As ArrayList
@@ -82,6 +82,7 @@ Public Class frmRoomsTodayCheckout
                 al.Add(dt.Rows(i)("RoomID"))
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         Return al
     End Function
@@ -105,7 +106,7 @@ Public Class frmRoomsTodayCheckout
             Next
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Function
@@ -198,11 +199,15 @@ Public Class frmRoomsTodayCheckout
         ab.WindowState = FormWindowState.Normal
         ab.Clear()
         ab.LoadInfo(VNoID)
-        If Val(Room_ID_List.Count) = 0 Then Exit Sub
+        If Val(Room_ID_List.Count) = 0 Then
+            ab.Dispose()
+            Exit Sub
+        End If
         ab.LoadAmount("")
         If ab.ShowDialog() = DialogResult.OK Then
             Call LoadGroup(0, 0)
         End If
+        ab.Dispose()
     End Sub
     Private Sub Button_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
         If SelectRoom() = 0 Then

@@ -69,6 +69,7 @@ Public Class frmSEARCH
     End Sub
     Private Sub DGV_DoubleClick(sender As Object, e As System.EventArgs) Handles DGV.DoubleClick
         Try
+            If DGV.CurrentRow Is Nothing Then Exit Sub
             Quota = LName.Text
             QuotaID = LName.Tag
             DialogResult = System.Windows.Forms.DialogResult.OK

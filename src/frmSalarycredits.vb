@@ -27,9 +27,9 @@ Public Class frmSalarycredits
                 DGV.Rows(I).Cells(BasicSalary.Name).Value = DT.Rows(j)("Basicpay")
                 DGV.Rows(I).Cells(TWDays.Name).Value = DT.Rows(j)("TWDays")
                 DGV.Rows(I).Cells(Duties.Name).Value = DT.Rows(j)("Duties")
-                DGV.Rows(I).Cells(Salary.Name).Value = DT.Rows(j)("Salary")
+                DGV.Rows(I).Cells(Salary.Name).Value = If(IsDBNull(DT.Rows(j)("Salary")), 0, DT.Rows(j)("Salary"))
                 DGV.Rows(I).Cells(Advance.Name).Value = Val(DT.Rows(j)("PrevBalance"))
-                If Val(DT.Rows(j)("PrevBalance")) > Val(DT.Rows(j)("Salary")) Then
+                If Val(DT.Rows(j)("PrevBalance")) > Val(DGV.Rows(I).Cells(Salary.Name).Value) Then
                     DGV.Rows(I).Cells(NetPay.Name).Value = 0
                 Else
                     DGV.Rows(I).Cells(NetPay.Name).Value = Val(DGV.Rows(I).Cells(Salary.Name).Value) - Val(DGV.Rows(I).Cells(Advance.Name).Value)
@@ -88,9 +88,8 @@ Public Class frmSalarycredits
         CWStr = Val(MAINFORM.CompanyName.Tag)
 
         Dim RETR As Boolean = False
-        RETR = General_Class.Cmd_Execute("INSERT INTO Cash_Header(Date,Type,VNo,Contra,Account,AccountType,NetAmount,Remarks,Username,Company,Debit,Credit,Grossamount)VALUES ('" & TDate.Tag & "','CASH','" & LSalaryinfo.Text & "',(Select Max(Id) from Master_Account Where Name= 'SALARY PAYMENT')" &
-        ",'" & 37 & "','','" & LPaid.Text & "','','" & Val((MAINFORM.Username.Tag)) & "','" & Val((MAINFORM.CompanyName.Tag)) & "','0','" & Val(LPaid.Text) & "','" & Val(LTotal.Text) & "')")
-        Dim CmdStr As String = " "
+        Dim CmdStr As String = " SET XACT_ABORT ON; BEGIN TRAN; INSERT INTO Cash_Header(Date,Type,VNo,Contra,Account,AccountType,NetAmount,Remarks,Username,Company,Debit,Credit,Grossamount)VALUES ('" & TDate.Tag & "','CASH','" & LSalaryinfo.Text & "','" & AccID & "'" &
+        ",'" & 37 & "','','" & LPaid.Text & "','','" & Val((MAINFORM.Username.Tag)) & "','" & Val((MAINFORM.CompanyName.Tag)) & "','0','" & Val(LPaid.Text) & "','" & Val(LTotal.Text) & "')" & vbNewLine
         Dim EmpAccID As Integer
         Dim Salaryamt As Decimal
         Dim NetPayamt As Decimal
@@ -102,7 +101,7 @@ Public Class frmSalarycredits
             Airamt = Val(DGV.Rows(j).Cells(Advance.Name).Value)
             Try
                 If CompanyWise = 1 Then
-                    If COMPANY_WISE_ACCOUNT_TYPE.Contains(6) Then
+                    If System.Text.RegularExpressions.Regex.IsMatch(COMPANY_WISE_ACCOUNT_TYPE, "(^|\D)6(\D|$)") Then
                         CWStr = " (Select Company from Master_Account Where id= " & EmpAccID & " and accounttype=6 ) "
                     End If
                 End If
@@ -113,7 +112,7 @@ Public Class frmSalarycredits
             CmdStr = CmdStr + " INSERT INTO Cash_Body (VNo,Contra,Type,Account,AccountType,Amount,NetAmount,Bank,ChequeNo,CollectionDate,Comment1,Comment2,Comment3,Username,Company,Date,Billingtime,Debit,Credit,ProductType,Mode) VALUES ('" & LSalaryinfo.Text & "','" & AccID & "','Salary','" & EmpAccID & "','','" & Salaryamt & "','" & Salaryamt & "','','','',N'Salary','" & Airamt & "','" & NetPayamt & "','" & Val((MAINFORM.Username.Tag)) & "'," & CWStr & ",'" & TDate.Tag & "','" & TDate.Tag & "' ,0,'" & Salaryamt & "','Receipt','Receipt')" & vbNewLine
             CmdStr = CmdStr + " INSERT INTO Cash_Body (VNo,Contra,Type,Account,AccountType,Amount,NetAmount,Bank,ChequeNo,CollectionDate,Comment1,Comment2,Comment3,Username,Company,Date,Billingtime,Debit,Credit,ProductType,Mode) VALUES ('" & LSalaryinfo.Text & "','" & 37 & "','Salary Paid','" & EmpAccID & "','','" & Salaryamt & "','" & Salaryamt & "','','','',N'Salary Paid','" & NetPayamt & "',N'','" & Val((MAINFORM.Username.Tag)) & "'," & CWStr & ",'" & TDate.Tag & "','" & TDate.Tag & "' ,'" & NetPayamt & "',0,'Payment','Cash Payment')" & vbNewLine
         Next
-        RETR = General_Class.Cmd_Execute(CmdStr)
+        RETR = General_Class.Cmd_Execute(CmdStr & " COMMIT TRAN")
         If RETR = True Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
         End If

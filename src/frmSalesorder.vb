@@ -9,8 +9,8 @@ Public Class frmSalesorder
                 fr.AccessibleName = "INTERNAL TRANSFER"
                 fr.Text = "Internal Transfer"
                 fr.LoadOrders(lvno.Text)
-                ' Opens under the same MDI parent as this dialog.
-                fr.MdiParent = Me.MdiParent
+                ' Opens inside the main window.
+                fr.MdiParent = MAINFORM
                 fr.Show()
             End If
         End If

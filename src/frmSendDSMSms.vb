@@ -51,12 +51,12 @@ Public Class frmSendDSMSms
                 Else
                     a = General_Class.Cmd_Execute("UPDATE General_Settings SET Value5='" & Value5 & "', Value6='" & Value6 & "' WHERE DESCRIPTION='" & DESCRIPTION & "'")
                 End If
-                If a Then MsgBox("Stored Successfully")
+                If a Then MsgBox("Stored Successfully") Else MsgBox("Try Again! Failed")
             End If
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub frmSendDSMSms_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -73,11 +73,12 @@ Public Class frmSendDSMSms
         Try
 
 
+            Dim sentAny As Boolean = False
             For index As Integer = 0 To DGV.Rows.Count - 1
                 Dim Message As String
                 Dim fet As String
                 System.Threading.Thread.Sleep(1000)
-                fet = DGV.Rows(index).Cells("phone").Value
+                fet = Convert.ToString(DGV.Rows(index).Cells("phone").Value)
                 If SerialPort.IsOpen = True Then SerialPort.Close()
 
 
@@ -105,6 +106,7 @@ Public Class frmSendDSMSms
                         SerialPort.Write("AT+CMGF=1" & vbCrLf)
                         SerialPort.Write("AT+CMGS=" & Chr(34) & fet & Chr(34) & vbCrLf)
                         SerialPort.Write(Message & Chr(26))
+                        sentAny = True
                         Try
                             DGV.Rows(index).Cells("status").Value = Message
                         Catch ex As Exception
@@ -118,7 +120,11 @@ Public Class frmSendDSMSms
             Next
 
 
-            MsgBox("Messages send successfully")
+            If sentAny Then
+                MsgBox("Messages send successfully")
+            Else
+                MsgBox("No message was sent: no ten-digit phone number found.")
+            End If
         Catch ex As Exception
             General_Class.Cus_Msg_Box("Message", ex.Message, False, "", "OK")
         End Try

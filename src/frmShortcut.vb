@@ -118,7 +118,7 @@ Public Class frmShortcut
 
                 End If
             Catch ex As Exception
-
+                MsgBox(ex.Message)
             End Try
 
         End If

@@ -181,10 +181,15 @@ Public Class frmStaffattendance
         If e.KeyCode = Keys.Space Then
             Try
 
-                If Val(PGRID.CurrentRow.Cells("Status").Value) = 1 Then
-                    PGRID.CurrentRow.Cells("Status").Value = 0
-                Else
-                    PGRID.CurrentRow.Cells("Status").Value = 1
+                ' An editable check box (Evening) toggles itself on Space. A read-only one (Morning)
+                ' is toggled here.
+                Dim col As String = PGRID.CurrentCell.OwningColumn.Name
+                If (col = Morning.Name Or col = Evening.Name) And PGRID.CurrentCell.ReadOnly Then
+                    If Val(PGRID.CurrentRow.Cells(col).Value) = 1 Then
+                        PGRID.CurrentRow.Cells(col).Value = 0
+                    Else
+                        PGRID.CurrentRow.Cells(col).Value = 1
+                    End If
                 End If
             Catch ex As Exception
 
@@ -267,6 +272,7 @@ Public Class frmStaffattendance
                 PGRID.Rows(i).Cells(Evening.Name).Value = 1
 
             Next
+            Call Summations()
 
         Catch ex As Exception
 

@@ -60,7 +60,7 @@ Public Class frmStaffinfo
             Next
 
         Catch ex As Exception
-
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
     End Sub
 

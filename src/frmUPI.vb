@@ -50,7 +50,7 @@ Public Class frmUPI
                     ' Tests the text as it would be after this key and drops the key if that
                     ' exceeds the amount due. E.g. with 500 due and "50" typed, a further 0 gives
                     ' 500 and is allowed; another 0 would give 5000 and is blocked.
-                    Dim Refund As Decimal = Val(LInvoicevalue.Text) - Val(TAmount.Text & CStr(e.KeyChar))
+                    Dim Refund As Decimal = Val(LInvoicevalue.Text) - Val(TAmount.Text.Insert(TAmount.SelectionStart, CStr(e.KeyChar)))
                     If Refund < 0 Then
                         e.KeyChar = ChrW(0)
                         Exit Sub

@@ -13,6 +13,9 @@ Public Class frmUpdate
 
     Private Sub Download_Completed(sender As Object, e As AsyncCompletedEventArgs)
         If e.Error IsNot Nothing Then
+            UpdateLabel.Visible = False
+            ProgressBar1.Visible = False
+            BTN_Update.Visible = True
             MessageBox.Show("Error: " & e.Error.Message)
         Else
             ProgressBar1.EditValue = 100

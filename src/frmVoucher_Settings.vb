@@ -50,7 +50,7 @@ Public Class frmVoucher_Settings
         ' Lists accounts whose AccountType is numeric and between 100 and 440, as PARTYTYPE_ID.
         ' The fixed names follow.
         tbl = General_Class.Get_Datatable("select PARTYTYPE + '_' + CONVERT(NVARCHAR(15), ID) FROM MASTER_ACCOUNT " & _
-                            "WHERE (CONVERT(BIGINT, AccountType ) BETWEEN 100 AND 440) AND (ISNUMERIC(AccountType)=1)")
+                            "WHERE (CASE WHEN ISNUMERIC(AccountType)=1 THEN CONVERT(BIGINT, AccountType ) END BETWEEN 100 AND 440) AND (ISNUMERIC(AccountType)=1)")
 
         For i As Integer = 0 To tbl.Rows.Count - 1
             BILLFOR.Items.Add(tbl.Rows(i)(0))
@@ -77,7 +77,6 @@ Public Class frmVoucher_Settings
         BILLFOR.Items.Add("Miscellaneous")
         BILLFOR.Items.Add("PRODUCTGROUPPRINT")
         BILLFOR.Items.Add("Internaltransfer")
-        BILLFOR.Items.Add("SALARYPRINT")
         BILLFOR.Items.Add("Hold")
 
     End Sub
@@ -92,9 +91,10 @@ Public Class frmVoucher_Settings
         Try
             For i As Integer = 0 To DGrid.Rows.Count - 1
 
-                ' R is overwritten on every row, so the message reflects only the last UPDATE. An
-                ' empty grid shows no message.
+                ' The loop stops at the first UPDATE that fails, so the message shows only when
+                ' every row was saved. An empty grid shows no message.
                 R = General_Class.Cmd_Execute("UPDATE [" & Billtype.Text.Replace("]", "]]") & "_page_settings] SET SetDefault='" & Val(DGrid.Rows(i).Cells("BSetDefault").Value) & "',Copy='" & Convert.ToString(DGrid.Rows(i).Cells("BCopy").Value).Replace("'", "''") & "',Printtype ='" & Convert.ToString(DGrid.Rows(i).Cells("BPrinttype").Value).Replace("'", "''") & "' WHERE ID='" & Convert.ToString(DGrid.Rows(i).Cells("BID").Value).Replace("'", "''") & "'")
+                If R = False Then Exit For
 
             Next
 

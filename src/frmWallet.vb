@@ -30,9 +30,9 @@ Public Class frmWallet
             ' Backspace (code 8) is never blocked, since it only shortens the amount.
             If KeyAsc <> 8 Then
                 If TAmount.SelectionLength = 0 Then
-                    ' Tests the amount as if the key were appended: with invoice 50 and "6"
-                    ' entered, typing "0" gives 60, so the key is dropped.
-                    Dim Re As Decimal = Val(LInvoicevalue.Text) - Val(TAmount.Text & e.KeyChar)
+                    ' Tests the amount as if the key were typed at the caret: with invoice 50 and "6"
+                    ' entered, typing "0" after it gives 60, so the key is dropped.
+                    Dim Re As Decimal = Val(LInvoicevalue.Text) - Val(TAmount.Text.Insert(TAmount.SelectionStart, e.KeyChar.ToString()))
                     If Re < 0 Then
                         e.KeyChar = Chr(0)
                     End If

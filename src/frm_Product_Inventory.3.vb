@@ -126,7 +126,7 @@ GVEND:
         weightscalechk.Checked = False
         Pointschk.Checked = False
         Stopsales.Checked = False
-        Pointschk.CheckState = CheckState.Checked
+        Pointschk.CheckState = CheckState.Unchecked
         ' Only an option value of exactly 1 turns a flag on. Any other value keeps the False set
         ' above.
         If Val(MAINFORM.GENERAL_OPTIONS_1.Item("AUTOBATCH")) = 1 Then AutoBatchCHK.Checked = True
@@ -227,7 +227,7 @@ GVEND:
             ' The unit before the change is kept so the default unit can follow it if that unit is
             ' replaced.
             Dim CommentText As String = DGV.Rows(r).Cells(Col).Value
-            Dim frm As New frmSearchdialog
+            Using frm As New frmSearchdialog
             frm.Tag = "UNIT"
             ' For UNDERUNIT the search is limited to units already in this product's price list
             ' that are not of type BASE.
@@ -252,6 +252,7 @@ GVEND:
                 End If
                 If TaxTxt.Properties.Items.Contains(frm.SEARCHTXT.Text) = False Then TaxTxt.Properties.Items.Add(frm.SEARCHTXT.Text)
             End If
+            End Using
             ' Tabbing moves focus out of the cell so it does not stay in edit mode. This runs even
             ' when the dialog is cancelled.
             SendKeys.Send("{TAB}")

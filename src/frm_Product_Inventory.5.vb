@@ -105,7 +105,7 @@ FormatMargins:
             End If
         Next
         ' ON_flg holds only the last column's result.
-        If ON_flg = True Then
+        If DGV.ColumnCount > 0 Then
             If ON_flg Then
                 MsgBox("Template Saved")
             Else
@@ -203,7 +203,7 @@ FormatMargins:
             If CtrlName = NameTxt.Name Then
                 GroupNameTxt.Focus()
             ElseIf CtrlName = BatchPrefixTxt.Name Then
-                Me.BatchPrefixTxt.Focus()
+                SendKeys.Send("{Tab}")
             Else
                 SendKeys.Send("{Tab}")
             End If
@@ -279,6 +279,7 @@ FormatMargins:
         OBJ.BTN_SHOW_Click(sender, e)
         If OBJ.ShowDialog = DialogResult.OK Then
         End If
+        OBJ.Dispose()
     End Sub
     Private Sub LabelControl1_Click(sender As Object, e As EventArgs) Handles LabelControl1.Click
         Dim OBJ As New MASTER_SUBPRODUCT
@@ -287,6 +288,7 @@ FormatMargins:
         OBJ.PRODUCTLBL.Tag = Val(IDTxt.Text)
         If OBJ.ShowDialog = DialogResult.OK Then
         End If
+        OBJ.Dispose()
     End Sub
 
     Private Sub LabelControl2_Click(sender As Object, e As EventArgs) Handles LabelControl2.Click
@@ -296,5 +298,6 @@ FormatMargins:
         If OBJ.ShowDialog = DialogResult.OK Then
 
         End If
+        OBJ.Dispose()
     End Sub
 End Class

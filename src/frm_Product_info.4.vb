@@ -365,7 +365,7 @@ ENDPROCESS:
         weightscalechk.Checked = False
         Pointschk.Checked = False
         Stopsales.Checked = False
-        Pointschk.CheckState = CheckState.Checked
+        Pointschk.CheckState = CheckState.Unchecked
         If Val(MAINFORM.GENERAL_OPTIONS_1("AUTOBATCH")) = 1 Then
             AutoBatchCHK.Checked = True
         End If

@@ -42,7 +42,7 @@ Partial Public Class frm_Product_info
             DGV.Rows(i).Cells("FREEPRODUCTQTY").Value = DT.Rows(i).Item("FREEPRODUCTQTY")
             DGV.Rows(i).Cells(SPINCLRATE.Name).Value = Val(DT.Rows(i).Item("SPLINCLRATE"))
             DGV.Rows(i).Cells(PurDiscount.Name).Value = Val(DT.Rows(i).Item(PurDiscount.Name))
-            DGV.Rows(i).Cells(BasicRate.Name).Value = Val(DT.Rows(i).Item(BasicRate.Name))
+            DGV.Rows(i).Cells(BasicRate.Name).Value = If(IsDBNull(DT.Rows(i).Item(BasicRate.Name)), 0.0, Val(DT.Rows(i).Item(BasicRate.Name)))
             Try
                 ' TaxRate is kept in the tag of the inclusive-rate cell. If reading it fails, the
                 ' tag stays empty and the tax step in MrginList treats it as 0.
@@ -234,13 +234,12 @@ Partial Public Class frm_Product_info
             ' A new column gets a full layout record. An existing one only has its width updated,
             ' so header, visibility and order stay as first saved.
             If SingleInteger("Select Count(*) From GridAdjustment Where GridName='MASTER_PRODUCT_UNIT' And Field='" & Replace(DGV.Columns(i).Name, "'", "''") & "'", False) = 0 Then
-                Changed = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('MASTER_PRODUCT_UNIT','" & Replace(DGV.Columns(i).Name, "'", "''") & "','" & DGV.Columns(i).Width & "','" & Replace(DGV.Columns(i).HeaderText, "'", "''") & "','" & DGV.Columns(i).Visible & "','" & DGV.Columns(i).DisplayIndex & "')")
+                Changed = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('MASTER_PRODUCT_UNIT','" & Replace(DGV.Columns(i).Name, "'", "''") & "','" & DGV.Columns(i).Width & "','" & Replace(DGV.Columns(i).HeaderText, "'", "''") & "','" & DGV.Columns(i).Visible & "','" & DGV.Columns(i).DisplayIndex & "')") And (i = 0 OrElse Changed)
             Else
-                Changed = Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & Replace(DGV.Columns(i).Name, "'", "''") & "' And GridName='MASTER_PRODUCT_UNIT'")
+                Changed = Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & Replace(DGV.Columns(i).Name, "'", "''") & "' And GridName='MASTER_PRODUCT_UNIT'") And (i = 0 OrElse Changed)
             End If
         Next
-        ' Changed holds only the last column's result, so an earlier failure can still report
-        ' success.
+        ' Changed is true only when every column's command succeeded.
         If Changed = True Then
             MsgBox("Template Saved")
         Else

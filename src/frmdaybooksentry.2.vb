@@ -68,7 +68,7 @@ Partial Public Class frmdaybooksentry
                         GoTo 1
                     End If
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message)
                 End Try
             ElseIf TMode.Text = "TransferBank" Then
                 Dim dtbank As DataTable
@@ -87,7 +87,7 @@ Partial Public Class frmdaybooksentry
                         GoTo 2
                     End If
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message)
                 End Try
 
             End If
@@ -108,13 +108,13 @@ Partial Public Class frmdaybooksentry
             End If
 
 
-            ' If a query above failed or no branch matched, dt is still the empty table and the
-            ' list is left empty.
+            ' If no branch matched, dt is still the empty table and the list is left empty. A
+            ' failed query leaves dt Nothing, which the outer Catch reports.
             TBankName.Properties.Items.Clear()
             For I = 0 To dt.Rows.Count - 1
                 TBankName.Properties.Items.Add(dt.Rows(I)(0))
             Next
-            ' Any failure up to here is caught by the outer Catch and ignored, and the location
+            ' Any failure up to here is caught by the outer Catch and reported, and the location
             ' list below is then not loaded.
             TBankName.SelectedIndex = 0
             If LOCATION_WISE_ACCOUNT_MAINTAIN = 1 Then
@@ -126,7 +126,7 @@ Partial Public Class frmdaybooksentry
                 Next
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -173,6 +173,7 @@ Partial Public Class frmdaybooksentry
         If Term <> "" Then
             TMode.Text = Term
         End If
+        If BankName <> "" Then TBankName.Text = BankName
         ModeofPay()
         Loadremarks()
         LoadCal()

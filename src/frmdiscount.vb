@@ -16,6 +16,7 @@ Public Class frmdiscount
                 If sender.nAME = Nametxt.Name Then
                     Me.DialogResult = DialogResult.OK
                     Me.Close()
+                    Exit Sub
                 End If
             End If
             If sender.nAME = TDiscountReason.Name Then

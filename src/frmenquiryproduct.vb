@@ -48,10 +48,12 @@ Public Class frmenquiryproduct
                 ' Its MRP is the highest batch MRP for that product.
                 If Cmd_Execute("Insert into Enquiry_Product(Product,Username,Narration,Qty ,MRP,Status)vALUES('" & Val(FRMSearchdialog.SEARCHTXT.Tag) & "','" & MAINFORM.Username.Tag & "','',1,(select max(Mrp) from Master_batchlist where Product='" & Val(FRMSearchdialog.SEARCHTXT.Tag) & "') ,'PENDING')") Then
                     Call frmBillClear_Load(Nothing, Nothing)
+                Else
+                    MsgBox("Try Again! Failed", MsgBoxStyle.Critical)
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     ''' <summary>
@@ -88,9 +90,10 @@ Public Class frmenquiryproduct
             If DG.Columns(e.ColumnIndex).Name = Qty.Name Or DG.Columns(e.ColumnIndex).Name = MRP.Name Or DG.Columns(e.ColumnIndex).Name = Narration.Name Or Status.Name = DG.Columns(e.ColumnIndex).Name Then
                 ' Every edit writes all four editable fields back. Val turns non-numeric text into
                 ' 0, and "12abc" into 12.
-                Call Cmd_Execute("Update Enquiry_Product Set Narration='" & Convert.ToString(DG.Rows(e.RowIndex).Cells(Narration.Name).Value).Replace("'", "''") & "',Qty='" & Val(DG.Rows(e.RowIndex).Cells(Qty.Name).Value) & "' ,MRP='" & Val(DG.Rows(e.RowIndex).Cells(MRP.Name).Value) & "',Status= '" & DG.Rows(e.RowIndex).Cells(Status.Name).Value & "' where id='" & DG.Rows(e.RowIndex).Tag & "'")
+                If Not Cmd_Execute("Update Enquiry_Product Set Narration='" & Convert.ToString(DG.Rows(e.RowIndex).Cells(Narration.Name).Value).Replace("'", "''") & "',Qty='" & Val(DG.Rows(e.RowIndex).Cells(Qty.Name).Value) & "' ,MRP='" & Val(DG.Rows(e.RowIndex).Cells(MRP.Name).Value) & "',Status= '" & DG.Rows(e.RowIndex).Cells(Status.Name).Value & "' where id='" & DG.Rows(e.RowIndex).Tag & "'") Then MsgBox("Try Again! Failed", MsgBoxStyle.Critical)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class

@@ -411,12 +411,14 @@ Partial Public Class MAINFORM
 
             ElseIf IDstring = SI_DAY_CASH_CLEAR.Caption Then
 
-                Dim F80 As New DAYCASH
-                F80.ShowDialog()
+                Using F80 As New DAYCASH
+                    F80.ShowDialog()
+                End Using
 
             ElseIf IDstring = SI_USER_CASH_CLEAR.Caption Then
-                Dim F81 As New UserDayCash
-                F81.ShowDialog()
+                Using F81 As New UserDayCash
+                    F81.ShowDialog()
+                End Using
             ElseIf IDstring = PI_PURCHASEINVOICE.Caption Then
 
                 PurchaseGroup("PURCHASE", 201, "", "", IDstring)
@@ -505,9 +507,10 @@ Partial Public Class MAINFORM
                 Using f1 As New PASSWORDFORM
                     If f1.ShowDialog = Windows.Forms.DialogResult.OK Then
                         If Not (0 = General_Class.SingleInteger("select Count(*) from Master_User Where UserType IN ('ADMIN') And Password='" & f1.TextBox1.Text.Replace("'", "''") & "'", False)) Then
-                            Dim F7 As New Master_Users
-                            F7.Text = IDstring
-                            F7.ShowDialog()
+                            Using F7 As New Master_Users
+                                F7.Text = IDstring
+                                F7.ShowDialog()
+                            End Using
                         End If
                     End If
                 End Using
@@ -518,11 +521,12 @@ Partial Public Class MAINFORM
                 Using f1 As New PASSWORDFORM
                     If f1.ShowDialog = Windows.Forms.DialogResult.OK Then
                         If Not (0 = General_Class.SingleInteger("select Count(*) from Master_User Where UserType IN ('ADMIN') And Password='" & f1.TextBox1.Text.Replace("'", "''") & "'", False)) Then
-                            Dim F8 As New frmCOMPANY
-                            F8.IDTxt.Text = Val(CompanyName.Tag)
-                            F8.BTN_COMPANY.Text = "SAVE COMPANY"
-                            F8.Text = IDstring
-                            F8.ShowDialog()
+                            Using F8 As New frmCOMPANY
+                                F8.IDTxt.Text = Val(CompanyName.Tag)
+                                F8.BTN_COMPANY.Text = "SAVE COMPANY"
+                                F8.Text = IDstring
+                                F8.ShowDialog()
+                            End Using
                         End If
                     End If
                 End Using
@@ -539,9 +543,10 @@ Partial Public Class MAINFORM
                 Using f1 As New PASSWORDFORM
                     If f1.ShowDialog = Windows.Forms.DialogResult.OK Then
                         If Not (0 = General_Class.SingleInteger("select Count(*) from Master_User Where UserType IN ('ADMIN') And Password='" & f1.TextBox1.Text.Replace("'", "''") & "'", False)) Then
-                            Dim G10 As New Agency_GENERALOPTION
-                            G10.Text = IDstring
-                            G10.ShowDialog()
+                            Using G10 As New Agency_GENERALOPTION
+                                G10.Text = IDstring
+                                G10.ShowDialog()
+                            End Using
                         End If
                     End If
                 End Using

@@ -24,7 +24,7 @@ Public Class frmBOOKING_Type_Statistical
         Fromdate.Text = Format(Now, "MMMM yyyy")
         MM = Now.Month
         YY = Now.Year
-        Dim SS As String = Format(New Date(YY, MM, 1), "dddd").Substring(0, 2).ToUpper
+        Dim SS As String = New Date(YY, MM, 1).ToString("dddd", System.Globalization.CultureInfo.InvariantCulture).Substring(0, 2).ToUpper
 
         Dim S As String = Al.IndexOf(SS)
 
@@ -41,7 +41,7 @@ Public Class frmBOOKING_Type_Statistical
             MM = D.MCalender.SelectionStart.Month
             YY = D.MCalender.SelectionStart.Year
 
-            Dim SS As String = Format(New Date(YY, MM, 1), "dddd").Substring(0, 2).ToUpper
+            Dim SS As String = New Date(YY, MM, 1).ToString("dddd", System.Globalization.CultureInfo.InvariantCulture).Substring(0, 2).ToUpper
 
             Dim S As String = Al.IndexOf(SS)
 

@@ -14,7 +14,7 @@ Public Class frmBOOKING_ROOM_Statistical
         DGV.RowHeadersVisible = False
         DGV.ForeColor = Color.Black
         DGV.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
-        Fromdate.Tag = Format(Now, "MM/dd/yyyy hh:mm ttt")
+        Fromdate.Tag = Now
         Fromdate.AccessibleDescription = Format(Now, "MM/dd/yyyy")
         Fromdate.Text = Format(Now, "MMMM yyyy")
 
@@ -32,8 +32,7 @@ Public Class frmBOOKING_ROOM_Statistical
     End Sub
     Private Sub Todate_Click(sender As Object, e As EventArgs) Handles Fromdate.Click
         Dim FRMCAL As New DATESEARCH
-        ' Tag holds the date as text after load and as a Date after a pick, and is late-bound into
-        ' SelectionStart either way.
+        ' Tag holds the date the calendar opens on: today after load, the picked date after a pick.
         FRMCAL.MCalender.SelectionStart = sender.tag
         If FRMCAL.ShowDialog() = DialogResult.OK Then
             sender.tag = FRMCAL.MCalender.SelectionStart.Date

@@ -162,7 +162,7 @@ Public Class frmRoomCheckIN
             MsgBox("Please Select Room")
             Exit Sub
         End If
-        Dim ff As New frmReservationform
+        Using ff As New frmReservationform
         ff.FormPNL.Enabled = False
         ff.Label6.Enabled = True
         ff.In_Status = "CHECKIN DETAILS"
@@ -183,6 +183,7 @@ Public Class frmRoomCheckIN
         If ff.ShowDialog = Windows.Forms.DialogResult.OK Then
             LoadGroup()
         End If
+        End Using
         Exit Sub
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click

@@ -147,6 +147,23 @@ Public Class HotelTests
     End Sub
 
     <Fact>
+    Public Sub StatisticsShowsACheckedOutStayOnItsRoomTypesRow()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddRoomCharge("HTL SUITE", 2500, 2)
+        Hotel.AddHotelRoom("808", "HTL SUITE")
+        Hotel.AddHotelRoom("806", "HTL SUITE")
+        Sql_Execute("Insert Into HotelBooking_Body(VNo,Date,CheckInTime,CheckoutTime,Status)Values('HTL-S1',Convert(Date,GetDate()),GetDate(),GetDate(),'CHECKOUT')")
+        Sql_Execute("Insert Into HotelRoomBooking_Body(VNo,RoomNo,RoomQty)Values((Select ID from HotelBooking_Body Where VNo='HTL-S1'),(Select ID from Master_Room Where RoomNo='806'),1)")
+        Session.Click(Program.MainForm().FO_FRONTOFFICE)
+        Dim FrontOffice = Hotel.OpenedChild(Of frmFrontoffice)()
+        FrontOffice.BTN_Statistics.PerformClick()
+        Dim Chart = Hotel.HostedScreen(Of frmRoomReservation)(FrontOffice)
+        Dim Suite = Chart.PGrid.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.HeaderCell.Value) = "HTL SUITE")
+        Assert.Equal("CheckOUT", Suite.Cells(Now.Day - 1).Value)
+        Session.Logout()
+    End Sub
+
+    <Fact>
     Public Sub TwoTableOrdersAreHeldRecalledInTurnAndBilledWithTheirPrints()
         Session.Login("ADMIN", "admin")
         Hotel.AddKotProduct("HTL DOSA", "HD1", 45)

@@ -164,6 +164,40 @@ Public Class HotelTests
     End Sub
 
     <Fact>
+    Public Sub APartialCheckoutMovesOnlyTheBillsOfTheRoomsCheckedOut()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddRoomCharge("HTL DELUXE", 2000, 2)
+        For Each Room In {"811", "812"}
+            Hotel.AddHotelRoom(Room, "HTL DELUXE")
+            Hotel.AddKotTable(Room, "ROOM")
+        Next
+        Sql_Execute("Insert Into HotelBooking_Body(VNo,Date,CheckInTime,CheckoutTime,Status)Values('B-9811',GetDate(),GetDate(),GetDate(),'CHECKIN')")
+        Dim Booking = CInt(Sql_Decimal("Select ID from HotelBooking_Body Where VNo='B-9811'"))
+        For Each Room In {"811", "812"}
+            Sql_Execute("Insert Into HotelRoomBooking_Body(VNo,RoomNo,RoomQty)Values(@p0,(Select ID from Master_Room Where RoomNo=@p1),1)", Booking, Room)
+            Sql_Execute("Insert Into Sales_Header(VNo,Remarks5,Doctor,NetAmount)Values(@p0,'B-9811',(Select ID from Master_Account Where Root='TABLE' And Name=@p1),50)", "HTL-K" & Room, Room)
+        Next
+        Session.Click(Program.MainForm().FO_FRONTOFFICE)
+        Dim FrontOffice = Hotel.OpenedChild(Of frmFrontoffice)()
+        FrontOffice.BTN_CheckIN.PerformClick()
+        Dim CheckIn = Hotel.HostedScreen(Of frmRoomCheckIN)(FrontOffice)
+        CheckIn.LoadGroup()
+        Hotel.TickTile(CheckIn.Floor, Booking.ToString)
+        Dim Shown As New List(Of String)
+        Program.Answering(Sub(F)
+                              Dim C = TryCast(F, frmCheckINRooms)
+                              If C Is Nothing Then Hotel.HotelReply(F, Shown) : Exit Sub
+                              For Each R As DataGridViewRow In C.PGrid.Rows
+                                  If CStr(R.Cells(C.Rooms.Name).Value) = "811" Then R.Cells(C.CHKSelect.Name).Value = True
+                              Next
+                              C.OK_Button.PerformClick()
+                          End Sub, Sub() CheckIn.BTN_PartialCheckout.PerformClick())
+        Assert.NotEqual("B-9811", Sql_String("Select Remarks5 from Sales_Header Where VNo='HTL-K811'"))
+        Assert.Equal("B-9811", Sql_String("Select Remarks5 from Sales_Header Where VNo='HTL-K812'"))
+        Session.Logout()
+    End Sub
+
+    <Fact>
     Public Sub TwoTableOrdersAreHeldRecalledInTurnAndBilledWithTheirPrints()
         Session.Login("ADMIN", "admin")
         Hotel.AddKotProduct("HTL DOSA", "HD1", 45)

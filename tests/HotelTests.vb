@@ -198,6 +198,19 @@ Public Class HotelTests
     End Sub
 
     <Fact>
+    Public Sub RoomSummaryNamesDayOneByItsWeekdayAndCountsAnUnblockedRoomAsFree()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddRoomCharge("HTL TWIN", 1200, 2)
+        Hotel.AddHotelRoom("809", "HTL TWIN")
+        Sql_Execute("Insert Into HotelroomBlock_body(RoomNo,StartTime,FinishTime,Status)Values((Select ID from Master_Room Where RoomNo='809'),GetDate(),DateAdd(day,2,GetDate()),'UN Blocked')")
+        Session.Click(Program.MainForm().FO_ROOMSUMMARY)
+        Dim Grid = Program.Controls(Hotel.OpenedChild(Of frmBOOKING_ROOM_Statistical)()).OfType(Of DataGridView).First()
+        Assert.Equal("01 " & New Date(Now.Year, Now.Month, 1).ToString("ddd", Globalization.CultureInfo.InvariantCulture).Substring(0, 2).ToUpper, Grid.Columns(1).HeaderText)
+        Assert.Equal(1, CInt(Grid.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(0).Value) = "809").Cells(Now.Day).Value))
+        Session.Logout()
+    End Sub
+
+    <Fact>
     Public Sub TwoTableOrdersAreHeldRecalledInTurnAndBilledWithTheirPrints()
         Session.Login("ADMIN", "admin")
         Hotel.AddKotProduct("HTL DOSA", "HD1", 45)

@@ -46,7 +46,7 @@ Public Class Online_Salesorder
             If REPORTGRID.Columns(e.ColumnIndex).Name = CancelOrder.Name Then
                 If MsgBox("OrderNo:" & REPORTGRID.Rows(e.RowIndex).Cells(VNo.Name).Value & vbCrLf & "Customer:" & REPORTGRID.Rows(e.RowIndex).Cells(AccountID.Name).Value & vbCrLf & "Confirm To Cancel Order!", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     ' Setting RefVNo to CANCEL is what drops this order from the LoadData query.
-                    General_Class.Cmd_Execute("Update Onlinesales_order Set RefVNo='CANCEL' Where VNo='" & Val(REPORTGRID.Rows(e.RowIndex).Cells(VNo.Name).Value) & "'")
+                    If Not General_Class.Cmd_Execute("Update Onlinesales_order Set RefVNo='CANCEL' Where VNo='" & Val(REPORTGRID.Rows(e.RowIndex).Cells(VNo.Name).Value) & "'") Then MsgBox("Order Not Cancelled")
                 End If
                 ' The form closes with Cancel whether or not the cancel was confirmed, so the
                 ' caller reads no order number.

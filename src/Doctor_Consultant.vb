@@ -55,7 +55,7 @@ Public Class Doctor_Consultant
             If REPORTGRID.Columns(e.ColumnIndex).Name = CancelOrder.Name Then
                 If MsgBox("OrderNo:" & REPORTGRID.Rows(e.RowIndex).Cells(VNo.Name).Value & vbNewLine & "Patient:" & REPORTGRID.Rows(e.RowIndex).Cells(Patient.Name).Value & vbNewLine & "Confirm To Cancel Order!", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     ' Setting RefVNo to CANCEL hides the order from the list query.
-                    Call General_Class.Cmd_Execute("Update Doctor_ProductOrder Set RefVNo='CANCEL' Where VNo='" & Val(REPORTGRID.Rows(e.RowIndex).Cells(VNo.Name).Value) & "'")
+                    If Not General_Class.Cmd_Execute("Update Doctor_ProductOrder Set RefVNo='CANCEL' Where VNo='" & Val(REPORTGRID.Rows(e.RowIndex).Cells(VNo.Name).Value) & "'") Then MsgBox("Order Not Cancelled")
                 End If
                 ' Runs whether or not the user confirmed, so the dialog closes with Cancel either way,
                 ' and the caller reads no order number.

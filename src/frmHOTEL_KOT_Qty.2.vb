@@ -139,9 +139,8 @@ Partial Public Class frmHOTEL_KOT_Qty
         ' Outside Edit mode, an account whose type is not 1 forces the term to CREDIT.
         If Mode <> "Edit" AndAlso SingleInteger("select Accounttype from master_account where id='" & TAccount.Tag & "'", False) <> 1 Then LTerm.Text = "CREDIT"
         TAccount.Text = SingleString("Select IsNull(Name,'') +' '+IsNull(Phone1,'')+' '+IsNull(Address1,'')+' '+IsNull(City,'') FullName from Master_Account Where ID='" & TAccount.Tag & "'") & vbNewLine
-        ' Both properties are appended with +=, so repeated calls accumulate values.
-        TAccount.AccessibleName += SingleString("Select PRICELIST from Master_Account Where ID='" & TAccount.Tag & "'")
-        TAccount.AccessibleDescription += SingleString("Select DISCOUNT from Master_Account Where ID='" & TAccount.Tag & "'")
+        TAccount.AccessibleName = SingleString("Select PRICELIST from Master_Account Where ID='" & TAccount.Tag & "'")
+        TAccount.AccessibleDescription = SingleString("Select DISCOUNT from Master_Account Where ID='" & TAccount.Tag & "'")
         Customer_accountType = SingleInteger("Select AccountType from Master_Account Where ID='" & TAccount.Tag & "'", False)
     End Sub
     Public Sub RoomNo(ByVal Roomno As String)
@@ -157,6 +156,7 @@ Partial Public Class frmHOTEL_KOT_Qty
                 LBookingNo.Tag = DTab.Rows(0).Item(0)
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class

@@ -82,6 +82,7 @@ Partial Public Class frmHOTEL_KOT_Qty
             ' "05/03/…" but Tag "03/05/…", so the two must not be swapped.
             TDate.Tag = Format(f.MCalender.Value, "MM/dd/yyyy")
         End If
+        f.Dispose()
     End Sub
 
 

@@ -271,6 +271,21 @@ Public Class HotelTests
         Hub.Close()
         Session.Logout()
     End Sub
+
+    ' The table list shows each group of tables under one heading, whatever the tables' codes.
+    <Fact>
+    Public Sub TheTableListShowsEachGroupOnce()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddKotTable("901", "HTL GARDEN")
+        Hotel.AddKotTable("902", "HTL HALL")
+        Hotel.AddKotTable("903", "HTL GARDEN")
+        Session.Click(Program.MainForm().RT_TABLE)
+        Dim Tables = Hotel.OpenedChild(Of frmMasterTable)()
+        Dim Headings = Hotel.Grid(Tables).Rows.Cast(Of DataGridViewRow).Where(Function(R) R.Tag Is Nothing).Select(Function(R) CStr(R.Cells(Tables.AName.Name).Value)).ToList()
+        Tables.Close()
+        Assert.Single(Headings.Where(Function(H) H = "HTL GARDEN"))
+        Session.Logout()
+    End Sub
 End Class
 
 ' The steps a front-office and restaurant user takes, through the program's screens.

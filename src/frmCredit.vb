@@ -20,9 +20,9 @@ Public Class frmCredit
             Dim KeyAscii As String = Asc(e.KeyChar)
             If KeyAscii = 8 Then Exit Sub
             If TAmount.SelectionLength = 0 Then
-                ' Rejects the key when appending it would push the amount above the payable:
-                ' payable 50, text "5", typing "1" gives 51.
-                Dim CBalance As Decimal = Val(LInvoicevalue.Text) - Val(TAmount.Text + e.KeyChar)
+                ' Rejects the key when typing it at the caret would push the amount above the
+                ' payable: payable 50, text "5", typing "1" after it gives 51.
+                Dim CBalance As Decimal = Val(LInvoicevalue.Text) - Val(TAmount.Text.Insert(TAmount.SelectionStart, e.KeyChar.ToString()))
                 If CBalance < 0 Then e.KeyChar = Chr(0)
             End If
 

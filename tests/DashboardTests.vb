@@ -98,6 +98,27 @@ Public Class DashboardTests
         Assert.Equal(Before, DashFigure(DashHome().UPI_Verify))
     End Sub
 
+    ' Clear all on the UPI list marks its receipts up to the day CLEARED; a cancelled one and a cash sale keep their status.
+    <Fact>
+    Public Sub ClearingAllUpiReceiptsLeavesCancelledAndCashSalesAsTheyAre()
+        DashHome()
+        Sql_Execute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,BankReceipt,Remarks1,Company) Values('DASHUPI2',@P0,@P0,37,80,0,80,'GPAY',1)", Date.Today)
+        Sql_Execute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,BankReceipt,Remarks1,Company,UPIStatus) Values('DASHUPI3',@P0,@P0,37,60,0,60,'GPAY',1,'CANCELLED')", Date.Today)
+        Sql_Execute("Insert Into Sales_Header(VNo,Date,Billingtime,Account,InvoiceValue,CashReceipt,Company) Values('DASHUPI4',@P0,@P0,37,50,50,1)", Date.Today)
+        Dim H = DashHome()
+        AccAnswering(Sub(D)
+                         If TypeOf D Is TELVIRIX_Short_UPI Then
+                             CType(D, TELVIRIX_Short_UPI).clearall.PerformClick()
+                             If D.DialogResult = DialogResult.None Then D.Close()
+                         Else
+                             AccReply(D)
+                         End If
+                     End Sub, Sub() DashTap(H.UPI_Verify))
+        Assert.Equal("CLEARED", CStr(Sql_Scalar("Select UPIStatus From Sales_Header Where VNo='DASHUPI2'")))
+        Assert.Equal("CANCELLED", CStr(Sql_Scalar("Select UPIStatus From Sales_Header Where VNo='DASHUPI3'")))
+        Assert.Null(Sql_Scalar("Select UPIStatus From Sales_Header Where VNo='DASHUPI4'"))
+    End Sub
+
     <Fact>
     Public Sub AcceptingAnInternalTransferTakesItOffTheTransferTile()
         Dim Before = DashFigure(DashHome().TI_Internaltransfer)

@@ -57,22 +57,25 @@ Public Class DashboardTests
         Dim V = AccEntry(E.BTNNew, "DASH CHEQUE SUPPLIER", "Cheque", "DASH BANK", "150", "", "", "DASHCHQ1")
         Dim H = DashHome()
         Assert.Equal(Before + 150, DashFigure(H.TI_PDCPayment))
-        Dim Cheque As String = ""
-        AccAnswering(Sub(D)
-                              If TypeOf D Is TELVIRIX_Short_Report Then
-                                  Dim S = CType(D, TELVIRIX_Short_Report)
-                                  DashClickCell(S.DGV, S.DGV.Rows.Cast(Of DataGridViewRow).First(Function(W) CStr(W.Cells(S.VNo.Name).Value) = V).Index, S.View.Index)
-                                  If S.DialogResult = DialogResult.None Then S.Close()
-                              ElseIf TypeOf D Is frmCheque Then
-                                  Dim C = CType(D, frmCheque)
-                                  Cheque = C.ChequeNo.Text
-                                  C.Lstatus.Text = "CLEARED"
-                                  C.BTNOk.PerformClick()
-                              End If
-                          End Sub, Sub() DashTap(H.TI_PDCPayment))
+        Dim Cheque = DashClearPdcCheque(H, V)
         Assert.Equal("DASHCHQ1", Cheque)
         Assert.Equal("CLEARED", CStr(Sql_Scalar("Select ChequeStatus From Cash_Header Where VNo=@P0", V)))
         Assert.Equal(Before, DashFigure(DashHome().TI_PDCPayment))
+    End Sub
+
+    ' A post-dated cheque whose voucher has no remarks opens in the cheque form all the same.
+    <Fact>
+    Public Sub APostDatedChequeWithoutRemarksOpensInTheChequeForm()
+        AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_SUPPLIER), "DASH PLAIN SUPPLIER", "9100000009")
+        AccNewGeneral(AccOpen(Of frmMasteraccount)(Program.MainForm().AC_GENERALACCOUNT), "DASH PLAIN BANK", "BANK")
+        Dim E = AccOpen(Of Master_Accountsentry)(Program.MainForm().AC_ACCOUNTSENTRY)
+        E.TType.SelectedIndex = 1
+        Dim V = AccEntry(E.BTNNew, "DASH PLAIN SUPPLIER", "Cheque", "DASH PLAIN BANK", "70", "", "", "DASHCHQ3")
+        Sql_Execute("Update Cash_Header Set Remarks=Null Where VNo=@P0", V)
+        Dim H = DashHome()
+        Dim Cheque = DashClearPdcCheque(H, V)
+        Assert.Equal("DASHCHQ3", Cheque)
+        Assert.Equal("CLEARED", CStr(Sql_Scalar("Select ChequeStatus From Cash_Header Where VNo=@P0", V)))
     End Sub
 
     <Fact>
@@ -239,6 +242,24 @@ End Class
 Public Module DashboardDrive
     ' Closes the open pages, shows the dashboard (Help, which runs LoadAdmin and puts a new page on top)
     ' and returns that page after picking today on its date tile as a user does.
+    ' Taps the PDC payment tile, views voucher V from its list and clears the cheque; gives the cheque number shown.
+    Public Function DashClearPdcCheque(ByVal H As frmHome, ByVal V As String) As String
+        Dim Cheque As String = ""
+        AccAnswering(Sub(D)
+                              If TypeOf D Is TELVIRIX_Short_Report Then
+                                  Dim S = CType(D, TELVIRIX_Short_Report)
+                                  DashClickCell(S.DGV, S.DGV.Rows.Cast(Of DataGridViewRow).First(Function(W) CStr(W.Cells(S.VNo.Name).Value) = V).Index, S.View.Index)
+                                  If S.DialogResult = DialogResult.None Then S.Close()
+                              ElseIf TypeOf D Is frmCheque Then
+                                  Dim C = CType(D, frmCheque)
+                                  Cheque = C.ChequeNo.Text
+                                  C.Lstatus.Text = "CLEARED"
+                                  C.BTNOk.PerformClick()
+                              End If
+                          End Sub, Sub() DashTap(H.TI_PDCPayment))
+        Return Cheque
+    End Function
+
     Public Function DashHome() As frmHome
         If Program.MainForm().Menu_Logout.Visibility <> DevExpress.XtraBars.BarItemVisibility.Always Then Session.Login("ADMIN", "admin")
         AccCloseAll()

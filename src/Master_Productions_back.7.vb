@@ -61,6 +61,7 @@ Partial Public Class Master_Productions_back
                 ' The width is saved under PRODUCTIONWIDTH.
                 Settings_Update("PRODUCTIONWIDTH", Val(pnl_LEFT.Width), "", "", "")
             End If
+            MESS.Dispose()
         Catch ex As Exception
         End Try
     End Sub
@@ -104,6 +105,7 @@ Partial Public Class Master_Productions_back
                     If SELECTLOCATION.ShowDialog = Windows.Forms.DialogResult.OK Then
                         LOCATION = Val(SELECTLOCATION.SEARCHTXT.Tag)
                     End If
+                    SELECTLOCATION.Dispose()
                 End If
                 Dim SELECTITEMS As New frmProductionItems
                 PRODUCT = Val(SELECTPRODUCT.SEARCHTXT.Tag)
@@ -151,6 +153,7 @@ Partial Public Class Master_Productions_back
 
                     End If
                 End If
+                SELECTITEMS.Dispose()
             End If
         End Using
     End Sub

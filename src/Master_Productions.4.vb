@@ -170,6 +170,7 @@ Partial Public Class Master_Productions
                 pnl_LEFT.Width = Val(MSG.TxtBOX.Text)
                 Settings_Update("PRODUCTIONWIDTH", Val(pnl_LEFT.Width), "", "", "")
             End If
+            MSG.Dispose()
         Catch ex As Exception
 
         End Try

@@ -56,7 +56,7 @@ Partial Public Class frmLocationTransfer
         End If
 
         Dim Skey As String
-        Skey = TCode.Text.Replace("'", "''").Replace(",", "','")
+        Skey = TCode.Text.Replace("'", "''")
         Dim LocWhere1 As String = ""
         Dim Where1CompanyID As String = ""
         If UserLocation <> 0 Then

@@ -153,6 +153,8 @@ Partial Public Class frmInternaltransfer
 
             Return True
         Catch ex As Exception
+            lstatus.Text = ex.Message
+            Return False
         End Try
 
     End Function

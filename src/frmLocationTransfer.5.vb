@@ -59,6 +59,8 @@ Partial Public Class frmLocationTransfer
 
             Return True
         Catch ex As Exception
+            lstatus.Text = ex.Message
+            Return False
         End Try
 
     End Function

@@ -98,6 +98,8 @@ Partial Public Class frmLocationTransfer
             Calcul()
 
         Catch ex As Exception
+            Clear()
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub frmInternaltransfer_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown

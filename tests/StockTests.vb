@@ -546,6 +546,24 @@ Public Class StockTests
         T.Close()
     End Sub
 
+    ' J58: Add finds a product whose code holds a comma by the whole code.
+    <Fact>
+    Public Sub AnInternalTransferAddsAProductWhoseCodeHoldsAComma()
+        Dim Id = StockSteps.StkStockAt("STK COCOA", "STK STORE G", 6)
+        StockSteps.StkLocation("STK STORE H")
+        Sql_Execute(SqlOnError.Raise, "Update Master_Product Set Barcode=@P0 Where ID=@P1", "STK,COCOA", Id)
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_INTERNALTRANSFER)
+        Dim T = F.MdiChildren.OfType(Of frmInternaltransfer)().Last()
+        T.SCompany.Text = F.CompanyName.Caption
+        T.SLocation.Text = "STK STORE H"
+        T.TCode.Text = "STK,COCOA"
+        T.BTN_Add.PerformClick()
+        Dim Added = T.Pgrid.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells(T.MProduct.Name).Value)).ToArray()
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() T.Close())
+        Assert.Equal({"STK COCOA"}, Added)
+    End Sub
+
     ' The sales invoice's product lookup (PRODUCTSEARCH) lists a product made on the product master.
     <Fact>
     Public Sub ANewProductIsListedByTheSalesProductLookup()

@@ -23,7 +23,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
             FRM.SEARCHTXT.Text = FRM.SEARCHTXT.Text.Replace("#", "")
             ' Quotes are doubled so names containing an apostrophe still match. A result of 0
             ' means no product has exactly this name.
-            If SingleInteger("Select ID From Master_Product Where Name='" & FRM.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 Then
+            If SingleInteger("Select ID From Master_Product Where Name=N'" & FRM.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 Then
 
                 Dim C As String = EDIT_PRODUCT(0, FRM.SEARCHTXT.Text)
                 ' An empty result is treated as a cancelled creation. Otherwise the returned name
@@ -31,7 +31,7 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
                 If C = "" Then Exit Function Else FRM.SEARCHTXT.Text = C
                 ' The ID is read again by the saved name because the lookup above only tested for
                 ' existence.
-                FRM.SEARCHTXT.Tag = SingleInteger("Select Id from Master_product where name='" & FRM.SEARCHTXT.Text.Replace("'", "''") & "'", False)
+                FRM.SEARCHTXT.Tag = SingleInteger("Select Id from Master_product where name=N'" & FRM.SEARCHTXT.Text.Replace("'", "''") & "'", False)
                 ' An ID of 0 skips the batch and grid steps but still returns True.
                 If Not Val(FRM.SEARCHTXT.Tag) = 0 Then GoTo AFTERNEW Else GoTo ENDSEARCH
             End If

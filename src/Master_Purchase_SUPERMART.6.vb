@@ -1541,11 +1541,11 @@ Partial Public Class Master_Purchase_SUPERMART
         If FRM.ShowDialog = Windows.Forms.DialogResult.OK Then
             If FRM.SEARCHTXT.Text.Replace(" ", "") = "" Then Exit Function
             FRM.SEARCHTXT.Text = FRM.SEARCHTXT.Text.Replace("#", "")
-            If SingleInteger("Select ID From Master_Product Where Name='" & FRM.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 Then
+            If SingleInteger("Select ID From Master_Product Where Name=N'" & FRM.SEARCHTXT.Text.Replace("'", "''") & "'", False) = 0 Then
 
                 Dim C As String = EDIT_PRODUCT(0, FRM.SEARCHTXT.Text)
                 If C = "" Then Exit Function Else FRM.SEARCHTXT.Text = C
-                FRM.SEARCHTXT.Tag = SingleInteger("Select Id from Master_product where name='" & FRM.SEARCHTXT.Text.Replace("'", "''") & "'", False)
+                FRM.SEARCHTXT.Tag = SingleInteger("Select Id from Master_product where name=N'" & FRM.SEARCHTXT.Text.Replace("'", "''") & "'", False)
                 If Not Val(FRM.SEARCHTXT.Tag) = 0 Then GoTo AFTERNEW Else GoTo ENDSEARCH
             End If
 AFTERNEW:

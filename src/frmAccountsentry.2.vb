@@ -174,9 +174,12 @@ Partial Public Class frmAccountsentry
             TMode.Properties.Items.Remove("UPI")
         End If
         ' Term is applied again because the removals and index reset above can overwrite the mode
-        ' chosen earlier.
+        ' chosen earlier. A mode change reloads the bank list, so the bank is applied again too.
         If Term <> "" Then
             TMode.Text = Term
+        End If
+        If BankName <> "" Then
+            TBankName.Text = BankName
         End If
         ' Runs after the final mode is settled, so the visible panels match it.
         ModeofPay()

@@ -360,6 +360,8 @@ Public Class TaxGenerate
                 CPanel.Controls(X).Hide()
                 If CPanel.Controls(X).Name = "GST_Return" Then
                     K = CPanel.Controls(X)
+                    K.Invoicevalue = Invoicevalue
+                    K.GST_Condition = GST_Condition
                     Try
                         My.Settings.Super_DGV = K.DGV
                         My.Settings.Super_ReportTitle = K.SubTitle
@@ -401,6 +403,8 @@ Public Class TaxGenerate
                 CPanel.Controls(X).Hide()
                 If CPanel.Controls(X).Name = "E_Invoice" Then
                     K = CPanel.Controls(X)
+                    K.Invoicevalue = Invoicevalue
+                    K.GST_Condition = GST_Condition
                     Try
                         My.Settings.Super_DGV = K.DGV
                         My.Settings.Super_ReportTitle = K.SubTitle

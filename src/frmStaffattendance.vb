@@ -14,7 +14,7 @@ Public Class frmStaffattendance
         Try
 
             If CompanyWise = 1 Then
-                If COMPANY_WISE_ACCOUNT_TYPE.Contains(6) Then
+                If System.Text.RegularExpressions.Regex.IsMatch(COMPANY_WISE_ACCOUNT_TYPE, "(^|\D)6(\D|$)") Then
                     CWStr = "  And Account In (Select id from Master_Account Where Company= " & MAINFORM.CompanyName.Tag & " and accounttype=6 ) "
                 End If
             End If

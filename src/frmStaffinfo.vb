@@ -30,8 +30,8 @@ Public Class frmStaffinfo
         Try
             If (CompanyWise = 1) Then
                 ' The company filter is added only when the company-wise option is 1 and the
-                ' account-type option text contains 6, the account type the query selects.
-                If (COMPANY_WISE_ACCOUNT_TYPE.Contains(6)) Then
+                ' account-type option lists 6, the account type the query selects.
+                If (System.Text.RegularExpressions.Regex.IsMatch(COMPANY_WISE_ACCOUNT_TYPE, "(^|\D)6(\D|$)")) Then
                     CWStr = "  And Company= " & MAINFORM.CompanyName.Tag & "  "
                 End If
             End If

@@ -124,6 +124,30 @@ Public Class HotelTests
         Session.Logout()
     End Sub
 
+    ' A miscellaneous bill keeps its rows when its date is picked; a row with no particular is named, not saved.
+    <Fact>
+    Public Sub AMiscellaneousBillKeepsItsRowsOnANewDateAndNamesARowWithNoParticular()
+        Session.Login("ADMIN", "admin")
+        Session.Click(Program.MainForm().FO_FRONTOFFICE)
+        Dim FrontOffice = Hotel.OpenedChild(Of frmFrontoffice)()
+        FrontOffice.BTN_Miscellaneous.PerformClick()
+        Dim Bill = Hotel.HostedScreen(Of frmMiscellaneous)(FrontOffice)
+        Bill.TCustomer.Text = "HTL MISC" : Bill.TAddress.Text = "1 MAIN ROAD" : Bill.TCity.Text = "CHENNAI"
+        Dim Row = Bill.DGV.Rows.Add()
+        Bill.DGV.Rows(Row).Cells(Bill.Qty.Name).Value = 2
+        Bill.DGV.Rows(Row).Cells(Bill.Rate.Name).Value = 50
+        Program.Answering(Sub(F)
+                              Dim D = TryCast(F, DATESEARCH)
+                              If D IsNot Nothing Then D.MCalender.SetDate(Today.AddDays(-1)) : D.OK_Button.PerformClick()
+                          End Sub, Sub() Hotel.RaiseOn(Bill.TDate, "OnClick", EventArgs.Empty))
+        Assert.Equal(100D, CDec(Val(Bill.DGV.Rows(0).Cells(Bill.Amount.Name).Value)))
+        Dim Shown As New List(Of String)
+        Program.Answering(Sub(F) Hotel.HotelReply(F, Shown), Sub() Hotel.RaiseOn(Bill.Save_BTN, "OnClick", EventArgs.Empty))
+        Assert.Equal({" R-(0)-Particular,"}, Shown)
+        Assert.Equal(0D, Sql_Decimal("Select Count(*) from HotelMiscellaneous_body Where Customer='HTL MISC'"))
+        Session.Logout()
+    End Sub
+
     <Fact>
     Public Sub RoomSummaryShowsABookedRoomAndAWalkInTakenOnTheirDay()
         Session.Login("ADMIN", "admin")

@@ -15,6 +15,35 @@ Public Class PayrollTests
         Session.Logout()
     End Sub
 
+    ' Present All counts the staff present; Space on a morning marked present marks it absent.
+    <Fact>
+    Public Sub PresentAllIsCountedAndSpaceTogglesTheMorning()
+        Session.Login("ADMIN", "admin")
+        Payroll.PayStaff("PAY ANU", 12000)
+        Session.Click(Program.MainForm().PL_ATTENDANCE)
+        Dim Screen = Hotel.OpenedChild(Of frmStaffattendance)()
+        Program.Answering(Sub(F)
+                              Dim S = TryCast(F, DATESEARCH)
+                              If S IsNot Nothing Then S.MCalender.SetDate(New Date(2025, 6, 10)) : S.OK_Button.PerformClick()
+                          End Sub, Sub() Payroll.PressItem(Screen.TDate))
+        Program.Answering(Sub(F)
+                              Dim S = TryCast(F, frmStaffinfo)
+                              If S Is Nothing Then Exit Sub
+                              For Each R As DataGridViewRow In S.DGV.Rows
+                                  If CStr(R.Cells(S.SName.Name).Value) = "PAY ANU" Then R.Cells(S.CheckIT.Name).Value = True
+                              Next
+                              S.SimpleButton1.PerformClick()
+                          End Sub, Sub() Payroll.PressItem(Screen.BTNSearch))
+        Payroll.PressItem(Screen.BTNPresentall)
+        Assert.Equal("Present:1", Screen.LPresents.Caption)
+        Dim Row = Screen.PGRID.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Screen.Account.Name).Value) = "PAY ANU")
+        Screen.PGRID.CurrentCell = Row.Cells(Screen.Morning.Name)
+        Hotel.RaiseOn(Screen.PGRID, "OnKeyDown", New KeyEventArgs(Keys.Space))
+        Assert.Equal(0, CInt(Row.Cells(Screen.Morning.Name).Value))
+        Screen.Close()
+        Session.Logout()
+    End Sub
+
     <Fact>
     Public Sub ASalaryIsIncrementedByAPercentage()
         Session.Login("ADMIN", "admin")

@@ -32,6 +32,7 @@ run_tests() {  # results file, company database, runner arguments...
   for i in $(seq 30); do kill -0 $runner 2>/dev/null || break; sleep 1; done
   kill -- -$runner 2>/dev/null
   wait $runner
+  [ -s "$xml" ] || : > "$xml"  # a runner stopped before its results counts as failed
   set -e
 }
 if [ $# -gt 0 ]; then

@@ -169,15 +169,15 @@ Partial Public Class frm_Product_Inventory
             Return False
         End If
         If MAINFORM.GENERAL_OPTIONS_1.Item("NOTDUPLICATEBARCODE") = 1 Then
-            If General_Class.SingleInteger("SELECT COUNT(*) FROM MASTER_PRODUCT WHERE ID<>'" & IDTxt.Text & "' AND BarCode='" & ShortNameTxt.Text.Replace("'", "''") & "'", False) > 0 Then
+            If BarcodeTxt.Text <> "" AndAlso General_Class.SingleInteger("SELECT COUNT(*) FROM MASTER_PRODUCT WHERE ID<>'" & IDTxt.Text & "' AND BarCode='" & BarcodeTxt.Text.Replace("'", "''") & "'", False) > 0 Then
                 MsgBox("Already Exist,Change Barcode", MsgBoxStyle.Exclamation)
                 Return False
             End If
         End If
 
         If MAINFORM.GENERAL_OPTIONS_1.Item("NOTDUPLICATESHORTNAME") = 1 Then
-            If BarcodeTxt.Text <> "" Then
-                If General_Class.SingleInteger("SELECT COUNT(*) FROM MASTER_PRODUCT WHERE ID<>'" & IDTxt.Text & "' AND ShortName='" & BarcodeTxt.Text.Replace("'", "''") & "'", False) > 0 Then
+            If ShortNameTxt.Text <> "" Then
+                If General_Class.SingleInteger("SELECT COUNT(*) FROM MASTER_PRODUCT WHERE ID<>'" & IDTxt.Text & "' AND ShortName='" & ShortNameTxt.Text.Replace("'", "''") & "'", False) > 0 Then
                     MsgBox("Already Exist,Change ShortName", MsgBoxStyle.Exclamation)
                     Return False
                 End If

@@ -99,12 +99,12 @@ FormatMargins:
             ' A column without a saved layout gets width, caption, visibility and position. A
             ' column that already has one gets only its width updated.
             If SingleInteger("Select Count(*) From GridAdjustment Where GridName='MASTER_PRODUCT_UNIT' And Field='" & DGV.Columns(i).Name & "'", False) = 0 Then
-                ON_flg = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('MASTER_PRODUCT_UNIT','" & DGV.Columns(i).Name & "','" & DGV.Columns(i).Width & "','" & DGV.Columns(i).HeaderText & "','" & DGV.Columns(i).Visible & "','" & DGV.Columns(i).DisplayIndex & "')")
+                ON_flg = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)Values('MASTER_PRODUCT_UNIT','" & DGV.Columns(i).Name & "','" & DGV.Columns(i).Width & "','" & DGV.Columns(i).HeaderText & "','" & DGV.Columns(i).Visible & "','" & DGV.Columns(i).DisplayIndex & "')") And (i = 0 OrElse ON_flg)
             Else
-                ON_flg = Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & DGV.Columns(i).Name & "' And GridName='MASTER_PRODUCT_UNIT'")
+                ON_flg = Cmd_Execute("Update GridAdjustment Set Width='" & DGV.Columns(i).Width & "' Where Field='" & DGV.Columns(i).Name & "' And GridName='MASTER_PRODUCT_UNIT'") And (i = 0 OrElse ON_flg)
             End If
         Next
-        ' ON_flg holds only the last column's result.
+        ' ON_flg is true only when every column's command succeeded.
         If DGV.ColumnCount > 0 Then
             If ON_flg Then
                 MsgBox("Template Saved")

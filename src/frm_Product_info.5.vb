@@ -115,7 +115,7 @@ Partial Public Class frm_Product_info
         Try
 
             Dim ph As String = DGV.Rows(r).Cells(Col).Value
-            Dim uni As New frmSearchdialog
+            Using uni As New frmSearchdialog
             uni.Tag = "UNIT"
             ' For UNDERUNIT the search is limited to units already priced for this product,
             ' excluding the BASE entry.
@@ -150,6 +150,7 @@ Partial Public Class frm_Product_info
                 End If
                 If TaxTxt.Properties.Items.Contains(uni.SEARCHTXT.Text) = False Then TaxTxt.Properties.Items.Add(uni.SEARCHTXT.Text)
             End If
+            End Using
             ' Runs whether or not a unit was picked, moving on to the next cell after the dialog
             ' closes.
             SendKeys.Send("{TAB}")

@@ -184,6 +184,7 @@ Partial Public Class frm_Product_info
         SHW.BTN_SHOW_Click(sender, e)
         If SHW.ShowDialog = Windows.Forms.DialogResult.OK Then
         End If
+        SHW.Dispose()
     End Sub
 
     Private Sub LabelControl1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelControl1.Click
@@ -193,6 +194,7 @@ Partial Public Class frm_Product_info
         SHW.PRODUCTLBL.Tag = Val(IDTxt.Text)
         If SHW.ShowDialog = Windows.Forms.DialogResult.OK Then
         End If
+        SHW.Dispose()
     End Sub
 
     Private Sub LabelControl2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelControl2.Click
@@ -201,6 +203,7 @@ Partial Public Class frm_Product_info
         SHW.PRODUCTLBL.Tag = Val(IDTxt.Text)
         If SHW.ShowDialog = Windows.Forms.DialogResult.OK Then
         End If
+        SHW.Dispose()
     End Sub
 
     Private Sub POSRateTxt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles POSRateTxt.TextChanged, SMRateTxt.TextChanged, SRepRateTxt.TextChanged

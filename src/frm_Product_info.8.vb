@@ -105,8 +105,7 @@ Partial Public Class frm_Product_info
     End Sub
     ''' <summary>
     ''' This one handler serves every listed editor, and the branches below pick by control name.
-    ''' Enter or Tab jumps from the name to the group, keeps focus on the batch prefix, and sends
-    ''' Tab everywhere else.
+    ''' Enter or Tab jumps from the name to the group and sends Tab everywhere else.
     ''' </summary>
     Private Sub NameTxt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles NameTxt.KeyDown, SMRateTxt.KeyDown, POSRateTxt.KeyDown, SRepRateTxt.KeyDown, GroupNameTxt.KeyDown, BarcodeTxt.KeyDown, ShortNameTxt.KeyDown, BatchPrefixTxt.KeyDown, SupplierTxt.KeyDown, DescriptionTxt.KeyDown, DefaultqtyTxt.KeyDown, Defaultunittxt.KeyDown, MinQtytxt.KeyDown, MaxQtytxt.KeyDown, PackageTxt.KeyDown, MarginTxt.KeyDown, LocationTxt.KeyDown, TaxTxt.KeyDown, BenefitNametxt.KeyDown, Manufacturertxt.KeyDown
         Dim _KTxtName As String = sender.Name
@@ -114,7 +113,7 @@ Partial Public Class frm_Product_info
             If _KTxtName = NameTxt.Name Then
                 GroupNameTxt.Focus()
             ElseIf _KTxtName = BatchPrefixTxt.Name Then
-                BatchPrefixTxt.Focus()
+                SendKeys.Send("{Tab}")
             Else
                 SendKeys.Send("{Tab}")
             End If

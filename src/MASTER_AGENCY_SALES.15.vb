@@ -34,7 +34,7 @@ Partial Public Class MASTER_AGENCY_SALES
                 ElseIf ACCOUNT_TRIGER = "Customer Only" Then
                     ACCOUNTTYPE = "3"
                 ElseIf ACCOUNT_TRIGER = "POSCustomer,Salesman Only" Then
-                    ACCOUNTTYPE = "3,6"
+                    ACCOUNTTYPE = "6,14"
                 ElseIf ACCOUNT_TRIGER = "POSCustomer,Customer,Salesman Only" Then
                     ACCOUNTTYPE = "3,6,14"
                 ElseIf ACCOUNT_TRIGER = "POSCustomer,Customer,Salesman,Supplier Only" Then

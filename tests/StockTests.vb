@@ -101,6 +101,27 @@ Public Class StockTests
         Assert.Equal({CStr(Id), "STK ROCK SALT", "12"}, Card)
     End Sub
 
+    ' A new product's Points box follows the PRODUCTPOINTS option, which a new company leaves off.
+    <Fact>
+    Public Sub ANewProductEarnsNoPointsWhileThePointsOptionIsOff()
+        Dim Id = StockSteps.StkProduct("STK CHALK", 3, 4)
+        Assert.Equal("0", StockSteps.StkValue("Select Points From Master_Product Where ID=" & Id))
+    End Sub
+
+    ' With NOTDUPLICATEBARCODE on, another product's barcode is refused; products with no barcode are saved.
+    <Fact>
+    Public Sub ABarcodeInUseIsRefusedWhileDuplicatesAreOff()
+        StockSteps.StkProduct("STK SOAP", 20, 25)
+        Program.MainForm().GENERAL_OPTIONS_1("NOTDUPLICATEBARCODE") = "1"
+        Try
+            Assert.Equal(0, StockSteps.StkProduct("STK SOAP COPY", 20, 25, Barcode:="STKSOAP"))
+            Assert.NotEqual(0, StockSteps.StkProduct("STK LOOSE ONE", 5, 6, Barcode:=""))
+            Assert.NotEqual(0, StockSteps.StkProduct("STK LOOSE TWO", 5, 6, Barcode:=""))
+        Finally
+            Program.MainForm().GENERAL_OPTIONS_1("NOTDUPLICATEBARCODE") = "0"
+        End Try
+    End Sub
+
     ' CHECK_ERROR_GRID refuses a product with no name with the program's message; nothing is stored.
     <Fact>
     Public Sub AProductWithNoNameIsRefused()
@@ -723,7 +744,7 @@ Public Module StockSteps
 
     ' A new product made on the product master's New screen: its group, tax (Tax; "" leaves it empty), unit
     ' (picked in the unit grid), purchase and sales rates and a photo picked in the file dialog. Returns its ID.
-    Public Function StkProduct(ByVal Name As String, ByVal Purchase As Decimal, ByVal Sales As Decimal, Optional ByVal Location As String = "", Optional ByVal Batch As Boolean = False, Optional ByVal Tax As String = "STK GST 5") As Integer
+    Public Function StkProduct(ByVal Name As String, ByVal Purchase As Decimal, ByVal Sales As Decimal, Optional ByVal Location As String = "", Optional ByVal Batch As Boolean = False, Optional ByVal Tax As String = "STK GST 5", Optional ByVal Barcode As String = Nothing) As Integer
         StkLogin()
         If StkValue("Select Count(*) From Master_Product Where Name='" & Name & "'") <> "0" Then Return CInt(StkValue("Select ID From Master_Product Where Name='" & Name & "'"))
         StkTax("STK GST 5", 5)
@@ -746,7 +767,7 @@ Public Module StockSteps
                                         P.NameTxt.Text = Name
                                         P.GroupNameTxt.Text = Name & " GROUP"
                                         P.TaxTxt.Text = Tax
-                                        P.BarcodeTxt.Text = Name.Replace(" ", "")
+                                        P.BarcodeTxt.Text = If(Barcode, Name.Replace(" ", ""))
                                         P.LocationTxt.Text = Location
                                         P.BatchChk.Checked = Batch
                                         StkRaise(P.DGV, "OnCellDoubleClick", New DataGridViewCellEventArgs(P.DGV.Columns("UNIT").Index, 0))

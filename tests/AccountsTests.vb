@@ -61,6 +61,30 @@ Public Class AccountsTests
         AccCloseAll()
     End Sub
 
+    ' Search with no account picked makes a new party in the group picked next.
+    <Fact>
+    Public Sub APartyMadeFromSearchJoinsTheGroupPicked()
+        Dim F = AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER)
+        AccChooseGroup(F, "ACC TRADE", True)
+        AccChooseGroup(F, "ACC RETAIL", True)
+        AccAnswering(Sub(D)
+                              If TypeOf D Is frmSearchdialog Then
+                                  Session.ClickOn(CType(D, frmSearchdialog).BTN_OK)
+                              ElseIf TypeOf D Is ACCOUNTGROUP Then
+                                  CType(D, ACCOUNTGROUP).TSearch.Text = "ACC RETAIL"
+                                  CType(D, ACCOUNTGROUP).BTNOk.PerformClick()
+                              ElseIf TypeOf D Is frmAddCustomer Then
+                                  CType(D, frmAddCustomer).Fullnametxt.Text = "ACC RETAIL BUYER"
+                                  CType(D, frmAddCustomer).Phone1txt.Text = "9000000021"
+                                  CType(D, frmAddCustomer).OK_Button.PerformClick()
+                              Else
+                                  AccReply(D)
+                              End If
+                          End Sub, Sub() Session.ClickOn(F.BTN_Searchproduct))
+        Assert.Equal("ACC RETAIL", CStr(Sql_Scalar("Select Parent From Master_Account Where Fullname='ACC RETAIL BUYER'")))
+        AccCloseAll()
+    End Sub
+
     <Fact>
     Public Sub AutoCorrectingPendingBillsAsksForTheAdminPassword()
         Dim F = AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER)

@@ -475,6 +475,7 @@ Line1:  If Not Notclean = "" And Str = "CheckIN" Then
 
         F.WindowState = FormWindowState.Normal
         If F.ShowDialog = Windows.Forms.DialogResult.OK Then LoadGroup()
+        F.Dispose()
     End Sub
 
 
@@ -550,6 +551,7 @@ Line1:  If Not Notclean = "" And Str = "CheckIN" Then
 
         F.WindowState = FormWindowState.Normal
         If F.ShowDialog = Windows.Forms.DialogResult.OK Then LoadGroup()
+        F.Dispose()
     End Sub
 
 End Class

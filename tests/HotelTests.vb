@@ -235,6 +235,29 @@ Public Class HotelTests
     End Sub
 
     <Fact>
+    Public Sub ARoomBookedForThreeDaysIsNotOfferedForADayWithinTheStay()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddRoomCharge("HTL TWIN", 1200, 2)
+        Hotel.AddHotelRoom("816", "HTL TWIN")
+        Hotel.AddHotelRoom("819", "HTL TWIN")
+        Hotel.HotelAccount("HTL GUEST", 3)
+        Hotel.HotelAccount("HTL BOY", 6)
+        Session.Click(Program.MainForm().FO_FRONTOFFICE)
+        Dim Book = Hotel.HostedScreen(Of frmRoomBOOK)(Hotel.OpenedChild(Of frmFrontoffice)())
+        Dim Pick = Sub(Label As Control, Day As Date) Program.Answering(Sub(F)
+                                                                           Dim D = TryCast(F, frmOneDatesearch)
+                                                                           If D IsNot Nothing Then D.MCalender.Value = Day : D.OK_Button.PerformClick()
+                                                                       End Sub, Sub() Session.ClickOn(Label))
+        ' 816 is booked from now to three days on; then the screen is asked for tomorrow to the day after.
+        Pick(Book.Todate, Now.AddDays(3))
+        Hotel.BookRoom(Book, "816", "HTL GUEST")
+        Pick(Book.Fromdate, Now.AddDays(1))
+        Assert.Contains(Program.Controls(Book).OfType(Of CheckBox), Function(C) C.Name = "819")
+        Assert.DoesNotContain(Program.Controls(Book).OfType(Of CheckBox), Function(C) C.Name = "816")
+        Session.Logout()
+    End Sub
+
+    <Fact>
     Public Sub TwoTableOrdersAreHeldRecalledInTurnAndBilledWithTheirPrints()
         Session.Login("ADMIN", "admin")
         Hotel.AddKotProduct("HTL DOSA", "HD1", 45)

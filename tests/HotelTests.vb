@@ -258,6 +258,42 @@ Public Class HotelTests
     End Sub
 
     <Fact>
+    Public Sub WithGstCompulsoryABookingMadeWithoutGstIsCheckedInWithGst()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddRoomCharge("HTL TWIN", 1200, 2)
+        Hotel.AddHotelRoom("810", "HTL TWIN")
+        Dim Guest = Hotel.HotelAccount("HTL GUEST", 3)
+        Hotel.HotelAccount("HTL BOY", 6)
+        Session.Click(Program.MainForm().FO_FRONTOFFICE)
+        Dim FrontOffice = Hotel.OpenedChild(Of frmFrontoffice)()
+        Dim Shown = Hotel.BookRoom(Hotel.HostedScreen(Of frmRoomBOOK)(FrontOffice), "810", "HTL GUEST")
+        Dim Booking = CInt(Sql_Decimal("Select Max(ID) from HotelBooking_Body Where AccountID=@p0 And Status='BOOKING'", Guest))
+        Sql_Execute("Update HotelBooking_Body Set GSTBill=0 Where ID=@p0", Booking)
+        Program.MainForm().GENERAL_OPTIONS_1("Hotel_GST_Compulsory") = "1"
+        Try
+            FrontOffice.BTN_Reserved.PerformClick()
+            Dim Reserved = Hotel.HostedScreen(Of frmRoomsBOOKING)(FrontOffice)
+            Hotel.TickTile(Reserved.Floor, Booking.ToString)
+            Program.Answering(Sub(F)
+                                  If TypeOf F Is frmOneDatesearch Then Session.ClickOn(CType(F, frmOneDatesearch).OK_Button)
+                                  If TypeOf F Is frmCheckINRooms Then
+                                      Dim C = CType(F, frmCheckINRooms)
+                                      C.PGrid.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(C.Rooms.Name).Value) = "810").Cells(C.CHKSelect.Name).Value = True
+                                      C.OK_Button.PerformClick()
+                                  End If
+                                  If TypeOf F Is frmReservationform Then CType(F, frmReservationform).BTNSave.PerformClick()
+                                  Hotel.HotelReply(F, Shown)
+                              End Sub, Sub() Reserved.BTN_BookNoW.PerformClick())
+        Finally
+            Program.MainForm().GENERAL_OPTIONS_1.Remove("Hotel_GST_Compulsory")
+        End Try
+        ' One day at 1200 with 12 % GST.
+        Assert.Equal("CHECKIN", Sql_String("Select Status from HotelBooking_Body Where ID=@p0", Booking))
+        Assert.Equal(1344D, Sql_Decimal("Select Amount from HotelRoomBooking_Body Where VNo=@p0", Booking))
+        Session.Logout()
+    End Sub
+
+    <Fact>
     Public Sub TwoTableOrdersAreHeldRecalledInTurnAndBilledWithTheirPrints()
         Session.Login("ADMIN", "admin")
         Hotel.AddKotProduct("HTL DOSA", "HD1", 45)

@@ -63,9 +63,9 @@ Partial Public Class MASTER_SALES_SUPERMART
             End If
 
         ElseIf SEARCHMODE = "BATCH/PRODUCT" Then
-            ' Batch barcodes are matched against TBatchNo.Text, while batch number and alternate
-            ' barcode use BARCODEVALUE. Batches with StopSales set are never returned.
-            Dim BATCHID As Integer = General_Class.SingleInteger("SELECT ID FROM MASTER_BATCHLIST WHERE  (ID In (Select BatchID from Master_Batchlist_Barcode Where Barcode='" & TBatchNo.Text.Replace("'", "''") & "') Or ( (BATCHNO='" & BARCODEVALUE.Replace("'", "''") & "' or Alternatebarcode='" & BARCODEVALUE.Replace("'", "''") & "') ))  AND ISNULL(StopSales,0)=0", False)
+            ' Batch barcodes, batch number and alternate barcode are matched against BARCODEVALUE.
+            ' Batches with StopSales set are never returned.
+            Dim BATCHID As Integer = General_Class.SingleInteger("SELECT ID FROM MASTER_BATCHLIST WHERE  (ID In (Select BatchID from Master_Batchlist_Barcode Where Barcode='" & BARCODEVALUE.Replace("'", "''") & "') Or ( (BATCHNO='" & BARCODEVALUE.Replace("'", "''") & "' or Alternatebarcode='" & BARCODEVALUE.Replace("'", "''") & "') ))  AND ISNULL(StopSales,0)=0", False)
             If BATCHID <> 0 Then
                 Dim ID As Integer = General_Class.SingleInteger("Select Count(*) From Master_BatchList Where ID='" & BATCHID & "'", False)
                 If ID = 0 Then MsgBox("No Batch Found") : Exit Function

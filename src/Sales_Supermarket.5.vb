@@ -38,10 +38,10 @@ J2:         Next
         ElseIf TYPE = "FQty" Then '................Check Batch Exist and For Addition of Qty
             BATCHEXIST = QTY
             ' Free quantities are only merged while the FreeProduct column is visible; otherwise
-            ' QTY comes back as passed in.
+            ' QTY comes back as passed in. As for "Qty", only rows tagged 1 with a batch are matched.
             If FreeProduct.Visible = True Then
                 For I As Integer = 0 To PGrid.Rows.Count - 1
-                    If Val(PGrid.Rows(I).Cells("BatchNo").Tag) = BatchNo Then
+                    If Val(PGrid.Rows(I).Tag) = 1 AndAlso Not IsDBNull(PGrid.Rows(I).Cells("BatchNo").Tag) AndAlso Val(PGrid.Rows(I).Cells("BatchNo").Tag) = BatchNo Then
                         BATCHEXIST = QTY + Val(PGrid.Rows(I).Cells("FreeProductQty").Value)
                         Exist = True
                         Exit For

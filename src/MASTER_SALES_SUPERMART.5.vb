@@ -121,9 +121,9 @@ E:
             Dim SQTY As Double = QTY
             If FreeProduct.Visible Then
                 For I As Integer = 0 To PGrid.Rows.Count - 1
-                    ' Unlike the "Qty" branch, this loop does not check the row Tag. It runs only
-                    ' while the FreeProduct column is visible; otherwise QTY comes back unchanged.
-                    If Val(PGrid.Rows(I).Cells("BatchNo").Tag) = BatchNo Then
+                    ' As in the "Qty" branch, only rows tagged 1 with a batch are matched. It runs
+                    ' only while the FreeProduct column is visible; otherwise QTY comes back unchanged.
+                    If Val(PGrid.Rows(I).Tag) = 1 AndAlso Not IsDBNull(PGrid.Rows(I).Cells("BatchNo").Tag) AndAlso Val(PGrid.Rows(I).Cells("BatchNo").Tag) = BatchNo Then
                         SQTY = QTY + Val(PGrid.Rows(I).Cells("FreeProductQty").Value)
                         exists = True
                         Exit For

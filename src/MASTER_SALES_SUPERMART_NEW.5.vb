@@ -137,7 +137,7 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
                 Dim i As Integer
                 For i = 0 To PGrid.Rows.Count - 1
 
-                    If Val(PGrid.Rows(i).Cells("BatchNo").Tag) = BatchNo Then
+                    If Val(PGrid.Rows(i).Tag) = 1 AndAlso Not IsDBNull(PGrid.Rows(i).Cells("BatchNo").Tag) AndAlso Val(PGrid.Rows(i).Cells("BatchNo").Tag) = BatchNo Then
                         FValue = QTY + Val(PGrid.Rows(i).Cells("FreeProductQty").Value)
                         found = True
                         Exit For

@@ -76,6 +76,7 @@ SalesDiscAmt:   If Manual_Tamil_Dummy_Product = 1 Then
                         newDescription = frm.Nametxt.Text
                     End If
                     frm.Close()
+                    frm.Dispose()
                 Else
                     newDescription = InputBox("Enter Productname?", "Own Description")
                 End If

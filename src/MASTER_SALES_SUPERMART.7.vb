@@ -61,6 +61,7 @@ ENTERTAMILNAME:
                         Manual_Tamil_Product = NEW_TAMIL_KEYBOARD.Nametxt.Text
                     End If
                     NEW_TAMIL_KEYBOARD.Close()
+                    NEW_TAMIL_KEYBOARD.Dispose()
                 Else
                     Manual_Tamil_Product = InputBox("Enter Productname?", "Own Description")
                 End If

@@ -6,7 +6,7 @@ Partial Public Class MASTER_SALES_SUPERMART
 
     Private Sub BTNSaveTemplate_Click(sender As Object, e As EventArgs) Handles BTNSaveTemplate.Click
         Dim SqlStringQuery = ""
-        Dim Result As Boolean = False
+        Dim Result As Boolean = True
         Dim k As Integer = 0
         ' Templates are stored per sales type as "SM_" plus the type name. Quotes are doubled
         ' because the name goes into SQL text.
@@ -27,20 +27,19 @@ Partial Public Class MASTER_SALES_SUPERMART
                              "'" & PGrid.Columns(Column_Index).Visible & "'," & _
                              "'" & PGrid.Columns(Column_Index).DisplayIndex & "'" & _
                              ")"
-                Result = Cmd_Execute(SqlStringQuery)
+                Result = Cmd_Execute(SqlStringQuery) And Result
 
             Else
 
                 SqlStringQuery = "Update GridAdjustment Set Width='" & PGrid.Columns(Column_Index).Width & "'" & _
                                  " Where Field='" & FieldName & "'" & _
                                  " And GridName='" & GridName & "'"
-                Result = Cmd_Execute(SqlStringQuery)
+                Result = Cmd_Execute(SqlStringQuery) And Result
 
             End If
         Next
         k = 0
-        ' Result is overwritten for every column, so the message reflects only the last column's
-        ' command. With no columns it stays False and the failure message shows.
+        ' Result stays True only when every column's command succeeded.
         If Result Then
             MsgBox("Template Saved")
 

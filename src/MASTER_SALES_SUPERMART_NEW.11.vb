@@ -115,7 +115,7 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
     Private Sub BTNSaveTemplate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BTNSaveTemplate.Click
 
         Dim i As Integer
-        Dim TF As Boolean = False
+        Dim TF As Boolean = True
         Dim c As Integer = 0
         For t As Integer = c To PGrid.ColumnCount - 1 Step +1
 
@@ -125,17 +125,16 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
             Dim HeaderName As String = PGrid.Columns(t).HeaderText.Replace("'", "''")
             If SingleInteger("Select Count(*) From GridAdjustment Where Field='" & FieldName & "' And GridName='" & GridName & "'", False) = 0 Then
                 TF = Cmd_Execute("Insert Into GridAdjustment(GridName,Field,Width,LabelName,Visiblity,Display_at)" & _
-                                                      "Values('" & GridName & "','" & FieldName & "','" & PGrid.Columns(t).Width & "','" & HeaderName & "','" & PGrid.Columns(t).Visible & "','" & PGrid.Columns(t).DisplayIndex & "')")
+                                                      "Values('" & GridName & "','" & FieldName & "','" & PGrid.Columns(t).Width & "','" & HeaderName & "','" & PGrid.Columns(t).Visible & "','" & PGrid.Columns(t).DisplayIndex & "')") And TF
             Else
                 ' For a column already stored, only its width is updated. Header text, visibility
                 ' and display order keep their first saved values.
-                TF = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(t).Width & "' Where Field='" & FieldName & "' And GridName='" & GridName & "'")
+                TF = Cmd_Execute("Update GridAdjustment Set Width='" & PGrid.Columns(t).Width & "' Where Field='" & FieldName & "' And GridName='" & GridName & "'") And TF
 
             End If
         Next
         i = 0
-        ' TF holds only the result of the last column's command, so the message reflects that
-        ' column alone.
+        ' TF stays True only when every column's command succeeded.
         If TF Then
             MsgBox("Template Saved")
         Else

@@ -101,7 +101,7 @@ Public Class SEARCHDIALOG
         If Me.Tag = "POINTSCUSTOMER" Then
             FIELDS = " Top(50) ID,Name As PointID ,FullName as Name,Phone1 as Mobile,Address1 as Address,City ,Description"
             SELECTION = " Master_Account "
-            CLAUSE = "Name='#VALUES#' OR ((Name Like '%#VALUES#%') or (Phone1 Like '%#VALUES#%') or (FullName Like '%#VALUES#%')) AND PARTYTYPE='POINTSCUSTOMER' And ISGroup=0 ORDER BY Name"
+            CLAUSE = "(Name='#VALUES#' OR (Name Like '%#VALUES#%') or (Phone1 Like '%#VALUES#%') or (FullName Like '%#VALUES#%')) AND PARTYTYPE='POINTSCUSTOMER' And ISGroup=0 ORDER BY Name"
         End If
 
         If Me.Tag = "REFERRER" Then

@@ -144,7 +144,7 @@ Public Class frmSearchdialog
         If Me.Tag = "POINTSCUSTOMER" Then
             FIELD1 = " Top(50) ID,Name As PointID ,FullName as Name,Phone1 as Mobile,Address1 as Address,City ,Description"
             FIELD = " Master_Account "
-            condition = "Name='#VALUES#' OR ((Name Like '%#VALUES#%') or (Phone1 Like '%#VALUES#%') or (FullName Like '%#VALUES#%')) AND PARTYTYPE='POINTSCUSTOMER' And ISGroup=0 ORDER BY Name"
+            condition = "(Name='#VALUES#' OR (Name Like '%#VALUES#%') or (Phone1 Like '%#VALUES#%') or (FullName Like '%#VALUES#%')) AND PARTYTYPE='POINTSCUSTOMER' And ISGroup=0 ORDER BY Name"
         End If
         If Me.Tag = "REFERRER" Then
             FIELD1 = " Top(50) ID,Name ,Parent ,Description"

@@ -104,14 +104,15 @@ NEXT_STEP:
             Catch ex As Exception
             End Try
             ' Stock is checked only on the SALES table when negative stock is set to NOT ALLOW.
-            ' This runs last, so its result replaces any earlier text on the Quantity cell.
+            ' This runs last: a negative stock replaces any earlier text on the Quantity cell, and
+            ' enough stock clears it unless the quantity was flagged invalid above.
             If TABLE = "SALES" Then
                 If NEGATIVE_STOCK = "NOT ALLOW" Then
                     If Val(PGrid.Rows(RowIndex).Cells("BALANCEQTY").Value) < Val(PGrid.Rows(RowIndex).Cells("Quantity").Value) Then
                         ERROR_MESSAGE = ERROR_MESSAGE & PGrid.Columns("Quantity").HeaderText & ";"
                         PGrid.Rows(RowIndex).Cells("Quantity").ErrorText = "Negative Stock"
                         ERROR_COUNT = True
-                    Else
+                    ElseIf Not ERROR_MESSAGE.StartsWith("Qty;") Then
                         PGrid.Rows(RowIndex).Cells("Quantity").ErrorText = ""
                     End If
                 End If

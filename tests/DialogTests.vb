@@ -70,6 +70,28 @@ Public Class DialogTests
         Assert.Equal(CLng(AdminScreens.Scalar("SELECT ID FROM Master_Unit WHERE Name='DLGCASE'")), CLng(Key))
     End Sub
 
+    ' SEARCHDIALOG: Escape leaves the unit lookup with nothing picked; the default unit stays as it was.
+    <Fact>
+    Public Sub EscapeLeavesTheUnitLookupWithNothingPicked()
+        Session.Login("ADMIN", "admin")
+        AdminScreens.Scalar("INSERT INTO Master_Unit (Name, Qty) VALUES ('DLGESC', 6)")
+        Dim Before As String = Nothing, After As String = Nothing
+        AdminScreens.Open(Of LanvaTec.Agency_GENERALOPTION, LanvaTec.SEARCHDIALOG)(M.Menu_GeneralOption,
+            Sub(G)
+                AdminScreens.Reveal(G.TXT_DEFAULT_UNIT)
+                Before = G.TXT_DEFAULT_UNIT.Text
+                AdminScreens.Key(G.TXT_DEFAULT_UNIT, Keys.F5)
+                After = G.TXT_DEFAULT_UNIT.Text
+            End Sub,
+            Sub(S)
+                S.SEARCHTXT.Text = "DLGESC"
+                GetType(Form).GetMethod("ProcessDialogKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(S, {Keys.Escape})
+                If S.Visible Then S.Close()
+            End Sub)
+        Assert.NotEqual("DLGESC", Before)
+        Assert.Equal(Before, After)
+    End Sub
+
     ' DATESEARCH: Room Summary's month is picked on the calendar; the chart then has a column for each day.
     <Fact>
     Public Sub RoomSummaryMonthIsPickedOnTheCalendar()

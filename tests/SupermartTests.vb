@@ -244,6 +244,26 @@ Public Class SupermartTests
             P.Close()
         End Try
     End Sub
+    ' J34: the points customer search lists points customers alone: an ordinary customer typed by its exact
+    ' name is not offered.
+    <Fact>
+    Public Sub SupermartPointsSearchListsPointsCustomersAlone()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            If Sales.SalesScalar("Select ID From Master_Account Where Name='MART PLAIN'") Is Nothing Then Sales.SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Partytype,Status) Values('MART PLAIN','MART PLAIN','MART PLAIN',3,0,'SUNDRY DEBTORS','SUNDRY DEBTORS','SUNDRY DEBTORS',1)")
+            Dim Listed As New List(Of String)
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, frmSearchdialog)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  S.SEARCHTXT.Text = "MART PLAIN"
+                                  Listed.AddRange(S.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("PointID").Value)))
+                                  S.Close()
+                              End Sub, Sub() Sales.PressSales(F, "LPointsCustomer"))
+            Assert.Empty(Listed)
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
     ' J37: a supermarket sales performa is saved under its own voucher and takes no stock.
     <Fact>
     Public Sub SupermartPerformaTakesNoStock()

@@ -41,6 +41,8 @@ else
   for f in tests/*Tests.vb; do
     c=$(basename "$f" .vb)
     run_tests "$data/results-$c.xml" "TT_$c" -class "LanvaTec.Tests.$c"
+    # Mono may crash in libgdiplus while a class runs: a class left with no results runs once more, on a fresh database.
+    [ -s "$data/results-$c.xml" ] || run_tests "$data/results-$c.xml" "TR_$c" -class "LanvaTec.Tests.$c"
   done
 fi
 python3 - "$data" <<'PY'

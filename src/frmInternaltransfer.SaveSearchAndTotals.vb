@@ -1,5 +1,5 @@
 ' Save, search, delete, new, date and batch-pick of the transfer and its totals (Calcul); LoadOrders, which the
-' order reports call, loads a sales order's lines as a transfer (ImportBill, frmInternaltransfer.5.vb).
+' order reports call, loads a sales order's lines as a transfer (ImportBill, frmInternaltransfer.ImportAndMenus.vb).
 Partial Public Class frmInternaltransfer
     Inherits DevExpress.XtraEditors.XtraForm
 

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports LanvaTec
 
-' J26–J28, J63, J64: parties, general accounts, opening balances, accounts entry and day book entry,
+' Parties, general accounts, opening balances, accounts entry and day book entry,
 ' each opened from its ribbon item after login and filled in as a user fills it.
 Public Class AccountsTests
     <Fact>

@@ -108,7 +108,7 @@ Public Module AdminScreens
             End Sub)
     End Function
 
-    ' A product with stock at one location (test data; product and stock screens belong to other jobs).
+    ' A product with stock at one location (test data; the product and stock screens are tested in StockTests).
     Public Function AddStockedProduct(ByVal Name As String, ByVal Location As String, ByVal Qty As Decimal) As Long
         Scalar("INSERT INTO Master_Location (Name, Company) VALUES (@P0, 1)", Location)
         Scalar("INSERT INTO Master_Product (Name, Shortname, IsGroup, Company) VALUES (@P0, @P0, 0, 1)", Name)
@@ -128,7 +128,7 @@ Public Class AdminTests
         If M.Menu_Logout.Visibility = DevExpress.XtraBars.BarItemVisibility.Always Then Session.Logout()
     End Sub
 
-    ' J07: an option saved with its OK button is used at the next login (the shortcut button shows).
+    ' An option saved with its OK button is used at the next login (the shortcut button shows).
     <Fact>
     Public Sub GeneralOptionSwitchesTheShortcutButtonOnAtTheNextLogin()
         Session.Login("ADMIN", "admin")
@@ -156,7 +156,7 @@ Public Class AdminTests
         Next
     End Sub
 
-    ' J07–J09: a wrong admin password opens none of the guarded settings screens.
+    ' A wrong admin password opens none of the guarded settings screens.
     <Fact>
     Public Sub AWrongAdminPasswordOpensNoSettingsScreen()
         Session.Login("ADMIN", "admin")
@@ -167,7 +167,7 @@ Public Class AdminTests
         Assert.Empty(Opened)
     End Sub
 
-    ' J08: a cashier given only Stock Ledger sees that item (with its page and group) and not its neighbours.
+    ' A cashier given only Stock Ledger sees that item (with its page and group) and not its neighbours.
     <Fact>
     Public Sub UserSettingsGrantACashierOneRibbonItem()
         Session.Login("ADMIN", "admin")
@@ -202,7 +202,7 @@ Public Class AdminTests
         End Try
     End Sub
 
-    ' J09: a user added in Users logs in; a second user of the same name is refused.
+    ' A user added in Users logs in; a second user of the same name is refused.
     <Fact>
     Public Sub UsersAddsAUserWhoCanLogIn()
         Session.Login("ADMIN", "admin")
@@ -223,7 +223,7 @@ Public Class AdminTests
         Session.Login("ADMIN", "admin")
     End Sub
 
-    ' J10: a prefix changed in Voucher is on the next voucher number the program gives.
+    ' A prefix changed in Voucher is on the next voucher number the program gives.
     <Fact>
     Public Sub VoucherPrefixIsOnTheNextVoucherNumber()
         Session.Login("ADMIN", "admin")
@@ -240,7 +240,7 @@ Public Class AdminTests
         End Try
     End Sub
 
-    ' J15: Send SMS queues a typed message for the sending service; a message with no number is refused.
+    ' Send SMS queues a typed message for the sending service; a message with no number is refused.
     <Fact>
     Public Sub SendSmsQueuesTheMessage()
         Session.Login("ADMIN", "admin")
@@ -259,7 +259,7 @@ Public Class AdminTests
         End Try
     End Sub
 
-    ' J15/J16: a gateway row added in SMS settings is offered in Send SMS, and the queued text is its URL with
+    ' A gateway row added in SMS settings is offered in Send SMS, and the queued text is its URL with
     ' the number and message filled in, as Send_sms queues it.
     <Fact>
     Public Sub SmsSettingsGatewayBuildsTheQueuedText()
@@ -286,7 +286,7 @@ Public Class AdminTests
         End Try
     End Sub
 
-    ' J18: a skin picked from the Skins gallery is applied and kept in skin.telvirix for the next start.
+    ' A skin picked from the Skins gallery is applied and kept in skin.telvirix for the next start.
     <Fact>
     Public Sub SkinPickedIsAppliedAndKept()
         Session.Login("ADMIN", "admin")
@@ -298,7 +298,7 @@ Public Class AdminTests
         Assert.Equal(Item.Caption, DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName)
     End Sub
 
-    ' J19: About's update asks the admin password and needs every page closed before it logs out and downloads.
+    ' About's update asks the admin password and needs every page closed before it logs out and downloads.
     <Fact>
     Public Sub UpdateNeedsClosedPagesAndTheAdminPassword()
         Session.Login("ADMIN", "admin")
@@ -314,7 +314,7 @@ Public Class AdminTests
         Assert.Equal("ADMIN", M.Username.Caption)
     End Sub
 
-    ' J21: the shortcut button shows one tile per entry of the option, for the user types it names.
+    ' The shortcut button shows one tile per entry of the option, for the user types it names.
     <Fact>
     Public Sub ShortcutShowsTheTilesOfTheOption()
         Session.Login("ADMIN", "admin")
@@ -332,7 +332,7 @@ Public Class AdminTests
         End Try
     End Sub
 
-    ' J22: Stock looks a product up by part of its name and shows its stock per location.
+    ' Stock looks a product up by part of its name and shows its stock per location.
     <Fact>
     Public Sub StockShowsAProductsStockPerLocation()
         Session.Login("ADMIN", "admin")
@@ -348,7 +348,7 @@ Public Class AdminTests
         Assert.Contains(Shown, Function(S) S.StartsWith("ADMSTOCK WIDGET") AndAlso S.Contains("ADM SHELF: 12.00"))
     End Sub
 
-    ' J23: Enquiry Product adds a product looked up by name as a pending enquiry; a quantity typed is kept.
+    ' Enquiry Product adds a product looked up by name as a pending enquiry; a quantity typed is kept.
     <Fact>
     Public Sub EnquiryProductAddsAPendingEnquiry()
         Session.Login("ADMIN", "admin")

@@ -2,11 +2,11 @@ Imports System.Windows.Forms
 Imports DevExpress.XtraBars
 Imports LanvaTec.General_Class
 
-' J48–J56 under General Option SUPERPURCHASE = AGENCYMART: MAINFORM.PurchaseGroup opens MASTER_PURCHASE_GST_NEW for
+' Purchases under General Option SUPERPURCHASE = AGENCYMART: MAINFORM.PurchaseGroup opens MASTER_PURCHASE_GST_NEW for
 ' every purchase kind. Saving without a supplier and save/find/delete of a purchase are in PurchaseTests.
 Public Class AgencymartPurchaseTests
 
-    ' J49–J53, J55, J56: each kind is saved on its own voucher table with the stock effect of its kind, the supplier's
+    ' Each kind is saved on its own voucher table with the stock effect of its kind, the supplier's
     ' ledger changes for a return only, and the bill is found again through Search.
     <Theory>
     <InlineData("PURCHASEORDER", 0)>
@@ -39,7 +39,7 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
-    ' J48 edit: a bill found again is locked until Ctrl+E (as its status line tells); then its quantity is changed and
+    ' Edit: a bill found again is locked until Ctrl+E (as its status line tells); then its quantity is changed and
     ' saved over the same number, and stock and the supplier's ledger follow.
     <Fact>
     Public Sub FoundBillIsUnlockedWithCtrlEAndSavedOverTheSameNumber()
@@ -62,7 +62,7 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
-    ' J48 net charges: a charge entered in the net charges dialog is counted in the bill's total and saved with it.
+    ' Net charges: a charge entered in the net charges dialog is counted in the bill's total and saved with it.
     <Fact>
     Public Sub NetChargesAreCountedInTheTotalAndSavedWithTheBill()
         Dim M = AgOpen("PURCHASE")
@@ -94,7 +94,7 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
-    ' J48 rounding: a bill whose total ends in exactly .5 (1.25 units at 10) is rounded up, on the screen and on the
+    ' Rounding: a bill whose total ends in exactly .5 (1.25 units at 10) is rounded up, on the screen and on the
     ' saved bill.
     <Fact>
     Public Sub ATotalEndingInAHalfIsRoundedUpOnTheBill()
@@ -113,7 +113,7 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
-    ' J49 return adjustment: saving a purchase return opens the bill adjustment, and the amount set against a purchase
+    ' Return adjustment: saving a purchase return opens the bill adjustment, and the amount set against a purchase
     ' bill of the supplier is kept (ReturnBillAdjustment_Body) and clears that bill's balance. Escape on the bill
     ' adjustment cancels it: that return is saved with no adjustment.
     <Fact>
@@ -167,7 +167,7 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
-    ' J48 supplier bill details: the supplier's bill number and date entered in the bill details dialog are saved on the
+    ' Supplier bill details: the supplier's bill number and date entered in the bill details dialog are saved on the
     ' purchase.
     <Fact>
     Public Sub SupplierBillDetailsAreSavedOnThePurchase()
@@ -199,7 +199,7 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
-    ' J48 print and re-print: Print saves the bill and prints it; the bill found again is printed once more by Re-Print.
+    ' Print and re-print: Print saves the bill and prints it; the bill found again is printed once more by Re-Print.
     <Fact>
     Public Sub PrintAndRePrintPrintTheBill()
         Dim M = AgOpen("PURCHASE")
@@ -219,7 +219,7 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
-    ' J48 barcode print: the purchase's lines are listed in the barcode dialog and their labels printed.
+    ' Barcode print: the purchase's lines are listed in the barcode dialog and their labels printed.
     <Fact>
     Public Sub BarcodeLabelsArePrintedFromThePurchase()
         Dim M = AgOpen("PURCHASE")
@@ -247,7 +247,7 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
-    ' J48 Multple_String_Box: "#" typed in a line's barcode cell opens the text box; the code entered there is read
+    ' Multple_String_Box: "#" typed in a line's barcode cell opens the text box; the code entered there is read
     ' into the line (here a new batch of the product replaces the line's batch).
     <Fact>
     Public Sub HashInTheBarcodeCellAsksForTheCode()
@@ -276,7 +276,7 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
-    ' J51 → J48 import of a purchase order: the order's lines are brought into a new purchase, which is saved as a
+    ' Import of a purchase order into a purchase: the order's lines are brought into a new purchase, which is saved as a
     ' purchase (after Ctrl+E) and takes the order's place.
     <Fact>
     Public Sub PurchaseOrderIsImportedIntoAPurchase()
@@ -365,7 +365,7 @@ Public Class AgencymartPurchaseTests
         End Try
     End Sub
 
-    ' J48 stock location adjustment: from a line, the product's stock is moved between two locations.
+    ' Stock location adjustment: from a line, the product's stock is moved between two locations.
     <Fact>
     Public Sub StockLocationAdjustmentMovesTheProductBetweenLocations()
         Dim M = AgOpen("PURCHASE")
@@ -398,7 +398,7 @@ Public Class AgencymartPurchaseTests
     End Sub
 End Class
 
-' Opens the purchase screens under AGENCYMART and answers the dialogs the jobs above add to PurchaseScreen's.
+' Opens the purchase screens under AGENCYMART and answers the dialogs the tests above add to PurchaseScreen's.
 Public Module AgencymartPurchaseScreen
     Public Const AgCharge As String = "AG FREIGHT"
 

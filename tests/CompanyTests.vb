@@ -3,8 +3,8 @@ Imports LanvaTec
 Imports LanvaTec.General_Class
 
 ' Several companies in one database: New Company with the name of the database the program is connected to adds a
-' second company to it; goods move to it by Internal Transfer (J58) and are accepted on its dashboard (J20); a purchase
-' is copied to its performa (J48).
+' second company to it; goods move to it by Internal Transfer and are accepted on its dashboard; a purchase is
+' copied to its performa.
 Public Class CompanyTests
     Private Const Branch As String = "CT BRANCH"
 

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports LanvaTec
 
-' J20: the home tiles LoadAdmin shows after login, their figures and their drill-downs.
+' The home tiles LoadAdmin shows after login, their figures and their drill-downs.
 Public Class DashboardTests
     <Fact>
     Public Sub LoginPutsTheDashboardInTheMainPanelAndHelpShowsIt()

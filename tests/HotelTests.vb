@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Windows.Forms
 Imports LanvaTec
 
-' J33, J69, J72, J32/J73: rooms and their charges, a blocked room, a guest's stay (book, check in, KOT on the room,
+' Rooms and their charges, a blocked room, a guest's stay (book, check in, KOT on the room,
 ' check out with the bill), the booking refusal, a walk-in checked in now, table orders held, recalled and billed
 ' with their prints, and the KOT master's waiters.
 Public Class HotelTests

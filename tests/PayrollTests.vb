@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports LanvaTec
 
-' J65–J67: a month's attendance with its holidays, a salary increment, the salaries generated from the attendance
+' A month's attendance with its holidays, a salary increment, the salaries generated from the attendance
 ' and paid with the slip printed.
 Public Class PayrollTests
 

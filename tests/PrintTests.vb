@@ -3,11 +3,11 @@ Imports DevExpress.XtraBars
 Imports LanvaTec
 Imports LanvaTec.Tests.Printing
 
-' J11–J14 and every Print: bills printed through Set_PrintInfo by their graphic (GUI_Voucher) and text (CUI_Voucher)
+' Printing: bills printed through Set_PrintInfo by their graphic (GUI_Voucher) and text (CUI_Voucher)
 ' layouts, the format, bill-settings, designer and printer screens, barcode labels. No printer is installed here, so
 ' printing goes to the file printer (PrintSupport), whose pages the tests find in its Prints folder.
 Public Class PrintTests
-    ' Every Print: the sales save hands the bill to Set_PrintInfo, which prints it by the default graphic format.
+    ' The sales save hands the bill to Set_PrintInfo, which prints it by the default graphic format.
     <Fact>
     Public Sub ASavedSalesBillPrintsItsPartyLinesAndTotalsOnTheGraphicBill()
         PrintArea.Ready()
@@ -34,7 +34,7 @@ Public Class PrintTests
         Assert.Contains("Net Amount: 448.00", Printed)
     End Sub
 
-    ' J40 day cash: Print on the day-cash dialog stores the cashier's day and prints its slip.
+    ' Day cash: Print on the day-cash dialog stores the cashier's day and prints its slip.
     <Fact>
     Public Sub DayCashPrintStoresTheDayAndPrintsItsSlip()
         PrintArea.Ready()
@@ -54,7 +54,7 @@ Public Class PrintTests
         Assert.Contains(Slip, Function(T) T.EndsWith(": PRN COUNTED"))
     End Sub
 
-    ' J12: choosing the text format as a default makes the next print of the bill a text bill too.
+    ' Choosing the text format as a default makes the next print of the bill a text bill too.
     <Fact>
     Public Sub TheTextFormatChosenInTextBillPrintsTheNextSalesBillAsText()
         PrintArea.Ready()
@@ -78,7 +78,7 @@ Public Class PrintTests
         End Try
     End Sub
 
-    ' J12: a graphic format added in Graphics Bill and made the default is the one the next print uses; the old one
+    ' A graphic format added in Graphics Bill and made the default is the one the next print uses; the old one
     ' no longer prints.
     <Fact>
     Public Sub AGraphicFormatAddedAndMadeDefaultIsUsedByTheNextPrint()
@@ -103,7 +103,7 @@ Public Class PrintTests
         End Try
     End Sub
 
-    ' J11: the copies and print type saved in Bill Settings are what the next print does.
+    ' The copies and print type saved in Bill Settings are what the next print does.
     <Fact>
     Public Sub BillSettingsCopiesAndPrintTypeAreUsedByTheNextPrint()
         PrintArea.Ready()
@@ -133,7 +133,7 @@ Public Class PrintTests
         End Try
     End Sub
 
-    ' J13: a line added in Design Text Bill and saved is printed on the next bill of that format.
+    ' A line added in Design Text Bill and saved is printed on the next bill of that format.
     <Fact>
     Public Sub ALineAddedInDesignTextBillIsPrintedOnTheNextBill()
         PrintArea.Ready()
@@ -161,7 +161,7 @@ Public Class PrintTests
         End Try
     End Sub
 
-    ' J14: the printers chosen are stored (PRINTER_NAME.TXT and the settings) and shown when the screen opens again.
+    ' The printers chosen are stored (PRINTER_NAME.TXT and the settings) and shown when the screen opens again.
     <Fact>
     Public Sub PrintersChosenAreStoredAndShownAgain()
         PrintArea.Ready()

@@ -54,7 +54,7 @@ Public Module Program
     End Function
 End Module
 
-' The session jobs as a user runs them: a company made by New Company, login and logout from the application menu.
+' The session as a user runs it: a company made by New Company, login and logout from the application menu.
 Public Module Session
     ' Each test process of tests/run.sh makes a company database of its own.
     Public ReadOnly CompanyDatabase As String = If(Environment.GetEnvironmentVariable("LANVATEC_TEST_DATABASE"), "TESTTRADERS")

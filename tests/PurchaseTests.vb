@@ -2,11 +2,11 @@ Imports System.Windows.Forms
 Imports DevExpress.XtraBars
 Imports LanvaTec.General_Class
 
-' J48–J56: the purchase entry screens. MAINFORM.PurchaseGroup opens Main_Purchase (the frmPurchaseinfo screen), or
+' The purchase entry screens. MAINFORM.PurchaseGroup opens Main_Purchase (the frmPurchaseinfo screen), or
 ' MASTER_PURCHASE_GST_NEW when General Option SUPERPURCHASE is AGENCYMART.
 Public Class PurchaseTests
 
-    ' J48: a purchase invoice for a supplier, with a batch made in the batch dialog, its quantity and rates; saving
+    ' A purchase invoice for a supplier, with a batch made in the batch dialog, its quantity and rates; saving
     ' writes the bill, and the batch's stock and the supplier's ledger show it.
     <Fact>
     Public Sub PurchaseInvoiceWithANewBatchChangesStockAndTheSuppliersLedger()
@@ -33,7 +33,7 @@ Public Class PurchaseTests
         End Try
     End Sub
 
-    ' J48 error path: with no supplier the program opens the supplier search instead of saving; nothing is stored.
+    ' With no supplier the program opens the supplier search instead of saving; nothing is stored.
     <Fact>
     Public Sub SavingWithoutASupplierOpensTheSupplierSearchAndStoresNothing()
         Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE)
@@ -55,7 +55,7 @@ Public Class PurchaseTests
         End Try
     End Sub
 
-    ' J48–J56 under both options: each ribbon item opens the screen the option names, on its own voucher table.
+    ' Under either option, each ribbon item opens the screen the option names, on its own voucher table.
     <Fact>
     Public Sub EachPurchaseKindOpensTheScreenOfTheSuperpurchaseOption()
         Dim Kinds As New Dictionary(Of String, Func(Of LanvaTec.MAINFORM, BarItem)) From {
@@ -83,7 +83,7 @@ Public Class PurchaseTests
         End Try
     End Sub
 
-    ' J48 with AGENCYMART: saving without a supplier opens the supplier search and stores nothing.
+    ' With AGENCYMART: saving without a supplier opens the supplier search and stores nothing.
     <Fact>
     Public Sub AgencymartPurchaseWithoutASupplierIsNotSaved()
         Session.Login("ADMIN", "admin")
@@ -112,7 +112,7 @@ Public Class PurchaseTests
         End Try
     End Sub
 
-    ' J48 with AGENCYMART (MASTER_PURCHASE_GST_NEW): a bill is saved with its batch, found again through Search and
+    ' With AGENCYMART (MASTER_PURCHASE_GST_NEW): a bill is saved with its batch, found again through Search and
     ' deleted behind the admin password; its stock goes with it.
     <Fact>
     Public Sub AgencymartPurchaseIsSavedFoundAndDeleted()
@@ -145,7 +145,7 @@ Public Class PurchaseTests
         End Try
     End Sub
 
-    ' J48 print: Print saves the bill and prints it on its purchase layout (to the printer, or to a file when none is
+    ' Print saves the bill and prints it on its purchase layout (to the printer, or to a file when none is
     ' installed).
     <Fact>
     Public Sub PrintSavesTheBillAndPrintsItsLayout()
@@ -163,7 +163,7 @@ Public Class PurchaseTests
         End Try
     End Sub
 
-    ' J49: a purchase return to the supplier issues the batch's stock and debits the supplier.
+    ' A purchase return to the supplier issues the batch's stock and debits the supplier.
     <Fact>
     Public Sub PurchaseReturnIssuesStockAndDebitsTheSupplier()
         Dim M = PurOpen(Function(F) F.PI_PURCHASERETURNINVOICE)
@@ -182,7 +182,7 @@ Public Class PurchaseTests
         End Try
     End Sub
 
-    ' J55: opening stock (Product ribbon) brings the batch's quantity into stock.
+    ' Opening stock (Product ribbon) brings the batch's quantity into stock.
     <Fact>
     Public Sub OpeningStockReceivesTheBatch()
         Dim M = PurOpen(Function(F) F.PR_OPENING_STOCK)
@@ -200,7 +200,7 @@ Public Class PurchaseTests
         End Try
     End Sub
 
-    ' J54: Agency Order opens the agency order screen on the sales-order vouchers.
+    ' Agency Order opens the agency order screen on the sales-order vouchers.
     <Fact>
     Public Sub AgencyOrderOpensOnTheSalesOrderVouchers()
         Dim M = PurOpen(Function(F) F.AC_AGENCY_ORDER)
@@ -213,7 +213,7 @@ Public Class PurchaseTests
         End Try
     End Sub
 
-    ' J48 find and edit (default option): the bill opened from the purchase report is edited, then deleted.
+    ' Find and edit (default option): the bill opened from the purchase report is edited, then deleted.
     <Fact>
     Public Sub BillOpenedFromTheReportIsEditedAndDeleted()
         Dim M = PurOpen(Function(W) W.PI_PURCHASEINVOICE)
@@ -247,7 +247,7 @@ Public Class PurchaseTests
             PurClose(E)
         End Try
     End Sub
-    ' J51: a purchase order for the supplier keeps its lines and the supplier's bill number, and moves no stock and
+    ' A purchase order for the supplier keeps its lines and the supplier's bill number, and moves no stock and
     ' no account.
     <Fact>
     Public Sub PurchaseOrderIsSavedWithoutStockOrLedger()
@@ -256,33 +256,33 @@ Public Class PurchaseTests
         Assert.Equal(0D, SingleDecimal("Select Count(*) From Report_Ledger Where VNo='" & Saved.Item1 & "'"))
     End Sub
 
-    ' J50: a purchase performa is kept for the supplier; stock and ledger stay as they were.
+    ' A purchase performa is kept for the supplier; stock and ledger stay as they were.
     <Fact>
     Public Sub PurchasePerformaIsSavedWithoutStockOrLedger()
         Dim Saved = PurSaveKind(Function(F) F.PI_PURCHASEPERFORMAINVOICE, "PURCHASEPERFORMA", True)
         Assert.Equal(0D, SingleDecimal("Select Count(*) From Report_Ledger Where VNo='" & Saved.Item1 & "'"))
     End Sub
 
-    ' J52: a purchase return performa is kept for the supplier; stock stays as it was.
+    ' A purchase return performa is kept for the supplier; stock stays as it was.
     <Fact>
     Public Sub PurchaseReturnPerformaIsSavedWithoutStock()
         PurSaveKind(Function(F) F.AC_PURCHASERETURN_PERFORMA, "PURCHASEPERFORMARETURN", True)
     End Sub
 
-    ' J56: an opening stock performa is kept (on the cash account the screen starts with); stock stays as it was.
+    ' An opening stock performa is kept (on the cash account the screen starts with); stock stays as it was.
     <Fact>
     Public Sub OpeningStockPerformaIsSavedWithoutStock()
         PurSaveKind(Function(F) F.PR_OPENINGSTOCK_PERFORMA, "OPENINGSTOCKPERFORMA", False)
     End Sub
 
-    ' J53: a damaged-goods return issues the batch's quantity from stock.
+    ' A damaged-goods return issues the batch's quantity from stock.
     <Fact>
     Public Sub DamagedReturnIssuesTheBatchFromStock()
         Dim Saved = PurSaveKind(Function(F) F.PI_DAMAGEDRETURN_INVOICE, "DAMAGED", True, -2D)
         Assert.Equal(2D, SingleDecimal("Select Sum(Issued) From StockLedger Where Type='DAMAGED' And VNo='" & Saved.Item1 & "'"))
     End Sub
 
-    ' J48 net charges: a freight charge added in the net charges dialog counts in the bill's total, is kept with the
+    ' Net charges: a freight charge added in the net charges dialog counts in the bill's total, is kept with the
     ' bill (Netcharges_Body) and is owed to the supplier with the goods. A charge typed and left with Escape is not
     ' taken.
     <Fact>
@@ -328,7 +328,7 @@ Public Class PurchaseTests
         End Try
     End Sub
 
-    ' J48 barcode print: Barcode Print (the grid's menu) lists the bill's batch lines and prints one label a unit.
+    ' Barcode Print (the grid's menu) lists the bill's batch lines and prints one label a unit.
     <Fact>
     Public Sub BarcodePrintFromThePurchaseGivesALabelForEachUnitOfTheBatch()
         Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE)

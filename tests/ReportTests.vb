@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports DevExpress.XtraBars
 Imports LanvaTec.General_Class
 
-' R01–R99 and J47: reports opened from their ribbon items (Report_ItemClick → LoadReport → MASTER_REPORT2),
+' Reports and Final Accounts, opened from their ribbon items (Report_ItemClick → LoadReport → MASTER_REPORT2),
 ' loaded with their Load Report button and checked against vouchers this file enters, in March/April 2031.
 Public Class ReportTests
     Private Shared ReadOnly March1 As New Date(2031, 3, 1), March31 As New Date(2031, 3, 31)
@@ -168,7 +168,7 @@ Public Class ReportTests
         End Using
     End Sub
 
-    ' J62: Stock Analysis fills its pivot from the stock ledger analysis.
+    ' Stock Analysis fills its pivot from the stock ledger analysis.
     <Fact>
     Public Sub StockAnalysisShowsTheProductsStock()
         ReportData.EnsureReportVouchers()
@@ -205,7 +205,7 @@ Public Class ReportTests
         End Using
     End Sub
 
-    ' R15: the home page's Chart tile opens the chart page; it adds up the period's sales (and purchases) by month.
+    ' The home page's Chart tile opens the chart page; it adds up the period's sales (and purchases) by month.
     <Fact>
     Public Sub ChartPageAddsUpTheMonthsSalesAndPurchases()
         ReportData.EnsureReportVouchers()
@@ -226,8 +226,9 @@ Public Class ReportTests
         End Try
     End Sub
 
-    ' R01, R08, R25, R98 on a cash sale entered on the sales screen (10 E SOAP at 10 and 2 E OIL at 50, 5% tax, bought at
-    ' 8 and 40, salesman picked): taxable 200, tax 10, invoice 210, profit 40; the title label names the report.
+    ' The sales bill summary, group summary, day profit summary and salesman summary on a cash sale entered on the
+    ' sales screen (10 E SOAP at 10 and 2 E OIL at 50, 5% tax, bought at 8 and 40, salesman picked): taxable 200,
+    ' tax 10, invoice 210, profit 40; the title label names the report.
     <Fact>
     Public Sub AScreenSaleShowsInTheSalesProfitAndSalesmanReports()
         ScreenData.EnsureScreenVouchers()
@@ -247,8 +248,9 @@ Public Class ReportTests
         End Using
     End Sub
 
-    ' R41, R43, R54 read the rates the product screen keeps in the product's price list; R48 lists the products with
-    ' no location for the company (the company's locations moved to another company while it runs).
+    ' The stock ledger, the stock value and the price list read the rates the product screen keeps in the product's
+    ' price list; the product location info lists the products with no location for the company (the company's
+    ' locations moved to another company while it runs).
     <Fact>
     Public Sub StockReportsTakeThePriceListRatesAndListProductsWithoutALocation()
         ScreenData.EnsureScreenVouchers()
@@ -275,8 +277,9 @@ Public Class ReportTests
         End Try
     End Sub
 
-    ' R57 lists the production (raw material and product) but not a location transfer; R74 a cheque receipt with the
-    ' customer as account and the bank as bank; R94 the journal saved on Accounts Entry.
+    ' The production stock info lists the production (raw material and product) but not a location transfer; the
+    ' cheque book a cheque receipt with the customer as account and the bank as bank; the journal book the journal
+    ' saved on Accounts Entry.
     <Fact>
     Public Sub ProductionChequeAndJournalBooksListTheirVouchers()
         ScreenData.EnsureScreenVouchers()
@@ -294,7 +297,7 @@ Public Class ReportTests
         End Using
     End Sub
 
-    ' R99: the duty of a day's attendance is half a duty a session, as the salary counts it.
+    ' Attendance info: the duty of a day's attendance is half a duty a session, as the salary counts it.
     <Fact>
     Public Sub AttendanceInfoShowsTheDutiesOfTheMarkedDays()
         Session.Login("ADMIN", "admin")
@@ -305,7 +308,7 @@ Public Class ReportTests
         End Using
     End Sub
 
-    ' J48: the default purchase screen's bill summary shows the taxable value (gross less discount) and the net value.
+    ' The default purchase screen's bill summary shows the taxable value (gross less discount) and the net value.
     <Fact>
     Public Sub ThePurchaseBillSummaryShowsTaxableAndNetValue()
         Dim M = PurOpen(Function(F) F.PI_PURCHASEINVOICE)
@@ -361,7 +364,7 @@ Public Class ReportTests
         End Using
     End Sub
 
-    ' J47: Final Accounts opens the report generator on its first report, and each button shows its report.
+    ' Final Accounts opens the report generator on its first report, and each button shows its report.
     <Fact>
     Public Sub FinalAccountsOpensTheReportGeneratorWithItsReports()
         ReportData.EnsureReportVouchers()

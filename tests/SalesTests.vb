@@ -1,9 +1,9 @@
 Imports DevExpress.XtraBars
 Imports LanvaTec
 
-' J34–J41 sales: the sales invoice screen (MASTER_AGENCY_SALES) as the Sales ribbon opens it.
+' Sales: the sales invoice screen (MASTER_AGENCY_SALES) as the Sales ribbon opens it.
 Public Class SalesTests
-    ' J34: products by code and by name, quantity and rate changed, totals, save; stock and the ledger take the bill.
+    ' Products by code and by name, quantity and rate changed, totals, save; stock and the ledger take the bill.
     <Fact>
     Public Sub SalesInvoiceTakesProductsByCodeAndNameAndSaves()
         Session.Login("ADMIN", "admin")
@@ -300,7 +300,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' J39: Day Cash Clear shows the day's sales, takes the closing count and stores the day.
+    ' Day Cash Clear shows the day's sales, takes the closing count and stores the day.
     <Fact>
     Public Sub DayCashClearClosesADayThatHasSales()
         Session.Login("ADMIN", "admin")
@@ -342,7 +342,7 @@ Public Class SalesTests
         Assert.Equal(300D, CDec(Sales.SalesScalar("Select closecash From Daycash_clear Where VNo=@P0", Day)))
     End Sub
 
-    ' J35: a sales return takes the product back into stock.
+    ' A sales return takes the product back into stock.
     <Fact>
     Public Sub SalesReturnTakesStockBack()
         Session.Login("ADMIN", "admin")
@@ -358,7 +358,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' J34 in supermarket mode: with the SUPERMART option at SUPERMARKET, Sales Invoice opens the supermarket screen.
+    ' In supermarket mode: with the SUPERMART option at SUPERMARKET, Sales Invoice opens the supermarket screen.
     <Fact>
     Public Sub SupermartOptionOpensTheSupermarketScreen()
         Session.Login("ADMIN", "admin")
@@ -375,7 +375,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' J34 print: Print saves the bill and sends it to the bill printer (the file printer on this machine).
+    ' Print saves the bill and sends it to the bill printer (the file printer on this machine).
     <Fact>
     Public Sub PrintSavesTheBillAndPrintsIt()
         Session.Login("ADMIN", "admin")
@@ -442,7 +442,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' J40: User Cash Clear holds a cashier to the cashier's own day.
+    ' User Cash Clear holds a cashier to the cashier's own day.
     <Fact>
     Public Sub UserCashClearKeepsACashierToOwnCash()
         Session.Login("CASHIER", "cashier")
@@ -462,7 +462,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' J36: a sales order is saved under its own voucher, takes no stock and is found again under its number.
+    ' A sales order is saved under its own voucher, takes no stock and is found again under its number.
     <Fact>
     Public Sub SalesOrderIsSavedWithoutTakingStock()
         Session.Login("ADMIN", "admin")
@@ -509,7 +509,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' J37: a sales performa is saved under its own number, takes no stock, is found again, edited and saved over it.
+    ' A sales performa is saved under its own number, takes no stock, is found again, edited and saved over it.
     <Fact>
     Public Sub SalesPerformaIsSavedFoundAndEdited()
         Session.Login("ADMIN", "admin")
@@ -535,7 +535,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' J37 estimate: with Salesperforma_affect_stock_and_accounts at 1, Sales Performa opens an estimated sale
+    ' Estimate: with Salesperforma_affect_stock_and_accounts at 1, Sales Performa opens an estimated sale
     ' (SP- numbers) that the sales book, stock and the customer's ledger take.
     <Fact>
     Public Sub EstimatedSalesTakeStockAndAccounts()
@@ -562,7 +562,7 @@ Public Class SalesTests
         End Try
     End Sub
 
-    ' J38: a performa return is saved under its own number, takes no stock and is found again.
+    ' A performa return is saved under its own number, takes no stock and is found again.
     <Fact>
     Public Sub SalesPerformaReturnIsSavedAndFound()
         Session.Login("ADMIN", "admin")

@@ -1,6 +1,6 @@
 Imports DevExpress.XtraBars
 
-' J02–J06, J17: connection, new company, login with the trial question, logout with its backup.
+' Connection, new company, login with the trial question, logout with its backup.
 Public Class SessionTests
     <Fact>
     Public Sub NewCompanyCreatesTheDatabaseAndLoginShowsTheRibbon()

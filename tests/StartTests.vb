@@ -1,6 +1,6 @@
 Imports DevExpress.XtraBars
 
-' J01: the program starts to its main window, which before login shows only what LOGOUTDETAILS shows.
+' The program starts to its main window, which before login shows only what LOGOUTDETAILS shows.
 Public Class StartTests
     <Fact>
     Public Sub MainFormBeforeLoginShowsOnlyLoginConnectionAndNewCompany()

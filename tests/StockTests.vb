@@ -2,13 +2,12 @@ Imports System.Windows.Forms
 Imports System.Drawing
 Imports LanvaTec
 
-' J24/J25 product master (units, groups, locations, taxes, products with rates and photo, find, edit, delete),
-' J29 opening stock value, J30 e-commerce items, J57 production, J58 internal transfer, J59 location transfer,
-' J60 physical stock, J61 indent entry: run from the Product ribbon as a user runs them; the stock ledger shows
-' each move.
+' The product master (units, groups, locations, taxes, products with rates and photo, find, edit, delete), opening
+' stock value, e-commerce items, production, internal transfer, location transfer, physical stock, indent entry: run
+' from the Product ribbon as a user runs them; the stock ledger shows each move.
 Public Class StockTests
 
-    ' J25: unit, group and location from the product master's buttons; tax from the tax master (Restaurant ▸ KOT Product).
+    ' Unit, group and location from the product master's buttons; tax from the tax master (Restaurant ▸ KOT Product).
     <Fact>
     Public Sub UnitGroupLocationAndTaxAreCreatedFromTheirScreens()
         Dim Master = StockSteps.StkProductMaster()
@@ -48,7 +47,7 @@ Public Class StockTests
         Assert.Equal("1", StockSteps.StkValue("Select Count(*) From Master_Location Where Name='STK GODOWN'"))
     End Sub
 
-    ' J24: a new product with its group, tax, unit, rates and photo; found with Search, shown with its photo, edited.
+    ' A new product with its group, tax, unit, rates and photo; found with Search, shown with its photo, edited.
     <Fact>
     Public Sub AProductWithRatesAndPhotoIsSavedFoundAndEdited()
         Dim Id = StockSteps.StkProduct("STK RICE", 40, 50)
@@ -141,7 +140,7 @@ Public Class StockTests
         Assert.Equal(Before, StockSteps.StkValue("Select Count(*) From Master_Product"))
     End Sub
 
-    ' J57: raw material issued and the product received under the production's voucher, at the products' location
+    ' Raw material issued and the product received under the production's voucher, at the products' location
     ' (no location is picked on the lines).
     <Fact>
     Public Sub AProductionTurnsRawMaterialsIntoAProduct()
@@ -155,7 +154,7 @@ Public Class StockTests
         Assert.Equal("4", StockSteps.StkLedger(Made, "STK BAKERY"))
     End Sub
 
-    ' J57 edit and print: a found production edited (raw material 4 to 6) and printed replaces its lines, so the
+    ' Edit and print: a found production edited (raw material 4 to 6) and printed replaces its lines, so the
     ' stock moves once, and the voucher prints by its default format (a page in Prints/): the made product's line with
     ' its tax as 0.00, and the production's total as its Net Amount.
     <Fact>
@@ -184,7 +183,7 @@ Public Class StockTests
         Assert.Contains("Net Amount: 60.00", Printed)
     End Sub
 
-    ' J57 with a batch-kept product made: having no batch yet, it gets its first batch made in the batch dialog
+    ' With a batch-kept product made: having no batch yet, it gets its first batch made in the batch dialog
     ' (MASTER_BATCH in NEW mode), and the production saves with it. The new batch becomes that product's batch
     ' and no other product's.
     <Fact>
@@ -199,7 +198,7 @@ Public Class StockTests
         Assert.Equal("", StockSteps.StkValue("Select BatchID From Master_Product Where ID=" & Raw))
     End Sub
 
-    ' J57 from a sub-product recipe (the Raw Material label): a product kept without batches is issued as itself and its
+    ' From a sub-product recipe (the Raw Material label): a product kept without batches is issued as itself and its
     ' sub-product received as itself at its own rate, with no batch made. Closing the screen before saving is refused
     ' ("Please data not cleared"), so the lines are kept; once saved, it closes.
     <Fact>
@@ -283,7 +282,7 @@ Public Class StockTests
         Assert.Equal("0", StockSteps.StkValue("Select Count(*) From Master_Product Where Name='STK SPARE'"))
     End Sub
 
-    ' J29: quantity typed, value and total worked out, saved.
+    ' Opening stock value: quantity typed, value and total worked out, saved.
     <Fact>
     Public Sub OpeningStockValueIsSaved()
         Dim Id = StockSteps.StkProduct("STK OIL", 100, 120)
@@ -303,7 +302,7 @@ Public Class StockTests
         Assert.Equal("5", StockSteps.StkValue("Select Convert(Int,Openingstock) From Master_Product Where ID=" & Id))
     End Sub
 
-    ' J25 Search Group: the group's products listed with their tax and stock; the list the master opens with shows
+    ' Search Group: the group's products listed with their tax and stock; the list the master opens with shows
     ' the tax too.
     <Fact>
     Public Sub SearchGroupListsTheProductsWithTaxAndStock()
@@ -317,7 +316,7 @@ Public Class StockTests
         Assert.Equal({"STK GST 5", "5"}, Shown)
     End Sub
 
-    ' J24: the Group button on the product card lists the groups made on the group screen whose names begin with what
+    ' The Group button on the product card lists the groups made on the group screen whose names begin with what
     ' is typed; the group picked fills the card's Group.
     <Fact>
     Public Sub TheProductCardsGroupButtonListsTheGroups()
@@ -389,7 +388,7 @@ Public Class StockTests
         Assert.Equal("7", StockSteps.StkValue("Select Convert(Int,Physicalstock) From Master_Product Where ID=" & Id))
     End Sub
 
-    ' J60: the count's variance enters the stock ledger.
+    ' The physical stock count's variance enters the stock ledger.
     <Fact>
     Public Sub APhysicalStockCountAdjustsStock()
         Dim Id = StockSteps.StkProduct("STK SOAP", 20, 25)
@@ -408,8 +407,8 @@ Public Class StockTests
         Assert.Equal("63.00", StockSteps.StkValue("Select Convert(Decimal(18,2),NetAmount) From PHYSICALSTOCK_Header Where VNo=(Select Max(VNo) From PHYSICALSTOCK_Body Where Product=" & Id & ")"))
     End Sub
 
-    ' J60: a batch product's line opens the picker of its batches (MASTER_BATCH SELECT) and takes the batch picked with
-    ' the product's unit; a product kept without batches on the next line keeps its product.
+    ' Physical stock: a batch product's line opens the picker of its batches (MASTER_BATCH SELECT) and takes the batch
+    ' picked with the product's unit; a product kept without batches on the next line keeps its product.
     <Fact>
     Public Sub APhysicalStockLineOfABatchProductTakesThePickedBatch()
         Dim Soap = StockSteps.StkProduct("STK SOAP", 20, 25)
@@ -436,7 +435,7 @@ Public Class StockTests
         Assert.Equal({"PURB0", "PURNOS", "STK SOAP"}, Lines)
     End Sub
 
-    ' J60/J61 Search: a saved physical stock count and a saved indent are listed by Search on the entry's date, and the
+    ' Search: a saved physical stock count and a saved indent are listed by Search on the entry's date, and the
     ' one picked loads with its line.
     <Fact>
     Public Sub PhysicalStockAndIndentEntriesAreFoundBySearchAndLoaded()
@@ -464,8 +463,8 @@ Public Class StockTests
         Assert.Equal(Saved.SelectMany(Function(V) {"listed " & V, V & " STK JAGGERY"}).ToArray(), Found.ToArray())
     End Sub
 
-    ' J59: stock found at its location by the product's code, moved to another location; Print saves the transfer and
-    ' prints its lines and its Net Amount by its default format (the page in Prints/).
+    ' Location transfer: stock found at its location by the product's code, moved to another location; Print saves the
+    ' transfer and prints its lines and its Net Amount by its default format (the page in Prints/).
     <Fact>
     Public Sub ALocationTransferMovesStockBetweenLocations()
         Dim Id = StockSteps.StkStockAt("STK TEA", "STK STORE A", 10)
@@ -498,8 +497,8 @@ Public Class StockTests
         Assert.Equal("4", StockSteps.StkLedger(Id, "STK STORE B"))
     End Sub
 
-    ' J59 after a save: New shows the quantity and the value at 0.00, and Search (behind the admin password) lists
-    ' the day's transfer, which loads with its line when picked.
+    ' Location transfer after a save: New shows the quantity and the value at 0.00, and Search (behind the admin
+    ' password) lists the day's transfer, which loads with its line when picked.
     <Fact>
     Public Sub ASavedLocationTransferIsClearedByNewAndFoundBySearch()
         StockSteps.StkStockAt("STK SUGAR", "STK STORE E", 5)
@@ -532,8 +531,8 @@ Public Class StockTests
         Assert.Equal({VNo, "STK SUGAR", "2"}, Loaded)
     End Sub
 
-    ' J58: stock issued from its location and received at the chosen one; Print saves the transfer and prints it by
-    ' its default format (a page in Prints/).
+    ' Internal transfer: stock issued from its location and received at the chosen one; Print saves the transfer and
+    ' prints it by its default format (a page in Prints/).
     <Fact>
     Public Sub AnInternalTransferMovesStock()
         Dim Id = StockSteps.StkStockAt("STK COFFEE", "STK STORE C", 8)
@@ -567,7 +566,7 @@ Public Class StockTests
         T.Close()
     End Sub
 
-    ' J58: Add finds a product whose code holds a comma by the whole code.
+    ' Internal transfer: Add finds a product whose code holds a comma by the whole code.
     <Fact>
     Public Sub AnInternalTransferAddsAProductWhoseCodeHoldsAComma()
         Dim Id = StockSteps.StkStockAt("STK COCOA", "STK STORE G", 6)
@@ -606,7 +605,7 @@ Public Class StockTests
         Assert.DoesNotContain(S, F.MdiChildren)
     End Sub
 
-    ' J30: a product added to the web-shop list with its rate, then removed after the question.
+    ' A product added to the web-shop list with its rate, then removed after the question.
     <Fact>
     Public Sub ECommerceItemsAreAddedAndRemoved()
         Dim Id = StockSteps.StkProduct("STK JAM", 50, 60)
@@ -627,7 +626,7 @@ Public Class StockTests
         Assert.Equal("0", StockSteps.StkValue("Select ECA From Master_Product Where ID=" & Id))
     End Sub
 
-    ' J61: an indent (requisition) is stored and moves no stock.
+    ' An indent (requisition) is stored and moves no stock.
     <Fact>
     Public Sub AnIndentEntryIsSavedWithoutMovingStock()
         Dim Id = StockSteps.StkProduct("STK RAGI", 30, 36)

@@ -1,10 +1,10 @@
 Imports DevExpress.XtraBars
 Imports LanvaTec
 
-' J34–J41 in supermarket mode: with the SUPERMART option at SUPERMARKET the Sales ribbon opens
+' Sales in supermarket mode: with the SUPERMART option at SUPERMARKET the Sales ribbon opens
 ' MASTER_SALES_SUPERMART_NEW, where products come in through the barcode box (TBatchNo).
 Public Class SupermartTests
-    ' J34: a product by barcode and one by name lookup (F5), quantity and rate changed, totals, save; stock and the ledger take the bill.
+    ' A product by barcode and one by name lookup (F5), quantity and rate changed, totals, save; stock and the ledger take the bill.
     <Fact>
     Public Sub SupermartInvoiceTakesProductsByCodeAndNameAndSaves()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
@@ -120,7 +120,7 @@ Public Class SupermartTests
         End Try
     End Sub
 
-    ' J35: a supermarket sales return takes the product back into stock and credits the customer.
+    ' A supermarket sales return takes the product back into stock and credits the customer.
     <Fact>
     Public Sub SupermartSalesReturnTakesStockBack()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALESRETURN_INVOICE)
@@ -136,7 +136,7 @@ Public Class SupermartTests
         End Try
     End Sub
 
-    ' J36: a supermarket sales order is saved under its own voucher and takes no stock.
+    ' A supermarket sales order is saved under its own voucher and takes no stock.
     <Fact>
     Public Sub SupermartSalesOrderTakesNoStock()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALESORDER_INVOICE)
@@ -209,7 +209,7 @@ Public Class SupermartTests
         End Try
     End Sub
 
-    ' J41: a points customer's bill earns points (S_PointsLedger) and Points Customer shows them.
+    ' A points customer's bill earns points (S_PointsLedger) and Points Customer shows them.
     <Fact>
     Public Sub SupermartPointsCustomerEarnsPoints()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
@@ -244,7 +244,7 @@ Public Class SupermartTests
             P.Close()
         End Try
     End Sub
-    ' J34: the points customer search lists points customers alone: an ordinary customer typed by its exact
+    ' The points customer search lists points customers alone: an ordinary customer typed by its exact
     ' name is not offered.
     <Fact>
     Public Sub SupermartPointsSearchListsPointsCustomersAlone()
@@ -264,7 +264,7 @@ Public Class SupermartTests
             Supermart.MartClose(F)
         End Try
     End Sub
-    ' J37: a supermarket sales performa is saved under its own voucher and takes no stock.
+    ' A supermarket sales performa is saved under its own voucher and takes no stock.
     <Fact>
     Public Sub SupermartPerformaTakesNoStock()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALESPERFORMA_INVOICE)
@@ -368,7 +368,7 @@ Public Class SupermartTests
             Supermart.MartClose(F)
         End Try
     End Sub
-    ' J35 with the bill: the sale chosen from the return screen's sales-bill label brings its lines; the return takes them back.
+    ' Return with the bill: the sale chosen from the return screen's sales-bill label brings its lines; the return takes them back.
     <Fact>
     Public Sub SupermartReturnOfASaleTakesItsLinesBack()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
@@ -490,7 +490,7 @@ Public Class SupermartTests
         End Try
     End Sub
 
-    ' R98: the salesman picked on the bill (Ctrl+I, as the screen's Salesman label says) is the bill's salesman, and stays when the bill is found and saved again.
+    ' The salesman picked on the bill (Ctrl+I, as the screen's Salesman label says) is the bill's salesman, and stays when the bill is found and saved again.
     <Fact>
     Public Sub SupermartBillKeepsItsSalesman()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)

@@ -4,7 +4,7 @@ Imports Newtonsoft.Json.Linq
 Imports LanvaTec.Tests.Printing
 Imports LanvaTec.Tests.Taxes
 
-' J42–J46: the GST tax report (GSTR-1/2/3B, Excel export), e-invoice and e-way bill against the API stand-in
+' The GST tax report (GSTR-1/2/3B, Excel export), e-invoice and e-way bill against the API stand-in
 ' (My.Settings.EInvoiceApiBase points at it on this machine), the e-invoice and e-way JSON files, pump closing.
 Public Class TaxTests
     <Fact>
@@ -57,7 +57,7 @@ Public Class TaxTests
         End Try
     End Sub
 
-    ' J44: Generate IRN registers the bill with the API and stores the IRN on it; a second Generate is refused; Cancel
+    ' Generate IRN registers the bill with the API and stores the IRN on it; a second Generate is refused; Cancel
     ' marks the bill cancelled. A buyer's name and a product's name that hold a quote or a tilde reach the API as typed.
     <Fact>
     Public Sub EInvoiceIsGeneratedOnceStoredOnTheBillAndCancelled()
@@ -86,7 +86,7 @@ Public Class TaxTests
         End Try
     End Sub
 
-    ' J44 e-way: refused before the bill has an IRN, then generated from the transport details the sales screen's
+    ' E-way bill: refused before the bill has an IRN, then generated from the transport details the sales screen's
     ' Shipping dialog saved on the bill.
     <Fact>
     Public Sub EWayBillNeedsTheIrnAndIsStoredOnTheBill()
@@ -105,7 +105,7 @@ Public Class TaxTests
         End Try
     End Sub
 
-    ' J45: the e-invoice JSON file holds the ticked bills with their values; nothing ticked is refused.
+    ' The e-invoice JSON file holds the ticked bills with their values; nothing ticked is refused.
     <Fact>
     Public Sub EInvoiceJsonFileHoldsTheTickedBillsValues()
         Dim Local = TaxArea.LocalSale(2D), Other = TaxArea.OtherStateSale(3D)
@@ -126,7 +126,7 @@ Public Class TaxTests
         End Try
     End Sub
 
-    ' J46: the e-way bill JSON file holds the ticked bill with its value and the buyer's state.
+    ' The e-way bill JSON file holds the ticked bill with its value and the buyer's state.
     <Fact>
     Public Sub EWayJsonFileHoldsTheTickedBillsValueAndState()
         Dim Other = TaxArea.OtherStateSale(3D)
@@ -144,7 +144,7 @@ Public Class TaxTests
         End Try
     End Sub
 
-    ' J42: pump closing sets the meter's sale beside the quantity billed that day, saves it, and refuses a closing
+    ' Pump closing sets the meter's sale beside the quantity billed that day, saves it, and refuses a closing
     ' below the opening.
     <Fact>
     Public Sub PumpClosingSavesTheMeterSaleBesideTheBilledQuantity()

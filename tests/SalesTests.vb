@@ -466,7 +466,7 @@ Public Class SalesTests
     <Fact>
     Public Sub SalesOrderIsSavedWithoutTakingStock()
         Session.Login("ADMIN", "admin")
-        Dim Salt = Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
         Dim F = Sales.OpenSales(Program.MainForm().SI_SALESORDER_INVOICE)
         Try
             Sales.TypeCell(F, 0, "Barcode", "SAL003")

@@ -411,7 +411,7 @@ Public Class StockTests
     ' picked with the product's unit; a product kept without batches on the next line keeps its product.
     <Fact>
     Public Sub APhysicalStockLineOfABatchProductTakesThePickedBatch()
-        Dim Soap = StockSteps.StkProduct("STK SOAP", 20, 25)
+        StockSteps.StkProduct("STK SOAP", 20, 25)
         PurchaseScreen.PurFixture()
         Dim BatchID = CInt(Val(StockSteps.StkValue("Select ID From Master_BatchList Where BatchNo='PURB0'")))
         Dim F = Program.MainForm()

@@ -35,7 +35,7 @@ Public Class SupermartTests
     Public Sub SupermartSavingWithNoProductIsRefused()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
         Try
-            Dim Free = Sales.SalesProduct("MART FREE BAG", "MRT009", 0)
+            Sales.SalesProduct("MART FREE BAG", "MRT009", 0)
             Dim Before = CInt(Sales.SalesScalar("Select Count(*) From Sales_Header"))
             Program.Answering(AddressOf Sales.SalesReply, Sub() Sales.PressSales(F, "BTNSave"))
             Assert.Equal(Before, CInt(Sales.SalesScalar("Select Count(*) From Sales_Header")))

@@ -57,8 +57,7 @@ Public Class DashboardTests
         Dim V = AccEntry(E.BTNNew, "DASH CHEQUE SUPPLIER", "Cheque", "DASH BANK", "150", "", "", "DASHCHQ1")
         Dim H = DashHome()
         Assert.Equal(Before + 150, DashFigure(H.TI_PDCPayment))
-        Dim Cheque = DashClearPdcCheque(H, V)
-        Assert.Equal("DASHCHQ1", Cheque)
+        Assert.Equal("DASHCHQ1", DashClearPdcCheque(H, V))
         Assert.Equal("CLEARED", CStr(Sql_Scalar("Select ChequeStatus From Cash_Header Where VNo=@P0", V)))
         Assert.Equal(Before, DashFigure(DashHome().TI_PDCPayment))
     End Sub
@@ -73,8 +72,7 @@ Public Class DashboardTests
         Dim V = AccEntry(E.BTNNew, "DASH PLAIN SUPPLIER", "Cheque", "DASH PLAIN BANK", "70", "", "", "DASHCHQ3")
         Sql_Execute("Update Cash_Header Set Remarks=Null Where VNo=@P0", V)
         Dim H = DashHome()
-        Dim Cheque = DashClearPdcCheque(H, V)
-        Assert.Equal("DASHCHQ3", Cheque)
+        Assert.Equal("DASHCHQ3", DashClearPdcCheque(H, V))
         Assert.Equal("CLEARED", CStr(Sql_Scalar("Select ChequeStatus From Cash_Header Where VNo=@P0", V)))
     End Sub
 
@@ -230,8 +228,7 @@ Public Class DashboardTests
 
     <Fact>
     Public Sub TheChartTileOpensTheChartPage()
-        Dim H = DashHome()
-        DashTap(H.TI_Chart)
+        DashTap(DashHome().TI_Chart)
         Assert.Single(Program.MainForm().MdiChildren.OfType(Of frmChart)())
         Assert.False(Program.MainForm().MainPanel.Visible)
         AccCloseAll()

@@ -137,8 +137,7 @@ Public Class DialogTests
                                   End If
                               End Sub, Sub() B.BTN_Addroom.PerformClick())
             Assert.Contains(Asked, Function(S) S.Contains("DLG101") AndAlso S.Contains(Format(Until, "dd/MM/yyyy")))
-            Dim Finish = CDate(AdminScreens.Scalar("SELECT FinishTime FROM HotelroomBlock_body WHERE RoomNo=(SELECT ID FROM Master_Room WHERE RoomNo='DLG101')"))
-            Assert.Equal(Until, Finish)
+            Assert.Equal(Until, CDate(AdminScreens.Scalar("SELECT FinishTime FROM HotelroomBlock_body WHERE RoomNo=(SELECT ID FROM Master_Room WHERE RoomNo='DLG101')")))
         Finally
             Office.Close()
         End Try

@@ -118,8 +118,7 @@ Public Class HotelTests
         Session.Click(Program.MainForm().FO_FRONTOFFICE)
         Dim FrontOffice = Hotel.OpenedChild(Of frmFrontoffice)()
         Dim Before = Sql_Decimal("Select Count(*) from HotelBooking_Body")
-        Dim Shown = Hotel.BookRoom(Hotel.HostedScreen(Of frmRoomBOOK)(FrontOffice), "803", "")
-        Assert.Contains("Account Required", Shown)
+        Assert.Contains("Account Required", Hotel.BookRoom(Hotel.HostedScreen(Of frmRoomBOOK)(FrontOffice), "803", ""))
         Assert.Equal(Before, Sql_Decimal("Select Count(*) from HotelBooking_Body"))
         Session.Logout()
     End Sub

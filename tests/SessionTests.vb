@@ -19,8 +19,7 @@ Public Class SessionTests
     Public Sub AWrongPasswordIsRefused()
         Session.EnsureCompany()
         If Program.MainForm().Menu_Logout.Visibility = BarItemVisibility.Always Then Session.Logout()
-        Dim Shown = Session.Login("ADMIN", "wrong")
-        Assert.Contains("Wrong Password", Shown)
+        Assert.Contains("Wrong Password", Session.Login("ADMIN", "wrong"))
         Assert.Equal(BarItemVisibility.Always, Program.MainForm().Menu_Login.Visibility)
     End Sub
 

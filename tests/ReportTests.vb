@@ -176,7 +176,7 @@ Public Class ReportTests
         Session.Click(M.PR_STOCK_ANALYSIS)
         Dim F = M.MdiChildren.OfType(Of LanvaTec.frmStockanalysis)().Single()
         Try
-            Dim Ours = CType(F.NORLAVIKDataSet, DataSet).Tables("Stockledger_Analysis").Rows.Cast(Of DataRow).Where(Function(R) CStr(R("Product")) = "REP SOAP")
+            Dim Ours = F.NORLAVIKDataSet.Tables("Stockledger_Analysis").Rows.Cast(Of DataRow).Where(Function(R) CStr(R("Product")) = "REP SOAP")
             Assert.Equal({100D, 50D, 50D, 400D}, {Ours.Sum(Function(R) CDec(R("Receipt"))), Ours.Sum(Function(R) CDec(R("Issued"))), Ours.Sum(Function(R) CDec(R("Stock"))), Ours.Sum(Function(R) CDec(R("Value")))})
         Finally
             F.Close()

@@ -582,7 +582,7 @@ Public Class SupermartTests
             Sales.SalesProduct("MART SALT", "MRT003", 20)
             Supermart.MartScan(F, "MRT003")
             Dim VNo = Supermart.MartSave(F, 20)
-            Dim Prints = IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "Prints")).FullName
+            Dim Prints = PrintSupport.PrintsFolder()
             Dim Before = IO.Directory.GetFiles(Prints).Length, Layouts = 0
             Program.Answering(Sub(D)
                                   Dim S = TryCast(D, frmSearchdialog)

@@ -9,7 +9,7 @@ Public Class CompanyTests
     Private Const Branch As String = "CT BRANCH"
 
     ' The second company, made by New Company in the database of the first (logged out, as the menu offers it).
-    Private Shared Sub CtBranch()
+    Private Shared Sub EnsureBranch()
         Session.EnsureCompany()
         If SingleInteger("Select Count(*) From Master_Company Where Name='" & Branch & "'", False) = 1 Then Exit Sub
         If Program.MainForm().Menu_Logout.Visibility = DevExpress.XtraBars.BarItemVisibility.Always Then Session.Logout()
@@ -24,7 +24,7 @@ Public Class CompanyTests
 
     <Fact>
     Public Sub ASecondCompanyIsMadeInTheSameDatabaseAndBothShowAtLogon()
-        CtBranch()
+        EnsureBranch()
         Assert.Equal(2, SingleInteger("Select Count(*) From Master_Company", False))
         Session.Login("ADMIN", "admin", 1)
         Dim F = Program.MainForm()
@@ -36,7 +36,7 @@ Public Class CompanyTests
 
     <Fact>
     Public Sub AnInternalTransferToTheSecondCompanyIsAcceptedOnItsDashboard()
-        CtBranch()
+        EnsureBranch()
         Session.Login("ADMIN", "admin", 1)
         StockSteps.StkLocation("CT BRANCH STORE")
         Session.Login("ADMIN", "admin")
@@ -96,7 +96,7 @@ Public Class CompanyTests
     ' Copy to Performa lists the other company; the copy is found on that company's purchase performa.
     <Fact>
     Public Sub APurchaseCopiedToTheSecondCompanysPerformaIsFoundThere()
-        CtBranch()
+        EnsureBranch()
         Dim M = AgOpen("PURCHASE")
         Dim Copy As String
         Try

@@ -19,7 +19,7 @@ Public Class PayrollTests
     <Fact>
     Public Sub PresentAllIsCountedAndSpaceTogglesTheMorning()
         Session.Login("ADMIN", "admin")
-        Payroll.PayStaff("PAY ANU", 12000)
+        Payroll.StaffAccount("PAY ANU", 12000)
         Session.Click(Program.MainForm().PL_ATTENDANCE)
         Dim Screen = Hotel.OpenedChild(Of frmStaffattendance)()
         Program.Answering(Sub(F)
@@ -47,7 +47,7 @@ Public Class PayrollTests
     <Fact>
     Public Sub ASalaryIsIncrementedByAPercentage()
         Session.Login("ADMIN", "admin")
-        Dim Staff = Payroll.PayStaff("PAY CHITRA", 10000)
+        Dim Staff = Payroll.StaffAccount("PAY CHITRA", 10000)
         Session.Click(Program.MainForm().PL_SALARY_INCREMENT)
         Dim Screen = Hotel.OpenedChild(Of Main_Salaryincrement)()
         Dim Row = Screen.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Screen.SName.Name).Value) = "PAY CHITRA")
@@ -115,7 +115,7 @@ End Class
 Public Module Payroll
 
     ' A staff member (type 6) with a basic salary and the four job times the attendance needs, made once.
-    Public Function PayStaff(ByVal Name As String, ByVal Basic As Decimal) As Integer
+    Public Function StaffAccount(ByVal Name As String, ByVal Basic As Decimal) As Integer
         If Sql_Decimal("Select Count(*) from Master_Account Where Name=@p0", Name) = 0 Then
             Sql_Execute("Insert Into Master_Account(Name,Child,Root,Parent,IsGroup,AccountType,Phone1,City,Basicsalary,Jobtime1,Jobtime2,Jobtime3,Jobtime4)Values(@p0,@p0,'STAFF','STAFF',0,6,'9000000002','CHENNAI',@p1,@p2,@p3,@p4,@p5)",
                          Name, Basic, New Date(2026, 1, 1, 9, 0, 0), New Date(2026, 1, 1, 13, 0, 0), New Date(2026, 1, 1, 14, 0, 0), New Date(2026, 1, 1, 18, 0, 0))
@@ -142,8 +142,8 @@ Public Module Payroll
     ' The attendance of this month's first four days for PAY ANU (12000) and PAY BALU (9000, absent on the
     ' fourth), and the month's holidays set so that four duties are payable. Returns the salary month's name.
     Public Function MarkMonth() As String
-        PayStaff("PAY ANU", 12000)
-        PayStaff("PAY BALU", 9000)
+        StaffAccount("PAY ANU", 12000)
+        StaffAccount("PAY BALU", 9000)
         Session.Click(Program.MainForm().PL_ATTENDANCE)
         Dim Screen = Hotel.OpenedChild(Of frmStaffattendance)()
         Dim First = New Date(Now.Year, Now.Month, 1)

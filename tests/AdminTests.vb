@@ -355,7 +355,7 @@ Public Class AdminTests
         ' A batch of no product first, so that the batch IDs do not run level with the product IDs.
         Scalar("INSERT INTO Master_BatchList (BatchNo, Mrp) VALUES ('ADMSPARE', 99)")
         AddStockedProduct("ADMENQ GADGET", "ADM ENQ SHELF", 1)
-        Dim Rows As New List(Of String)
+        Dim Results As New List(Of String)
         Program.Answering(Sub(F)
                               Dim D = TryCast(F, LanvaTec.frmSearchdialog)
                               If D IsNot Nothing Then
@@ -372,11 +372,11 @@ Public Class AdminTests
                               E.DG.EditingControl.Text = "3"
                               E.DG.EndEdit()
                               E.BTNOk.PerformClick()
-                              Rows.Add(E.DialogResult.ToString)
+                              Results.Add(E.DialogResult.ToString)
                           End Sub, Sub() Session.Click(M.BTNENQUIRY_PRODUCT))
         Dim Product = CLng(Scalar("SELECT ID FROM Master_Product WHERE Name='ADMENQ GADGET'"))
         Assert.Equal(3, CInt(Scalar("SELECT Qty FROM Enquiry_Product WHERE Status='PENDING' AND Product=@P0", Product)))
         Assert.Equal(25, CInt(Scalar("SELECT MRP FROM Enquiry_Product WHERE Product=@P0", Product)))
-        Assert.Equal({"OK"}, Rows)
+        Assert.Equal({"OK"}, Results)
     End Sub
 End Class

@@ -211,15 +211,15 @@ Public Class ReportTests
         ReportData.EnsureReportVouchers()
         Dim M = Program.MainForm()
         Dim Home = M.MainPanel.Controls.OfType(Of LanvaTec.frmHome)().Last()
-        Dim Friendly = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
-        Home.TI_Chart.GetType().GetMethod("PerformItemClick", Friendly).Invoke(Home.TI_Chart, Nothing)
+        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Home.TI_Chart.GetType().GetMethod("PerformItemClick", Flags).Invoke(Home.TI_Chart, Nothing)
         Dim F = M.MdiChildren.OfType(Of LanvaTec.frmChart)().Single()
         Try
             F.Tfromdate.Value = March1
             F.Ttodate.Value = March31
             Dim Point = Function(Name As String) F.ChartControl1.Series.Cast(Of DevExpress.XtraCharts.Series)().Single(Function(S) S.Name = Name).Points.Cast(Of DevExpress.XtraCharts.SeriesPoint)().Single()
             Assert.Equal({"31/03-Mar", "500"}, {Point("Sales").Argument, CStr(Point("Sales").Values(0))})
-            F.Sales_Vs_Purchase.GetType().GetMethod("OnPressed", Friendly).Invoke(F.Sales_Vs_Purchase, Nothing)
+            F.Sales_Vs_Purchase.GetType().GetMethod("OnPressed", Flags).Invoke(F.Sales_Vs_Purchase, Nothing)
             Assert.Equal({500.0, 800.0}, {Point("Sales").Values(0), Point("Purchase").Values(0)})
         Finally
             F.Close()
@@ -454,9 +454,9 @@ Public Module ScreenData
         StockSteps.StkProduct("E SOAP", 8, 10)
         StockSteps.StkProduct("E OIL", 40, 50)
         Dim M = Program.MainForm()
-        Dim NameOf_ = Function(ID As Integer) CStr(Sql_Scalar("Select Name From Master_Account Where ID=@P0", ID))
-        Salesman = NameOf_(AccNewParty(AccOpen(Of LanvaTec.frmMastercustomer)(M.AC_STAFF), "E SALESMAN", "9200000001"))
-        Customer = NameOf_(AccNewParty(AccOpen(Of LanvaTec.frmMastercustomer)(M.AC_CUSTOMER), "E CUSTOMER", "9200000002"))
+        Dim AccountName = Function(ID As Integer) CStr(Sql_Scalar("Select Name From Master_Account Where ID=@P0", ID))
+        Salesman = AccountName(AccNewParty(AccOpen(Of LanvaTec.frmMastercustomer)(M.AC_STAFF), "E SALESMAN", "9200000001"))
+        Customer = AccountName(AccNewParty(AccOpen(Of LanvaTec.frmMastercustomer)(M.AC_CUSTOMER), "E CUSTOMER", "9200000002"))
         Dim G = AccOpen(Of LanvaTec.frmMasteraccount)(M.AC_GENERALACCOUNT)
         AccNewGeneral(G, "E BANK", "BANK")
         AccNewGeneral(G, "E RENT", "EXPENSES")

@@ -312,7 +312,7 @@ Public Class SalesTests
         Finally
             Sales.CloseSales(F)
         End Try
-        Dim Day As String = "", Closing As String = "", SalesShown As Decimal = 0, Listed As New List(Of String)
+        Dim Day As String = "", Closing As String = "", DaySales As Decimal = 0, Listed As New List(Of String)
         Sales.SalesShown.Clear()
         Program.Answering(Sub(D)
                               ' Search on the day-cash screen lists the stored day by its number as typed.
@@ -325,7 +325,7 @@ Public Class SalesTests
                               End If
                               Dim C = TryCast(D, LanvaTec.DAYCASH)
                               If C Is Nothing Then Sales.SalesReply(D) : Exit Sub
-                              SalesShown = Val(C.csales.Text)
+                              DaySales = Val(C.csales.Text)
                               C.cdgv.CurrentCell = C.cdgv.Rows(7).Cells(1)
                               C.cdgv.CurrentCell.Value = 3
                               GetType(DataGridView).GetMethod("OnCellEndEdit", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(C.cdgv, {New DataGridViewCellEventArgs(1, 7)})
@@ -336,7 +336,7 @@ Public Class SalesTests
                               C.Close()
                           End Sub, Sub() Session.Click(Program.MainForm().SI_DAY_CASH_CLEAR))
         Assert.Contains(Day, Listed)
-        Assert.True(SalesShown >= 20D)
+        Assert.True(DaySales >= 20D)
         Assert.Equal(300D, CDec(Closing))
         Assert.Contains("Stored successfully", Sales.SalesShown)
         Assert.Equal(300D, CDec(Sales.SalesScalar("Select closecash From Daycash_clear Where VNo=@P0", Day)))

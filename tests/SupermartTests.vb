@@ -326,7 +326,7 @@ Public Class SupermartTests
     <Fact>
     Public Sub SupermartCustomersDiscountIsTheLastPickedCustomers()
         Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
-        Dim Option1 = Program.MainForm().GENERAL_OPTIONS_1("SM_DISCOUNT")
+        Dim Before = Program.MainForm().GENERAL_OPTIONS_1("SM_DISCOUNT")
         Program.MainForm().GENERAL_OPTIONS_1("SM_DISCOUNT") = "CUSTOMER"
         Try
             Sales.SalesProduct("MART SALT", "MRT003", 20)
@@ -340,7 +340,7 @@ Public Class SupermartTests
             Assert.Equal(5D, CDec(Val(Sales.SalesText(F, "LDiscount_II"))))
             Assert.Equal(95D, CDec(Val(Sales.SalesText(F, "LInvoicevalue"))))
         Finally
-            Program.MainForm().GENERAL_OPTIONS_1("SM_DISCOUNT") = Option1
+            Program.MainForm().GENERAL_OPTIONS_1("SM_DISCOUNT") = Before
             Supermart.MartClose(F)
         End Try
     End Sub

@@ -237,8 +237,6 @@ End Class
 
 ' Drives the home page as a user does: Help shows it (LoadAdmin), tiles are clicked, drill-down cells pressed.
 Public Module DashboardDrive
-    ' Closes the open pages, shows the dashboard (Help, which runs LoadAdmin and puts a new page on top)
-    ' and returns that page after picking today on its date tile as a user does.
     ' Taps the PDC payment tile, views voucher V from its list and clears the cheque; gives the cheque number shown.
     Public Function DashClearPdcCheque(ByVal H As frmHome, ByVal V As String) As String
         Dim Cheque As String = ""
@@ -257,6 +255,8 @@ Public Module DashboardDrive
         Return Cheque
     End Function
 
+    ' Closes the open pages, shows the dashboard (Help, which runs LoadAdmin and puts a new page on top)
+    ' and returns that page after picking today on its date tile as a user does.
     Public Function DashHome() As frmHome
         If Program.MainForm().Menu_Logout.Visibility <> DevExpress.XtraBars.BarItemVisibility.Always Then Session.Login("ADMIN", "admin")
         AccCloseAll()

@@ -738,7 +738,7 @@ Public Module Sales
         If Id IsNot Nothing Then Return CLng(Id)
         If SalesScalar("Select ID From Master_Unit Where Name='NOS'") Is Nothing Then SalesExec("Insert Into Master_Unit(Name,Description,Qty) Values('NOS','NUMBERS','1')")
         Dim Unit = CLng(SalesScalar("Select ID From Master_Unit Where Name='NOS'"))
-        ' A tax account (account type 50) at 0%, as the account screen saves one; every product carries a tax.
+        ' A tax account (account type 50) at the rate TaxRate, as the account screen saves one; every product carries a tax.
         Dim TaxName = "SALES GST " & TaxRate & "%"
         If SalesScalar("Select ID From Master_Account Where Name=@P0", TaxName) Is Nothing Then SalesExec("Insert Into Master_Account(Name,Shortname,FullName,AccountType,IsGroup,Parent,Root,Child,Status,TaxRate) Values(@P0,@P0,@P0,50,0,'DUTIES & TAXES','DUTIES & TAXES',@P0,1,@P1)", TaxName, TaxRate)
         Dim Tax = CLng(SalesScalar("Select ID From Master_Account Where Name=@P0", TaxName))

@@ -183,7 +183,7 @@ Public Module Conv
       Case 13, 113 : f = "dd MMM yyyy HH:mm:ss:fff"
       Case 14, 114 : f = "HH:mm:ss:fff"
       Case 20, 120 : f = "yyyy-MM-dd HH:mm:ss"
-      Case 21, 121, 25 : f = "yyyy-MM-dd HH:mm:ss.fff"
+      Case 21, 121, 25 : f = DateFmt
       Case 22 : f = "MM/dd/yy hh:mm:ss tt"
       Case 23 : f = "yyyy-MM-dd"
       Case 126, 127 : f = "yyyy-MM-ddTHH:mm:ss.fff"

@@ -167,7 +167,7 @@ Public Class SqlType
   End Function
 
   ' ---------------------------------------------------------------- TDS encoding
-  Private Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
+  Friend Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
 
   Public Function TdsKind() As String
     If Name = "unknown" OrElse Name = "null" Then Return "nvarchar"

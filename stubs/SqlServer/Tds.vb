@@ -40,7 +40,7 @@ Public Class TokenWriter
   End Sub
   Public Sub EnvCollation()
     W.Write(CByte(&HE3)) : W.Write(CUShort(8)) : W.Write(CByte(7))
-    W.Write(CByte(5)) : W.Write(New Byte() {&H9, &H4, &HD0, &H0, &H34}) : W.Write(CByte(0))
+    W.Write(CByte(5)) : W.Write(SqlType.Collation) : W.Write(CByte(0))
   End Sub
   Public Sub EnvResetAck()
     W.Write(CByte(&HE3)) : W.Write(CUShort(3)) : W.Write(CByte(18)) : W.Write(CByte(0)) : W.Write(CByte(0))

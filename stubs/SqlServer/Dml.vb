@@ -134,8 +134,8 @@ Partial Public Class Translator
     Dim tmeta = Db.GetTable(tsrc.TableName)
     Dim cond = If(spec.WhereClause Is Nothing, "1", Bool(spec.WhereClause.SearchCondition, sc))
     Dim parts As New List(Of String)
-    For Each sc2 In spec.SetClauses
-      Dim a = TryCast(sc2, AssignmentSetClause)
+    For Each clause In spec.SetClauses
+      Dim a = TryCast(clause, AssignmentSetClause)
       If a Is Nothing OrElse a.Column Is Nothing Then Throw Fail("The stand-in cannot translate this SET clause.")
       Dim cm = tmeta.Col(a.Column.MultiPartIdentifier.Identifiers.Last().Value)
       If cm Is Nothing Then Throw Fail($"Invalid column name '{a.Column.MultiPartIdentifier.Identifiers.Last().Value}'.", 207)

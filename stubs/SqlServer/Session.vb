@@ -234,7 +234,7 @@ Public Class Session
         Next
       Case TypeOf st Is BackupDatabaseStatement
         Dim b = CType(st, BackupDatabaseStatement)
-        Storage.Backup(NameOf_(b.DatabaseName, vars), DevicePath(b.Devices, vars))
+        Storage.Backup(NameText(b.DatabaseName, vars), DevicePath(b.Devices, vars))
       Case TypeOf st Is RestoreStatement
         RunRestore(CType(st, RestoreStatement), vars)
       Case TypeOf st Is ExecuteStatement : RunExecute(CType(st, ExecuteStatement), vars)
@@ -266,7 +266,7 @@ Public Class Session
     Inherits Exception
   End Class
 
-  Private Function NameOf_(v As IdentifierOrValueExpression, vars As Dictionary(Of String, Variable)) As String
+  Private Function NameText(v As IdentifierOrValueExpression, vars As Dictionary(Of String, Variable)) As String
     If v.Identifier IsNot Nothing Then Return v.Identifier.Value
     Return CStr(Eval(v.ValueExpression, vars, SqlType.NVarChar(128)))
   End Function
@@ -280,7 +280,7 @@ Public Class Session
     Dim path = DevicePath(r.Devices, vars)
     Select Case r.Kind
       Case RestoreStatementKind.Database
-        Dim name = NameOf_(r.DatabaseName, vars)
+        Dim name = NameText(r.DatabaseName, vars)
         If Db.Name.Equals(name, StringComparison.OrdinalIgnoreCase) Then Throw New SqlError("Exclusive access could not be obtained because the database is in use.", 3101)
         Storage.Restore(name, path)
       Case RestoreStatementKind.FileListOnly, RestoreStatementKind.HeaderOnly, RestoreStatementKind.VerifyOnly

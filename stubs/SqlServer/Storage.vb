@@ -264,7 +264,7 @@ End Class
 
 Public Module Storage
   Public DataDir As String
-  Private ReadOnly Open_ As New Dictionary(Of String, Database)(StringComparer.OrdinalIgnoreCase)
+  Private ReadOnly OpenDatabases As New Dictionary(Of String, Database)(StringComparer.OrdinalIgnoreCase)
   Private ReadOnly Gate As New Object()
   Private _master As Database
 
@@ -291,11 +291,11 @@ Public Module Storage
         Return _master
       End If
       Dim db As Database = Nothing
-      If Open_.TryGetValue(name, db) Then Return db
+      If OpenDatabases.TryGetValue(name, db) Then Return db
       Dim f = FileOf(name)
       If f Is Nothing Then Return Nothing
       db = New Database(IO.Path.GetFileNameWithoutExtension(f), f)
-      Open_(name) = db
+      OpenDatabases(name) = db
       Return db
     End SyncLock
   End Function
@@ -307,17 +307,17 @@ Public Module Storage
       End If
       Directory.CreateDirectory(DataDir)
       Dim db As New Database(name, IO.Path.Combine(DataDir, name & ".db"))
-      Open_(name) = db
+      OpenDatabases(name) = db
     End SyncLock
   End Sub
 
   Private Sub CloseDb(name As String)
     Dim db As Database = Nothing
-    If Open_.TryGetValue(name, db) Then
+    If OpenDatabases.TryGetValue(name, db) Then
       SyncLock db.Lock
         db.Close()
       End SyncLock
-      Open_.Remove(name)
+      OpenDatabases.Remove(name)
     End If
   End Sub
 

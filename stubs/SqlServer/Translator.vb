@@ -50,7 +50,7 @@ Partial Public Class Translator
   Public Inline As Dictionary(Of String, Ex)
   Public UsedVars As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
   Public UsesDatabases As Boolean
-  Private _n As Integer
+  Private _aliasCount As Integer
 
   Public Sub New(db As Database, vars As Dictionary(Of String, Variable))
     Me.Db = db : Me.Vars = vars
@@ -78,8 +78,8 @@ Partial Public Class Translator
   End Function
 
   Private Function NewAlias() As String
-    _n += 1
-    Return "__s" & _n
+    _aliasCount += 1
+    Return "__s" & _aliasCount
   End Function
 
   ' ------------------------------------------------------------------ types
@@ -521,8 +521,8 @@ Partial Public Class Translator
       Case TypeOf e Is NumericLiteral
         Dim s = CType(e, NumericLiteral).Value
         Dim dot = s.IndexOf("."c)
-        Dim sc2 = If(dot < 0, 0, s.Length - dot - 1)
-        Return Ex.Literal(Double.Parse(s, Inv), SqlType.Dec(Math.Max(s.Replace(".", "").TrimStart("0"c).Length, sc2 + 1), sc2))
+        Dim scale = If(dot < 0, 0, s.Length - dot - 1)
+        Return Ex.Literal(Double.Parse(s, Inv), SqlType.Dec(Math.Max(s.Replace(".", "").TrimStart("0"c).Length, scale + 1), scale))
       Case TypeOf e Is RealLiteral : Return Ex.Literal(Double.Parse(CType(e, RealLiteral).Value, Inv), SqlType.Float)
       Case TypeOf e Is MoneyLiteral : Return Ex.Literal(Double.Parse(CType(e, MoneyLiteral).Value.TrimStart("$"c), Inv), SqlType.Dec(19, 4))
       Case TypeOf e Is StringLiteral

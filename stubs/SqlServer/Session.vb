@@ -343,10 +343,8 @@ Public Class Session
   Private Sub RunDml(make As Func(Of Translator, String), vars As Dictionary(Of String, Variable), cmd As UShort)
     SyncLock Db.Lock
       Dim tr = NewTranslator(vars)
-      Dim sql = make(tr)
-      Using c = Command(tr, sql, vars)
-        Dim n = c.ExecuteNonQuery()
-        DoneCount(cmd, n)
+      Using c = Command(tr, make(tr), vars)
+        DoneCount(cmd, c.ExecuteNonQuery())
       End Using
     End SyncLock
   End Sub
@@ -391,8 +389,7 @@ Public Class Session
           For Each row In rows
             part.Row(cols, row)
           Next
-          Dim bytes = part.TakeBytes()
-          _tw.W.Write(bytes)
+          _tw.W.Write(part.TakeBytes())
           DoneCount(&HC1, rows.Count)
         End Using
       End Using
@@ -479,7 +476,7 @@ Public Class Session
         Dim names = Storage.Names()
         For Each n In names
           Dim f = Storage.FileOf(n)
-          _tw.Row(cols, {n, CLng(If(f Is Nothing, 8192, New IO.FileInfo(f).Length \ 1024)), Nothing})
+          _tw.Row(cols, {n, If(f Is Nothing, 8192, New IO.FileInfo(f).Length \ 1024), Nothing})
         Next
         DoneCount(&HC1, names.Count)
         Return

@@ -306,8 +306,7 @@ Public Module Storage
         Throw New SqlError($"Database '{name}' already exists. Choose a different database name.", 1801)
       End If
       Directory.CreateDirectory(DataDir)
-      Dim db As New Database(name, IO.Path.Combine(DataDir, name & ".db"))
-      OpenDatabases(name) = db
+      OpenDatabases(name) = New Database(name, IO.Path.Combine(DataDir, name & ".db"))
     End SyncLock
   End Sub
 

@@ -443,7 +443,7 @@ Partial Public Class Translator
     Next
     Dim outCols As New List(Of ColInfo)(groups)
     For Each v In p.InColumns
-      Dim key = ConvertTo(Ex.Literal(v.Value, SqlType.NVarChar(v.Value.Length)), If(pc.Type.IsString, pc.Type, pc.Type))
+      Dim key = ConvertTo(Ex.Literal(v.Value, SqlType.NVarChar(v.Value.Length)), pc.Type)
       Dim cmp = $"{Q(src.SqlAlias)}.{Q(pc.Name)} = {key.Sql}" & If(pc.Type.IsString, " COLLATE CI", "")
       Dim fn = If(agg = "COUNT", "count", agg.ToLowerInvariant())
       items.Add($"{fn}(CASE WHEN {cmp} THEN {Q(src.SqlAlias)}.{Q(vc.Name)} END) AS {Q(v.Value)}")
@@ -605,11 +605,9 @@ Partial Public Class Translator
         Dim x = ConvertTo(Expr(c.Parameter, sc), TypeOfRef(c.DataType), -1, True)
         Return New Ex(x.Sql.Replace("t_cvt(", "t_trycvt("), x.Type)
       Case TypeOf e Is LeftFunctionCall
-        Dim ps = CType(e, LeftFunctionCall).Parameters
-        Return Fn("LEFT", ps.ToList(), sc, Nothing, Nothing)
+        Return Fn("LEFT", CType(e, LeftFunctionCall).Parameters.ToList(), sc, Nothing, Nothing)
       Case TypeOf e Is RightFunctionCall
-        Dim ps = CType(e, RightFunctionCall).Parameters
-        Return Fn("RIGHT", ps.ToList(), sc, Nothing, Nothing)
+        Return Fn("RIGHT", CType(e, RightFunctionCall).Parameters.ToList(), sc, Nothing, Nothing)
       Case TypeOf e Is FunctionCall
         Dim f = CType(e, FunctionCall)
         Dim target As String = Nothing
@@ -617,8 +615,7 @@ Partial Public Class Translator
         If mc IsNot Nothing Then target = String.Join(".", mc.MultiPartIdentifier.Identifiers.Select(Function(i) i.Value))
         Return Fn(f.FunctionName.Value.ToUpperInvariant(), f.Parameters.ToList(), sc, f, target)
       Case TypeOf e Is ParameterlessCall
-        Dim p = CType(e, ParameterlessCall)
-        Select Case p.ParameterlessCallType
+        Select Case CType(e, ParameterlessCall).ParameterlessCallType
           Case ParameterlessCallType.CurrentTimestamp : Return New Ex("t_now()", SqlType.DateTime)
           Case Else : Return Ex.Literal(TdsServer.User, SqlType.NVarChar(128))
         End Select
@@ -898,8 +895,7 @@ Partial Public Class Translator
   End Function
 
   Public Shared Function ObjName(s As String) As String
-    Dim parts = s.Split("."c).Select(Function(p) p.Trim().Trim("["c, "]"c)).ToArray()
-    Return parts.Last()
+    Return s.Split("."c).Select(Function(p) p.Trim().Trim("["c, "]"c)).Last()
   End Function
 
   Private Shared Function PartName(e As ScalarExpression) As String
@@ -1010,16 +1006,14 @@ Partial Public Class Translator
         If c.Subquery IsNot Nothing Then
           Dim r = Query(c.Subquery.QueryExpression, sc)
           Dim inner As New Ex(Q(ColNames.SqlName(r.Cols(0))), r.Cols(0).Type)
-          Dim xx = x
-          Unify(xx, inner)
-          Dim coll = If(xx.Type.IsString AndAlso inner.Type.IsString, " COLLATE CI", "")
-          Return $"({xx.Sql}{coll} {notS}IN (SELECT {inner.Sql} FROM ({r.Sql})))"
+          Unify(x, inner)
+          Dim coll = If(x.Type.IsString AndAlso inner.Type.IsString, " COLLATE CI", "")
+          Return $"({x.Sql}{coll} {notS}IN (SELECT {inner.Sql} FROM ({r.Sql})))"
         End If
         Dim vals As New List(Of String)
         For Each v In c.Values
-          Dim xx = x, y = Expr(v, sc)
-          Unify(xx, y)
-          x = xx
+          Dim y = Expr(v, sc)
+          Unify(x, y)
           vals.Add(y.Sql)
         Next
         Return $"({x.Sql}{If(x.Type.IsString, " COLLATE CI", "")} {notS}IN ({String.Join(", ", vals)}))"

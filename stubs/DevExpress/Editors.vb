@@ -52,9 +52,9 @@ Namespace DevExpress.XtraEditors
             Dim Ctx = Threading.SynchronizationContext.Current
             Ctx.Post(Sub(s) Ctx.Post(Sub(s2)
                                          Dim Flags = Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
-                                         Dim X = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+                                         Dim XplatUI = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
                                          Dim Msg = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
-                                         X.GetMethod("PostMessage", Flags, Nothing, {GetType(IntPtr), Msg, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, {New Form().Handle, [Enum].ToObject(Msg, &H12), IntPtr.Zero, IntPtr.Zero})
+                                         XplatUI.GetMethod("PostMessage", Flags, Nothing, {GetType(IntPtr), Msg, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, {New Form().Handle, [Enum].ToObject(Msg, &H12), IntPtr.Zero, IntPtr.Zero})
                                      End Sub, Nothing), Nothing)
         End Sub
     End Class

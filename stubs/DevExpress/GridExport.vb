@@ -240,8 +240,8 @@ Namespace DevExpress.XtraGrid
             Rec(sw, &H200, Bytes(0UI, CUInt(rows.Count), CUShort(0), CUShort(ncols), CUShort(0)))
             Rec(sw, &H23E, Bytes(CUShort(&H6B6), CUShort(0), CUShort(0), CUShort(&H40), CUShort(0), CUShort(0), CUShort(0), 0UI))
             For c = 0 To ncols - 1
-                Dim wdt = CUShort(Math.Min(65000, Math.Max(8, t.Columns(c).Width / 7.0) * 256))
-                Rec(sw, &H7D, Bytes(CUShort(c), CUShort(c), wdt, CUShort(15), CUShort(0), CUShort(0)))
+                Dim width = CUShort(Math.Min(65000, Math.Max(8, t.Columns(c).Width / 7.0) * 256))
+                Rec(sw, &H7D, Bytes(CUShort(c), CUShort(c), width, CUShort(15), CUShort(0), CUShort(0)))
             Next
             For r = 0 To rows.Count - 1
                 Dim bold = r = 0 OrElse (t.Footer IsNot Nothing AndAlso r = rows.Count - 1)

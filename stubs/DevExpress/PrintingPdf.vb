@@ -90,10 +90,10 @@ Namespace DevExpress.XtraPrinting.Native
         Implements IPageCanvas
         Public ReadOnly Content As New StringBuilder
         Public ReadOnly Pictures As New List(Of Tuple(Of Byte(), Integer, Integer))
-        Private ReadOnly _h As Single
+        Private ReadOnly _pageHeight As Single
 
         Public Sub New(size As SizeF)
-            _h = size.Height
+            _pageHeight = size.Height
         End Sub
 
         Private Function X(v As Single) As String
@@ -101,7 +101,7 @@ Namespace DevExpress.XtraPrinting.Native
         End Function
 
         Private Function Y(v As Single) As String
-            Return PdfWriter.Num((_h - v) * 0.72F)
+            Return PdfWriter.Num((_pageHeight - v) * 0.72F)
         End Function
 
         Private Shared Function Rgb(c As Color) As String

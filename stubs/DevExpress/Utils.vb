@@ -82,29 +82,29 @@ Namespace DevExpress.Utils
 
     Public Class TextOptions
         Friend Owner As AppearanceObject
-        Private _h As HorzAlignment, _v As VertAlignment, _w As WordWrap
+        Private _hAlignment As HorzAlignment, _vAlignment As VertAlignment, _wordWrap As WordWrap
         Public Property HAlignment As HorzAlignment
             Get
-                Return _h
+                Return _hAlignment
             End Get
             Set(value As HorzAlignment)
-                _h = value : Notify()
+                _hAlignment = value : Notify()
             End Set
         End Property
         Public Property VAlignment As VertAlignment
             Get
-                Return _v
+                Return _vAlignment
             End Get
             Set(value As VertAlignment)
-                _v = value : Notify()
+                _vAlignment = value : Notify()
             End Set
         End Property
         Public Property WordWrap As WordWrap
             Get
-                Return _w
+                Return _wordWrap
             End Get
             Set(value As WordWrap)
-                _w = value : Notify()
+                _wordWrap = value : Notify()
             End Set
         End Property
         Private Sub Notify()
@@ -114,53 +114,53 @@ Namespace DevExpress.Utils
 
     Public Class AppearanceOptions
         Friend Owner As AppearanceObject
-        Private _f, _fc, _bc, _to, _img, _bdc As Boolean
+        Private _useFont, _useForeColor, _useBackColor, _useTextOptions, _useImage, _useBorderColor As Boolean
         Public Property UseFont As Boolean
             Get
-                Return _f
+                Return _useFont
             End Get
             Set(value As Boolean)
-                _f = value : Notify()
+                _useFont = value : Notify()
             End Set
         End Property
         Public Property UseForeColor As Boolean
             Get
-                Return _fc
+                Return _useForeColor
             End Get
             Set(value As Boolean)
-                _fc = value : Notify()
+                _useForeColor = value : Notify()
             End Set
         End Property
         Public Property UseBackColor As Boolean
             Get
-                Return _bc
+                Return _useBackColor
             End Get
             Set(value As Boolean)
-                _bc = value : Notify()
+                _useBackColor = value : Notify()
             End Set
         End Property
         Public Property UseTextOptions As Boolean
             Get
-                Return _to
+                Return _useTextOptions
             End Get
             Set(value As Boolean)
-                _to = value : Notify()
+                _useTextOptions = value : Notify()
             End Set
         End Property
         Public Property UseImage As Boolean
             Get
-                Return _img
+                Return _useImage
             End Get
             Set(value As Boolean)
-                _img = value : Notify()
+                _useImage = value : Notify()
             End Set
         End Property
         Public Property UseBorderColor As Boolean
             Get
-                Return _bdc
+                Return _useBorderColor
             End Get
             Set(value As Boolean)
-                _bdc = value : Notify()
+                _useBorderColor = value : Notify()
             End Set
         End Property
         Private Sub Notify()

@@ -390,7 +390,6 @@ Namespace DevExpress.XtraBars
             target.Clear()
             If links Is Nothing Then Return
             For Each link In links
-                Dim lk = link
                 Dim item = link.Item
                 If item Is Nothing OrElse Not item.IsShown Then Continue For
                 If link.BeginGroup AndAlso target.Count > 0 Then target.Add(New ToolStripSeparator)
@@ -402,7 +401,7 @@ Namespace DevExpress.XtraBars
                     mi.DropDownItems.Add(New ToolStripMenuItem("..."))
                     AddHandler mi.DropDownOpening, Sub() FillMenu(mi.DropDownItems, subLinks)
                 Else
-                    AddHandler mi.Click, Sub() item.OnClick(lk)
+                    AddHandler mi.Click, Sub() item.OnClick(link)
                 End If
                 target.Add(mi)
             Next

@@ -303,8 +303,7 @@ Namespace DevExpress.XtraGrid.Columns
         End Sub
 
         Protected Overrides Sub OnRemoveComplete(index As Integer, value As Object)
-            Dim c = CType(value, GridColumn)
-            c.View = Nothing
+            CType(value, GridColumn).View = Nothing
             If View IsNot Nothing Then View.OnColumnsChanged()
         End Sub
 

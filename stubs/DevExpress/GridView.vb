@@ -323,8 +323,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     _dgv.RowCount = 0
                     _dgv.Columns.Clear()
                     For Each c In cols
-                        Dim dc As New DataGridViewTextBoxColumn() With {.Tag = c, .SortMode = DataGridViewColumnSortMode.Programmatic}
-                        _dgv.Columns.Add(dc)
+                        _dgv.Columns.Add(New DataGridViewTextBoxColumn() With {.Tag = c, .SortMode = DataGridViewColumnSortMode.Programmatic})
                     Next
                     _shown = cols
                 End If

@@ -463,8 +463,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Groups.Clear()
                 AllGroups.Clear()
                 If groupCols.Count > 0 Then
-                    Dim hs = Enumerable.Range(0, rows.Count).ToList()
-                    BuildGroups(Groups, Nothing, hs, groupCols, 0, cache, rows)
+                    BuildGroups(Groups, Nothing, Enumerable.Range(0, rows.Count).ToList(), groupCols, 0, cache, rows)
                 End If
                 If _focused <> InvalidRowHandle AndAlso Not IsValidRowHandle(_focused) Then
                     _focused = If(HandleToList.Count > 0, 0, InvalidRowHandle)
@@ -705,8 +704,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim eo = TryCast(item, IEditableObject)
             If eo IsNot Nothing Then eo.EndEdit()
             MarkDataDirty()
-            Dim li = List.IndexOf(item)
-            FocusedRowHandle = GetRowHandle(li)
+            FocusedRowHandle = GetRowHandle(List.IndexOf(item))
         End Sub
 
         Public Sub DeleteRow(rowHandle As Integer)
@@ -789,7 +787,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             EnsureData()
             If hs Is Nothing Then hs = Enumerable.Range(0, HandleToList.Count)
             If kind = SummaryItemType.None OrElse kind = SummaryItemType.Custom Then Return Nothing
-            Dim count As Integer = 0
             If kind = SummaryItemType.Count Then Return hs.Count()
             Dim sum As Decimal = 0, best As Object = Nothing, numCount As Integer = 0
             For Each h In hs

@@ -131,8 +131,7 @@ Namespace DevExpress.XtraBars.Navigation
         Friend Sub RefreshHeaders()
             _header.SuspendLayout()
             _header.Items.Clear()
-            For Each p In _pages
-                Dim page = p
+            For Each page In _pages
                 If Not page.PageVisible Then Continue For
                 Dim b As New ToolStripButton(page.Caption)
                 b.Checked = page Is _selected

@@ -386,7 +386,7 @@ Namespace DevExpress.XtraPivotGrid
                 For Each item In list
                     Dim rv = pr.Select(Function(p) If(p Is Nothing, Nothing, p.GetValue(item))).ToArray()
                     Dim cv = pc.Select(Function(p) If(p Is Nothing, Nothing, p.GetValue(item))).ToArray()
-                    Dim rk = AddPath(rowRoot, rv), ck = AddPath(colRoot, cv)
+                    AddPath(rowRoot, rv) : AddPath(colRoot, cv)
                     Dim vals(pd.Length - 1) As Decimal?
                     For i = 0 To pd.Length - 1
                         Dim d As Decimal

@@ -449,14 +449,12 @@ Namespace DevExpress.XtraBars.Ribbon
             If ToolbarLocation <> RibbonQuickAccessToolbarLocation.Hidden Then
                 For Each link In _toolbar.ItemLinks
                     If link.Item Is Nothing Then Continue For
-                    Dim t = BarRender.CreateToolItem(link, _headerViews, BarRender.SmallImage(link.Item) Is Nothing)
-                    _header.Items.Add(t)
+                    _header.Items.Add(BarRender.CreateToolItem(link, _headerViews, BarRender.SmallImage(link.Item) Is Nothing))
                 Next
                 _header.Items.Add(New ToolStripSeparator)
             End If
 
-            For Each page In _pages
-                Dim p = page
+            For Each p In _pages
                 Dim tab As New ToolStripButton(p.Text)
                 tab.Name = p.Name
                 tab.Available = p.Visible
@@ -496,8 +494,7 @@ Namespace DevExpress.XtraBars.Ribbon
                 If Not _bodies.ContainsKey(_selected) Then ShowPage(_selected)
                 Return
             End If
-            Dim first = _pages.FirstOrDefault(Function(p) p.Visible)
-            ShowPage(first)
+            ShowPage(_pages.FirstOrDefault(Function(p) p.Visible))
         End Sub
 
         Private Sub ShowPage(page As RibbonPage)
@@ -526,8 +523,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Private Sub UpdateHeight()
             Dim showBody = Not _minimized OrElse _peek
             _body.Visible = showBody
-            Dim h = Math.Max(_header.PreferredSize.Height, 25)
-            Height = h + If(showBody, BodyHeight, 0)
+            Height = Math.Max(_header.PreferredSize.Height, 25) + If(showBody, BodyHeight, 0)
         End Sub
 
         ' Called after a click on an item of the page body: a peeked (minimized) ribbon folds up again.

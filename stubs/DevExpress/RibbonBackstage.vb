@@ -155,8 +155,7 @@ Namespace DevExpress.XtraBars.Ribbon
 
         Public Property SelectedTabIndex As Integer
             Get
-                Dim tabs = _items.OfType(Of BackstageViewTabItem)().ToList()
-                Return tabs.IndexOf(_selected)
+                Return _items.OfType(Of BackstageViewTabItem)().ToList().IndexOf(_selected)
             End Get
             Set(value As Integer)
                 Dim tabs = _items.OfType(Of BackstageViewTabItem)().ToList()
@@ -185,8 +184,7 @@ Namespace DevExpress.XtraBars.Ribbon
             Dim y = 4
             For Each it In _items
                 If TypeOf it Is BackstageViewItemSeparator Then
-                    Dim line As New Label With {.BorderStyle = BorderStyle.Fixed3D, .Bounds = New Rectangle(6, y + 3, PaneWidth - 12, 2)}
-                    _pane.Controls.Add(line)
+                    _pane.Controls.Add(New Label With {.BorderStyle = BorderStyle.Fixed3D, .Bounds = New Rectangle(6, y + 3, PaneWidth - 12, 2)})
                     y += 8
                     Continue For
                 End If

@@ -56,8 +56,7 @@ Namespace DevExpress.XtraBars
 
         Friend Overrides Function ShowPopup(owner As Control, location As Point) As Boolean
             Dim menu As New ContextMenuStrip
-            For Each gi In _gallery.Items
-                Dim g = gi
+            For Each g In _gallery.Items
                 Dim mi As New ToolStripMenuItem(g.Caption)
                 If _gallery.AppliesSkins Then mi.Checked = String.Equals(DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName, g.Caption, StringComparison.OrdinalIgnoreCase)
                 AddHandler mi.Click, Sub() OnGalleryItemClick(g)

@@ -203,11 +203,11 @@ Module Program
             If String.Equals(kv.Key, "ItemList", StringComparison.OrdinalIgnoreCase) AndAlso kv.Value IsNot Nothing AndAlso kv.Value.GetValueKind() = JsonValueKind.Array Then items = kv.Value.AsArray()
         Next
         If items Is Nothing OrElse items.Count = 0 Then Return ErrorJson("2103", "ItemList is empty")
-        Dim assSum As Decimal = 0
+        Dim assessableSum As Decimal = 0
         For Each it In items
-            assSum += Num(it.AsObject(), "AssAmt")
+            assessableSum += Num(it.AsObject(), "AssAmt")
         Next
-        If Math.Abs(assSum - Num(vals, "AssVal")) > 1D Then Return ErrorJson("2172", $"Total assessable value {Num(vals, "AssVal")} differs from the sum of the items' assessable amounts {assSum}")
+        If Math.Abs(assessableSum - Num(vals, "AssVal")) > 1D Then Return ErrorJson("2172", $"Total assessable value {Num(vals, "AssVal")} differs from the sum of the items' assessable amounts {assessableSum}")
 
         Dim fy = FinancialYear(docDate)
         Dim irn = Sha256Hex(DocKey(gstin, typ, no, fy))
@@ -248,13 +248,13 @@ Module Program
         Dim ack = DateTime.ParseExact(Str(rec, "AckDt"), "yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
         If DateTime.Now - ack > TimeSpan.FromHours(24) Then Return ErrorJson("2265", "IRN can be cancelled only within 24 hours")
         If Str(rec, "EwbNo") <> "" AndAlso Str(rec, "EwbNo") <> "null" Then Return ErrorJson("2271", "E-way bill " & Str(rec, "EwbNo") & " is active for this IRN")
-        Dim cnl = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss")
+        Dim cancelDate = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss")
         rec("Status") = "CNL"
-        rec("CancelDate") = cnl
+        rec("CancelDate") = cancelDate
         rec("CnlRsn") = reason
         rec("CnlRem") = Str(req, "CnlRem")
         SaveStore()
-        Dim o As New JsonObject From {{"Irn", irn}, {"CancelDate", cnl}}
+        Dim o As New JsonObject From {{"Irn", irn}, {"CancelDate", cancelDate}}
         Return o.ToJsonString()
     End Function
 

@@ -1310,7 +1310,7 @@ End Try
     ''' an empty hold label holds the current bill as HOLD voucher H-n and starts a new bill.
     ''' </summary>
     Private Sub HOLDCLICK_Click(sender As Object, e As EventArgs) Handles hold1.Click, hold2.Click, hold3.Click, hold4.Click, hold5.Click, hold6.Click, hold7.Click, hold8.Click, hold9.Click, hold10.Click, hold11.Click
-        Dim HoldVNo As String = CStr(sender.Tag & "")
+        Dim HoldVNo As String = sender.Tag & ""
         Dim TBL As String = TABLE
         Dim INVO As String = TInvoice.Text
         Try
@@ -1653,7 +1653,7 @@ End Try
     ''' <summary>Quantity, rate and cash boxes take numbers only: digits, one decimal point and control keys.</summary>
     Private Sub Number_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TQuantity.KeyPress, TRate.KeyPress, TCashreceipt.KeyPress
         If Char.IsControl(e.KeyChar) Or Char.IsDigit(e.KeyChar) Then Exit Sub
-        If e.KeyChar = "." AndAlso Not CStr(sender.Text & "").Contains(".") Then Exit Sub
+        If e.KeyChar = "." AndAlso Not (sender.Text & "").Contains(".") Then Exit Sub
         e.Handled = True
     End Sub
 

@@ -29,7 +29,7 @@ Partial Public Class Sales_Supermarket
 
     ''' <summary>The tender total: a click takes the cash tender, as F2 does.</summary>
     Private Sub LTender_Click(sender As Object, e As EventArgs) Handles LTender.Click
-        Tender_Receipt("F2_Cash")
+        Tender_Receipt(F2_Cash.Name)
     End Sub
 
     ''' <summary>The cell entered is marked in the selected line.</summary>

@@ -207,8 +207,7 @@ Partial Module General_Class
     Public Function DATAADAPTER(ByVal Qry As String) As SqlDataAdapter
         Try
             ConOpen()
-            Dim da = New SqlDataAdapter(Qry, Con)
-            Return da
+            Return New SqlDataAdapter(Qry, Con)
         Catch ex As Exception
             Return Nothing
         End Try

@@ -8,7 +8,7 @@ Partial Public Class MASTER_SALES_SUPERMART
     Public LOCATION_WISE_STOCK_MAINTAIN As Integer = 0
 
     Private Sub HOLDCLICK_Click(sender As Object, e As EventArgs) Handles hold1.Click, hold2.Click, hold3.Click, hold4.Click, hold5.Click, hold6.Click, hold7.Click, hold8.Click, hold9.Click, hold10.Click, hold11.Click
-        Dim HoldVNo As String = CStr(sender.Tag & "")
+        Dim HoldVNo As String = sender.Tag & ""
         Dim TBL As String = TABLE
         Dim INVO As String = TInvoice.Text
         Try

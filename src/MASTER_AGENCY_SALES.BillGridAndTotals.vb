@@ -487,24 +487,24 @@ SERVICECHECK:
             Try
                 Using SearchFORM As New frmCardsales
                 SearchFORM.TAmount.Text = Val(LCard.Text)
-                DirectCast(SearchFORM.TMode, DevExpress.XtraEditors.TextEdit).Text = GPay
+                SearchFORM.TMode.Text = GPay
                 SearchFORM.TransactionNo.Text = Transno
                 ' With no card amount yet, the bank defaults to the highest-named type 5 non-group
                 ' account with short name Creditcard. If there is none, any type 5 non-group
                 ' account is used.
                 If Val(LCard.Text) = 0 Then
                     SearchFORM.LoadBank()
-                    DirectCast(SearchFORM.Tbank, DevExpress.XtraEditors.TextEdit).Text = General_Class.SingleString("Select Max(Name) from Master_Account Where ( Shortname='Creditcard') And Accounttype=5 and isgroup=0")
-                    If DirectCast(SearchFORM.Tbank, DevExpress.XtraEditors.TextEdit).Text = "" Then
-                        DirectCast(SearchFORM.Tbank, DevExpress.XtraEditors.TextEdit).Text = General_Class.SingleString("Select Max(Name) from Master_Account Where  Accounttype=5 and isgroup=0")
+                    SearchFORM.Tbank.Text = General_Class.SingleString("Select Max(Name) from Master_Account Where ( Shortname='Creditcard') And Accounttype=5 and isgroup=0")
+                    If SearchFORM.Tbank.Text = "" Then
+                        SearchFORM.Tbank.Text = General_Class.SingleString("Select Max(Name) from Master_Account Where  Accounttype=5 and isgroup=0")
                     End If
                     SearchFORM.TMode.SelectedIndex = 0
                 Else
                     SearchFORM.LoadBank()
-                    DirectCast(SearchFORM.TMode, DevExpress.XtraEditors.TextEdit).Text = GPay
+                    SearchFORM.TMode.Text = GPay
                     ' Once a card amount exists, the dialog reopens with the bank, mode and
                     ' transaction number saved from the last entry.
-                    DirectCast(SearchFORM.Tbank, DevExpress.XtraEditors.TextEdit).Text = General_Class.SingleString("Select Name from Master_Account Where ID='" & CreditCard & "'")
+                    SearchFORM.Tbank.Text = General_Class.SingleString("Select Name from Master_Account Where ID='" & CreditCard & "'")
                     SearchFORM.TransactionNo.Text = Transno
                 End If
                 If SearchFORM.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -529,9 +529,9 @@ SERVICECHECK:
                         General_Class.Cus_Msg_Box("Invalid Card Amount", "Invalid Card Amount", False, "", "OK")
                     End If
                     ' The chosen bank is stored by ID, looked up from its exact name.
-                    CreditCard = General_Class.SingleInteger("Select ID from Master_Account Where Name='" & DirectCast(SearchFORM.Tbank, DevExpress.XtraEditors.TextEdit).Text.Replace("'", "''") & "'", False)
+                    CreditCard = General_Class.SingleInteger("Select ID from Master_Account Where Name='" & SearchFORM.Tbank.Text.Replace("'", "''") & "'", False)
                     Transno = SearchFORM.TransactionNo.Text
-                    GPay = DirectCast(SearchFORM.TMode, DevExpress.XtraEditors.TextEdit).Text
+                    GPay = SearchFORM.TMode.Text
                     Summations("")
                 End If
                 End Using

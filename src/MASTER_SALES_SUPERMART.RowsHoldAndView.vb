@@ -1018,7 +1018,7 @@ NEXT_STEP:
                     Try
                         Dim NET_AMOUNT_BEFORE_DISCOUNT As Decimal = Val(DT.Rows(RowCount)("TNetamount"))
                         Dim DISCOUNT_RATE As Decimal = Val(DT.Rows(RowCount)("Discount1"))
-                        Dim DISCOUNT_INCLUSIVE_RATE As Decimal = (CDec(100) * DISCOUNT_RATE) / Val(NET_AMOUNT_BEFORE_DISCOUNT)
+                        Dim DISCOUNT_INCLUSIVE_RATE As Decimal = (100 * DISCOUNT_RATE) / Val(NET_AMOUNT_BEFORE_DISCOUNT)
                         LDiscount_II.Tag = DISCOUNT_INCLUSIVE_RATE
                     Catch ex As Exception
 

@@ -371,7 +371,6 @@ Partial Public Class MASTER_PURCHASE_GST_NEW
     End Sub
 
     Public Function NEGATIVESTOCK(ByVal TABLEs As String, ByVal STOCKID As Integer, Optional ByVal qty As Decimal = 0) As Boolean
-        Dim PSTOCK As Decimal = 0
         If TABLE.ToLower = "sales" And MODE = "NEW" Then
             If MAINFORM.GENERAL_OPTIONS_1("NEGATIVESTOCK") = "NOT ALLOW" Then
                 ' The check applies only when the form's TABLE is "sales" (in any case) and MODE

@@ -50,7 +50,6 @@ Partial Public Class MASTER_SALES_SUPERMART
             Dim DT_AllUnit As DataTable
             Dim DiscountRate As Decimal
             Dim l As Integer
-            Dim Finalrate As Decimal
             Dim Locatinwisebalqty As Decimal
             Dim CompanyCondition As String
             Dim Having As String = " having Sum(isnull(Receipt,0)-isnull(Issued,0))>0 "

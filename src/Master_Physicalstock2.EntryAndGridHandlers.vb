@@ -127,7 +127,6 @@ Partial Public Class Master_Physicalstock2
         ' Marks that an edit just ended. The next Enter in KeyDown sends one Left key and clears
         ' the mark.
         C_E_i_t = 1
-        Dim Err_b As Boolean = False
         HeaderIn = False
         Grid_Search_By = "Body"
         Clear_Un_Releted_GridValue(e.RowIndex, e.ColumnIndex, "E")
@@ -818,7 +817,6 @@ Partial Public Class Master_Physicalstock2
     End Sub
 
     Public Function NEGATIVESTOCK(ByVal TABLEs As String, ByVal STOCKID As Integer, Optional ByVal qty As Decimal = 0) As Boolean
-        Dim PSTOCK As Decimal = 0
         If TABLE.ToLower = "sales" And MODE = "NEW" Then
             If MAINFORM.GENERAL_OPTIONS_1("NEGATIVESTOCK") = "NOT ALLOW" Then
                 ' The check applies only when the form's TABLE is "sales" (in any case) and MODE

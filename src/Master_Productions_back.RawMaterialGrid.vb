@@ -231,7 +231,6 @@ Partial Public Class Master_Productions_back
     Public Sub RGrid_RowSummations(RN As Integer, Optional ByVal Sender As String = "")
         Dim RUnitQty As Decimal = 0, RQuantity As Decimal = 0
         Dim RNetAmount, Rpurchaserate As Decimal
-        Dim TotalNetAmount, NetElseAmount As Decimal
         Try
             RGrid.Rows(RN).Cells("rUnitQty").Value = Val(RGrid.Rows(RN).Cells("rQuantity").Value) * Val(RGrid.Rows(RN).Cells("rUnitQty").Tag)
             Rpurchaserate = Val(RGrid.Rows(RN).Cells("rPurchaserate").Value)

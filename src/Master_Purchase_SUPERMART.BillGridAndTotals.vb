@@ -136,7 +136,6 @@ Partial Public Class Master_Purchase_SUPERMART
             Dim actialunitqty As Decimal = 0
             Dim actqty As Decimal = 0
             Dim discount As Double = 0
-            Dim extra1 As Decimal = 0
 
             Dim freeunitttlqty As Double = 0
             Dim NetTotal As Double = 0
@@ -811,7 +810,6 @@ Partial Public Class Master_Purchase_SUPERMART
     End Sub
 
     Public Function NEGATIVESTOCK(ByVal TABLEs As String, ByVal STOCKID As Integer, Optional ByVal qty As Decimal = 0) As Boolean
-        Dim PSTOCK As Decimal = 0
         If TABLE.ToLower = "sales" And MODE = "NEW" Then
             If MAINFORM.GENERAL_OPTIONS_1("NEGATIVESTOCK") = "NOT ALLOW" Then
                 ' The check applies only when the form's TABLE is "sales" (in any case) and MODE
@@ -962,7 +960,6 @@ Partial Public Class Master_Purchase_SUPERMART
 
     Private Sub PGrid_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PGrid.CellEndEdit
         C_E_i_t = 1
-        Dim Err_b As Boolean = False
         HeaderIn = False
         Grid_Search_By = "Body"
         Clear_Un_Releted_GridValue(e.RowIndex, e.ColumnIndex, "E")

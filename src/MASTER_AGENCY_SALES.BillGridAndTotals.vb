@@ -460,8 +460,7 @@ SERVICECHECK:
                 Else
                     Qry = "select Case When '" & TPricelist.Text & "' = 'STANDARD' then SalesRate When '" & TPricelist.Text & "' = 'PRICE1' then SalesRate1 When '" & TPricelist.Text & "' = 'PRICE2' then SalesRate2 When '" & TPricelist.Text & "' = 'PRICE3' then SalesRate3 When '" & TPricelist.Text & "' = 'PRICE4' then SPLINCLRATE END from master_pricelist WHERE ID='" & Val(PGrid.Rows(J).Cells(Unit.Name).Tag) & "'"
                 End If
-                Dim DatatableBATCH As New DataTable
-                DatatableBATCH = General_Class.Get_Datatable(Qry)
+                Dim DatatableBATCH As DataTable = General_Class.Get_Datatable(Qry)
                 If DatatableBATCH.Rows.Count <> 0 Then
                     ' Rows whose Inclrate tag is 1 keep the new rate in the tooltip and leave
                     ' SalesRate as entered.
@@ -1511,7 +1510,7 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
     Function Load_Netcharges() As String
         Dim netchargestring As String = ""
         Try
-            Dim Dt1 As New DataTable
+            Dim Dt1 As DataTable
             ' The columns are read in the same order Save_Netcharges splits them, so the string
             ' can be saved again as it is.
             Dt1 = Sql_Table("Select Type,Account,Amount,Remarks1,Remarks2,Remarks3,Remarks4,Remarks5,Remarks6 From Netcharges_Body Where Vno=@P0", TInvoice.Text)

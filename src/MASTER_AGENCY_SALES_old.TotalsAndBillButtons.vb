@@ -1056,7 +1056,7 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
     Function Load_Netcharges() As String
         Dim netchargestring As String = ""
         Try
-            Dim Dt1 As New DataTable
+            Dim Dt1 As DataTable
             ' The columns are read in the same order Save_Netcharges splits them, so the string
             ' can be saved again as it is.
             Dt1 = Sql_Table("Select Type,Account,Amount,Remarks1,Remarks2,Remarks3,Remarks4,Remarks5,Remarks6 From Netcharges_Body Where Vno=@P0", TInvoice.Text)

@@ -659,7 +659,7 @@ NEXT_STEP:
     Function Load_Netcharges() As String
         Dim netchargestring As String = ""
         Try
-            Dim Dt1 As New DataTable
+            Dim Dt1 As DataTable
             ' The columns are read in the same order Save_Netcharges splits them, so the string
             ' can be saved again as it is.
             Dt1 = Get_Datatable("Select Type,Account,Amount,Remarks1,Remarks2,Remarks3,Remarks4,Remarks5,Remarks6 From Netcharges_Body Where Vno='" & SqlText(TInvoice.Text) & "'")

@@ -874,8 +874,7 @@ Partial Public Class Master_Purchase_SUPERMART
         Dim TAXAmount1 As Decimal
         TAXAmount1 = PGrid.Rows(rn).Cells("TAXAmount").Value
 
-        Dim NETPRCE As Decimal = (GROSSPRCE + TAXAmount1) - DiscValue
-        Return NETPRCE
+        Return (GROSSPRCE + TAXAmount1) - DiscValue
 
 
     End Function

@@ -1223,7 +1223,7 @@ NEXT_STEP:
 
     End Sub
 
-    ' The screen's labels and boxes, joined as on MASTER_SALES_SUPERMART_NEW: each label does what its key does.
+    ' The screen's labels and boxes: each label does what its key does.
     Private Sub LDiscount_II_Click1(sender As Object, e As EventArgs) Handles LDiscount_II.Click, Label4.Click
         LDiscount_II_Click(sender, e, "")
     End Sub

@@ -1282,7 +1282,7 @@ NEXT_STEP:
     Private Sub Data_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TBatchNo.LostFocus, TQuantity.LostFocus, TCashreceipt.LostFocus
         sender.BackColor = Color.Azure
         sender.ForeColor = Color.Black
-        If sender.Name <> "TBatchNo" And sender.Name <> "TCashreceipt" Then sender.Text = ""
+        If sender.Name <> TBatchNo.Name And sender.Name <> TCashreceipt.Name Then sender.Text = ""
     End Sub
 
     ' Quantity and cash boxes take numbers only: digits, one decimal point and control keys.

@@ -14,9 +14,9 @@ Public Class CUI_Voucher
     Public Sub PRINT(ByVal VNo As String, ByVal SettingsID As Object, ByVal PrintType As String, ByVal Mode As String)
         Try
             Dim L = BillLayout.Load("CUI", CLng(Val(SettingsID)))
-            PrintWith(L, Convert.ToString(VNo), PrintType)
+            PrintWith(L, VNo, PrintType)
         Catch ex As Exception
-            Error_Update("CUI print " & Convert.ToString(VNo) & ": " & ex.Message)
+            Error_Update("CUI print " & VNo & ": " & ex.Message)
         End Try
     End Sub
 

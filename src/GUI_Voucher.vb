@@ -13,9 +13,9 @@ Public Class GUI_Voucher
     Public Sub PRINT(ByVal VNo As String, ByVal SettingsID As Object, ByVal PrintType As String, ByVal Repeat As String, ByVal Extra As String)
         Try
             Dim L = BillLayout.Load("GUI", CLng(Val(SettingsID)))
-            PrintWith(L, Convert.ToString(VNo), PrintType)
+            PrintWith(L, VNo, PrintType)
         Catch ex As Exception
-            Error_Update("GUI print " & Convert.ToString(VNo) & ": " & ex.Message)
+            Error_Update("GUI print " & VNo & ": " & ex.Message)
         End Try
     End Sub
 

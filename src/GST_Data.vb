@@ -166,7 +166,7 @@ Friend Module GST_Data
         Next
         Dim sSt = CInt(Val(Str(h, "SStcd"))), bSt = CInt(Val(Str(h, "BStcd")))
         If bSt = 0 Then bSt = sSt
-        Dim o As New JObject From {
+        Return New JObject From {
             {"userGstin", Str(h, "SGstin")}, {"supplyType", "O"}, {"subSupplyType", 1}, {"subSupplyDesc", ""}, {"docType", "INV"}, {"docNo", Str(h, "No")}, {"docDate", Str(h, "DT")},
             {"fromGstin", Str(h, "SGstin")}, {"fromTrdName", Str(h, "SLglNm")}, {"fromAddr1", Str(h, "SAddr1")}, {"fromAddr2", Str(h, "SAddr2")}, {"fromPlace", Str(h, "SLoc")},
             {"fromPincode", CInt(Val(Str(h, "SPin")))}, {"actFromStateCode", sSt}, {"fromStateCode", sSt},
@@ -177,6 +177,5 @@ Friend Module GST_Data
             {"transMode", If(Str(h, "TransMode").Trim = "", "1", Strings.Left(Str(h, "TransMode").Trim, 1))}, {"transDistance", CInt(Val(Str(h, "Distance")))}, {"transporterName", Str(h, "Transporter")},
             {"transporterId", ""}, {"transDocNo", Str(h, "TransDocNo")}, {"transDocDate", ""}, {"vehicleNo", Str(h, "VehNo").Replace(" ", "")},
             {"vehicleType", If(Str(h, "VehType").Trim = "", "R", Strings.Left(Str(h, "VehType").Trim, 1))}, {"itemList", items}}
-        Return o
     End Function
 End Module

@@ -2,7 +2,7 @@ Imports Newtonsoft.Json
 Imports Newtonsoft.Json.Linq
 ''' <summary>
 ''' Manual e-way bill JSON: lists the period's B2B sales bills (from the E_Invoice view) and writes the ticked
-''' ones as a JSON file in the e-invoice schema 1.1 (an array of invoices), for upload on the e-invoice portal.
+''' ones as one JSON file in the e-way bill bulk format (a version and the list of bills), for upload on the e-way bill portal.
 ''' </summary>
 Public Class GST_Return_JSON_EWay
     Public Invoicevalue As String = ""

@@ -7,7 +7,7 @@
 Public Class CUI_Voucher
     Public ReportGen As Boolean = False
     Public ReportInfo As String = ""
-    Public Layout As BillLayout
+    Public PickedLayout As BillLayout
     Public LastFile As String = ""
 
     ''' <summary>Prints the voucher VNo with the format SettingsID; Mode "DEFAULT" prints as the format says.</summary>
@@ -51,21 +51,21 @@ Public Class CUI_Voucher
     Private Sub CFormat_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CFormat.SelectedIndexChanged
         Dim id = BillDesign.SelectedPageID(CFormat)
         If id = 0 Then Exit Sub
-        Layout = BillLayout.Load("CUI", id)
-        BillDesign.ShowLayout(Layout, LGrid, TPageWidth, TPageHeight, TPrinter, THeaderQuery, TBodyQuery)
+        PickedLayout = BillLayout.Load("CUI", id)
+        BillDesign.ShowLayout(PickedLayout, LGrid, TPageWidth, TPageHeight, TPrinter, THeaderQuery, TBodyQuery)
     End Sub
 
     Private Sub BTN_Default_Click(sender As Object, e As EventArgs) Handles BTN_Default.Click
-        If Layout Is Nothing Then Exit Sub
-        Layout.MakeDefault()
-        BillDesign.ShowLayout(Layout, LGrid, TPageWidth, TPageHeight, TPrinter, THeaderQuery, TBodyQuery)
+        If PickedLayout Is Nothing Then Exit Sub
+        PickedLayout.MakeDefault()
+        BillDesign.ShowLayout(PickedLayout, LGrid, TPageWidth, TPageHeight, TPrinter, THeaderQuery, TBodyQuery)
     End Sub
 
     Private Sub BTN_Save_Click(sender As Object, e As EventArgs) Handles BTN_Save.Click
-        If Layout Is Nothing Then MsgBox("Select a format") : Exit Sub
+        If PickedLayout Is Nothing Then MsgBox("Select a format") : Exit Sub
         Try
-            BillDesign.ReadLayout(Layout, LGrid, TPageWidth, TPageHeight, TPrinter, THeaderQuery, TBodyQuery)
-            Layout.Save()
+            BillDesign.ReadLayout(PickedLayout, LGrid, TPageWidth, TPageHeight, TPrinter, THeaderQuery, TBodyQuery)
+            PickedLayout.Save()
             MsgBox("Saved")
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -73,10 +73,10 @@ Public Class CUI_Voucher
     End Sub
 
     Private Sub BTN_Preview_Click(sender As Object, e As EventArgs) Handles BTN_Preview.Click
-        If Layout Is Nothing Then MsgBox("Select a format") : Exit Sub
+        If PickedLayout Is Nothing Then MsgBox("Select a format") : Exit Sub
         Try
-            BillDesign.ReadLayout(Layout, LGrid, TPageWidth, TPageHeight, TPrinter, THeaderQuery, TBodyQuery)
-            PrintWith(Layout, TSampleVNo.Text, "PreviewOnDialog")
+            BillDesign.ReadLayout(PickedLayout, LGrid, TPageWidth, TPageHeight, TPrinter, THeaderQuery, TBodyQuery)
+            PrintWith(PickedLayout, TSampleVNo.Text, "PreviewOnDialog")
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

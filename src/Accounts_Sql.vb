@@ -64,13 +64,13 @@ Module Accounts_Sql
                             ByVal ChequeDate As Object, ByVal Bills As String, ByVal UserID As Integer, ByVal Company As Integer)
         Dim Dr As Decimal = If(Kind = "Payment", 0, Amount)
         Dim Cr As Decimal = If(Kind = "Payment", Amount, 0)
-        Dim CDate1 As Object = DBNull.Value
-        If PayMode = "Cheque" AndAlso ChequeDate IsNot Nothing AndAlso Not IsDBNull(ChequeDate) Then CDate1 = CDate(ChequeDate)
+        Dim ChDate As Object = DBNull.Value
+        If PayMode = "Cheque" AndAlso ChequeDate IsNot Nothing AndAlso Not IsDBNull(ChequeDate) Then ChDate = CDate(ChequeDate)
         Dim ChStatus As Object = If(PayMode = "Cheque", CObj("Pending"), DBNull.Value)
         Dim PartyType As Object = Sql_Scalar("Select AccountType From Master_Account Where ID=@P0", Party)
         Sql_Execute("Insert Into Cash_Header(VNo,Date,Type,Account,Contra,AccountType,Debit,Credit,NetAmount,Grossamount,InvoiceValue,Remarks,ChequeNo,ChequeDate,ChequeStatus,Username,Company) " &
                    "Values(@P0,@P1,@P2,@P3,@P4,@P5,@P6,@P7,@P8,@P8,@P8,@P9,@P10,@P11,@P12,@P13,@P14)",
-                   VN, EntryDate, PayMode, Bank, Party, Kind, Dr, Cr, Amount, Narration, ChequeNo, CDate1, ChStatus, UserID, Company)
+                   VN, EntryDate, PayMode, Bank, Party, Kind, Dr, Cr, Amount, Narration, ChequeNo, ChDate, ChStatus, UserID, Company)
         ' One body line per bill the amount is allocated to (TowardsVNo), the rest on a line of its own.
         Dim Rest As Decimal = Amount
         If Bills IsNot Nothing AndAlso Bills <> "" Then
@@ -78,12 +78,12 @@ Module Accounts_Sql
                 Dim P() As String = Part.Split("@"c)
                 If P.Length = 2 AndAlso Val(P(1)) > 0 AndAlso Rest > 0 Then
                     Dim A As Decimal = Math.Min(CDec(Val(P(1))), Rest)
-                    SaveBody(EntryDate, VN, Kind, PayMode, Bank, BankName, Party, PartyType, A, Narration, ChequeNo, CDate1, P(0), UserID, Company)
+                    SaveBody(EntryDate, VN, Kind, PayMode, Bank, BankName, Party, PartyType, A, Narration, ChequeNo, ChDate, P(0), UserID, Company)
                     Rest -= A
                 End If
             Next
         End If
-        If Rest > 0 Then SaveBody(EntryDate, VN, Kind, PayMode, Bank, BankName, Party, PartyType, Rest, Narration, ChequeNo, CDate1, "", UserID, Company)
+        If Rest > 0 Then SaveBody(EntryDate, VN, Kind, PayMode, Bank, BankName, Party, PartyType, Rest, Narration, ChequeNo, ChDate, "", UserID, Company)
     End Sub
 
     Private Sub SaveBody(ByVal EntryDate As Date, ByVal VN As String, ByVal Kind As String, ByVal PayMode As String, ByVal Bank As Integer, ByVal BankName As String,

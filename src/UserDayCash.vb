@@ -7,7 +7,7 @@ Public Class UserDayCash
 
     Private Sub UserDayCash_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = "User Cash Clear"
-        Dim Current As String = CStr(MAINFORM.Username.Caption & "")
+        Dim Current As String = MAINFORM.Username.Caption & ""
         If txtuser.Items.Contains(Current) Then
             txtuser.Text = Current
             txtuser.Enabled = (MAINFORM.Usertype.Caption = "ADMIN")

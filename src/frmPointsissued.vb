@@ -59,7 +59,7 @@ Public Class frmPointsissued
 
     Private Sub DGV_DoubleClick(sender As Object, e As EventArgs) Handles DGV.DoubleClick
         If DGV.CurrentRow Is Nothing Then Exit Sub
-        Dim L As New Label With {.Tag = DGV.CurrentRow.Cells("ID").Value, .Text = CStr(DGV.CurrentRow.Cells("Name").Value & "")}
+        Dim L As New Label With {.Tag = DGV.CurrentRow.Cells("ID").Value, .Text = DGV.CurrentRow.Cells("Name").Value & ""}
         EDIT_ACCOUNT(L, Val(L.Tag), "POINTSCUSTOMER", 14, L.Text, "")
         LoadData()
     End Sub

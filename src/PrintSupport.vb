@@ -11,11 +11,11 @@ Imports System.IO
 Friend Module PrintSupport
     Function PrinterName(ByVal PrinterNo As Integer) As String
         Select Case PrinterNo
-            Case 2 : Return Convert.ToString(My.Settings.PRINTER2)
-            Case 3 : Return Convert.ToString(My.Settings.PRINTER3)
-            Case 4 : Return Convert.ToString(My.Settings.PRINTER4)
-            Case 5 : Return Convert.ToString(My.Settings.PRINTER5)
-            Case Else : Return Convert.ToString(My.Settings.PRINTER1)
+            Case 2 : Return My.Settings.PRINTER2
+            Case 3 : Return My.Settings.PRINTER3
+            Case 4 : Return My.Settings.PRINTER4
+            Case 5 : Return My.Settings.PRINTER5
+            Case Else : Return My.Settings.PRINTER1
         End Select
     End Function
 

@@ -10,12 +10,6 @@ Public Class PRINT_Preview_Control
     Public printtype As String = ""
     Public Document As GridPrintDocument
 
-    Friend ReadOnly Property IsLandscape As Boolean
-        Get
-            Return BTN_Landscape.Checked
-        End Get
-    End Property
-
     Private Function BuildDocument() As GridPrintDocument
         Return New GridPrintDocument(DGV, Button2.Text, BTN_Landscape.Checked)
     End Function

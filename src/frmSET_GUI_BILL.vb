@@ -10,7 +10,7 @@ Public Class frmSET_GUI_BILL
         End Get
     End Property
 
-    Private Sub frmSET_BILL_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmSET_GUI_BILL_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             CBillFor.Properties.Items.Clear()
             Dim tbl = Get_Datatable("select PARTYTYPE + '_' + CONVERT(NVARCHAR(15), ID) FROM MASTER_ACCOUNT " &

@@ -5,7 +5,7 @@
 Public Class TELVIRIX_Balance_Dashboard
     Private CompanyStr1 As String = ""
     Private Company As Integer = 0
-    Private Rows As New DataTable
+    Private Accounts As New DataTable
 
     Private Function IsIncentives() As Boolean
         Return Title.Text.ToLower.Contains("incentive")
@@ -21,13 +21,13 @@ Public Class TELVIRIX_Balance_Dashboard
             ' The points customers whose sales carry no point discount yet, as the tile counts
             ' them, with their points balance.
             Balance.HeaderText = "Points"
-            Rows = Sql_Table("Select M.Name,IsNull(M.Phone1,'') as Phone1,IsNull(M.City,'') as City," &
+            Accounts = Sql_Table("Select M.Name,IsNull(M.Phone1,'') as Phone1,IsNull(M.City,'') as City," &
                 "IsNull((Select Sum(IsNull(Debit,0)-IsNull(Credit,0)) From S_PointsLedger Where AccountID=M.ID),0) as Balance " &
                 "From Master_Account M Where M.ID In (Select PointsCustomer From Sales_Header Where " & CompanyStr1 & " IsNull(Pointdiscount,0)=0 And IsNull(PointsCustomer,0)<>0 Group By PointsCustomer) Order By M.Name", Company)
         Else
             ' The same accounts and balances the Receivable/Payable tile adds up.
             Dim Sign As String = If(Val(Tag) = 1, "<0", ">0")
-            Rows = Sql_Table("Select M.Name,IsNull(M.Phone1,'') as Phone1,IsNull(M.City,'') as City,T.Balance From (Select Account," &
+            Accounts = Sql_Table("Select M.Name,IsNull(M.Phone1,'') as Phone1,IsNull(M.City,'') as City,T.Balance From (Select Account," &
                 "Convert(Decimal(15,2),Sum(Debit)-Sum(Credit)) as Balance From S_B_AccountLedger Where " & CompanyStr1 &
                 " Account In (Select ID From Master_Account Where AccountType In (3,4)) Group By Account Having IsNull((Sum(Debit)-Sum(Credit)),0)" & Sign & ")T " &
                 " Join Master_Account M On M.ID=T.Account Order By M.Name", Company)
@@ -39,8 +39,8 @@ Public Class TELVIRIX_Balance_Dashboard
         DGV.Rows.Clear()
         Dim Total As Decimal = 0
         Dim F As String = TSearch.Text.Trim.ToLower
-        If Rows Is Nothing Then Exit Sub
-        For Each R As DataRow In Rows.Rows
+        If Accounts Is Nothing Then Exit Sub
+        For Each R As DataRow In Accounts.Rows
             If F <> "" AndAlso Not R("Name").ToString.ToLower.Contains(F) AndAlso Not R("Phone1").ToString.Contains(F) Then Continue For
             Dim B As Decimal = If(IsDBNull(R("Balance")), 0D, CDec(R("Balance")))
             Dim i As Integer = DGV.Rows.Add()

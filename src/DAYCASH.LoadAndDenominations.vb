@@ -50,7 +50,7 @@ Partial Public Class DAYCASH
         loadtransaction(datestr)
         Dim Value = Function(Name As String) As Decimal
                         For Each R As DataGridViewRow In tdgv.Rows
-                            If (R.Cells(0).Value & "") = Name Then Return Val(R.Cells(1).Value & "")
+                            If CStr(R.Cells(0).Value & "") = Name Then Return Val(R.Cells(1).Value & "")
                         Next
                         Return 0
                     End Function
@@ -98,7 +98,7 @@ Partial Public Class DAYCASH
         Dim Rows As New List(Of String)
         For Each R As DataGridViewRow In dgv.Rows
             If R.IsNewRow Then Continue For
-            If (R.Cells(0).Value & "").ToLower = "total" Then Continue For
+            If CStr(R.Cells(0).Value & "").ToLower = "total" Then Continue For
             Dim Cells As New List(Of String)
             For Each C As DataGridViewCell In R.Cells
                 Cells.Add(C.Value & "")
@@ -113,7 +113,7 @@ Partial Public Class DAYCASH
         Dim Count As Decimal = 0, Amount As Decimal = 0
         For Each R As DataGridViewRow In dgv.Rows
             If R.IsNewRow Then Continue For
-            If (R.Cells(0).Value & "").ToLower = "total" Then
+            If CStr(R.Cells(0).Value & "").ToLower = "total" Then
                 R.Cells(1).Value = Count
                 R.Cells(2).Value = Amount
                 R.ReadOnly = True

@@ -1653,7 +1653,7 @@ End Try
     ''' <summary>Quantity, rate and cash boxes take numbers only: digits, one decimal point and control keys.</summary>
     Private Sub Number_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TQuantity.KeyPress, TRate.KeyPress, TCashreceipt.KeyPress
         If Char.IsControl(e.KeyChar) Or Char.IsDigit(e.KeyChar) Then Exit Sub
-        If e.KeyChar = "." AndAlso Not (sender.Text & "").Contains(".") Then Exit Sub
+        If e.KeyChar = "." AndAlso Not CStr(sender.Text & "").Contains(".") Then Exit Sub
         e.Handled = True
     End Sub
 

@@ -50,7 +50,7 @@ Partial Public Class Sales_Supermarket
     ''' <summary>Quantity and rate boxes take numbers only: digits, one decimal point and control keys.</summary>
     Private Sub Number_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TQuantity.KeyPress, TRate.KeyPress
         If Char.IsControl(e.KeyChar) Or Char.IsDigit(e.KeyChar) Then Exit Sub
-        If e.KeyChar = "." AndAlso Not (sender.Text & "").Contains(".") Then Exit Sub
+        If e.KeyChar = "." AndAlso Not CStr(sender.Text & "").Contains(".") Then Exit Sub
         e.Handled = True
     End Sub
 End Class

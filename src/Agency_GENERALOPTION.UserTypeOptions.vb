@@ -110,7 +110,7 @@ Partial Public Class Agency_GENERALOPTION
                 MAINFORM.GENERAL_OPTIONS_4.Remove(Fieldname)
             End If
             MAINFORM.GENERAL_OPTIONS_4.Add(Fieldname, Values4)
-            ' Memory is updated before the database, so if the database call throws, the new
+            ' Memory is updated before the database, so if the database call fails, the new
             ' values stay in use for this session and no message is shown.
             Dim res As Boolean = False
             If General_Class.SingleInteger("Select Count(*) From General_Settings WHERE DESCRIPTION='" & SqlValue(Fieldname) & "'", False) = 0 Then
@@ -118,7 +118,7 @@ Partial Public Class Agency_GENERALOPTION
             Else
                 res = General_Class.Cmd_Execute("UPDATE General_Settings SET Value1='" & SqlValue(Values1) & "',Value2='" & SqlValue(Values2) & "',Value3='" & SqlValue(Values3) & "',Value4='" & SqlValue(Values4) & "' WHERE DESCRIPTION='" & SqlValue(Fieldname) & "'")
             End If
-            MsgBox("Stored Successfully")
+            If res Then MsgBox("Stored Successfully")
         Catch ex As Exception
 
         End Try

@@ -179,7 +179,7 @@ Partial Module General_Class
             Else
                 TransName = "null"
             End If
-            jsonSring = "{~Irn~: ~" & Irn & "~,  ~Distance~:" & Distance & ",  ~TransMode~: " & TransMode & ",  ~TransId~: " & TransId & ",  ~TransName~: " & TransName & ",  ~TransDocDt~: ~" & TransDocDt & "~,  ~TransDocNo~: ~" & V_No & "~, ~VehNo~: ~" & VehNo & "~,  ~VehType~: ~" & VehType & "~}"
+            jsonSring = "{~Irn~: ~" & Irn & "~,  ~Distance~:" & Distance & ",  ~TransMode~: " & TransMode & ",  ~TransId~: " & TransId & ",  ~TransName~: " & TransName & ",  ~TransDocDt~: ~" & TransDocDt & "~,  ~TransDocNo~: ~" & TransDocNo & "~, ~VehNo~: ~" & VehNo & "~,  ~VehType~: ~" & VehType & "~}"
             jsonSring = jsonSring.Replace("~", Chr(34))
             TokenJSON = " {""userId"":""api_user"",    ""password"":""YOUR_PASSWORD"",""gst"":""SellerGST""}"
             Dim regGST As String

@@ -54,6 +54,7 @@ Public Class MASTER_BULK_UNIT_RATE
                 Dim ID As Integer = CInt(Val(PGrid.Rows(i).Cells("ID").Value))
                 Dim STR As String = "UPDATE Master_Pricelist Set Qty='" & Val(PGrid.Rows(i).Cells("Qty").Value) & "',PurchaseRate='" & Val(PGrid.Rows(i).Cells("PurchaseRate").Value) & "',MarginRate='" & Val(PGrid.Rows(i).Cells("MarginRate").Value) & "',MarginAmount='" & Val(PGrid.Rows(i).Cells("MarginAmount").Value) & "',DiscountRate='" & Val(PGrid.Rows(i).Cells("DiscountRate").Value) & "',DiscountAmount='" & Val(PGrid.Rows(i).Cells("DiscountAmount").Value) & "',Salesrate='" & Val(PGrid.Rows(i).Cells("Salesrate").Value) & "',Salesrate1='" & Val(PGrid.Rows(i).Cells("Salesrate1").Value) & "',Salesrate2='" & Val(PGrid.Rows(i).Cells("Salesrate2").Value) & "',Salesrate3='" & Val(PGrid.Rows(i).Cells("Salesrate3").Value) & "',MRPRate='" & Val(PGrid.Rows(i).Cells("MRPRate").Value) & "',Comments='" & Replace(PGrid.Rows(i).Cells("Comments").Value & "", "'", "''") & "' Where ID=" & ID & ""
                 UPDATE = Cmd_Execute(STR)
+                If Not UPDATE Then Exit For
             End If
         Next
         If UPDATE = True Then

@@ -116,10 +116,11 @@ Partial Module General_Class
         Catch ex As Exception
         End Try
     End Sub
-    Public Function Cmd_Execute(ByVal Qry As String) As Boolean
+    ' Values, where given, go as @P0, @P1 … on the shared connection.
+    Public Function Cmd_Execute(ByVal Qry As String, ByVal ParamArray Values() As Object) As Boolean
         Try
             ConOpen()
-            Using CMD As New SqlCommand(Qry, Con)
+            Using CMD As SqlCommand = Sql_Command(Con, Qry, Values)
                 CMD.ExecuteNonQuery()
             End Using
             Return True

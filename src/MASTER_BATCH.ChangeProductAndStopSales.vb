@@ -42,15 +42,17 @@ Partial Public Class MASTER_BATCH
                             OS_PURCHASE = Val(DGV.CurrentRow.Cells(BPurchase.Name).Value)
                             OS_PRETURN = Val(DGV.CurrentRow.Cells(BPurchasereturn.Name).Value)
                             OS_OS = Val(DGV.CurrentRow.Cells(BOpeningstock.Name).Value)
-                            ' The remaining figures are read from the old product's Master_Product
-                            ' row. They must be read before the updates below change that row.
-                            OS_PHSI = SingleInteger("select Physicalstock  from Master_Product Where ID='" & id & "'", False)
-                            OS_PRORECIEPT = SingleInteger("select ProductionReceipt  from Master_Product Where ID='" & id & "'", False)
-                            OS_PRODISS = SingleInteger("select ProductionIssued  from Master_Product Where ID='" & id & "'", False)
+                            ' Physical stock is the batch's own (Master_BatchList); production receipt,
+                            ' issue and damage are summed from this batch's lines. The rest are kept per
+                            ' product only (their lines hold no quantity) and are read from the old
+                            ' product's Master_Product row. All must be read before the updates below.
+                            OS_PHSI = Sql_Decimal("select Physicalstock  from Master_BatchList Where ID=@P0", Val(DGV.CurrentRow.Tag))
+                            OS_PRORECIEPT = Sql_Decimal("select IsNull(Sum(UnitQty),0)  from Production_Body Where Product=@P0 And BatchNo=@P1", id, Val(DGV.CurrentRow.Tag))
+                            OS_PRODISS = Sql_Decimal("select IsNull(Sum(UnitQty),0)  from Rawmaterial_Body Where Product=@P0 And BatchNo=@P1", id, Val(DGV.CurrentRow.Tag))
                             OS_INTERNAL = SingleInteger("select InternalConsumption  from Master_Product Where ID='" & id & "'", False)
                             OS_SHORTAGES = SingleInteger("select Shortages  from Master_Product Where ID='" & id & "'", False)
                             OS_EXCESS = SingleInteger("select Excess  from Master_Product Where ID='" & id & "'", False)
-                            OS_DAMAGED = SingleInteger("select Damaged  from Master_Product Where ID='" & id & "'", False)
+                            OS_DAMAGED = Sql_Decimal("select IsNull(Sum(UnitQty),0)+IsNull(Sum(FreeProductQty),0)  from Damaged_Body Where Product=@P0 And BatchNo=@P1", id, Val(DGV.CurrentRow.Tag))
                             ' Moved body lines take the Master_Pricelist ID found for the new
                             ' product as their Unit.
                             Dim priceID As String = SingleInteger("select ID from Master_Pricelist  Where Productname='" & pid & "'", False)

@@ -435,6 +435,36 @@ Public Class StockTests
         Assert.Equal({"PURB0", "PURNOS", "STK SOAP"}, Lines)
     End Sub
 
+    ' Change Product on one of a product's two batches (MASTER_BATCH opened by Edit Batch): only that batch's
+    ' physical stock and damage leave the product for the other one.
+    <Fact>
+    Public Sub ChangingOneBatchsProductMovesOnlyThatBatchsStock()
+        Dim Old = StockSteps.StkProduct("STK LOTION", 20, 25, "", True)
+        Dim Target = StockSteps.StkProduct("STK CREAM", 20, 25, "", True)
+        For Each B In {"STKLOT1", "STKLOT2"}
+            Sql_Execute(SqlOnError.Raise, "Insert Into Master_BatchList(BatchNo,Product,Physicalstock,Purchaserate,SalesRate,Mrp,Discount,FreeProductQty) Values(@P0,@P1,@P2,20,25,25,0,0)", B, Old, If(B = "STKLOT1", 4, 6))
+            Sql_Execute(SqlOnError.Raise, "Insert Into Damaged_Body(Product,BatchNo,UnitQty) Values(@P0,(Select ID From Master_BatchList Where BatchNo=@P1),@P2)", Old, B, If(B = "STKLOT1", 1, 2))
+        Next
+        Sql_Execute(SqlOnError.Raise, "Update Master_Product Set Physicalstock=10,Damaged=3 Where ID=@P0", Old)
+        Dim Options = Program.MainForm().GENERAL_OPTIONS_1
+        Dim Was = Options("ALLOW_CHANGE_BATCH_PRODUCT")
+        Options("ALLOW_CHANGE_BATCH_PRODUCT") = "1"
+        Try
+            StockSteps.StkAnswering(Sub(D)
+                                        If StockSteps.StkMessage(D, New List(Of String)) Then Exit Sub
+                                        If TypeOf D Is frmSearchdialog Then StockSteps.StkPick(CType(D, frmSearchdialog), "STK CREAM")
+                                        Dim B = TryCast(D, MASTER_BATCH)
+                                        If B Is Nothing Then Exit Sub
+                                        B.DGV.CurrentCell = B.DGV.Rows(0).Cells("BatchNo")
+                                        StockSteps.StkRaise(B.BTN_Changeproduct, "OnClick", EventArgs.Empty)
+                                    End Sub, Sub() General_Class.Goto_Info("EditBatch", "STKLOT1"))
+        Finally
+            Options("ALLOW_CHANGE_BATCH_PRODUCT") = Was
+        End Try
+        Dim Counts = Function(Id As Integer) StockSteps.StkValue("Select Convert(Int,Physicalstock) From Master_Product Where ID=" & Id) & " " & StockSteps.StkValue("Select Convert(Int,Damaged) From Master_Product Where ID=" & Id)
+        Assert.Equal({"6 2", "4 1"}, {Counts(Old), Counts(Target)})
+    End Sub
+
     ' Search: a saved physical stock count and a saved indent are listed by Search on the entry's date, and the
     ' one picked loads with its line.
     <Fact>

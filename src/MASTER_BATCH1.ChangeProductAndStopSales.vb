@@ -64,15 +64,17 @@ Partial Public Class MASTER_BATCH1
                         Val_Purchase = Val(DGV.CurrentRow.Cells(BPurchase.Name).Value)
                         Val_Purchasereturn = Val(DGV.CurrentRow.Cells(BPurchasereturn.Name).Value)
                         Val_Openingstock = Val(DGV.CurrentRow.Cells(BOpeningstock.Name).Value)
-                        ' These seven amounts come from the old product's Master_Product row, not
-                        ' from the grid row.
-                        Val_PhysicalStock = SingleInteger("select Physicalstock  from Master_Product Where ID='" & Productid & "'", False)
-                        Val_ProductionReceipt = SingleInteger("select ProductionReceipt  from Master_Product Where ID='" & Productid & "'", False)
-                        Val_ProductionIssued = SingleInteger("select ProductionIssued  from Master_Product Where ID='" & Productid & "'", False)
+                        ' Physical stock is the batch's own (Master_BatchList); production receipt,
+                        ' issue and damage are summed from this batch's lines. The other three are
+                        ' kept per product only (their lines hold no quantity) and come from the old
+                        ' product's Master_Product row.
+                        Val_PhysicalStock = Sql_Decimal("select Physicalstock  from Master_BatchList Where ID=@P0", Val(DGV.CurrentRow.Tag))
+                        Val_ProductionReceipt = Sql_Decimal("select IsNull(Sum(UnitQty),0)  from Production_Body Where Product=@P0 And BatchNo=@P1", Productid, Val(DGV.CurrentRow.Tag))
+                        Val_ProductionIssued = Sql_Decimal("select IsNull(Sum(UnitQty),0)  from Rawmaterial_Body Where Product=@P0 And BatchNo=@P1", Productid, Val(DGV.CurrentRow.Tag))
                         Val_InternalConsumption = SingleInteger("select InternalConsumption  from Master_Product Where ID='" & Productid & "'", False)
                         Val_Shortages = SingleInteger("select Shortages  from Master_Product Where ID='" & Productid & "'", False)
                         Val_Excess = SingleInteger("select Excess  from Master_Product Where ID='" & Productid & "'", False)
-                        Val_Damaged = SingleInteger("select Damaged  from Master_Product Where ID='" & Productid & "'", False)
+                        Val_Damaged = Sql_Decimal("select IsNull(Sum(UnitQty),0)+IsNull(Sum(FreeProductQty),0)  from Damaged_Body Where Product=@P0 And BatchNo=@P1", Productid, Val(DGV.CurrentRow.Tag))
 
                         Dim Unit As String
 

@@ -442,6 +442,36 @@ Public Class SalesTests
         End Try
     End Sub
 
+    ' A message and a line remark typed with an apostrophe are stored as typed, when the bill is saved and when it
+    ' is found, edited and saved again.
+    <Fact>
+    Public Sub AMessageAndRemarkWithAnApostropheAreStored()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            F.PGrid.Rows(0).Cells("Remarks2").Value = "Don't drop"
+            Program.Answering(Sub(D)
+                                  Dim B = TryCast(D, LanvaTec.Message_Box)
+                                  If B IsNot Nothing AndAlso B.Label1.Text = "Enter Message" Then B.TxtBOX.Text = "Don't bend"
+                                  Sales.SalesReply(D)
+                              End Sub, Sub() Sales.PressSales(F, "TMessage"))
+            Dim VNo = Sales.SaveBill(F, 20)
+            Assert.Equal("Don't bend", CStr(Sales.SalesScalar("Select Message From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal("Don't drop", CStr(Sales.SalesScalar("Select Remarks2 From Sales_Body Where VNo=@P0", VNo)))
+            Sales.SearchBill(F, VNo)
+            Sales.SalesCtrlKey(F, Keys.E)
+            Sales.TypeCell(F, 0, "Quantity", "2")
+            Assert.Equal(VNo, Sales.SaveBill(F, 40))
+            Assert.Equal(40D, CDec(Sales.SalesScalar("Select InvoiceValue From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal("Don't bend", CStr(Sales.SalesScalar("Select Message From Sales_Header Where VNo=@P0", VNo)))
+            Assert.Equal("Don't drop", CStr(Sales.SalesScalar("Select Remarks2 From Sales_Body Where VNo=@P0", VNo)))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
     ' User Cash Clear holds a cashier to the cashier's own day.
     <Fact>
     Public Sub UserCashClearKeepsACashierToOwnCash()

@@ -5,6 +5,8 @@ Public Class frmSalesprint
             If M.ShowDialog = DialogResult.OK Then
                 TDate.Text = Format(M.MCalender.SelectionStart.Date, "dddd,  dd , MMMM,  yyyy")
                 Datevalue = M.MCalender.SelectionStart.Date
+                DGV.Rows.Clear()
+                LoadVNo()
             End If
         End Using
     End Sub

@@ -21,6 +21,22 @@ Public Class PrintTests
         Assert.Contains("Net Amount: 224.00", Printed)
     End Sub
 
+    ' A day picked on the sales print list lists that day's bills to print.
+    <Fact>
+    Public Sub ADayPickedOnTheSalesPrintListListsThatDaysBills()
+        PrintArea.Ready()
+        Dim VNo = PrintArea.SaveSale("PRN BUYER", "", 1D, 50D)
+        Sql_Execute(SqlOnError.Raise, "UPDATE Sales_Header SET Date=@p1 WHERE VNo=@p0", VNo, New Date(2020, 3, 16))
+        Using Screen As New frmSalesprint
+            Screen.Show()
+            Program.Answering(Sub(F)
+                                  Dim M = TryCast(F, frmMonthCalender)
+                                  If M IsNot Nothing Then M.MCalender.SetDate(New Date(2020, 3, 16)) : M.OK_Button.PerformClick()
+                              End Sub, Sub() Session.ClickOn(Program.Controls(Screen).First(Function(C) C.Name = "TDate")))
+            Assert.Equal({VNo}, Screen.DGV.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(Screen.VNo.Name).Value)).ToArray)
+        End Using
+    End Sub
+
     ' The purchase save's print: the purchase layout prints the lines at the purchase rate.
     <Fact>
     Public Sub APurchaseBillPrintsItsLinesAtThePurchaseRate()

@@ -183,7 +183,8 @@ Public Class REPSalary_Module
 
     Private Sub BW1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BW1.DoWork
         Try
-            GSTR_1_B_UPDATION()
+            ' The grid belongs to the form's thread, so the rows are filled there.
+            Me.Invoke(New MethodInvoker(AddressOf GSTR_1_B_UPDATION))
         Catch ex As Exception
 
         End Try
@@ -201,9 +202,9 @@ Public Class REPSalary_Module
 
     Sub LoadQueries()
         ' Salary is prorated as Duties/TWdays*BasicSalary, so 20 duties of 25 days on 15000 gives
-        ' 12000. NetBalance is OldBalance + Salary - Paid. Only staff with Duties above zero
-        ' appear, and the OWNERS group is left out.
-        Attendance.Tag = "Select 0 as SNo,Account as AID,Name,Phone,Convert(Decimal(15,0),BasicSalary) as BasicSalary,Convert(Decimal(15,0),TWdays) as TWDays ,Duties ,Convert(Decimal(15,0),OldBalance) as OldBalance,Convert(Decimal(15,0),(Duties/TWdays)*BasicSalary) as  Salary ,Convert(Decimal(15,0),Paid) as Paid ,Convert(Decimal(15,0),OldBalance+((Duties/TWdays)*BasicSalary)-Paid) as NetBalance,(Select Convert(Decimal(15,0),Amount)  from cash_body Where Comment1='#month#' and Account=T.Account) as ToPay,'' as Sign  from(Select ID as Account, Parent as Groupname,Name,Phone1 as Phone,BasicSalary+ISNULL ((select SUM(Amount) from Staffincrement_Body Where Account =M.ID And Date<=(Select dateadd(dd,Monthdays-1 ,date) from Staffholidays_master where '#month#'=Name)),0) as BasicSalary,(Select Date from Staffholidays_master where '#month#'=Name) as Date,(Select Duties  from Staffholidays_master where '#month#'=Name) as TWdays,(Select   Sum(Duty) from Staffattendance_Body  Where Left(DATENAME (MONTH,Date),3)+'-'+DATENAME (YYYY,DATE)+'-Salary' ='#month#' and M.ID=Account ) as Duties ,(Select Sum(Debit) from S_AccountLedger Where Accountid=M.ID And date Between (Select date from Staffholidays_master where '#month#'=Name) and (Select dateadd(dd,Monthdays-1 ,date) from Staffholidays_master where '#month#'=Name)) as Paid,(Select Sum(Credit)-Sum(Debit) from S_AccountLedger Where Accountid=M.ID and DATE<(Select date from Staffholidays_master where '#month#'=Name)) as OldBalance from Master_Account M Where Accounttype=6 and Isgroup=0)T Where Duties>0.0 And Groupname<>'OWNERS' Order By Name"
+        ' 12000. NetBalance is OldBalance + Salary - Paid, where no ledger entries count as 0. Only
+        ' staff with Duties above zero appear, and the OWNERS group is left out.
+        Attendance.Tag = "Select 0 as SNo,Account as AID,Name,Phone,Convert(Decimal(15,0),BasicSalary) as BasicSalary,Convert(Decimal(15,0),TWdays) as TWDays ,Duties ,Convert(Decimal(15,0),OldBalance) as OldBalance,Convert(Decimal(15,0),(Duties/TWdays)*BasicSalary) as  Salary ,Convert(Decimal(15,0),Paid) as Paid ,Convert(Decimal(15,0),OldBalance+((Duties/TWdays)*BasicSalary)-Paid) as NetBalance,(Select Convert(Decimal(15,0),Amount)  from cash_body Where Comment1='#month#' and Account=T.Account) as ToPay,'' as Sign  from(Select ID as Account, Parent as Groupname,Name,Phone1 as Phone,BasicSalary+ISNULL ((select SUM(Amount) from Staffincrement_Body Where Account =M.ID And Date<=(Select dateadd(dd,Monthdays-1 ,date) from Staffholidays_master where '#month#'=Name)),0) as BasicSalary,(Select Date from Staffholidays_master where '#month#'=Name) as Date,(Select Duties  from Staffholidays_master where '#month#'=Name) as TWdays,(Select   Sum(Duty) from Staffattendance_Body  Where Left(DATENAME (MONTH,Date),3)+'-'+DATENAME (YYYY,DATE)+'-Salary' ='#month#' and M.ID=Account ) as Duties ,ISNULL((Select Sum(Debit) from S_AccountLedger Where Accountid=M.ID And date Between (Select date from Staffholidays_master where '#month#'=Name) and (Select dateadd(dd,Monthdays-1 ,date) from Staffholidays_master where '#month#'=Name)),0) as Paid,ISNULL((Select Sum(Credit)-Sum(Debit) from S_AccountLedger Where Accountid=M.ID and DATE<(Select date from Staffholidays_master where '#month#'=Name)),0) as OldBalance from Master_Account M Where Accounttype=6 and Isgroup=0)T Where Duties>0.0 And Groupname<>'OWNERS' Order By Name"
         ' Numeric columns before the ~, totalled columns after it. Indexes 4 to 11 are BasicSalary
         ' through ToPay. The commas on both ends let ",1," match column 1 without matching 11.
         Attendance.AccessibleDescription = ",4,5,6,7,8,9,10,11,~,4,5,6,7,8,9,10,11,"

@@ -109,6 +109,39 @@ Public Class PayrollTests
         Screen.Close()
         Session.Logout()
     End Sub
+
+    ' The salary report of a month: a staff member with no ledger entries has nothing paid and no old balance, so the
+    ' net balance is the salary; the last row totals the columns.
+    <Fact>
+    Public Sub TheSalaryReportShowsTheNetBalanceAndTheTotals()
+        Session.Login("ADMIN", "admin")
+        Dim Staff = Payroll.StaffAccount("PAY DEV", 10000)
+        Sql_Execute("Insert Into Staffholidays_master(Name,Date,Duties,Holidays,Monthdays)Values('Jan-2020-Salary',@p0,20,11,31)", New Date(2020, 1, 1))
+        Sql_Execute("Insert Into Staffattendance_Body(Account,Date,Duty)Values(@p0,@p1,10)", Staff, New Date(2020, 1, 6))
+        Using Screen As New REPSalary_Module
+            Screen.Show()
+            ' The check that a control is touched only from its own thread (off by default).
+            Control.CheckForIllegalCrossThreadCalls = True
+            Try
+                Program.Answering(Sub(F)
+                                      Dim S = TryCast(F, frmSEARCH)
+                                      If S Is Nothing Then Exit Sub
+                                      S.DGV.CurrentCell = S.DGV.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(1).Value) = "Jan-2020-Salary").Cells(1)
+                                      Hotel.RaiseOn(S.DGV, "OnDoubleClick", EventArgs.Empty)
+                                  End Sub, Sub() Session.ClickOn(Screen.Attendance))
+                Dim Until = Now.AddSeconds(30)
+                While Screen.LPStatus.Text <> "100%" AndAlso Now < Until
+                    Application.DoEvents()
+                End While
+            Finally
+                Control.CheckForIllegalCrossThreadCalls = False
+            End Try
+            Assert.Equal(2, Screen.DGV.Rows.Count)
+            Assert.Equal("5000", CStr(Screen.DGV.Rows(0).Cells(10).Value))
+            Assert.Equal(5000D, CDec(Screen.DGV.Rows(1).Cells(8).Value))
+        End Using
+        Session.Logout()
+    End Sub
 End Class
 
 ' The payroll user's steps, through the program's screens.

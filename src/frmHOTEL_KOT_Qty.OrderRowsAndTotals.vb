@@ -115,7 +115,7 @@ Partial Public Class frmHOTEL_KOT_Qty
         Try
             Select Case e.KeyCode
                 Case Keys.Enter
-                    If Not Product_Add_Rows(Val(CGrid.CurrentRow.Cells("ID").Value), Val(CGrid.CurrentRow.Cells("Product").Value), CGrid.CurrentRow.Cells("Description").Value, Val(CGrid.CurrentRow.Cells("SRate").Value), CGrid.CurrentRow.Index) Then
+                    If Not Product_Add_Rows(Val(CGrid.CurrentRow.Cells("ID").Value), Val(CGrid.CurrentRow.Cells("Product").Value)) Then
                         Exit Sub
                     End If
                 Case Else

@@ -22,11 +22,13 @@ Partial Public Class frm_Product_Inventory
             If Res = True Then Saveunit(CInt(Val(IDTxt.Text)))
         Else
             Res = General_Class.Cmd_Execute("INSERT INTO Master_Product(Name,Root,Parent,Child,IsGroup,Supplier,Batch,ExpiryDate,InclRate ,Weightscale,Points,Status,DefaultUnit,DefaultQty,Shortname,BarCode,BenefitName,Location,BatchPrefix,Tax,Package,Description,AutoBatch,Openingstock,MaxQty,Manufacturer,ProductType,MarginPricelist,MinQty,Date) VALUES(N'" & SqlSafeText(NameTxt.Text) & "',N'" & "PRODUCT" & "',N'" & SqlSafeText(GroupNameTxt.Text) & "',N'" & SqlSafeText(NameTxt.Text) & "',N'" & "0" & "'," & SupplierTxt.Tag & ",'" & BatchChk.CheckState & "','" & ExpiryDateCHK.CheckState & "','" & inclratechk.CheckState & "','" & weightscalechk.CheckState & "','" & Pointschk.CheckState & "','" & Stopsales.CheckState & "','" & Defaultunittxt.Tag & "','" & SqlSafeText(DefaultqtyTxt.Text) & "',N'" & SqlSafeText(ShortNameTxt.Text) & "',N'" & SqlSafeText(BarcodeTxt.Text) & "',N'" & BenefitNametxt.Tag & "',N'" & LocationTxt.Tag & "',N'" & SqlSafeText(BatchPrefixTxt.Text) & "','" & TaxTxt.Tag & "','" & SqlSafeText(PackageTxt.Text) & "',N'" & SqlSafeText(DescriptionTxt.Text) & "','" & AutoBatchCHK.Checked & "','" & Val(MinQtytxt.Text) & "','" & Val(MaxQtytxt.Text) & "'," & Manufacturertxt.Tag & ",'" & SqlSafeText(ProductType.Text) & "','" & SqlSafeText(MarginTxt.Text) & "',0,Getdate())")
-            ID = General_Class.SingleInteger("Select Max(ID) From Master_Product Where Name='" & SqlSafeText(NameTxt.Text) & "'", False)
-            ' A new product's stock quantity starts at 0, so Repair Product Stock finds it.
-            Sql_Execute("Update Master_Product Set Quantity=0 Where ID=@P0", ID)
-            IDTxt.Text = ID
-            Saveunit((ID))
+            If Res = True Then
+                ID = General_Class.SingleInteger("Select Max(ID) From Master_Product Where Name='" & SqlSafeText(NameTxt.Text) & "'", False)
+                ' A new product's stock quantity starts at 0, so Repair Product Stock finds it.
+                Sql_Execute("Update Master_Product Set Quantity=0 Where ID=@P0", ID)
+                IDTxt.Text = ID
+                Saveunit((ID))
+            End If
         End If
         Dim d As New Integer
         If Val(Defaultunittxt.Tag) = 0 Then

@@ -28,6 +28,26 @@ Public Class AccountsTests
         AccCloseAll()
     End Sub
 
+    ' A party stored with no city opens with its card filled, and saving it keeps its name.
+    <Fact>
+    Public Sub APartyWithNoCityOpensFilledAndKeepsItsNameWhenSaved()
+        Dim F = AccOpen(Of frmMastercustomer)(Program.MainForm().AC_CUSTOMER)
+        Dim ID = AccNewParty(F, "ACC CUSTOMER NOCITY", "9000000031")
+        Sql_Execute("Update Master_Account Set City=Null Where ID=@P0", ID)
+        Dim Shown As String = ""
+        AccAnswering(Sub(D)
+                              If TypeOf D Is frmSearchdialog Then
+                                  AccPick(D, "ACC CUSTOMER NOCITY")
+                              ElseIf TypeOf D Is frmAddCustomer Then
+                                  Shown = CType(D, frmAddCustomer).Fullnametxt.Text
+                                  CType(D, frmAddCustomer).OK_Button.PerformClick()
+                              End If
+                          End Sub, Sub() Session.ClickOn(F.BTN_Searchproduct))
+        Assert.Equal("ACC CUSTOMER NOCITY", Shown)
+        Assert.Equal("ACC CUSTOMER NOCITY", CStr(Sql_Scalar("Select Fullname From Master_Account Where ID=@P0", ID)))
+        AccCloseAll()
+    End Sub
+
     <Fact>
     Public Sub SuppliersAndStaffGetTheirOwnTypeAndAPosCustomerPhoneMustBeNew()
         Dim S = AccNewParty(AccOpen(Of frmMastercustomer)(Program.MainForm().AC_SUPPLIER), "ACC SUPPLIER", "9000000002")

@@ -465,6 +465,35 @@ Public Class StockTests
         Assert.Equal({"6 2", "4 1"}, {Counts(Old), Counts(Target)})
     End Sub
 
+    ' Change Alternate Barcode (behind the admin password) offers the batch's alternate barcode and shows the new
+    ' one in its own column; the batch number stays.
+    <Fact>
+    Public Sub ChangingABatchsAlternateBarcodeKeepsItsBatchNumber()
+        Dim Id = StockSteps.StkProduct("STK BALM", 20, 25, "", True)
+        Sql_Execute(SqlOnError.Raise, "Insert Into Master_BatchList(BatchNo,AlternateBarcode,Product,Physicalstock,Purchaserate,SalesRate,Mrp,Discount,FreeProductQty) Values('STKBALM1','STKALT1',@P0,0,20,25,25,0,0)", Id)
+        Dim Offered As String = Nothing, Shown As String() = Nothing
+        StockSteps.StkAnswering(Sub(D)
+                                    If StockSteps.StkMessage(D, New List(Of String)) Then Exit Sub
+                                    If TypeOf D Is PASSWORDFORM Then
+                                        CType(D, PASSWORDFORM).TextBox1.Text = "admin"
+                                        CType(D, PASSWORDFORM).OK_Button.PerformClick()
+                                    ElseIf TypeOf D Is MASTER_BATCH Then
+                                        Dim B = CType(D, MASTER_BATCH)
+                                        B.DGV.CurrentCell = B.DGV.Rows(0).Cells("BatchNo")
+                                        StockSteps.StkRaise(B.BTN_ChangeAlternateBarcode, "OnClick", EventArgs.Empty)
+                                        Shown = {CStr(B.DGV.Rows(0).Cells("BatchNo").Value), CStr(B.DGV.Rows(0).Cells("Alternatebarcode").Value)}
+                                    Else
+                                        Dim T = Program.Controls(D).OfType(Of TextBox)().First()
+                                        Offered = T.Text
+                                        T.Text = "STKALT2"
+                                        Program.Press(D, "OK")
+                                    End If
+                                End Sub, Sub() General_Class.Goto_Info("EditBatch", "STKBALM1"))
+        Assert.Equal("STKALT1", Offered)
+        Assert.Equal({"STKBALM1", "STKALT2"}, Shown)
+        Assert.Equal("STKALT2", StockSteps.StkValue("Select AlternateBarcode From Master_BatchList Where BatchNo='STKBALM1'"))
+    End Sub
+
     ' Search: a saved physical stock count and a saved indent are listed by Search on the entry's date, and the
     ' one picked loads with its line.
     <Fact>

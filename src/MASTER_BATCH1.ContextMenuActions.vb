@@ -85,12 +85,12 @@ Partial Public Class MASTER_BATCH1
                 If f.ShowDialog = Windows.Forms.DialogResult.OK Then
                     If SingleInteger("select Count(*) from Master_User Where UserType IN ('ADMIN','MANAGER') And Password='" & f.TextBox1.Text.Replace("'", "''") & "'", False) <> 0 Then
                         Dim Aobject As String
-                        Aobject = InputBox("Enter ALTERNATEBARCODE?", "ALTERNATEBARCODE", CStr(DGV.CurrentRow.Cells(BatchNo.Name).Value), 0)
+                        Aobject = InputBox("Enter ALTERNATEBARCODE?", "ALTERNATEBARCODE", CStr(DGV.CurrentRow.Cells(Alternatebarcode.Name).Value), 0)
                         If Aobject = "" Then Exit Sub
-                        If MsgBox("Confirm To Change This ALTERNATEBARCODE,Old: " & DGV.CurrentRow.Cells(BatchNo.Name).Value & " New:" & Aobject, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                        If MsgBox("Confirm To Change This ALTERNATEBARCODE,Old: " & DGV.CurrentRow.Cells(Alternatebarcode.Name).Value & " New:" & Aobject, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                             Dim CODE As Integer = Val(DGV.CurrentRow.Tag)
                             If General_Class.Cmd_Execute("Update Master_BatchList Set ALTERNATEBARCODE='" & Aobject.Replace("'", "''") & "' Where ID=" & CODE) = True Then
-                                DGV.CurrentRow.Cells(BatchNo.Name).Value = Aobject
+                                DGV.CurrentRow.Cells(Alternatebarcode.Name).Value = Aobject
                             End If
                         End If
                     End If

@@ -49,9 +49,9 @@ Partial Public Class MASTER_BATCH
                             OS_PHSI = Sql_Decimal("select Physicalstock  from Master_BatchList Where ID=@P0", Val(DGV.CurrentRow.Tag))
                             OS_PRORECIEPT = Sql_Decimal("select IsNull(Sum(UnitQty),0)  from Production_Body Where Product=@P0 And BatchNo=@P1", id, Val(DGV.CurrentRow.Tag))
                             OS_PRODISS = Sql_Decimal("select IsNull(Sum(UnitQty),0)  from Rawmaterial_Body Where Product=@P0 And BatchNo=@P1", id, Val(DGV.CurrentRow.Tag))
-                            OS_INTERNAL = SingleInteger("select InternalConsumption  from Master_Product Where ID='" & id & "'", False)
-                            OS_SHORTAGES = SingleInteger("select Shortages  from Master_Product Where ID='" & id & "'", False)
-                            OS_EXCESS = SingleInteger("select Excess  from Master_Product Where ID='" & id & "'", False)
+                            OS_INTERNAL = SingleDecimal("select InternalConsumption  from Master_Product Where ID='" & id & "'")
+                            OS_SHORTAGES = SingleDecimal("select Shortages  from Master_Product Where ID='" & id & "'")
+                            OS_EXCESS = SingleDecimal("select Excess  from Master_Product Where ID='" & id & "'")
                             OS_DAMAGED = Sql_Decimal("select IsNull(Sum(UnitQty),0)+IsNull(Sum(FreeProductQty),0)  from Damaged_Body Where Product=@P0 And BatchNo=@P1", id, Val(DGV.CurrentRow.Tag))
                             ' Moved body lines take the Master_Pricelist ID found for the new
                             ' product as their Unit.

@@ -465,6 +465,32 @@ Public Class StockTests
         Assert.Equal({"6 2", "4 1"}, {Counts(Old), Counts(Target)})
     End Sub
 
+    ' Change Product moves the product's shortage total whole, its fraction kept.
+    <Fact>
+    Public Sub ChangingABatchsProductMovesAFractionalShortage()
+        Dim Old = StockSteps.StkProduct("STK GEL", 20, 25, "", True)
+        Dim Target = StockSteps.StkProduct("STK PASTE", 20, 25, "", True)
+        Sql_Execute(SqlOnError.Raise, "Insert Into Master_BatchList(BatchNo,Product,Physicalstock,Purchaserate,SalesRate,Mrp,Discount,FreeProductQty) Values('STKGEL1',@P0,0,20,25,25,0,0)", Old)
+        Sql_Execute(SqlOnError.Raise, "Update Master_Product Set Shortages=2.5 Where ID=@P0", Old)
+        Dim Options = Program.MainForm().GENERAL_OPTIONS_1
+        Dim Was = Options("ALLOW_CHANGE_BATCH_PRODUCT")
+        Options("ALLOW_CHANGE_BATCH_PRODUCT") = "1"
+        Try
+            StockSteps.StkAnswering(Sub(D)
+                                        If StockSteps.StkMessage(D, New List(Of String)) Then Exit Sub
+                                        If TypeOf D Is frmSearchdialog Then StockSteps.StkPick(CType(D, frmSearchdialog), "STK PASTE")
+                                        Dim B = TryCast(D, MASTER_BATCH)
+                                        If B Is Nothing Then Exit Sub
+                                        B.DGV.CurrentCell = B.DGV.Rows(0).Cells("BatchNo")
+                                        StockSteps.StkRaise(B.BTN_Changeproduct, "OnClick", EventArgs.Empty)
+                                    End Sub, Sub() General_Class.Goto_Info("EditBatch", "STKGEL1"))
+        Finally
+            Options("ALLOW_CHANGE_BATCH_PRODUCT") = Was
+        End Try
+        Dim Shortage = Function(Id As Integer) StockSteps.StkValue("Select Convert(Decimal(18,2),IsNull(Shortages,0)) From Master_Product Where ID=" & Id)
+        Assert.Equal({"0.00", "2.50"}, {Shortage(Old), Shortage(Target)})
+    End Sub
+
     ' Change Alternate Barcode (behind the admin password) offers the batch's alternate barcode and shows the new
     ' one in its own column; the batch number stays.
     <Fact>

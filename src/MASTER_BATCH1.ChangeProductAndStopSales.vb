@@ -71,9 +71,9 @@ Partial Public Class MASTER_BATCH1
                         Val_PhysicalStock = Sql_Decimal("select Physicalstock  from Master_BatchList Where ID=@P0", Val(DGV.CurrentRow.Tag))
                         Val_ProductionReceipt = Sql_Decimal("select IsNull(Sum(UnitQty),0)  from Production_Body Where Product=@P0 And BatchNo=@P1", Productid, Val(DGV.CurrentRow.Tag))
                         Val_ProductionIssued = Sql_Decimal("select IsNull(Sum(UnitQty),0)  from Rawmaterial_Body Where Product=@P0 And BatchNo=@P1", Productid, Val(DGV.CurrentRow.Tag))
-                        Val_InternalConsumption = SingleInteger("select InternalConsumption  from Master_Product Where ID='" & Productid & "'", False)
-                        Val_Shortages = SingleInteger("select Shortages  from Master_Product Where ID='" & Productid & "'", False)
-                        Val_Excess = SingleInteger("select Excess  from Master_Product Where ID='" & Productid & "'", False)
+                        Val_InternalConsumption = SingleDecimal("select InternalConsumption  from Master_Product Where ID='" & Productid & "'")
+                        Val_Shortages = SingleDecimal("select Shortages  from Master_Product Where ID='" & Productid & "'")
+                        Val_Excess = SingleDecimal("select Excess  from Master_Product Where ID='" & Productid & "'")
                         Val_Damaged = Sql_Decimal("select IsNull(Sum(UnitQty),0)+IsNull(Sum(FreeProductQty),0)  from Damaged_Body Where Product=@P0 And BatchNo=@P1", Productid, Val(DGV.CurrentRow.Tag))
 
                         Dim Unit As String

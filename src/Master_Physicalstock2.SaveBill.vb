@@ -150,7 +150,12 @@ Partial Public Class Master_Physicalstock2
                             & "'" & Val(PGrid.Rows(i).Cells("othercostrate2").Value) & "','" & Val(PGrid.Rows(i).Cells("othercostamount1").Value) & "','" & Val(PGrid.Rows(i).Cells("othercostamount2").Value) & "','" & Val(PGrid.Rows(i).Cells("deductionrate1").Value) & "','" & Val(PGrid.Rows(i).Cells("deductionamount1").Value) & "'," & locationID & ")"
 
                 If Cmd_Execute(m1) = False Then
-                    CashReceiptStatus = Cmd_Execute("Delete from " & Table & "_header where vno='" & SqlString(TInvoice.Text) & "'")
+                    ' Only a voucher inserted by this save is removed, with the lines it already stored; an
+                    ' edited voucher keeps its header.
+                    If Action = "insert" Then
+                        Cmd_Execute("Delete from " & Table & "_body where vno=@P0", TInvoice.Text)
+                        CashReceiptStatus = Cmd_Execute("Delete from " & Table & "_header where vno='" & SqlString(TInvoice.Text) & "'")
+                    End If
                     MsgBox(TInvoice.Text & " failed, please check the error")
                     Return False
                 End If

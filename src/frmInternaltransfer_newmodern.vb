@@ -253,7 +253,7 @@ Public Class frmInternaltransfer_newmodern
                 End If
                 query = "INSERT INTO rawmaterial_Body (VNo,Product,Package,BatchNo,SalesRate,MRPRate,Purchaserate,Gross,Quantity,UnitQty,Unit,NetAmount,Tax,ID,Location,company) Select '" & TInvoice.Text & "','" & Pgrid.Rows(i).Cells(MProduct.Name).Tag & "',''," & Pgrid.Rows(i).Cells(MBatchNo.Name).Tag & ",0 as Salesvalue,'0' ,0 as Purchase,'0','" & Val(Pgrid.Rows(i).Cells(MQty.Name).Value) & "','" & Convert.ToString(Pgrid.Rows(i).Cells(MQty.Name).Value).Replace("'", "''") & "','" & Pgrid.Rows(i).Cells(MUnit.Name).Tag & "',0 as Netamount,Null," & i + 1 & "," & Pgrid.Rows(i).Cells(MLocation.Name).Tag & ",(Select Company from Master_Location Where ID=" & Val(Pgrid.Rows(i).Cells(MLocation.Name).Tag) & ")  "
                 If Cmd_Execute(query) = False Then
-                    Save = Cmd_Execute("Delete from PRODUCTION_Header where vno='" & TInvoice.Text & "'")
+                    If action = "insert" Then Save = Cmd_Execute("Delete from PRODUCTION_Header where vno='" & TInvoice.Text & "'")
                     Save = Cmd_Execute("Delete from PRODUCTION_body where vno='" & TInvoice.Text & "'")
                     Save = Cmd_Execute("Delete from rawmaterial_body where vno='" & TInvoice.Text & "'")
                     MsgBox(TInvoice.Text & " failed, please check the error")
@@ -267,7 +267,7 @@ Public Class frmInternaltransfer_newmodern
                 End If
                 query = "INSERT INTO PRODUCTION_body (VNo,Product,Package,BatchNo,SalesRate,MRPRate,Purchaserate,Gross,Quantity,UnitQty,Unit,NetAmount,Tax,ID,Location,Company) Select '" & TInvoice.Text & "','" & Pgrid.Rows(i).Cells(MProduct.Name).Tag & "',''," & Pgrid.Rows(i).Cells(MBatchNo.Name).Tag & ",0 as Salesvalue,'0' ,0 as Purchase,'0','" & Val(Pgrid.Rows(i).Cells(MQty.Name).Value) & "','" & Convert.ToString(Pgrid.Rows(i).Cells(MQty.Name).Value).Replace("'", "''") & "','" & Pgrid.Rows(i).Cells(MUnit.Name).Tag & "',0 as Netamount,Null," & i + 1 & "," & Val(SLocation.Tag) & ",(Select Company from Master_Location Where ID=" & Val(SLocation.Tag) & ") "
                 If Cmd_Execute(query) = False Then
-                    Save = Cmd_Execute("Delete from PRODUCTION_Header where vno='" & TInvoice.Text & "'")
+                    If action = "insert" Then Save = Cmd_Execute("Delete from PRODUCTION_Header where vno='" & TInvoice.Text & "'")
                     Save = Cmd_Execute("Delete from PRODUCTION_body where vno='" & TInvoice.Text & "'")
                     Save = Cmd_Execute("Delete from rawmaterial_body where vno='" & TInvoice.Text & "'")
                     MsgBox(TInvoice.Text & " failed, please check the error")

@@ -107,7 +107,7 @@ Partial Public Class Master_Productions_back
                 TEXT_DESCRIPTION = "INSERT INTO rawmaterial_Body (VNo,Product,Package,BatchNo,SalesRate,MRPRate,Purchaserate,Gross,Quantity,UnitQty,Unit,NetAmount,Tax,ID,Location,cOMPANY) VALUES ('" & TInvoice.Text & "','" & SqlText(RGrid.Rows(A).Cells("rProduct").Tag) & "','" & "" & "'," & RGrid.Rows(A).Cells("rBatchNO").Tag & ",'" & Val(RGrid.Rows(A).Cells("rSalesrate").Value) & _
                 "','" & "0" & "' ,'" & Val(RGrid.Rows(A).Cells("rPurchaserate").Value) & "','" & "0" & "','" & Val(RGrid.Rows(A).Cells("rQuantity").Value) & "','" & SqlText(RGrid.Rows(A).Cells("rUnitQty").Value) & "','" & SqlText(RGrid.Rows(A).Cells("rUnit").Tag) & "','" & Val(RGrid.Rows(A).Cells("RNetAmount").Value) & "'," & "Null" & "," & A + 1 & "," & RGrid.Rows(A).Cells(RLOCATION.Name).Tag & ",'" & Val(MAINFORM.CompanyName.Tag) & "' )"
                 If General_Class.Cmd_Execute(TEXT_DESCRIPTION) = False Then
-                    SUCCESS = General_Class.Cmd_Execute("Delete from PRODUCTION_Header where vno='" & TInvoice.Text & "'")
+                    If ACTION = "insert" Then SUCCESS = General_Class.Cmd_Execute("Delete from PRODUCTION_Header where vno='" & TInvoice.Text & "'")
                     SUCCESS = General_Class.Cmd_Execute("Delete from PRODUCTION_body where vno='" & TInvoice.Text & "'")
                     SUCCESS = General_Class.Cmd_Execute("Delete from rawmaterial_body where vno='" & TInvoice.Text & "'")
                     MsgBox(TInvoice.Text & " failed, please check the error") : Return False
@@ -123,7 +123,7 @@ Partial Public Class Master_Productions_back
                 TEXT_DESCRIPTION = "INSERT INTO production_Body (VNo,Product,Package,BatchNo,SalesRate,MRPRate,Purchaserate,Gross,Quantity,UnitQty,Unit,NetAmount,Tax,ID,Location,COMPANY,Variance) VALUES ('" & TInvoice.Text & "','" & SqlText(PGrid.Rows(A).Cells("pProduct").Tag) & "','" & SqlText(PGrid.Rows(A).Cells("ppackagename").Value) & "'," & PGrid.Rows(A).Cells("pBatchNO").Tag & ",'" & Val(PGrid.Rows(A).Cells("pSalesrate").Value) & "','" & Val(PGrid.Rows(A).Cells("pmrprate").Value) & _
                 "' ,'" & SqlText(PGrid.Rows(A).Cells("pPurchaserate").Value) & "','" & "0" & "','" & Val(PGrid.Rows(A).Cells("pQuantity").Value) & "','" & SqlText(PGrid.Rows(A).Cells("pUnitQty").Value) & "','" & SqlText(PGrid.Rows(A).Cells("pUnit").Tag) & "','" & Val(PGrid.Rows(A).Cells("pNetAmount").Value) & "',Null,'" & A + 1 & "'," & PGrid.Rows(A).Cells(PLOCATION.Name).Tag & ",'" & Val(MAINFORM.CompanyName.Tag) & "','" & Val(PGrid.Rows(A).Cells(PVariance.Name).Value) & "')"
                 If General_Class.Cmd_Execute(TEXT_DESCRIPTION) = False Then
-                    SUCCESS = General_Class.Cmd_Execute("Delete from PRODUCTION_Header where vno='" & TInvoice.Text & "'")
+                    If ACTION = "insert" Then SUCCESS = General_Class.Cmd_Execute("Delete from PRODUCTION_Header where vno='" & TInvoice.Text & "'")
                     SUCCESS = General_Class.Cmd_Execute("Delete from PRODUCTION_body where vno='" & TInvoice.Text & "'")
                     SUCCESS = General_Class.Cmd_Execute("Delete from rawmaterial_body where vno='" & TInvoice.Text & "'")
                     MsgBox(TInvoice.Text & " failed, please check the error") : Return False

@@ -215,7 +215,7 @@ Partial Public Class Master_Physicalstock2
     End Sub
     Private Sub Message_Click(sender As Object, e As EventArgs) Handles Label24.Click, Label27.Click
         Dim MseeaageText As String = TMessage.Text
-        MseeaageText = InputBox("Enter Message:", "Message", MseeaageText)
+        MseeaageText = General_Class.Cus_Msg_Box("Message", "Enter Message:", True, MseeaageText, "INPUTOKCANCEL")
         TMessage.Text = MseeaageText
     End Sub
 

@@ -407,6 +407,20 @@ Public Class StockTests
         Assert.Equal("63.00", StockSteps.StkValue("Select Convert(Decimal(18,2),NetAmount) From PHYSICALSTOCK_Header Where VNo=(Select Max(VNo) From PHYSICALSTOCK_Body Where Product=" & Id & ")"))
     End Sub
 
+    ' Physical stock: Cancel on the message prompt keeps the count's message.
+    <Fact>
+    Public Sub CancellingThePhysicalStockMessagePromptKeepsTheMessage()
+        StockSteps.StkLogin()
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_PHYSICAL_STOCK)
+        Dim P = F.MdiChildren.OfType(Of Master_Physicalstock2)().Last()
+        PurchaseScreen.PurCtl(P, "TMessage").Text = "CHECK SHELF"
+        StockSteps.StkAnswering(Sub(D) Program.Press(D, "Cancel"), Sub() Session.ClickOn(PurchaseScreen.PurCtl(P, "Label24")))
+        Dim Message As String = PurchaseScreen.PurCtl(P, "TMessage").Text
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() P.Close())
+        Assert.Equal("CHECK SHELF", Message)
+    End Sub
+
     ' Physical stock: a batch product's line opens the picker of its batches (MASTER_BATCH SELECT) and takes the batch
     ' picked with the product's unit; a product kept without batches on the next line keeps its product.
     <Fact>

@@ -77,6 +77,8 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
     End Sub
     Public Sub Accountinfor(ByVal ID As Integer)
 
+        ' A bill is state tax unless the customer's registration below marks it inter state.
+        LTaxType.Text = "STATE TAX"
         ' Nothing for an Integer is 0, so ID 0 loads the cash sales account with AccountType 1
         ' instead.
         If ID = Nothing Then     'CASH SALES CUSTOMER  (CUSTOMER)

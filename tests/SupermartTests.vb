@@ -344,6 +344,21 @@ Public Class SupermartTests
             Supermart.MartClose(F)
         End Try
     End Sub
+    ' A customer registered in another state makes the bill inter state; a local customer picked after him makes it
+    ' state tax again.
+    <Fact>
+    Public Sub SupermartTaxTypeIsTheLastPickedCustomers()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesExec("Update Master_Company Set Register='33AAAAA0000A1Z5' Where ID=1")
+            Supermart.MartCustomer(F, "MART KERALA CUSTOMER", "32CCCCC2222C1Z7")
+            Dim First = Sales.SalesText(F, "LTaxType")
+            Supermart.MartCustomer(F, "MART LOCAL CUSTOMER", "33DDDDD3333D1Z8")
+            Assert.Equal({"INTER STATE TAX", "STATE TAX"}, {First, Sales.SalesText(F, "LTaxType")})
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
     ' Ctrl+B: the delivery dialog (frmDeliverydetails) names the bill's delivery boy, and the bill keeps him.
     <Fact>
     Public Sub SupermartBillKeepsItsDeliveryBoy()

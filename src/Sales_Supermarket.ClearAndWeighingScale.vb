@@ -33,8 +33,18 @@ Partial Public Class Sales_Supermarket
         TDate.Text = Format(DateValue, "dddd,  dd , MMMM,  yyyy")
         LName.Text = ""
         LAddress = ""
-        ' The next invoice number comes from the "_Header" table named by TABLE as it stands here,
-        ' before any hold-table switch below.
+        ' After a held bill is cleared, work returns to the original sales table in NEW mode, but
+        ' only if that table name contains "sales". TABLE must not be Nothing here, or ToLower
+        ' throws.
+        If TABLE.ToLower.Contains("hold") = True Then
+            If ORIGINALTABLE.ToLower.Contains("sales") Then
+                TABLE = ORIGINALTABLE 'REPLACE INSEAD OF SAVE POINT 
+                MODE = "NEW"
+            End If
+
+        End If
+        ' The next invoice number comes from the "_Header" table named by TABLE, after the
+        ' hold-table switch above.
         TInvoice.Text = General_Class.InvoiceID(Salestype.Text, TABLE & "_Header", Val(MAINFORM.Username.Tag), TInvoice.Tag, Val(TAccount.Tag), Format(DateValue, "dd/MM/yy"), "")
         LDeliveryBoy.Tag = 0
         If Delivery_Boy_Option = 1 Then
@@ -69,16 +79,6 @@ Partial Public Class Sales_Supermarket
         LCard.Text = "0.00"
         LVoucher.Text = "0.00"
         C_D_Delete.Visible = False
-        ' After a held bill is cleared, work returns to the original sales table in NEW mode, but
-        ' only if that table name contains "sales". TABLE must not be Nothing here, or ToLower
-        ' throws.
-        If TABLE.ToLower.Contains("hold") = True Then
-            If ORIGINALTABLE.ToLower.Contains("sales") Then
-                TABLE = ORIGINALTABLE 'REPLACE INSEAD OF SAVE POINT 
-                MODE = "NEW"
-            End If
-
-        End If
         ' Called last so visibility is applied after all totals and the table/mode have been
         ' reset.
         Visibility_Details("")

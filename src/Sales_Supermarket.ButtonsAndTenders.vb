@@ -226,7 +226,7 @@ Partial Public Class Sales_Supermarket
             Dim RES8_1 As New frmCheque
             RES8_1.LInvoicevalue.Text = BALANCEAMT : RES8_1.ChequeNo.Text = Cheque_No : RES8_1.ChequeDate.EditValue = Cheque_Date
             If RES8_1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Cheque_Bank = RES8_1.Bankname.Text : Cheque_BankID = Val(RES8_1.Bankname.Text.Split("~")(1)) : Cheque_No = RES8_1.ChequeNo.Text : Cheque_Date = RES8_1.ChequeDate.EditValue
+                Cheque_Bank = RES8_1.Bankname.Text : Cheque_BankID = Val(RES8_1.Bankname.Text.Split("~")(1)) : Cheque_No = RES8_1.ChequeNo.Text : Cheque_Date = RES8_1.ChequeDate.EditValue : LCheque.Text = Val(RES8_1.LInvoicevalue.Text)
             End If
             RES8_1.Dispose()
         End If

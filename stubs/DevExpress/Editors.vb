@@ -207,6 +207,7 @@ Namespace DevExpress.XtraEditors
     Public Class LabelControl
         Inherits BaseControl
         Private _autoSizeMode As LabelAutoSizeMode = LabelAutoSizeMode.Default
+        Private _textSize As Size
         Private _border As XC.BorderStyles = XC.BorderStyles.Default
 
         Public Sub New()
@@ -286,8 +287,17 @@ Namespace DevExpress.XtraEditors
             Else
                 Dim sz = TextRenderer.MeasureText(t, Font)
                 If img IsNot Nothing Then sz = New Size(Math.Max(sz.Width, img.Width), Math.Max(sz.Height, img.Height))
+                _textSize = sz
                 Size = sz
             End If
+        End Sub
+
+        ' A label left in the default size mode keeps its text's size when docked: docking only places it.
+        Protected Overrides Sub SetBoundsCore(x As Integer, y As Integer, width As Integer, height As Integer, specified As BoundsSpecified)
+            If Dock <> DockStyle.None AndAlso Not _textSize.IsEmpty AndAlso _autoSizeMode = LabelAutoSizeMode.Default Then
+                width = _textSize.Width : height = _textSize.Height
+            End If
+            MyBase.SetBoundsCore(x, y, width, height, specified)
         End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)

@@ -159,7 +159,7 @@ Partial Public Class Sales_Supermarket
             Dim pc As New DataTable
             Dim LBalances As String
             ' The balance is the ledger debit minus credit. Accounts of type 1 always show 0.
-            pc = Get_Datatable("Select Name,Address1,City,Phone1,ISNULL(CreditLimit,0) as Creditlimit,accounttype,Case When Accounttype<>1 Then (Select ISNULL (SUM(Debit),0)-ISNULL (SUM(Credit),0)  from S_B_AccountLedger wHERE Account=M.ID) else 0 End as Balance,Balancepoints from Master_Account M Where ID='" & TAccount.Tag & "'")
+            pc = Get_Datatable("Select Name,IsNull(Address1,'') as Address1,IsNull(City,'') as City,IsNull(Phone1,'') as Phone1,ISNULL(CreditLimit,0) as Creditlimit,accounttype,Case When Accounttype<>1 Then (Select ISNULL (SUM(Debit),0)-ISNULL (SUM(Credit),0)  from S_B_AccountLedger wHERE Account=M.ID) else 0 End as Balance,IsNull(Balancepoints,0) as Balancepoints from Master_Account M Where ID='" & TAccount.Tag & "'")
             ' If no row is found, the balance label is still rebuilt from the previous tag.
             If Not pc.Rows.Count = 0 Then
                 TAccount.Text = pc.Rows(0)("Name")
@@ -305,9 +305,8 @@ Partial Public Class Sales_Supermarket
             Dim FORM As New frmSalesBarcodeSticker
 
             If FORM.ShowDialog = Windows.Forms.DialogResult.OK Then
-                ' Splitting on vbCrLf uses only its first character, so each line may keep a
-                ' leading line feed; Val skips line feeds, so the batch number still parses.
-                Dim V() As String = FORM.TextBox1.Text.Split(vbCrLf)
+                ' Each non-blank line is one sticker; line breaks and blank lines are skipped.
+                Dim V() As String = FORM.TextBox1.Text.Split(vbCrLf.ToCharArray, StringSplitOptions.RemoveEmptyEntries)
                 Dim Z() As String
                 Dim ZBatchNo As String
                 Dim ZQty As Decimal
@@ -318,16 +317,14 @@ Partial Public Class Sales_Supermarket
                     ' Barcode_Sep is converted to a single character, so only its first character
                     ' splits the line.
                     Z = V(J).Split(Barcode_Sep)
-                    ' Val keeps only the leading number, so leading zeros are dropped, "00123"
-                    ' becomes "123", and the lookup below compares that text.
-                    ZBatchNo = Val(Z(0).Replace(vbCrLf, ""))
+                    ' The batch code is kept as text, so "00123" stays "00123".
+                    ZBatchNo = Z(0).Trim
                     ' The second field is scaled by 0.001, so 1250 becomes a quantity of 1.250. A
-                    ' line with no separator, including an empty trailing line, throws here and
-                    ' stops the loop, so rows already added stay in the grid and the function
-                    ' returns False.
+                    ' line with no separator throws here and stops the loop, so rows already added
+                    ' stay in the grid and the function returns False.
                     ZQty = Val(Z(1)) * 0.001
                     ' A batch that is not found, or that has StopSales set, gives an ID of 0.
-                    BATCHID = SingleInteger("SELECT ID FROM MASTER_BATCHLIST WHERE  (BATCHNO='" & ZBatchNo & "' or Alternatebarcode='" & ZBatchNo & "') AND ISNULL(StopSales,0)=0", False)
+                    BATCHID = SingleInteger("SELECT ID FROM MASTER_BATCHLIST WHERE  (BATCHNO='" & ZBatchNo.Replace("'", "''") & "' or Alternatebarcode='" & ZBatchNo.Replace("'", "''") & "') AND ISNULL(StopSales,0)=0", False)
                     Grid_Row_BatchAdd_Only(BATCHID, "Textbox")
                     ' This assumes the batch row just added is the last row of the grid.
                     ROWINDEX = PGrid.Rows.Count - 1

@@ -419,12 +419,15 @@ Partial Public Class Sales_Supermarket
             If ColumnName = "DiscountRate" Then 'FROM DIS% TO DISAMOUNT
 
                 DiscountRate = Val(PGrid.CurrentRow.Cells("DiscountRate").Value)
-                UnitQty = PGrid.CurrentRow.Cells("UnitQty").Value
+                ' The same quantity as the reverse conversion below: UnitQty on rows with Tag 1,
+                ' Quantity on others, times the weight on weighing-scale rows.
+                UnitQty = If(PGrid.CurrentRow.Tag = 1, Val(PGrid.CurrentRow.Cells("UnitQty").Value), Val(PGrid.CurrentRow.Cells("Quantity").Value))
+                If Val(PGrid.CurrentRow.Cells("Weightscale").Tag) = 1 Then UnitQty *= Val(PGrid.CurrentRow.Cells("Weight").Value)
 
                 PGrid.CurrentRow.Cells("DiscountRate").Value = DiscountRate
 
-                ' The discount is the rate times the percent times UnitQty. Example: a rate of 50
-                ' at 10% with a UnitQty of 3 gives 15.
+                ' The discount is the rate times the percent times that quantity. Example: a rate
+                ' of 50 at 10% with a quantity of 3 gives 15.
                 Discount = ((Actualrate * (DiscountRate / 100)) * UnitQty)
 
                 PGrid.CurrentRow.Cells("DiscountAmount").Value = Discount

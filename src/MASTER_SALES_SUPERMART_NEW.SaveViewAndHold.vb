@@ -723,7 +723,7 @@ End Try
             If TableName = "HOLD" And ALLOW_UNHOLD_TO_ALL_USER = 0 Then
                 Condition = " And SH.Username='" & Val(MAINFORM.Username.Tag) & "' and Sb.Username='" & Val(MAINFORM.Username.Tag) & "' "
             End If
-            DT = Get_Datatable("Select IsNull(sh.Taxable,0) as Taxable,IsNull(CardDescription,'') as CardDescription,Isnull(BankReceipt,0) as Card,Isnull(Voucher,0) as Voucher,IsNull(CoupenQty,0) as CoupenQty ,IsNull(CoupenValue,0) as CoupenValue,IsNull(SB.Remarks1,'') as Remarks1,IsNull(SB.Remarks2,'') as DeliveryItem,IsNull(SB.SPInclrate,0) as SPLInclrate,SB.ID, IsNull(SH.DeliveryBoy,0) as Deliveryboy,IsNull((Select Name from Master_Account Where Sh.DeliveryBoy=ID),'') as DeliveryBoyname, SB.Product ,sb.inclrate,Sb.Weightscale,sb.weight,SH.TowardsVNo,SH.Pricelist,SB.Pricelist as BPriceList,IsNull(SB.Gross,0) As Gross,SB.Package,SB.BatchNo as BatchID,(Select BatchNo From Master_BatchList Where ID=SB.BatchNo) as BatchNo,IsNull(SB.DiscountRate,0) As DiscountRate,IsNull(SB.DiscountAmount,0)  As DiscountAmount,IsNull(SB.PurchaseRate,0)  As PurchaseRate,IsNull(SB.MRPRate,0)  As  MRPRate,IsNull(SB.SalesRate,0)  As SalesRate,IsNull(SB.Quantity,0)  As Quantity,SB.Unit,IsNull(SB.UnitQty,0)  As  UnitQty,(Select Name From Master_Product Where ID=SB.FreeProduct) As FreeProductName,IsNull((Select Name From Master_Size Where ID=(Select Min(Size) From Master_BatchList  Where SB.BatchNo =ID)),'') AS BSize,IsNull((Select Name From Master_Pattern Where ID=(Select Min(Pattern) From Master_BatchList  Where SB.BatchNo =ID)),'') AS BPattern,IsNull((Select Name From Master_Style Where ID=(Select Min(Style) From Master_BatchList  Where SB.BatchNo =ID)),'') AS BStyle,IsNull((Select Name From Master_Color Where ID=(Select Min(Color) From Master_BatchList  Where SB.BatchNo =ID)),'') AS BColor,(Select Name From Master_Account Where ID=SB.Salesman) As SalesmanName,SB.FreeProduct,SB.Salesman,IsNull(SB.FreeProductQty,0)  As FreeProductQty ,SB.TAX,IsNull(SB.TAXAmount,0)  As TAXAmount,IsNull(SB.NetAmount,0) As NetAmount,SH.Account,SH.Salesman,SH.Doctor,SH.Patient ,IsNull(SB.SP_Rate,0) as SP_Rate,IsNull(SB.NSP_Rate,0) as NSP_Rate,SH.Date,isnull(sb.othercostrate1,0) as othercostrate1,isnull(sb.othercostrate2,0) as othercostrate2,isnull(sb.othercostamount1,0) as othercostamount1,isnull(sb.othercostamount2,0) as othercostamount2,IsNull(sh.UserName,0) as UserName,SH.Discount1,SH.Netamount as TNetamount,IsNull(SH.CashRefund,0)+IsNull(Sh.Invoicevalue,0)-IsNull(Voucher,0)-IsNull(BankReceipt,0) as CashReceived,IsNull(Sh.Remarks2,0) as LName,IsNull(Sh.Remarks3,0) as Address,IsNull(Sh.Remarks5,'') as DeliveryPackages,IsNull(SB.Remarks6,'') as OwnDescription,IsNull(Points,0) as Points From " & TableName & "_Header SH Right Join " & TableName & "_Body SB On SH.VNo =SB.VNo Where SH.VNo='" & VNo.Replace("'", "''") & "' " & Condition & " Order By sb.ID")
+            DT = Get_Datatable("Select IsNull(sh.Taxable,0) as Taxable,IsNull(CardDescription,'') as CardDescription,Isnull(BankReceipt,0) as Card,Isnull(Voucher,0) as Voucher,IsNull(CoupenQty,0) as CoupenQty ,IsNull(CoupenValue,0) as CoupenValue,IsNull(SB.Remarks1,'') as Remarks1,IsNull(SB.Remarks2,'') as DeliveryItem,IsNull(SB.SPInclrate,0) as SPLInclrate,SB.ID, IsNull(SH.DeliveryBoy,0) as Deliveryboy,IsNull((Select Name from Master_Account Where Sh.DeliveryBoy=ID),'') as DeliveryBoyname, SB.Product ,IsNull(sb.inclrate,0) as inclrate,Sb.Weightscale,sb.weight,SH.TowardsVNo,SH.Pricelist,SB.Pricelist as BPriceList,IsNull(SB.Gross,0) As Gross,SB.Package,SB.BatchNo as BatchID,(Select BatchNo From Master_BatchList Where ID=SB.BatchNo) as BatchNo,IsNull(SB.DiscountRate,0) As DiscountRate,IsNull(SB.DiscountAmount,0)  As DiscountAmount,IsNull(SB.PurchaseRate,0)  As PurchaseRate,IsNull(SB.MRPRate,0)  As  MRPRate,IsNull(SB.SalesRate,0)  As SalesRate,IsNull(SB.Quantity,0)  As Quantity,SB.Unit,IsNull(SB.UnitQty,0)  As  UnitQty,(Select Name From Master_Product Where ID=SB.FreeProduct) As FreeProductName,IsNull((Select Name From Master_Size Where ID=(Select Min(Size) From Master_BatchList  Where SB.BatchNo =ID)),'') AS BSize,IsNull((Select Name From Master_Pattern Where ID=(Select Min(Pattern) From Master_BatchList  Where SB.BatchNo =ID)),'') AS BPattern,IsNull((Select Name From Master_Style Where ID=(Select Min(Style) From Master_BatchList  Where SB.BatchNo =ID)),'') AS BStyle,IsNull((Select Name From Master_Color Where ID=(Select Min(Color) From Master_BatchList  Where SB.BatchNo =ID)),'') AS BColor,(Select Name From Master_Account Where ID=SB.Salesman) As SalesmanName,SB.FreeProduct,SB.Salesman,IsNull(SB.FreeProductQty,0)  As FreeProductQty ,SB.TAX,IsNull(SB.TAXAmount,0)  As TAXAmount,IsNull(SB.NetAmount,0) As NetAmount,SH.Account,SH.Salesman,SH.Doctor,SH.Patient ,IsNull(SB.SP_Rate,0) as SP_Rate,IsNull(SB.NSP_Rate,0) as NSP_Rate,SH.Date,isnull(sb.othercostrate1,0) as othercostrate1,isnull(sb.othercostrate2,0) as othercostrate2,isnull(sb.othercostamount1,0) as othercostamount1,isnull(sb.othercostamount2,0) as othercostamount2,IsNull(sh.UserName,0) as UserName,SH.Discount1,SH.Netamount as TNetamount,IsNull(SH.CashRefund,0)+IsNull(Sh.Invoicevalue,0)-IsNull(Voucher,0)-IsNull(BankReceipt,0) as CashReceived,IsNull(Sh.Remarks2,0) as LName,IsNull(Sh.Remarks3,0) as Address,IsNull(Sh.Remarks5,'') as DeliveryPackages,IsNull(SB.Remarks6,'') as OwnDescription,IsNull(Points,0) as Points From " & TableName & "_Header SH Right Join " & TableName & "_Body SB On SH.VNo =SB.VNo Where SH.VNo='" & VNo.Replace("'", "''") & "' " & Condition & " Order By sb.ID")
             If DT.Rows.Count = 0 Then
                 VIEWDATA = True
                 Exit Sub
@@ -934,6 +934,7 @@ End Try
                 End Try
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
         End Try
         ' A found or recalled held bill keeps its points customer, points discount and salesman, and each line its own value before tax
@@ -1532,9 +1533,8 @@ End Try
             Dim FORM As New frmSalesBarcodeSticker
 
             If FORM.ShowDialog = Windows.Forms.DialogResult.OK Then
-                ' Splitting on vbCrLf uses only its first character, so each line may keep a
-                ' leading line feed; Val skips line feeds, so the batch number still parses.
-                Dim V() As String = FORM.TextBox1.Text.Split(vbCrLf)
+                ' Each non-blank line is one sticker; line breaks and blank lines are skipped.
+                Dim V() As String = FORM.TextBox1.Text.Split(vbCrLf.ToCharArray, StringSplitOptions.RemoveEmptyEntries)
                 Dim Z() As String
                 Dim ZBatchNo As String
                 Dim ZQty As Decimal
@@ -1545,16 +1545,14 @@ End Try
                     ' Barcode_Sep is converted to a single character, so only its first character
                     ' splits the line.
                     Z = V(J).Split(Barcode_Sep)
-                    ' Val keeps only the leading number, so leading zeros are dropped, "00123"
-                    ' becomes "123", and the lookup below compares that text.
-                    ZBatchNo = Val(Z(0).Replace(vbCrLf, ""))
+                    ' The batch code is kept as text, so "00123" stays "00123".
+                    ZBatchNo = Z(0).Trim
                     ' The second field is scaled by 0.001, so 1250 becomes a quantity of 1.250. A
-                    ' line with no separator, including an empty trailing line, throws here and
-                    ' stops the loop, so rows already added stay in the grid and the function
-                    ' returns False.
+                    ' line with no separator throws here and stops the loop, so rows already added
+                    ' stay in the grid and the function returns False.
                     ZQty = Val(Z(1)) * 0.001
                     ' A batch that is not found, or that has StopSales set, gives an ID of 0.
-                    BATCHID = SingleInteger("SELECT ID FROM MASTER_BATCHLIST WHERE  (BATCHNO='" & ZBatchNo & "' or Alternatebarcode='" & ZBatchNo & "') AND ISNULL(StopSales,0)=0", False)
+                    BATCHID = SingleInteger("SELECT ID FROM MASTER_BATCHLIST WHERE  (BATCHNO='" & Sql_Text(ZBatchNo) & "' or Alternatebarcode='" & Sql_Text(ZBatchNo) & "') AND ISNULL(StopSales,0)=0", False)
                     Grid_Row_BatchAdd_Only(BATCHID, "Textbox")
                     ' This assumes the batch row just added is the last row of the grid.
                     ROWINDEX = PGrid.Rows.Count - 1

@@ -650,6 +650,51 @@ Public Class SupermartTests
             Supermart.MartClose(F)
         End Try
     End Sub
+
+    ' Weighing stickers pasted with a blank line between them and a line break after: each batch code, leading zeros
+    ' and all, makes a line at its sticker's weight (thousandths after the separator).
+    <Fact>
+    Public Sub SupermartWeighingStickersEachMakeALine()
+        Sales.SalesExec("Insert Into General_Settings(Description,Value1,Value2,Value3,Value4) Values('Barcode_Weighing_Sticker','1','','','~')")
+        Program.MainForm().GENERAL_OPTIONS_1("Barcode_Weighing_Sticker") = "1" : Program.MainForm().GENERAL_OPTIONS_4("Barcode_Weighing_Sticker") = "~"
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Dim Rice = Sales.SalesProduct("MART RICE", "MRT030", 40)
+            Sales.SalesExec("Update Master_Product Set Batch=1 Where ID=@P0", Rice)
+            For Each B In {"00123", "00124"}
+                Sales.SalesExec("Insert Into Master_BatchList(Product,BatchNo,Package,BDescription,SalesRate,SalesRate1,SalesRate2,SalesRate3,PurchaseRate,MRP,Discount,FreeProductQty,Quantity) Values(@P0,@P1,'','',40,40,40,40,32,40,0,0,10)", Rice, B)
+            Next
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, LanvaTec.frmSalesBarcodeSticker)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  S.TextBox1.Text = "00123~01250" & vbCrLf & vbCrLf & "00124~00500" & vbCrLf
+                                  Session.ClickOn(S.OK_Button)
+                              End Sub, Sub() Sales.PressSales(F, "BTN_WeightSticker"))
+            Assert.Equal(2, F.PGrid.RowCount)
+            Assert.Equal(1.25D, CDec(F.PGrid.Rows(0).Cells("Quantity").Value))
+            Assert.Equal(0.5D, CDec(F.PGrid.Rows(1).Cells("Quantity").Value))
+        Finally
+            Sales.SalesExec("Delete From General_Settings Where Description='Barcode_Weighing_Sticker'")
+            Program.MainForm().GENERAL_OPTIONS_1("Barcode_Weighing_Sticker") = "0"
+            Supermart.MartClose(F)
+        End Try
+    End Sub
+
+    ' A found bill whose line holds no inclusive rate (the KOT screen stores its lines so) comes back whole.
+    <Fact>
+    Public Sub SupermartBillWithNoInclusiveRateIsFoundWhole()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SalesProduct("MART SALT", "MRT003", 20)
+            Supermart.MartScan(F, "MRT003")
+            Dim VNo = Supermart.MartSave(F, 20)
+            Sales.SalesExec("Update Sales_Body Set Inclrate=NULL Where VNo=@P0", VNo)
+            Supermart.MartSearch(F, VNo)
+            Assert.Equal(20D, CDec(Val(Sales.SalesText(F, "LInvoicevalue"))))
+        Finally
+            Supermart.MartClose(F)
+        End Try
+    End Sub
 End Class
 
 ' Drives the supermarket sales screen as a cashier does: scans into the barcode box, presses its keys and labels.

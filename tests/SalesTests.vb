@@ -740,6 +740,47 @@ Public Class SalesTests
             Sales.CloseSales(F)
         End Try
     End Sub
+
+    ' A bill the KOT screen saved (its lines carry no inclusive rate) is found on the sales screen with its lines whole.
+    <Fact>
+    Public Sub AKotBillIsFoundWithItsLinesWhole()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddKotProduct("HTL DOSA", "HD1", 45)
+        Hotel.AddKotTable("HTL T1", "TABLE")
+        Hotel.HotelAccount("HTL BOY", 6)
+        Session.Click(Program.MainForm().RT_KOT)
+        Dim Kot = Hotel.OpenedChild(Of frmHOTEL_KOT)()
+        Hotel.TakeOrder(Kot, "HTL T1", "HTL BOY", "HD1", 2)
+        Dim Bill = Kot.LVNo.Text
+        Program.Answering(Sub(D) Hotel.HotelReply(D, New List(Of String), "No"), Sub() Session.ClickOn(Kot.BTN_Save))
+        Kot.Close()
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.SearchBill(F, Bill)
+            Assert.Equal(2D, CDec(F.PGrid.Rows(0).Cells("Quantity").Value))
+            Assert.Equal(90D, CDec(F.PGrid.Rows(0).Cells("NetAmount").Value))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
+    ' A service line of a found bill shows a balance of 1, as it does when it is entered.
+    <Fact>
+    Public Sub AServiceLineOfAFoundBillShowsABalanceOfOne()
+        Session.Login("ADMIN", "admin")
+        Dim Fee = Sales.SalesProduct("SALES FEE", "SAL009", 50)
+        Sales.SalesExec("Update Master_Product Set ProductType='Service' Where ID=@P0", Fee)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL009")
+            Sales.SearchBill(F, Sales.SaveBill(F, 50))
+            Assert.Equal(1D, CDec(F.PGrid.Rows(0).Cells("BALANCEQTY").Value))
+        Finally
+            Sales.CloseSales(F)
+            ' A service product is listed in every product lookup; the other tests' lookups go without it.
+            Sales.SalesExec("Update Master_Product Set ProductType='Goods' Where ID=@P0", Fee)
+        End Try
+    End Sub
 End Class
 
 ' Drives the sales screens as a user does: products made the way the product screen's save writes them, cells typed into.

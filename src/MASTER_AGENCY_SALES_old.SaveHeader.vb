@@ -117,7 +117,7 @@ Partial Public Class MASTER_AGENCY_SALES_old
                     DividingFactorPoints = Val(MAINFORM.GENERAL_OPTIONS_2("POINTS")) 'GETTING DIVIDING VALUE FROM OPTIONS
                     DividingFactorCurrency = Val(MAINFORM.GENERAL_OPTIONS_3("POINTS")) 'GETTING DIVIDING VALUE FROM OPTIONS
 
-                    If MAINFORM.GENERAL_OPTIONS_3("POINTS") = "SPOTPOINTSDISCOUNT" Then
+                    If MAINFORM.GENERAL_OPTIONS_4("POINTS") = "SPOTPOINTDISCOUNT" Then
                         _PointsUsed = Val(LInvoicevalue.Text) / DividingFactorPoints * DividingFactorCurrency
                     Else
                         _POINTSCUSTOMERS = Val(LInvoicevalue.Text) / DividingFactorPoints * DividingFactorCurrency

@@ -155,7 +155,7 @@ Partial Public Class MASTER_AGENCY_SALES
                     Dim POINTS1 As Double = Val(MAINFORM.GENERAL_OPTIONS_2("POINTS"))
                     Dim POINTS2 As Double = Val(MAINFORM.GENERAL_OPTIONS_3("POINTS"))
 
-                    If MAINFORM.GENERAL_OPTIONS_3("POINTS") = "SPOTPOINTSDISCOUNT" Then
+                    If MAINFORM.GENERAL_OPTIONS_4("POINTS") = "SPOTPOINTDISCOUNT" Then
                         PointsDiscount = Val(LInvoicevalue.Text) / POINTS1 * POINTS2
                     Else
                         Pointsadd2 = Val(LInvoicevalue.Text) / POINTS1 * POINTS2

@@ -781,6 +781,34 @@ Public Class SalesTests
             Sales.SalesExec("Update Master_Product Set ProductType='Goods' Where ID=@P0", Fee)
         End Try
     End Sub
+
+    ' With spot points (one point for every 10 of the bill), a points customer's bill of 20 stores 2 as its point discount.
+    <Fact>
+    Public Sub SpotPointsAreStoredAsTheBillsPointDiscount()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES SALT", "SAL003", 20)
+        Hotel.HotelAccount("SALES POINTS BUYER", 3)
+        Dim M = Program.MainForm()
+        Dim Options = {M.GENERAL_OPTIONS_1, M.GENERAL_OPTIONS_2, M.GENERAL_OPTIONS_3, M.GENERAL_OPTIONS_4}
+        Dim Before = Options.Select(Function(O) O("POINTS")).ToArray()
+        Dim Spot = {"1", "10", "1", "SPOTPOINTDISCOUNT"}
+        For I = 0 To 3 : Options(I)("POINTS") = Spot(I) : Next
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Program.Answering(Sub(D)
+                                  Dim S = TryCast(D, frmSearchdialog)
+                                  If S Is Nothing Then Sales.SalesReply(D) : Exit Sub
+                                  S.SEARCHTXT.Text = "SALES POINTS BUYER"
+                                  Session.ClickOn(S.BTN_OK)
+                              End Sub, Sub() Sales.PressSales(F, "Pointscustomer"))
+            Sales.TypeCell(F, 0, "Barcode", "SAL003")
+            Dim VNo = Sales.SaveBill(F, 20)
+            Assert.Equal(2D, CDec(Sales.SalesScalar("Select PointDiscount From Sales_Header Where VNo=@P0", VNo)))
+        Finally
+            Sales.CloseSales(F)
+            For I = 0 To 3 : Options(I)("POINTS") = Before(I) : Next
+        End Try
+    End Sub
 End Class
 
 ' Drives the sales screens as a user does: products made the way the product screen's save writes them, cells typed into.

@@ -12,8 +12,8 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
     ''' <summary>
     ''' Puts the batch given by BatchValue on PGrid, reusing the row BATCHEXIST reports or appending
     ''' one. It fills the unit, rate, tax, cess and free-product cells, then recalculates the
-    ''' totals. Any error ends the method silently. If the error comes after a new row is appended,
-    ''' that row stays partly filled.
+    ''' totals. Any error ends the method and shows its message. If the error comes after a new row is
+    ''' appended, that row stays partly filled.
     ''' </summary>
     Public Sub Grid_Row_BatchAdd_Only(ByVal BatchValue As String, ByVal Indexfrom As String, Optional ByVal ExistQty As String = "ExistQty")
         Try
@@ -64,6 +64,7 @@ Partial Public Class MASTER_SALES_SUPERMART_NEW
             Dim BatchNo As String = DT.Rows(0)("BatchNO")
             Dim newDescription As String = ""
             Dim nagaraj1 As Decimal = 0
+            Dim RateReply As String = ""
             ' Batch "*" is an open item. Setting Index to 10001 always gives it a new row, even
             ' when the same batch is already on the bill.
             If BatchNo = "*" Then
@@ -84,9 +85,12 @@ SalesDiscAmt:   If Manual_Tamil_Dummy_Product = 1 Then
                     GoTo SalesDiscAmt
                 End If
 
-' The reply is converted straight to Decimal, so a blank, cancelled or non-numeric rate throws and
-' the outer handler ends the method before any row is added. Only a numeric zero asks again.
-SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own Salesrate")
+' A blank or cancelled rate ends the method before any row is added. The reply is converted
+' straight to Decimal, so a non-numeric rate throws and the outer handler shows the error. Only a
+' numeric zero asks again.
+SalesDiscAmt1:  RateReply = InputBox("Enter " & newDescription & " Rate?", "Own Salesrate")
+                If RateReply = "" Then Exit Sub
+                nagaraj1 = RateReply
                 If Val(nagaraj1) = 0 Then
                     GoTo SalesDiscAmt1
                 End If
@@ -327,11 +331,11 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
                 ' SALE".
                 If PGrid.Rows(Index).Cells("SalesRate").Value <= PGrid.Rows(Index).Cells("PurchaseRate").Value Then
                     PGrid.Rows(Index).DefaultCellStyle.ForeColor = Color.Red
-                    PGrid.Rows(Index).DefaultCellStyle.Font = New Font(PGrid.RowsDefaultCellStyle.Font, FontStyle.Strikeout)
+                    PGrid.Rows(Index).DefaultCellStyle.Font = New Font(PGrid.DefaultCellStyle.Font, FontStyle.Strikeout)
                     ErrorLable.Text = "LOSS OF SALE"
                 ElseIf PGrid.Rows(Index).Cells("BALANCEQTY").Value <= 0 Then
                     PGrid.Rows(Index).DefaultCellStyle.ForeColor = Color.Red
-                    PGrid.Rows(Index).DefaultCellStyle.Font = New Font(PGrid.RowsDefaultCellStyle.Font, FontStyle.Underline)
+                    PGrid.Rows(Index).DefaultCellStyle.Font = New Font(PGrid.DefaultCellStyle.Font, FontStyle.Underline)
                     ErrorLable.Text = "NEGATIVE STOCK"
                 End If
             End If
@@ -362,7 +366,7 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
             Warningcolors(Index)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

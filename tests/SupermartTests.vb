@@ -695,6 +695,25 @@ Public Class SupermartTests
             Supermart.MartClose(F)
         End Try
     End Sub
+
+    ' With the sales alert on, a batch with no stock is marked NEGATIVE STOCK and its line still comes into the bill.
+    <Fact>
+    Public Sub SupermartAlertedBatchIsStillBilled()
+        Dim F = Supermart.MartOpen(Program.MainForm().SI_SALES_INVOICE)
+        Dim Before = Program.MainForm().GENERAL_OPTIONS_1("SALESALERT")
+        Program.MainForm().GENERAL_OPTIONS_1("SALESALERT") = "1"
+        Try
+            Dim Jam = Sales.SalesProduct("MART JAM", "MRT020", 30)
+            Sales.SalesExec("Update Master_Product Set Batch=1 Where ID=@P0", Jam)
+            If Sales.SalesScalar("Select ID From Master_BatchList Where BatchNo='JAM01'") Is Nothing Then Sales.SalesExec("Insert Into Master_BatchList(Product,BatchNo,Package,BDescription,SalesRate,SalesRate1,SalesRate2,SalesRate3,PurchaseRate,MRP,Discount,FreeProductQty,Quantity) Values(@P0,'JAM01','','',30,30,30,30,24,30,0,0,10)", Jam)
+            Supermart.MartScan(F, "JAM01")
+            Assert.Equal("NEGATIVE STOCK", Sales.SalesText(F, "ErrorLable"))
+            Assert.Equal(30D, CDec(Val(Sales.SalesText(F, "LInvoicevalue"))))
+        Finally
+            Program.MainForm().GENERAL_OPTIONS_1("SALESALERT") = Before
+            Supermart.MartClose(F)
+        End Try
+    End Sub
 End Class
 
 ' Drives the supermarket sales screen as a cashier does: scans into the barcode box, presses its keys and labels.

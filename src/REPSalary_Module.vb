@@ -233,12 +233,14 @@ Public Class REPSalary_Module
         Try
             Dim ID As Integer = Val(DGV.Rows(i).Cells("Column1").Value)
             Dim Name As String = DGV.Rows(i).Cells("Column2").Value
-            ' The voucher number comes from today's date plus the staff ID, not from the selected
-            ' month. This allows one voucher per staff member per calendar month.
-            Dim VNO As String = Format(Now.Date, "yyyy-MMM-" & ID)
-            ' An empty or cancelled input box gives 0, which is still posted.
-            Dim N_Amt As Integer = Val(InputBox(Name & vbNewLine & " Payment Rs.", Name & " Payment", ""))
-            ' Deleting first makes a repeat payment in the same month replace the earlier voucher.
+            ' The voucher number comes from the selected salary month plus the staff ID. This allows
+            ' one voucher per staff member per salary month.
+            Dim VNO As String = Monthname.Replace("'", "''") & "-" & ID
+            ' An empty or cancelled input box posts nothing and keeps the earlier voucher.
+            Dim Entered As String = InputBox(Name & vbNewLine & " Payment Rs.", Name & " Payment", "")
+            If Entered.Trim = "" Then Exit Sub
+            Dim N_Amt As Integer = Val(Entered)
+            ' Deleting first makes a repeat payment for the same salary month replace the earlier voucher.
             Cmd_Execute("Delete from Cash_Body Where VNo='" & VNO & "'")
             Cmd_Execute("Delete from Cash_Header Where VNo='" & VNO & "'")
             Cmd_Execute("INSERT INTO Cash_Header(Date,Type,VNo,Contra,Account,AccountType,NetAmount,Remarks,Username,Company)VALUES (Convert(Date,Getdate()),'CASHPAYMENT','" & VNO & "','22','37','','" & N_Amt & "','','" & Val(MAINFORM.Username.Tag) & "','1')")

@@ -142,6 +142,41 @@ Public Class PayrollTests
         End Using
         Session.Logout()
     End Sub
+
+    ' Salary payments from the salary report: two months' salaries paid on one day keep a voucher each, and a
+    ' cancelled amount box keeps the payment made before.
+    <Fact>
+    Public Sub EachSalaryMonthKeepsItsPaymentAndACancelledAmountKeepsIt()
+        Session.Login("ADMIN", "admin")
+        Dim Staff = Payroll.StaffAccount("PAY EVE", 10000)
+        Using Screen As New REPSalary_Module
+            Screen.Show()
+            For M As Integer = 3 To 4
+                Sql_Execute("Insert Into Staffholidays_master(Name,Date,Duties,Holidays,Monthdays)Values(@p0,@p1,20,10,30)", Format(New Date(2021, M, 1), "MMM-yyyy") & "-Salary", New Date(2021, M, 1))
+                Sql_Execute("Insert Into Staffattendance_Body(Account,Date,Duty)Values(@p0,@p1,10)", Staff, New Date(2021, M, 5))
+            Next
+            For Each Pay In {"Mar-2021-Salary|100", "Apr-2021-Salary|200", "Apr-2021-Salary|"}
+                Dim Month = Pay.Split("|"c)(0), Amount = Pay.Split("|"c)(1)
+                Program.Answering(Sub(F)
+                                      Dim S = TryCast(F, frmSEARCH)
+                                      If S Is Nothing Then Exit Sub
+                                      S.DGV.CurrentCell = S.DGV.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(1).Value) = Month).Cells(1)
+                                      Hotel.RaiseOn(S.DGV, "OnDoubleClick", EventArgs.Empty)
+                                  End Sub, Sub() Session.ClickOn(Screen.Attendance))
+                Dim Until = Now.AddSeconds(30)
+                While Screen.LPStatus.Text <> "100%" AndAlso Now < Until
+                    Application.DoEvents()
+                End While
+                Screen.LPStatus.Text = ""
+                Program.Answering(Sub(F)
+                                      Program.Controls(F).OfType(Of TextBox).First().Text = Amount
+                                      Program.Press(F, If(Amount = "", "Cancel", "OK"))
+                                  End Sub, Sub() Screen.PayToAmount(0))
+            Next
+        End Using
+        Assert.Equal(300D, Sql_Decimal("Select IsNull(Sum(Amount),0) from Cash_Body Where Account=@p0", Staff))
+        Session.Logout()
+    End Sub
 End Class
 
 ' The payroll user's steps, through the program's screens.

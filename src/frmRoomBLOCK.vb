@@ -42,8 +42,8 @@ Public Class frmRoomBLOCK
         End Try
 
         If Me.DGV.Columns(e.ColumnIndex).Name = Reason.Name Then
-            Dim str As String = InputBox("Enter Reason For Blocked Room?", "Reason")
-            ' InputBox returns an empty string on Cancel, so cancelling saves an empty reason.
+            Dim str As String = General_Class.Cus_Msg_Box("Reason", "Enter Reason For Blocked Room?", True, CellValue, "INPUTOKCANCEL")
+            ' Cancel gives back the reason shown, so cancelling keeps the stored reason.
             If General_Class.Cmd_Execute("Update HotelroomBlock_body SET Reason=N'" & str.Replace("'", "''") & "' Where ID='" & Val(Me.DGV.Rows(e.RowIndex).Tag) & "'") Then Me.DGV.Rows(e.RowIndex).Cells(Reason.Name).Value = str
 
         ElseIf Me.DGV.Columns(e.ColumnIndex).Name = Status.Name Then

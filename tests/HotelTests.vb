@@ -29,6 +29,23 @@ Public Class HotelTests
         Session.Logout()
     End Sub
 
+    ' Front office's room block: Cancel on the reason prompt keeps the stored reason.
+    <Fact>
+    Public Sub CancellingABlockedRoomsReasonPromptKeepsTheReason()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddRoomCharge("HTL STANDARD", 1500, 2)
+        Hotel.AddHotelRoom("817", "HTL STANDARD")
+        Sql_Execute("Insert Into HotelroomBlock_body(RoomNo,StartTime,FinishTime,Status,Reason)Values((Select ID from Master_Room Where RoomNo='817'),GetDate(),GetDate()+2,'Blocked','LEAK')")
+        Session.Click(Program.MainForm().FO_FRONTOFFICE)
+        Dim FrontOffice = Hotel.OpenedChild(Of frmFrontoffice)()
+        FrontOffice.BTN_Block.PerformClick()
+        Dim Block = Hotel.HostedScreen(Of frmRoomBLOCK)(FrontOffice)
+        Dim Row = Block.DGV.Rows.Cast(Of DataGridViewRow).Single(Function(R) CStr(R.Cells(Block.Roomno.Name).Value) = "817")
+        Program.Answering(Sub(F) Program.Press(F, "Cancel"), Sub() Hotel.RaiseOn(Block.DGV, "OnCellClick", New DataGridViewCellEventArgs(Block.Reason.Index, Row.Index)))
+        Assert.Equal("LEAK", Sql_String("Select Reason from HotelroomBlock_body Where RoomNo=(Select ID from Master_Room Where RoomNo='817')"))
+        Session.Logout()
+    End Sub
+
     <Fact>
     Public Sub AGuestIsBookedCheckedInGivenAKotAndCheckedOutWithTheBill()
         Session.Login("ADMIN", "admin")

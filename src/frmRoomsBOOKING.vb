@@ -36,7 +36,7 @@ Public Class frmRoomsBOOKING
                 ' the voucher ID with Val.
                 Chk.Name = Val(DT.Rows(ik)("ID"))
                 Chk.AccessibleName = Val(DT.Rows(ik)("ID"))
-                RoomNS = RoomNo_Listinfo(RoomID_List(Chk.Name))
+                RoomNS = RoomNo_Listinfo(RoomID_List(Chk.Name), Chk.Name)
                 Chk.AccessibleDefaultActionDescription = RoomNS
                 ' SelectRoom reads the room label back by taking the text after the first colon of
                 ' the first line, so the "Room No :(" prefix must stay on the first line.
@@ -97,13 +97,13 @@ Public Class frmRoomsBOOKING
         End Try
         Return list
     End Function
-    Function RoomNo_Listinfo(al As ArrayList) As String
+    Function RoomNo_Listinfo(al As ArrayList, vnoid As Integer) As String
         Dim Listst As String = ""
         Try
             For II As Integer = 0 To al.Count - 1
-                ' Each room adds " qty-number". For example, a RoomQty of 2 for room number 105
-                ' adds " 2-105".
-                Listst &= " " & General_Class.SingleString("Select RoomQty from Hotelroombooking_Body where roomno='" & al(II) & "'") & "-" & General_Class.SingleString("Select RoomNo from Master_Room Where ID='" & al(II) & "'")
+                ' Each room adds " qty-number", the quantity booked under this voucher. For
+                ' example, a RoomQty of 2 for room number 105 adds " 2-105".
+                Listst &= " " & General_Class.SingleString("Select RoomQty from Hotelroombooking_Body where roomno='" & al(II) & "' And VNo='" & vnoid & "'") & "-" & General_Class.SingleString("Select RoomNo from Master_Room Where ID='" & al(II) & "'")
             Next
         Catch ex As Exception
 

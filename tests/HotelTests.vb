@@ -29,6 +29,26 @@ Public Class HotelTests
         Session.Logout()
     End Sub
 
+    ' A reserved booking's tile shows the room quantity of its own booking, not of an earlier one of the same room.
+    <Fact>
+    Public Sub AReservedTileShowsItsOwnRoomQuantity()
+        Session.Login("ADMIN", "admin")
+        Hotel.AddRoomCharge("HTL STANDARD", 1500, 2)
+        Hotel.AddHotelRoom("818", "HTL STANDARD")
+        Dim Guest = Hotel.HotelAccount("HTL GUEST", 3)
+        Hotel.HotelAccount("HTL BOY", 6)
+        ' An earlier booking line of the room, for 3.
+        Sql_Execute("Insert Into HotelRoomBooking_Body(VNo,RoomNo,RoomQty)Values(0,(Select ID from Master_Room Where RoomNo='818'),3)")
+        Session.Click(Program.MainForm().FO_FRONTOFFICE)
+        Dim FrontOffice = Hotel.OpenedChild(Of frmFrontoffice)()
+        Hotel.BookRoom(Hotel.HostedScreen(Of frmRoomBOOK)(FrontOffice), "818", "HTL GUEST")
+        Dim Booking = CInt(Sql_Decimal("Select Max(ID) from HotelBooking_Body Where AccountID=@p0 And Status='BOOKING'", Guest))
+        FrontOffice.BTN_Reserved.PerformClick()
+        Dim Tile = Program.Controls(Hotel.HostedScreen(Of frmRoomsBOOKING)(FrontOffice).Floor).OfType(Of CheckBox).First(Function(C) C.Name = Booking.ToString)
+        Assert.StartsWith("Room No :( " & Sql_String("Select RoomQty from HotelRoomBooking_Body Where VNo=@p0", Booking) & "-818 )", Tile.Text)
+        Session.Logout()
+    End Sub
+
     ' Front office's room block: Cancel on the reason prompt keeps the stored reason.
     <Fact>
     Public Sub CancellingABlockedRoomsReasonPromptKeepsTheReason()

@@ -630,6 +630,35 @@ Public Class StockTests
         Assert.Equal({VNo, "STK SUGAR", "2"}, Loaded)
     End Sub
 
+    ' Location transfer: a saved transfer found by Search while another location is shown counts the stock at the
+    ' transfer's own location.
+    <Fact>
+    Public Sub ALoadedLocationTransferCountsStockAtItsOwnLocation()
+        StockSteps.StkStockAt("STK PEPPER", "STK STORE J", 5)
+        StockSteps.StkLocation("STK STORE K")
+        Dim F = Program.MainForm()
+        Session.Click(F.PR_LOCATIONTRANSFER)
+        Dim T = F.MdiChildren.OfType(Of frmLocationTransfer)().Last()
+        T.SCompany.Text = F.CompanyName.Caption
+        T.SLocation.Text = "STK STORE K"
+        T.TCode.Text = "STKPEPPER"
+        T.BTN_Add.PerformClick()
+        T.Pgrid.Rows(0).Cells(T.MQty.Name).Value = 2
+        StockSteps.StkRaise(T.Pgrid, "OnCellEndEdit", New DataGridViewCellEventArgs(T.MQty.Index, 0))
+        T.Pgrid.Rows(0).Cells(T.Rate.Name).Value = 10
+        StockSteps.StkRaise(T.Pgrid, "OnCellEndEdit", New DataGridViewCellEventArgs(T.Rate.Index, 0))
+        Dim VNo = T.TInvoice.Text
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() StockSteps.StkPress(T.BTNSave))
+        T.SLocation.Text = "STK STORE J"
+        StockSteps.StkAnswering(Sub(D)
+                                    Dim S = TryCast(D, frmSearchdialog)
+                                    If S Is Nothing Then PurchaseScreen.PurAnswer(D) Else StockSteps.StkPick(S, VNo)
+                                End Sub, Sub() StockSteps.StkPress(T.BTNSearch))
+        Dim AtTarget = CStr(T.Pgrid.Rows(0).Cells(T.TLStock.Name).Value)
+        StockSteps.StkAnswering(Sub(D) StockSteps.StkMessage(D, New List(Of String)), Sub() T.Close())
+        Assert.Equal("2", AtTarget)
+    End Sub
+
     ' Internal transfer: stock issued from its location and received at the chosen one; Print saves the transfer and
     ' prints it by its default format (a page in Prints/).
     <Fact>

@@ -111,16 +111,16 @@ Partial Public Class Agency_GENERALOPTION
             End If
             MAINFORM.GENERAL_OPTIONS_4.Add(Fieldname, Values4)
             ' Memory is updated before the database, so if the database call fails, the new
-            ' values stay in use for this session and no message is shown.
+            ' values stay in use for this session and a message says the save failed.
             Dim res As Boolean = False
             If General_Class.SingleInteger("Select Count(*) From General_Settings WHERE DESCRIPTION='" & SqlValue(Fieldname) & "'", False) = 0 Then
                 res = General_Class.Cmd_Execute("Insert Into General_Settings (Value1,Value2,Value3,Value4,DESCRIPTION)Values('" & SqlValue(Values1) & "','" & SqlValue(Values2) & "','" & SqlValue(Values3) & "','" & SqlValue(Values4) & "','" & SqlValue(Fieldname) & "')")
             Else
                 res = General_Class.Cmd_Execute("UPDATE General_Settings SET Value1='" & SqlValue(Values1) & "',Value2='" & SqlValue(Values2) & "',Value3='" & SqlValue(Values3) & "',Value4='" & SqlValue(Values4) & "' WHERE DESCRIPTION='" & SqlValue(Fieldname) & "'")
             End If
-            If res Then MsgBox("Stored Successfully")
+            If res Then MsgBox("Stored Successfully") Else MsgBox("Try Again! Failed")
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub UserButton_Click(sender As System.Object, e As System.EventArgs) Handles BTN_Accounts_Entry_Options.Click, BTN_SALES_DISABLE_OPTIONS.Click, BTN_DASHBOARD_HIDE.Click, BTN_PRODUCT_OPTION.Click

@@ -441,7 +441,7 @@ Partial Public Class MASTER_REPORT2
 
 
                 For ik As Integer = 0 To GridView1.RowCount - 1
-                    ClAmt += Val(GridView1.GetRowCellValue(ik, GridView1.Columns(8)))
+                    If Not IsDBNull(GridView1.GetRowCellValue(ik, GridView1.Columns(8))) Then ClAmt += Val(GridView1.GetRowCellValue(ik, GridView1.Columns(8)))
 
                     GridView1.SetRowCellValue(ik, GridView1.Columns(8), ClAmt)
 

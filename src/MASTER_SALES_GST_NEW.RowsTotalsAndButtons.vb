@@ -1551,11 +1551,11 @@ SalesDiscAmt1:  nagaraj1 = InputBox("Enter " & newDescription & " Rate?", "Own S
                 ' SALE".
                 If PGrid.Rows(Index).Cells("SalesRate").Value <= PGrid.Rows(Index).Cells("PurchaseRate").Value Then
                     PGrid.Rows(Index).DefaultCellStyle.ForeColor = Color.Red
-                    PGrid.Rows(Index).DefaultCellStyle.Font = New Font(PGrid.RowsDefaultCellStyle.Font, FontStyle.Strikeout)
+                    PGrid.Rows(Index).DefaultCellStyle.Font = New Font(PGrid.DefaultCellStyle.Font, FontStyle.Strikeout)
                     ErrorLable.Text = "LOSS OF SALE"
                 ElseIf PGrid.Rows(Index).Cells("BALANCEQTY").Value <= 0 Then
                     PGrid.Rows(Index).DefaultCellStyle.ForeColor = Color.Red
-                    PGrid.Rows(Index).DefaultCellStyle.Font = New Font(PGrid.RowsDefaultCellStyle.Font, FontStyle.Underline)
+                    PGrid.Rows(Index).DefaultCellStyle.Font = New Font(PGrid.DefaultCellStyle.Font, FontStyle.Underline)
                     ErrorLable.Text = "NEGATIVE STOCK"
                 End If
             End If

@@ -299,11 +299,11 @@ ENTERTAMILRATE:
             If MAINFORM.GENERAL_OPTIONS_1("SALESALERT") = 1 Then
                 If PGrid.Rows(Rowindex).Cells("SalesRate").Value <= PGrid.Rows(Rowindex).Cells("PurchaseRate").Value Then
                     PGrid.Rows(Rowindex).DefaultCellStyle.ForeColor = Drawing.Color.Red
-                    PGrid.Rows(Rowindex).DefaultCellStyle.Font = New Drawing.Font(PGrid.RowsDefaultCellStyle.Font, Drawing.FontStyle.Strikeout)
+                    PGrid.Rows(Rowindex).DefaultCellStyle.Font = New Drawing.Font(PGrid.DefaultCellStyle.Font, Drawing.FontStyle.Strikeout)
                     ErrorLable.Text = "LOSS OF SALE"
                 ElseIf PGrid.Rows(Rowindex).Cells("BALANCEQTY").Value <= 0 Then
                     PGrid.Rows(Rowindex).DefaultCellStyle.ForeColor = Drawing.Color.Red
-                    PGrid.Rows(Rowindex).DefaultCellStyle.Font = New Drawing.Font(PGrid.RowsDefaultCellStyle.Font, Drawing.FontStyle.Underline)
+                    PGrid.Rows(Rowindex).DefaultCellStyle.Font = New Drawing.Font(PGrid.DefaultCellStyle.Font, Drawing.FontStyle.Underline)
                     ErrorLable.Text = "NEGATIVE STOCK"
                 End If
             End If

@@ -245,12 +245,12 @@ NEW_SALES_RATE:
             If MAINFORM.GENERAL_OPTIONS_1("SALESALERT") = 1 Then
                 If PGrid.Rows(RowNo).Cells("SalesRate").Value <= PGrid.Rows(RowNo).Cells("PurchaseRate").Value Then
                     PGrid.Rows(RowNo).DefaultCellStyle.ForeColor = Color.Red
-                    PGrid.Rows(RowNo).DefaultCellStyle.Font = New Font(PGrid.RowsDefaultCellStyle.Font, FontStyle.Strikeout)
+                    PGrid.Rows(RowNo).DefaultCellStyle.Font = New Font(PGrid.DefaultCellStyle.Font, FontStyle.Strikeout)
                     LStatus.Text = "LOSS OF SALE"
                 Else
                     If PGrid.Rows(RowNo).Cells("BALANCEQTY").Value <= 0 Then
                         PGrid.Rows(RowNo).DefaultCellStyle.ForeColor = Color.Red
-                        PGrid.Rows(RowNo).DefaultCellStyle.Font = New Font(PGrid.RowsDefaultCellStyle.Font, FontStyle.Underline)
+                        PGrid.Rows(RowNo).DefaultCellStyle.Font = New Font(PGrid.DefaultCellStyle.Font, FontStyle.Underline)
                         LStatus.Text = "NEGATIVE STOCK"
                     End If
                 End If

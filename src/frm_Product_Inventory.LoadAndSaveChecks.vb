@@ -163,7 +163,7 @@ Partial Public Class frm_Product_Inventory
     End Sub
 
     Public Function SpecialConditions() As Boolean
-        If General_Class.SingleInteger("SELECT COUNT(*) FROM MASTER_PRODUCT WHERE ID<>'" & IDTxt.Text & "' AND Name='" & NameTxt.Text.Replace("'", "''") & "'", False) > 0 Then
+        If General_Class.SingleInteger("SELECT COUNT(*) FROM MASTER_PRODUCT WHERE ID<>'" & IDTxt.Text & "' AND Name=N'" & NameTxt.Text.Replace("'", "''") & "'", False) > 0 Then
             MsgBox("Already Exist,Change Name", MsgBoxStyle.Exclamation)
             NameTxt.Focus()
             Return False

@@ -324,6 +324,7 @@ Partial Public Class MASTER_AGENCY_SALES
                 If PGrid.RowCount <> 0 Then
                     If Cus_Msg_Box("Additional Sales", "Already Some product added! " & vbCrLf & "If you change Additional Rate  " & vbCrLf & "then Price will change all existing product " & vbCrLf & "Do you want update?", False, "", "YESNO") <> "YES" Then Exit Sub
                 End If
+                Dim Old_Value As Decimal = Val(LAdditional.Text)
                 ' An empty or cancelled entry gives 0.
                 Dim Value As Decimal = Val(Cus_Msg_Box("Additional Sales % ", "Additional?", True, Val(LAdditional.Text), "OK"))
                 If Value >= 0 Then
@@ -331,16 +332,16 @@ Partial Public Class MASTER_AGENCY_SALES
                 End If
                 For C As Int16 = 0 To PGrid.Rows.Count - 2
                     Try
-                        ' Applied on top of the current rate, so repeated F5 presses compound. For
-                        ' example, 200 at 5% becomes 210, then 220.5.
-                        If Val(LAdditional.Text) >= 0.01 Then
+                        ' A changed percentage is applied to each line's rate before the old one: 200 at
+                        ' 5% becomes 210; then 10% gives 220, and 0 gives 200 again.
+                        If Val(LAdditional.Text) <> Old_Value Then
                             ' For inclusive-rate rows, only the tooltip shows the raised rate; the
                             ' cell value is left unchanged.
                             If Val(PGrid.Rows(C).Cells("inclrate").Tag) = 1 Then
                                 Dim r As Decimal = Val(PGrid.Rows(C).Cells("Inclrate").Value) * Val(LAdditional.Text) / 100
                                 PGrid.Rows(C).Cells(Inclrate.Name).ToolTipText = PGrid.Rows(C).Cells(Inclrate.Name).Value + r
                             Else
-                                Dim P As Decimal = Val(PGrid.Rows(C).Cells("SalesRate").Value) * Val(LAdditional.Text) / 100
+                                Dim P As Decimal = Val(PGrid.Rows(C).Cells("SalesRate").Value) * (Val(LAdditional.Text) - Old_Value) / (100 + Old_Value)
                                 PGrid.Rows(C).Cells("SalesRate").Value = PGrid.Rows(C).Cells("SalesRate").Value + P
                             End If
                         End If

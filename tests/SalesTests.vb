@@ -142,6 +142,25 @@ Public Class SalesTests
         End Try
     End Sub
 
+    ' F5 sets the additional sales percentage on the lines already billed, each time on the line's own rate:
+    ' 200 at 5% is 210, then 10% makes it 220, not 231.
+    <Fact>
+    Public Sub TheAdditionalPercentageIsTakenOnTheLinesOwnRate()
+        Session.Login("ADMIN", "admin")
+        Sales.SalesProduct("SALES EXTRA", "SAL051", 200)
+        Dim F = Sales.OpenSales(Program.MainForm().SI_SALES_INVOICE)
+        Try
+            Sales.TypeCell(F, 0, "Barcode", "SAL051")
+            For Each Percent In {"5", "10"}
+                Dim Inputs As New Queue(Of String)({Percent})
+                Program.Answering(Sub(D) AccReply(D, Inputs), Sub() AccKey(F, Keys.F5))
+            Next
+            Assert.Equal(220D, CDec(F.PGrid.Rows(0).Cells("SalesRate").Value))
+        Finally
+            Sales.CloseSales(F)
+        End Try
+    End Sub
+
     ' A batch product bought in a purchase is sold on a second line by the batch picked from the batch list
     ' (Enter twice: the first one only arms the list). The batch line (no location is picked on it) is
     ' stored at its product's location, not at the first line's.

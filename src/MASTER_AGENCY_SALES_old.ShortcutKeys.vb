@@ -282,18 +282,20 @@ Partial Public Class MASTER_AGENCY_SALES_old
                         Exit Sub
                     End If
                 End If
+                Dim Old_Per As Decimal = Val(LAdditional.Text)
                 Dim Additional_Per As Decimal = Val(Cus_Msg_Box("Additional Sales % ", "Additional?", True, Val(LAdditional.Text), "OK"))
                 If Additional_Per >= 0 Then
                     LAdditional.Text = Additional_Per
                 End If
                 For I As Int16 = 0 To PGrid.Rows.Count - 2
                     Try
-                        If Val(LAdditional.Text) >= 0.01 Then
+                        If Val(LAdditional.Text) <> Old_Per Then
                             If Val(PGrid.Rows(I).Cells("inclrate").Tag) = 1 Then
                                 Dim amount As Decimal = Val(PGrid.Rows(I).Cells("Inclrate").Value) * Val(LAdditional.Text) / 100
                                 PGrid.Rows(I).Cells(Inclrate.Name).ToolTipText = PGrid.Rows(I).Cells(Inclrate.Name).Value + amount
                             Else
-                                Dim amount As Decimal = Val(PGrid.Rows(I).Cells("SalesRate").Value) * Val(LAdditional.Text) / 100
+                                ' The change of percentage, taken on the line's rate before the old percentage.
+                                Dim amount As Decimal = Val(PGrid.Rows(I).Cells("SalesRate").Value) * (Val(LAdditional.Text) - Old_Per) / (100 + Old_Per)
                                 PGrid.Rows(I).Cells("SalesRate").Value += amount
                             End If
                         End If

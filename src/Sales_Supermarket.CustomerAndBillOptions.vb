@@ -200,10 +200,9 @@ Partial Public Class Sales_Supermarket
             If fprnACS.ShowDialog = Windows.Forms.DialogResult.OK Then
                 LName.Text = fprnACS.TName.Text
                 LDeliveryBoy.Text = fprnACS.TDeliveryman.Text
-                ' The delivery man text must contain "~". The part after the first "~" is kept as
-                ' the tag. Without it this line throws, the function returns False, and the name
-                ' and delivery man text set just above are left changed.
-                LDeliveryBoy.Tag = fprnACS.TDeliveryman.Text.Split("~")(1)
+                ' The part after the first "~" (Name~Id) is kept as the tag; text without "~" (no
+                ' delivery man) gives an empty tag, and the details below are still taken.
+                LDeliveryBoy.Tag = (fprnACS.TDeliveryman.Text & "~").Split("~")(1)
                 LAddress = fprnACS.TAddress.Text
                 LCity = fprnACS.TCity.Text
                 LPhone = fprnACS.TPhone.Text

@@ -723,7 +723,7 @@ NEXT_STEP:
             If FORM.ShowDialog = DialogResult.OK Then
                 Try
                     LDeliveryBoy.Text = FORM.TDeliveryman.Text.Split("~")(0)
-                    LDeliveryBoy.Tag = FORM.TDeliveryman.Text.Split("~")(1)
+                    LDeliveryBoy.Tag = (FORM.TDeliveryman.Text & "~").Split("~")(1)
                 Catch ex As Exception
                 End Try
             End If

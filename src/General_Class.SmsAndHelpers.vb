@@ -48,7 +48,7 @@ Partial Module General_Class
                 smsurl = da.Rows(i)("url").Replace("আ", "'")
 
                 'Purpose:Replace #message#
-                smsurl = smsurl.Replace("#message#", qmessage)
+                smsurl = smsurl.Replace("#message#", Uri.EscapeDataString(qmessage))
 
                 'Purpose:Get Default Sender Number
                 s = SingleString(da.Rows(i)("sender").ToString().Replace("আ", "'").Replace("#field#", vno))

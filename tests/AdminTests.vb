@@ -260,7 +260,7 @@ Public Class AdminTests
     End Sub
 
     ' A gateway row added in SMS settings is offered in Send SMS, and the queued text is its URL with
-    ' the number and message filled in, as Send_sms queues it.
+    ' the number and message filled in, as Send_sms queues a voucher's message; the message is URL-encoded.
     <Fact>
     Public Sub SmsSettingsGatewayBuildsTheQueuedText()
         Session.Login("ADMIN", "admin")
@@ -272,15 +272,21 @@ Public Class AdminTests
                                   Dim G = TryCast(F, LanvaTec.frmSMSSETTINGS)
                                   If G Is Nothing Then Shown.Add(Answer(F, "OK")) : Exit Sub
                                   G.DGV.Rows.Add("ADMGATEWAY", "SMS", "MANUAL", "SEND", "", "", "", "", "http://127.0.0.1/sms?to=#receiver#&text=#message#", 0)
+                                  G.DGV.Rows.Add("ADMVOUCHER", "SMS", "ADMFORM", "INSERT", "ADM paid & thanks", "Select 1", "Select '9876500003'", "", "http://127.0.0.1/sms?to=#receiver#&text=#message#", 0)
                                   G.BTN_SAVE.PerformClick()
                                   G.Close()
                               End Sub, Sub() S.BTN_SETTINGS.PerformClick())
             Assert.Contains("Stored Successfully", Shown)
             S.CTemplate.SelectedIndex = S.CTemplate.Properties.Items.IndexOf("ADMGATEWAY")
             S.TReceiver.Text = "9876500002"
-            S.TMessage.Text = "ADMhi"
+            S.TMessage.Text = "ADM hi & bye"
             Assert.Contains("Message queued", Messages(Sub() S.BTN_SEND.PerformClick()))
-            Assert.Equal("http://127.0.0.1/sms?to=9876500002&text=ADMhi", CStr(Scalar("SELECT Message FROM Settings_Smsdetails WHERE Receiver=@P0 AND Name='ADMGATEWAY'", "9876500002")))
+            Assert.Equal("http://127.0.0.1/sms?to=9876500002&text=ADM%20hi%20%26%20bye", CStr(Scalar("SELECT Message FROM Settings_Smsdetails WHERE Receiver=@P0 AND Name='ADMGATEWAY'", "9876500002")))
+            Dim Sms = M.GENERAL_OPTIONS_1("SMS")
+            M.GENERAL_OPTIONS_1("SMS") = "1"
+            LanvaTec.General_Class.Send_sms("ADMFORM", "INSERT", "ADM1")
+            M.GENERAL_OPTIONS_1("SMS") = Sms
+            Assert.Equal("http://127.0.0.1/sms?to=9876500003&text=ADM%20paid%20%26%20thanks", CStr(Scalar("SELECT Message FROM Settings_Smsdetails WHERE Receiver=@P0 AND Name='ADMVOUCHER'", "9876500003")))
         Finally
             S.Close()
         End Try

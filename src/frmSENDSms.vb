@@ -63,7 +63,7 @@ Public Class frmSENDSms
                 Dim SenderQuery As String = Convert.ToString(Dt.Rows(0)("Sender")).Replace("আ", "'")
                 If SenderQuery <> "" Then Sender1 = General_Class.SingleString(SenderQuery)
                 Dim Url As String = Convert.ToString(Dt.Rows(0)("url")).Replace("আ", "'")
-                If Url <> "" Then Queued = Url.Replace("#message#", Message).Replace("#sender#", Sender1).Replace("#receiver#", Receiver)
+                If Url <> "" Then Queued = Url.Replace("#message#", Uri.EscapeDataString(Message)).Replace("#sender#", Sender1).Replace("#receiver#", Receiver)
             End If
         End If
         If Sql_Execute("INSERT INTO Settings_Smsdetails (Name,Form,Subform,Action,Message,Sender,Receiver,Status) VALUES (@P0,@P1,@P2,@P3,@P4,@P5,@P6,@P7)",
